@@ -1,0 +1,4 @@
+Partial Class MDINGN
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmAPP4
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,577 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class frmAPP1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills the alarm page from three device reads in a fixed order: integer settings, then
+    ''' real-valued points, then the status word. The unit labels are set last, and btnSubmitArm is
+    ''' enabled only if all three reads succeed. On any failed read the method beeps and stops.
+    ''' Controls already filled keep their new values, and the submit button keeps its previous
+    ''' state.
+    ''' </summary>
+    Private Sub ReadAlm()
+        ' With this in force, an error on any line skips just that line. A device value outside a
+        ' combo's item range leaves that combo unchanged and does not stop the rest of the page
+        ' from loading.
+        On Error Resume Next
+
+        ' Every exit path below resets the cursor. Any new early exit must reset it too.
+        Me.Cursor = Cursors.WaitCursor
+
+        ' &H40 = 64 values, four per alarm, for 16 alarms. Alarm n uses IntVal(4*(n-1)) to
+        ' IntVal(4*(n-1)+3) in the order source, delay, action, setup. For example, alarm 5 uses
+        ' 16 to 19. Source, action and setup are used directly as combo indices, so the combo item
+        ' order must match the device's value order.
+        If MDINGN.ModbusRead(&H8C1US, &H40US, 3, 2, 0) Then
+            'success
+
+            cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
+            ' Only the delay goes to a text box. The other three values are list positions.
+            txtActionDelay1.Text = CStr(gIntValStruc.IntVal(1))
+            cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
+            cbxSetup1.SelectedIndex = gIntValStruc.IntVal(3)
+
+            cbxSourceID2.SelectedIndex = gIntValStruc.IntVal(4)
+            txtActionDelay2.Text = CStr(gIntValStruc.IntVal(5))
+            cbxAction2.SelectedIndex = gIntValStruc.IntVal(6)
+            cbxSetup2.SelectedIndex = gIntValStruc.IntVal(7)
+
+            cbxSourceID3.SelectedIndex = gIntValStruc.IntVal(8)
+            txtActionDelay3.Text = CStr(gIntValStruc.IntVal(9))
+            cbxAction3.SelectedIndex = gIntValStruc.IntVal(10)
+            cbxSetup3.SelectedIndex = gIntValStruc.IntVal(11)
+
+            cbxSourceID4.SelectedIndex = gIntValStruc.IntVal(12)
+            txtActionDelay4.Text = CStr(gIntValStruc.IntVal(13))
+            cbxAction4.SelectedIndex = gIntValStruc.IntVal(14)
+            cbxSetup4.SelectedIndex = gIntValStruc.IntVal(15)
+
+            cbxSourceID5.SelectedIndex = gIntValStruc.IntVal(16)
+            txtActionDelay5.Text = CStr(gIntValStruc.IntVal(17))
+            cbxAction5.SelectedIndex = gIntValStruc.IntVal(18)
+            cbxSetup5.SelectedIndex = gIntValStruc.IntVal(19)
+
+            cbxSourceID6.SelectedIndex = gIntValStruc.IntVal(20)
+            txtActionDelay6.Text = CStr(gIntValStruc.IntVal(21))
+            cbxAction6.SelectedIndex = gIntValStruc.IntVal(22)
+            cbxSetup6.SelectedIndex = gIntValStruc.IntVal(23)
+
+            cbxSourceID7.SelectedIndex = gIntValStruc.IntVal(24)
+            txtActionDelay7.Text = CStr(gIntValStruc.IntVal(25))
+            cbxAction7.SelectedIndex = gIntValStruc.IntVal(26)
+            cbxSetup7.SelectedIndex = gIntValStruc.IntVal(27)
+
+            cbxSourceID8.SelectedIndex = gIntValStruc.IntVal(28)
+            txtActionDelay8.Text = CStr(gIntValStruc.IntVal(29))
+            cbxAction8.SelectedIndex = gIntValStruc.IntVal(30)
+            cbxSetup8.SelectedIndex = gIntValStruc.IntVal(31)
+
+            cbxSourceID9.SelectedIndex = gIntValStruc.IntVal(32)
+            txtActionDelay9.Text = CStr(gIntValStruc.IntVal(33))
+            cbxAction9.SelectedIndex = gIntValStruc.IntVal(34)
+            cbxSetup9.SelectedIndex = gIntValStruc.IntVal(35)
+
+            cbxSourceID10.SelectedIndex = gIntValStruc.IntVal(36)
+            txtActionDelay10.Text = CStr(gIntValStruc.IntVal(37))
+            cbxAction10.SelectedIndex = gIntValStruc.IntVal(38)
+            cbxSetup10.SelectedIndex = gIntValStruc.IntVal(39)
+
+            cbxSourceID11.SelectedIndex = gIntValStruc.IntVal(40)
+            txtActionDelay11.Text = CStr(gIntValStruc.IntVal(41))
+            cbxAction11.SelectedIndex = gIntValStruc.IntVal(42)
+            cbxSetup11.SelectedIndex = gIntValStruc.IntVal(43)
+
+            cbxSourceID12.SelectedIndex = gIntValStruc.IntVal(44)
+            txtActionDelay12.Text = CStr(gIntValStruc.IntVal(45))
+            cbxAction12.SelectedIndex = gIntValStruc.IntVal(46)
+            cbxSetup12.SelectedIndex = gIntValStruc.IntVal(47)
+
+            cbxSourceID13.SelectedIndex = gIntValStruc.IntVal(48)
+            txtActionDelay13.Text = CStr(gIntValStruc.IntVal(49))
+            cbxAction13.SelectedIndex = gIntValStruc.IntVal(50)
+            cbxSetup13.SelectedIndex = gIntValStruc.IntVal(51)
+
+            cbxSourceID14.SelectedIndex = gIntValStruc.IntVal(52)
+            txtActionDelay14.Text = CStr(gIntValStruc.IntVal(53))
+            cbxAction14.SelectedIndex = gIntValStruc.IntVal(54)
+            cbxSetup14.SelectedIndex = gIntValStruc.IntVal(55)
+
+            cbxSourceID15.SelectedIndex = gIntValStruc.IntVal(56)
+            txtActionDelay15.Text = CStr(gIntValStruc.IntVal(57))
+            cbxAction15.SelectedIndex = gIntValStruc.IntVal(58)
+            cbxSetup15.SelectedIndex = gIntValStruc.IntVal(59)
+
+            cbxSourceID16.SelectedIndex = gIntValStruc.IntVal(60)
+            txtActionDelay16.Text = CStr(gIntValStruc.IntVal(61))
+            cbxAction16.SelectedIndex = gIntValStruc.IntVal(62)
+            cbxSetup16.SelectedIndex = gIntValStruc.IntVal(63)
+
+
+        Else
+            'error
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            ' Stops before the real-valued read, so none of the points or status texts are
+            ' updated.
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+        ' Leaves a 10 ms gap before the next request to the device.
+        System.Threading.Thread.Sleep(10)
+
+        ' &H30 = 48 values, three per alarm, read into gRealValStruc. Alarm n uses
+        ' RealVal(3*(n-1)) to RealVal(3*(n-1)+2) as set point, clear point and hold value. For
+        ' example, alarm 10 uses 27, 28 and 29. CStr formats them with the current culture's
+        ' decimal separator.
+        If MDINGN.ModbusRead(&H1109US, &H30US, 3, 0, 0) Then
+            'success
+
+            txtSetPoint1.Text = CStr(gRealValStruc.RealVal(0))
+            txtClearPoint1.Text = CStr(gRealValStruc.RealVal(1))
+            txtHoldValue1.Text = CStr(gRealValStruc.RealVal(2))
+
+            txtSetPoint2.Text = CStr(gRealValStruc.RealVal(3))
+            txtClearPoint2.Text = CStr(gRealValStruc.RealVal(4))
+            txtHoldValue2.Text = CStr(gRealValStruc.RealVal(5))
+
+            txtSetPoint3.Text = CStr(gRealValStruc.RealVal(6))
+            txtClearPoint3.Text = CStr(gRealValStruc.RealVal(7))
+            txtHoldValue3.Text = CStr(gRealValStruc.RealVal(8))
+
+            txtSetPoint4.Text = CStr(gRealValStruc.RealVal(9))
+            txtClearPoint4.Text = CStr(gRealValStruc.RealVal(10))
+            txtHoldValue4.Text = CStr(gRealValStruc.RealVal(11))
+
+            txtSetPoint5.Text = CStr(gRealValStruc.RealVal(12))
+            txtClearPoint5.Text = CStr(gRealValStruc.RealVal(13))
+            txtHoldValue5.Text = CStr(gRealValStruc.RealVal(14))
+
+            txtSetPoint6.Text = CStr(gRealValStruc.RealVal(15))
+            txtClearPoint6.Text = CStr(gRealValStruc.RealVal(16))
+            txtHoldValue6.Text = CStr(gRealValStruc.RealVal(17))
+
+            txtSetPoint7.Text = CStr(gRealValStruc.RealVal(18))
+            txtClearPoint7.Text = CStr(gRealValStruc.RealVal(19))
+            txtHoldValue7.Text = CStr(gRealValStruc.RealVal(20))
+
+            txtSetPoint8.Text = CStr(gRealValStruc.RealVal(21))
+            txtClearPoint8.Text = CStr(gRealValStruc.RealVal(22))
+            txtHoldValue8.Text = CStr(gRealValStruc.RealVal(23))
+
+            txtSetPoint9.Text = CStr(gRealValStruc.RealVal(24))
+            txtClearPoint9.Text = CStr(gRealValStruc.RealVal(25))
+            txtHoldValue9.Text = CStr(gRealValStruc.RealVal(26))
+
+            txtSetPoint10.Text = CStr(gRealValStruc.RealVal(27))
+            txtClearPoint10.Text = CStr(gRealValStruc.RealVal(28))
+            txtHoldValue10.Text = CStr(gRealValStruc.RealVal(29))
+
+            txtSetPoint11.Text = CStr(gRealValStruc.RealVal(30))
+            txtClearPoint11.Text = CStr(gRealValStruc.RealVal(31))
+            txtHoldValue11.Text = CStr(gRealValStruc.RealVal(32))
+
+            txtSetPoint12.Text = CStr(gRealValStruc.RealVal(33))
+            txtClearPoint12.Text = CStr(gRealValStruc.RealVal(34))
+            txtHoldValue12.Text = CStr(gRealValStruc.RealVal(35))
+
+            txtSetPoint13.Text = CStr(gRealValStruc.RealVal(36))
+            txtClearPoint13.Text = CStr(gRealValStruc.RealVal(37))
+            txtHoldValue13.Text = CStr(gRealValStruc.RealVal(38))
+
+            txtSetPoint14.Text = CStr(gRealValStruc.RealVal(39))
+            txtClearPoint14.Text = CStr(gRealValStruc.RealVal(40))
+            txtHoldValue14.Text = CStr(gRealValStruc.RealVal(41))
+
+            txtSetPoint15.Text = CStr(gRealValStruc.RealVal(42))
+            txtClearPoint15.Text = CStr(gRealValStruc.RealVal(43))
+            txtHoldValue15.Text = CStr(gRealValStruc.RealVal(44))
+
+            txtSetPoint16.Text = CStr(gRealValStruc.RealVal(45))
+            txtClearPoint16.Text = CStr(gRealValStruc.RealVal(46))
+            txtHoldValue16.Text = CStr(gRealValStruc.RealVal(47))
+
+        Else
+            'error
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            ' The combos and delays from the first read stay on screen, but the points and status
+            ' do not.
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+
+        ' Same 10 ms gap before the status read.
+        System.Threading.Thread.Sleep(10)
+
+        ' Reads one 16-bit word into gUIntValStruc. Bit n-1 holds the state of alarm n, so &H1 is
+        ' alarm 1 and &H8000 is alarm 16. A nonzero result of each And counts as True, which gives
+        ' "Set". Zero gives "Clear".
+        If MDINGN.ModbusRead(&H803US, &H1US, 4, 6, 0) Then
+            'success
+
+            If (gUIntValStruc.IntVal(0) And &H1) Then
+                txtAlarmStatus1.Text = "Set"
+            Else
+                txtAlarmStatus1.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H2) Then
+                txtAlarmStatus2.Text = "Set"
+            Else
+                txtAlarmStatus2.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H4) Then
+                txtAlarmStatus3.Text = "Set"
+            Else
+                txtAlarmStatus3.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H8) Then
+                txtAlarmStatus4.Text = "Set"
+            Else
+                txtAlarmStatus4.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H10) Then
+                txtAlarmStatus5.Text = "Set"
+            Else
+                txtAlarmStatus5.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H20) Then
+                txtAlarmStatus6.Text = "Set"
+            Else
+                txtAlarmStatus6.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H40) Then
+                txtAlarmStatus7.Text = "Set"
+            Else
+                txtAlarmStatus7.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H80) Then
+                txtAlarmStatus8.Text = "Set"
+            Else
+                txtAlarmStatus8.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H100) Then
+                txtAlarmStatus9.Text = "Set"
+            Else
+                txtAlarmStatus9.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H200) Then
+                txtAlarmStatus10.Text = "Set"
+            Else
+                txtAlarmStatus10.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H400) Then
+                txtAlarmStatus11.Text = "Set"
+            Else
+                txtAlarmStatus11.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H800) Then
+                txtAlarmStatus12.Text = "Set"
+            Else
+                txtAlarmStatus12.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H1000) Then
+                txtAlarmStatus13.Text = "Set"
+            Else
+                txtAlarmStatus13.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H2000) Then
+                txtAlarmStatus14.Text = "Set"
+            Else
+                txtAlarmStatus14.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H4000) Then
+                txtAlarmStatus15.Text = "Set"
+            Else
+                txtAlarmStatus15.Text = "Clear"
+            End If
+
+            If (gUIntValStruc.IntVal(0) And &H8000) Then
+                txtAlarmStatus16.Text = "Set"
+            Else
+                txtAlarmStatus16.Text = "Clear"
+            End If
+
+        Else
+            'error
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            ' The status boxes keep their previous text. The settings and points from the earlier
+            ' reads stay on screen.
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+        ' The cursor is reset before the unit labels are refreshed. Those labels come from memory
+        ' and need no device access.
+        Me.Cursor = Cursors.Default
+
+        ' Setting SelectedIndex above raises SelectedIndexChanged only when the index actually
+        ' changes. These calls also relabel alarms whose source index was already the loaded
+        ' value.
+        ReadMeaUnit1()
+        ReadMeaUnit2()
+        ReadMeaUnit3()
+        ReadMeaUnit4()
+        ReadMeaUnit5()
+        ReadMeaUnit6()
+        ReadMeaUnit7()
+        ReadMeaUnit8()
+        ReadMeaUnit9()
+        ReadMeaUnit10()
+        ReadMeaUnit11()
+        ReadMeaUnit12()
+        ReadMeaUnit13()
+        ReadMeaUnit14()
+        ReadMeaUnit15()
+        ReadMeaUnit16()
+
+        ' This is reached only after all three reads succeed.
+        btnSubmitArm.Enabled = True
+
+    End Sub
+
+    ''' <summary>
+    ''' Relabels the unit whenever the source changes, whether the user picked it or ReadAlm loaded
+    ''' it. Handlers 2 to 16 below do the same for their alarm.
+    ''' </summary>
+    Private Sub cbxSourceID1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID1.SelectedIndexChanged
+
+        ReadMeaUnit1()
+
+    End Sub
+
+    Private Sub cbxSourceID2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID2.SelectedIndexChanged
+
+        ReadMeaUnit2()
+
+    End Sub
+
+    Private Sub cbxSourceID3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID3.SelectedIndexChanged
+
+        ReadMeaUnit3()
+
+    End Sub
+
+    Private Sub cbxSourceID4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID4.SelectedIndexChanged
+
+        ReadMeaUnit4()
+
+    End Sub
+
+    Private Sub cbxSourceID5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID5.SelectedIndexChanged
+
+        ReadMeaUnit5()
+
+    End Sub
+
+    Private Sub cbxSourceID6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID6.SelectedIndexChanged
+
+        ReadMeaUnit6()
+
+    End Sub
+
+    Private Sub cbxSourceID7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID7.SelectedIndexChanged
+
+        ReadMeaUnit7()
+
+    End Sub
+
+    Private Sub cbxSourceID8_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID8.SelectedIndexChanged
+
+        ReadMeaUnit8()
+
+    End Sub
+
+    Private Sub cbxSourceID9_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID9.SelectedIndexChanged
+
+        ReadMeaUnit9()
+
+    End Sub
+
+    Private Sub cbxSourceID10_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID10.SelectedIndexChanged
+
+        ReadMeaUnit10()
+
+    End Sub
+
+    Private Sub cbxSourceID11_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID11.SelectedIndexChanged
+
+        ReadMeaUnit11()
+
+    End Sub
+
+    Private Sub cbxSourceID12_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID12.SelectedIndexChanged
+
+        ReadMeaUnit12()
+
+    End Sub
+
+    Private Sub cbxSourceID13_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID13.SelectedIndexChanged
+
+        ReadMeaUnit13()
+
+    End Sub
+
+    Private Sub cbxSourceID14_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID14.SelectedIndexChanged
+
+        ReadMeaUnit14()
+
+    End Sub
+
+    Private Sub cbxSourceID15_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID15.SelectedIndexChanged
+
+        ReadMeaUnit15()
+
+    End Sub
+
+    Private Sub cbxSourceID16_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxSourceID16.SelectedIndexChanged
+
+        ReadMeaUnit16()
+
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the unit label from the combo's displayed text, not its index. If the item texts are
+    ''' renamed, these cases must be renamed too. Text matching no case, such as empty text when
+    ''' nothing is selected, leaves the label as it was. Only element 0 of each gMeasurementUnit
+    ''' array is used. ReadMeaUnit2 to ReadMeaUnit7 follow the same pattern for their alarm.
+    ''' </summary>
+    Private Sub ReadMeaUnit1()
+
+        Select Case cbxSourceID1.Text
+            Case "Measurement #1"
+                lblAlmUnit1.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblAlmUnit1.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblAlmUnit1.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblAlmUnit1.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblAlmUnit1.Text = "N/A"
+        End Select
+
+    End Sub
+
+    Private Sub ReadMeaUnit2()
+
+        Select Case cbxSourceID2.Text
+            Case "Measurement #1"
+                lblAlmUnit2.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblAlmUnit2.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblAlmUnit2.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblAlmUnit2.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblAlmUnit2.Text = "N/A"
+        End Select
+
+    End Sub
+
+    Private Sub ReadMeaUnit3()
+
+        Select Case cbxSourceID3.Text
+            Case "Measurement #1"
+                lblAlmUnit3.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblAlmUnit3.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblAlmUnit3.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblAlmUnit3.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblAlmUnit3.Text = "N/A"
+        End Select
+
+    End Sub
+
+    Private Sub ReadMeaUnit4()
+
+        Select Case cbxSourceID4.Text
+            Case "Measurement #1"
+                lblAlmUnit4.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblAlmUnit4.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblAlmUnit4.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblAlmUnit4.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblAlmUnit4.Text = "N/A"
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' This and the next two methods write to lblUnit5, lblUnit6 and lblUnit7 rather than an
+    ''' lblAlmUnit label. Any rename must follow the label names as they are.
+    ''' </summary>
+    Private Sub ReadMeaUnit5()
+
+        Select Case cbxSourceID5.Text
+            Case "Measurement #1"
+                lblUnit5.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblUnit5.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblUnit5.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblUnit5.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblUnit5.Text = "N/A"
+        End Select
+
+    End Sub
+
+    Private Sub ReadMeaUnit6()
+
+        Select Case cbxSourceID6.Text
+            Case "Measurement #1"
+                lblUnit6.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblUnit6.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblUnit6.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblUnit6.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblUnit6.Text = "N/A"
+        End Select
+
+    End Sub
+
+    Private Sub ReadMeaUnit7()
+
+        Select Case cbxSourceID7.Text
+            Case "Measurement #1"
+                lblUnit7.Text = gMeasurementUnit1(0)
+            Case "Measurement #2"
+                lblUnit7.Text = gMeasurementUnit2(0)
+            Case "Measurement #3"
+                lblUnit7.Text = gMeasurementUnit3(0)
+            Case "Measurement #4"
+                lblUnit7.Text = gMeasurementUnit4(0)
+            Case "None"
+                lblUnit7.Text = "N/A"
+        End Select
+
+    End Sub
+
+End Class

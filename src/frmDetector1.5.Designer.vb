@@ -1,0 +1,1029 @@
+Partial Class frmDetector1
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart7()
+        Me.txtDACOutput0.Size = New System.Drawing.Size(145, 26)
+        Me.txtDACOutput0.TabIndex = 328
+        '
+        'txtDACOutput1
+        '
+        Me.txtDACOutput1.ForeColor = System.Drawing.Color.Green
+        Me.txtDACOutput1.Location = New System.Drawing.Point(250, 165)
+        Me.txtDACOutput1.Name = "txtDACOutput1"
+        Me.txtDACOutput1.ReadOnly = True
+        Me.txtDACOutput1.Size = New System.Drawing.Size(145, 26)
+        Me.txtDACOutput1.TabIndex = 329
+        '
+        'txtBatteryVotage
+        '
+        Me.txtBatteryVotage.ForeColor = System.Drawing.Color.Green
+        Me.txtBatteryVotage.Location = New System.Drawing.Point(250, 201)
+        Me.txtBatteryVotage.Name = "txtBatteryVotage"
+        Me.txtBatteryVotage.ReadOnly = True
+        Me.txtBatteryVotage.Size = New System.Drawing.Size(145, 26)
+        Me.txtBatteryVotage.TabIndex = 330
+        '
+        'Label231
+        '
+        Me.Label231.AutoSize = True
+        Me.Label231.Location = New System.Drawing.Point(467, 21)
+        Me.Label231.Name = "Label231"
+        Me.Label231.Size = New System.Drawing.Size(152, 20)
+        Me.Label231.TabIndex = 314
+        Me.Label231.Text = "CAL/STD Count/sec"
+        '
+        'Label232
+        '
+        Me.Label232.AutoSize = True
+        Me.Label232.Location = New System.Drawing.Point(25, 93)
+        Me.Label232.Name = "Label232"
+        Me.Label232.Size = New System.Drawing.Size(146, 20)
+        Me.Label232.TabIndex = 315
+        Me.Label232.Text = "Aanlog Input (Raw)"
+        '
+        'Label233
+        '
+        Me.Label233.AutoSize = True
+        Me.Label233.Location = New System.Drawing.Point(25, 21)
+        Me.Label233.Name = "Label233"
+        Me.Label233.Size = New System.Drawing.Size(148, 20)
+        Me.Label233.TabIndex = 313
+        Me.Label233.Text = "Filtered Data Count"
+        '
+        'txtFilterDataCount
+        '
+        Me.txtFilterDataCount.ForeColor = System.Drawing.Color.Green
+        Me.txtFilterDataCount.Location = New System.Drawing.Point(250, 21)
+        Me.txtFilterDataCount.Name = "txtFilterDataCount"
+        Me.txtFilterDataCount.ReadOnly = True
+        Me.txtFilterDataCount.Size = New System.Drawing.Size(145, 26)
+        Me.txtFilterDataCount.TabIndex = 316
+        '
+        'txtAIRaw
+        '
+        Me.txtAIRaw.ForeColor = System.Drawing.Color.Green
+        Me.txtAIRaw.Location = New System.Drawing.Point(250, 93)
+        Me.txtAIRaw.Name = "txtAIRaw"
+        Me.txtAIRaw.ReadOnly = True
+        Me.txtAIRaw.Size = New System.Drawing.Size(145, 26)
+        Me.txtAIRaw.TabIndex = 317
+        '
+        'Label234
+        '
+        Me.Label234.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Label234.AutoSize = True
+        Me.Label234.Location = New System.Drawing.Point(25, 237)
+        Me.Label234.Name = "Label234"
+        Me.Label234.Size = New System.Drawing.Size(102, 20)
+        Me.Label234.TabIndex = 305
+        Me.Label234.Text = "CPLD Status"
+        '
+        'Label235
+        '
+        Me.Label235.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Label235.AutoSize = True
+        Me.Label235.Location = New System.Drawing.Point(467, 165)
+        Me.Label235.Name = "Label235"
+        Me.Label235.Size = New System.Drawing.Size(109, 20)
+        Me.Label235.TabIndex = 306
+        Me.Label235.Text = "CPLD Version"
+        '
+        'Label236
+        '
+        Me.Label236.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Label236.AutoSize = True
+        Me.Label236.Location = New System.Drawing.Point(467, 129)
+        Me.Label236.Name = "Label236"
+        Me.Label236.Size = New System.Drawing.Size(102, 20)
+        Me.Label236.TabIndex = 304
+        Me.Label236.Text = "Preamp Type"
+        '
+        'txtPowerType
+        '
+        Me.txtPowerType.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtPowerType.ForeColor = System.Drawing.Color.Green
+        Me.txtPowerType.Location = New System.Drawing.Point(674, 93)
+        Me.txtPowerType.Name = "txtPowerType"
+        Me.txtPowerType.ReadOnly = True
+        Me.txtPowerType.Size = New System.Drawing.Size(216, 26)
+        Me.txtPowerType.TabIndex = 310
+        '
+        'Label237
+        '
+        Me.Label237.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Label237.AutoSize = True
+        Me.Label237.Location = New System.Drawing.Point(467, 93)
+        Me.Label237.Name = "Label237"
+        Me.Label237.Size = New System.Drawing.Size(143, 20)
+        Me.Label237.TabIndex = 309
+        Me.Label237.Text = "Power Supply Type"
+        '
+        'txtPrempType
+        '
+        Me.txtPrempType.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtPrempType.ForeColor = System.Drawing.Color.Green
+        Me.txtPrempType.Location = New System.Drawing.Point(674, 129)
+        Me.txtPrempType.Name = "txtPrempType"
+        Me.txtPrempType.ReadOnly = True
+        Me.txtPrempType.Size = New System.Drawing.Size(216, 26)
+        Me.txtPrempType.TabIndex = 307
+        '
+        'txtCPLDVersion
+        '
+        Me.txtCPLDVersion.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCPLDVersion.ForeColor = System.Drawing.Color.Green
+        Me.txtCPLDVersion.Location = New System.Drawing.Point(674, 165)
+        Me.txtCPLDVersion.Name = "txtCPLDVersion"
+        Me.txtCPLDVersion.ReadOnly = True
+        Me.txtCPLDVersion.Size = New System.Drawing.Size(216, 26)
+        Me.txtCPLDVersion.TabIndex = 308
+        '
+        'TabPage17
+        '
+        Me.TabPage17.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.TabPage17.Controls.Add(Me.txtMinWCount1D)
+        Me.TabPage17.Controls.Add(Me.txtLastTCD)
+        Me.TabPage17.Controls.Add(Me.lblHVControl)
+        Me.TabPage17.Controls.Add(Me.chkAuto2)
+        Me.TabPage17.Controls.Add(Me.btnRefreshD)
+        Me.TabPage17.Controls.Add(Me.Button3)
+        Me.TabPage17.Controls.Add(Me.cbxSysInitErrStatus)
+        Me.TabPage17.Controls.Add(Me.Label238)
+        Me.TabPage17.Controls.Add(Me.cbxRunTimeErrStatus)
+        Me.TabPage17.Controls.Add(Me.Label239)
+        Me.TabPage17.Controls.Add(Me.cbxSysErrStatus)
+        Me.TabPage17.Controls.Add(Me.Label240)
+        Me.TabPage17.Controls.Add(Me.Label241)
+        Me.TabPage17.Controls.Add(Me.Label242)
+        Me.TabPage17.Controls.Add(Me.txtStableHVStep1)
+        Me.TabPage17.Controls.Add(Me.Label243)
+        Me.TabPage17.Controls.Add(Me.txtLastTempD)
+        Me.TabPage17.Controls.Add(Me.txtHVControlTC)
+        Me.TabPage17.Controls.Add(Me.Label244)
+        Me.TabPage17.Controls.Add(Me.txtRTDTempD)
+        Me.TabPage17.Controls.Add(Me.lblHV0Control)
+        Me.TabPage17.Controls.Add(Me.txtHV0AutoControl)
+        Me.TabPage17.Controls.Add(Me.Label245)
+        Me.TabPage17.Controls.Add(Me.Label246)
+        Me.TabPage17.Controls.Add(Me.txtCPUTemp)
+        Me.TabPage17.Controls.Add(Me.txtHV1AutoControl)
+        Me.TabPage17.Controls.Add(Me.Label247)
+        Me.TabPage17.Controls.Add(Me.Label248)
+        Me.TabPage17.Controls.Add(Me.Label249)
+        Me.TabPage17.Controls.Add(Me.txtTopCountStable)
+        Me.TabPage17.Controls.Add(Me.Label250)
+        Me.TabPage17.Controls.Add(Me.txtTopCount)
+        Me.TabPage17.Controls.Add(Me.txtDataCount)
+        Me.TabPage17.Controls.Add(Me.Label251)
+        Me.TabPage17.Controls.Add(Me.txtWCount1D)
+        Me.TabPage17.Controls.Add(Me.Label252)
+        Me.TabPage17.Controls.Add(Me.Label253)
+        Me.TabPage17.Controls.Add(Me.txtLastHVStep1D)
+        Me.TabPage17.Controls.Add(Me.txtIBPTempStable)
+        Me.TabPage17.Controls.Add(Me.txtLasHVControl1D)
+        Me.TabPage17.Controls.Add(Me.txtCenterCount)
+        Me.TabPage17.Controls.Add(Me.Label254)
+        Me.TabPage17.Controls.Add(Me.Label255)
+        Me.TabPage17.Controls.Add(Me.txtBaseCount)
+        Me.TabPage17.Controls.Add(Me.Label256)
+        Me.TabPage17.Controls.Add(Me.Label257)
+        Me.TabPage17.Controls.Add(Me.Label258)
+        Me.TabPage17.Controls.Add(Me.txtIBPTemp)
+        Me.TabPage17.Controls.Add(Me.lblHVMonitor0)
+        Me.TabPage17.Controls.Add(Me.txtHVMonitor0)
+        Me.TabPage17.Controls.Add(Me.txtHVMonitor1)
+        Me.TabPage17.Controls.Add(Me.Label259)
+        Me.TabPage17.Location = New System.Drawing.Point(4, 32)
+        Me.TabPage17.Name = "TabPage17"
+        Me.TabPage17.Size = New System.Drawing.Size(1062, 673)
+        Me.TabPage17.TabIndex = 8
+        Me.TabPage17.Text = "Diagnosis"
+        Me.TabPage17.UseVisualStyleBackColor = True
+        '
+        'txtMinWCount1D
+        '
+        Me.txtMinWCount1D.ForeColor = System.Drawing.Color.Red
+        Me.txtMinWCount1D.Location = New System.Drawing.Point(755, 381)
+        Me.txtMinWCount1D.Name = "txtMinWCount1D"
+        Me.txtMinWCount1D.ReadOnly = True
+        Me.txtMinWCount1D.Size = New System.Drawing.Size(174, 26)
+        Me.txtMinWCount1D.TabIndex = 371
+        '
+        'txtLastTCD
+        '
+        Me.txtLastTCD.ForeColor = System.Drawing.Color.Red
+        Me.txtLastTCD.Location = New System.Drawing.Point(755, 345)
+        Me.txtLastTCD.Name = "txtLastTCD"
+        Me.txtLastTCD.ReadOnly = True
+        Me.txtLastTCD.Size = New System.Drawing.Size(174, 26)
+        Me.txtLastTCD.TabIndex = 370
+        '
+        'lblHVControl
+        '
+        Me.lblHVControl.AutoSize = True
+        Me.lblHVControl.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblHVControl.ForeColor = System.Drawing.Color.Red
+        Me.lblHVControl.Location = New System.Drawing.Point(279, 575)
+        Me.lblHVControl.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblHVControl.Name = "lblHVControl"
+        Me.lblHVControl.Size = New System.Drawing.Size(0, 25)
+        Me.lblHVControl.TabIndex = 369
+        '
+        'chkAuto2
+        '
+        Me.chkAuto2.AutoSize = True
+        Me.chkAuto2.Location = New System.Drawing.Point(416, 632)
+        Me.chkAuto2.Name = "chkAuto2"
+        Me.chkAuto2.Size = New System.Drawing.Size(130, 24)
+        Me.chkAuto2.TabIndex = 368
+        Me.chkAuto2.Text = "Auto Refresh"
+        Me.chkAuto2.UseVisualStyleBackColor = True
+        '
+        'btnRefreshD
+        '
+        Me.btnRefreshD.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnRefreshD.Location = New System.Drawing.Point(834, 623)
+        Me.btnRefreshD.Name = "btnRefreshD"
+        Me.btnRefreshD.Size = New System.Drawing.Size(95, 33)
+        Me.btnRefreshD.TabIndex = 367
+        Me.btnRefreshD.Text = "&Refresh"
+        '
+        'Button3
+        '
+        Me.Button3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button3.Location = New System.Drawing.Point(14, 623)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(93, 33)
+        Me.Button3.TabIndex = 366
+        Me.Button3.Text = "&Cancel"
+        '
+        'cbxSysInitErrStatus
+        '
+        Me.cbxSysInitErrStatus.BackColor = System.Drawing.SystemColors.Control
+        Me.cbxSysInitErrStatus.ForeColor = System.Drawing.Color.Green
+        Me.cbxSysInitErrStatus.FormattingEnabled = True
+        Me.cbxSysInitErrStatus.Items.AddRange(New Object() {"SYSINIT", "RUNTIME"})
+        Me.cbxSysInitErrStatus.Location = New System.Drawing.Point(250, 514)
+        Me.cbxSysInitErrStatus.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.cbxSysInitErrStatus.Name = "cbxSysInitErrStatus"
+        Me.cbxSysInitErrStatus.Size = New System.Drawing.Size(680, 28)
+        Me.cbxSysInitErrStatus.TabIndex = 365
+        '
+        'Label238
+        '
+        Me.Label238.AutoSize = True
+        Me.Label238.Location = New System.Drawing.Point(25, 515)
+        Me.Label238.Name = "Label238"
+        Me.Label238.Size = New System.Drawing.Size(179, 20)
+        Me.Label238.TabIndex = 364
+        Me.Label238.Text = "Main Sys Init  Err Status"
+        '
+        'cbxRunTimeErrStatus
+        '
+        Me.cbxRunTimeErrStatus.BackColor = System.Drawing.SystemColors.Control
+        Me.cbxRunTimeErrStatus.ForeColor = System.Drawing.Color.Green
+        Me.cbxRunTimeErrStatus.FormattingEnabled = True
+        Me.cbxRunTimeErrStatus.Items.AddRange(New Object() {"SYSINIT", "RUNTIME"})
+        Me.cbxRunTimeErrStatus.Location = New System.Drawing.Point(250, 474)
+        Me.cbxRunTimeErrStatus.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.cbxRunTimeErrStatus.Name = "cbxRunTimeErrStatus"
+        Me.cbxRunTimeErrStatus.Size = New System.Drawing.Size(680, 28)
+        Me.cbxRunTimeErrStatus.TabIndex = 363
+        '
+        'Label239
+        '
+        Me.Label239.AutoSize = True
+        Me.Label239.Location = New System.Drawing.Point(25, 474)
+        Me.Label239.Name = "Label239"
+        Me.Label239.Size = New System.Drawing.Size(183, 20)
+        Me.Label239.TabIndex = 362
+        Me.Label239.Text = "Main Runtime Err Status"
+        '
+        'cbxSysErrStatus
+        '
+        Me.cbxSysErrStatus.BackColor = System.Drawing.SystemColors.Control
+        Me.cbxSysErrStatus.ForeColor = System.Drawing.Color.Green
+        Me.cbxSysErrStatus.FormattingEnabled = True
+        Me.cbxSysErrStatus.Items.AddRange(New Object() {"SYSINIT", "RUNTIME"})
+        Me.cbxSysErrStatus.Location = New System.Drawing.Point(250, 434)
+        Me.cbxSysErrStatus.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.cbxSysErrStatus.Name = "cbxSysErrStatus"
+        Me.cbxSysErrStatus.Size = New System.Drawing.Size(680, 28)
+        Me.cbxSysErrStatus.TabIndex = 361
+        '
+        'Label240
+        '
+        Me.Label240.AutoSize = True
+        Me.Label240.Location = New System.Drawing.Point(25, 434)
+        Me.Label240.Name = "Label240"
+        Me.Label240.Size = New System.Drawing.Size(149, 20)
+        Me.Label240.TabIndex = 360
+        Me.Label240.Text = "Main Sys Err Status"
+        '
+        'Label241
+        '
+        Me.Label241.AutoSize = True
+        Me.Label241.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label241.Location = New System.Drawing.Point(515, 381)
+        Me.Label241.Name = "Label241"
+        Me.Label241.Size = New System.Drawing.Size(200, 20)
+        Me.Label241.TabIndex = 358
+        Me.Label241.Text = "Min CPLD 1 Window Count"
+        '
+        'Label242
+        '
+        Me.Label242.AutoSize = True
+        Me.Label242.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label242.Location = New System.Drawing.Point(515, 345)
+        Me.Label242.Name = "Label242"
+        Me.Label242.Size = New System.Drawing.Size(146, 20)
+        Me.Label242.TabIndex = 357
+        Me.Label242.Text = "Last HV Control TC"
+        '
+        'txtStableHVStep1
+        '
+        Me.txtStableHVStep1.Location = New System.Drawing.Point(755, 201)
+        Me.txtStableHVStep1.Name = "txtStableHVStep1"
+        Me.txtStableHVStep1.ReadOnly = True
+        Me.txtStableHVStep1.Size = New System.Drawing.Size(174, 26)
+        Me.txtStableHVStep1.TabIndex = 355
+        '
+        'Label243
+        '
+        Me.Label243.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label243.AutoSize = True
+        Me.Label243.Location = New System.Drawing.Point(25, 21)
+        Me.Label243.Name = "Label243"
+        Me.Label243.Size = New System.Drawing.Size(150, 20)
+        Me.Label243.TabIndex = 320
+        Me.Label243.Text = "HV Control TC (sec)"
+        '
+        'txtLastTempD
+        '
+        Me.txtLastTempD.Location = New System.Drawing.Point(250, 306)
+        Me.txtLastTempD.Name = "txtLastTempD"
+        Me.txtLastTempD.ReadOnly = True
+        Me.txtLastTempD.Size = New System.Drawing.Size(145, 26)
+        Me.txtLastTempD.TabIndex = 335
+        '
+        'txtHVControlTC
+        '
+        Me.txtHVControlTC.ForeColor = System.Drawing.Color.Green
+        Me.txtHVControlTC.Location = New System.Drawing.Point(250, 21)
+        Me.txtHVControlTC.Name = "txtHVControlTC"
+        Me.txtHVControlTC.ReadOnly = True
+        Me.txtHVControlTC.Size = New System.Drawing.Size(145, 26)
+        Me.txtHVControlTC.TabIndex = 324
+        '
+        'Label244
+        '
+        Me.Label244.AutoSize = True
+        Me.Label244.Location = New System.Drawing.Point(25, 345)
+        Me.Label244.Name = "Label244"
+        Me.Label244.Size = New System.Drawing.Size(152, 20)
+        Me.Label244.TabIndex = 323
+        Me.Label244.Text = "RTD Raw Temp (°C)"
+        '
+        'txtRTDTempD
+        '
+        Me.txtRTDTempD.ForeColor = System.Drawing.Color.Green
+        Me.txtRTDTempD.Location = New System.Drawing.Point(250, 341)
+        Me.txtRTDTempD.Name = "txtRTDTempD"
+        Me.txtRTDTempD.ReadOnly = True
+        Me.txtRTDTempD.Size = New System.Drawing.Size(145, 26)
+        Me.txtRTDTempD.TabIndex = 325
+        '
+        'lblHV0Control
+        '
+        Me.lblHV0Control.AutoSize = True
+        Me.lblHV0Control.Location = New System.Drawing.Point(515, 273)
+        Me.lblHV0Control.Name = "lblHV0Control"
+        Me.lblHV0Control.Size = New System.Drawing.Size(180, 20)
+        Me.lblHV0Control.TabIndex = 346
+        Me.lblHV0Control.Text = "HV 1 Volt (Auto Control)"
+        '
+        'txtHV0AutoControl
+        '
+        Me.txtHV0AutoControl.ForeColor = System.Drawing.Color.Green
+        Me.txtHV0AutoControl.Location = New System.Drawing.Point(755, 273)
+        Me.txtHV0AutoControl.Name = "txtHV0AutoControl"
+        Me.txtHV0AutoControl.ReadOnly = True
+        Me.txtHV0AutoControl.Size = New System.Drawing.Size(174, 26)
+        Me.txtHV0AutoControl.TabIndex = 347
+        '
+        'Label245
+        '
+        Me.Label245.AutoSize = True
+        Me.Label245.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label245.Location = New System.Drawing.Point(515, 201)
+        Me.Label245.Name = "Label245"
+        Me.Label245.Size = New System.Drawing.Size(193, 20)
+        Me.Label245.TabIndex = 354
+        Me.Label245.Text = "Stable Hi Voltage #1 Step"
+        '
+        'Label246
+        '
+        Me.Label246.AutoSize = True
+        Me.Label246.Enabled = False
+        Me.Label246.Location = New System.Drawing.Point(515, 309)
+        Me.Label246.Name = "Label246"
+        Me.Label246.Size = New System.Drawing.Size(180, 20)
+        Me.Label246.TabIndex = 348
+        Me.Label246.Text = "HV 2 Volt (Auto Control)"
+        '
+        'txtCPUTemp
+        '
+        Me.txtCPUTemp.ForeColor = System.Drawing.Color.Green
+        Me.txtCPUTemp.Location = New System.Drawing.Point(250, 273)
+        Me.txtCPUTemp.Name = "txtCPUTemp"
+        Me.txtCPUTemp.ReadOnly = True
+        Me.txtCPUTemp.Size = New System.Drawing.Size(145, 26)
+        Me.txtCPUTemp.TabIndex = 319
+        '
+        'txtHV1AutoControl
+        '
+        Me.txtHV1AutoControl.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.txtHV1AutoControl.Location = New System.Drawing.Point(755, 309)
+        Me.txtHV1AutoControl.Name = "txtHV1AutoControl"
+        Me.txtHV1AutoControl.ReadOnly = True
+        Me.txtHV1AutoControl.Size = New System.Drawing.Size(174, 26)
+        Me.txtHV1AutoControl.TabIndex = 349
+        '
+        'Label247
+        '
+        Me.Label247.AutoSize = True
+        Me.Label247.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label247.Location = New System.Drawing.Point(25, 309)
+        Me.Label247.Name = "Label247"
+        Me.Label247.Size = New System.Drawing.Size(165, 20)
+        Me.Label247.TabIndex = 339
+        Me.Label247.Text = "Last Board Temp (°C) "
+        '
+        'Label248
+        '
+        Me.Label248.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label248.AutoSize = True
+        Me.Label248.Location = New System.Drawing.Point(25, 57)
+        Me.Label248.Name = "Label248"
+        Me.Label248.Size = New System.Drawing.Size(91, 20)
+        Me.Label248.TabIndex = 344
+        Me.Label248.Text = "Data Count"
+        '
+        'Label249
+        '
+        Me.Label249.AutoSize = True
+        Me.Label249.Location = New System.Drawing.Point(515, 237)
+        Me.Label249.Name = "Label249"
+        Me.Label249.Size = New System.Drawing.Size(133, 20)
+        Me.Label249.TabIndex = 331
+        Me.Label249.Text = "Top Count Stable"
+        '
+        'txtTopCountStable
+        '
+        Me.txtTopCountStable.ForeColor = System.Drawing.Color.Green
+        Me.txtTopCountStable.Location = New System.Drawing.Point(755, 237)
+        Me.txtTopCountStable.Name = "txtTopCountStable"
+        Me.txtTopCountStable.ReadOnly = True
+        Me.txtTopCountStable.Size = New System.Drawing.Size(174, 26)
+        Me.txtTopCountStable.TabIndex = 332
+        '
+        'Label250
+        '
+        Me.Label250.AutoSize = True
+        Me.Label250.Location = New System.Drawing.Point(25, 273)
+        Me.Label250.Name = "Label250"
+        Me.Label250.Size = New System.Drawing.Size(163, 20)
+        Me.Label250.TabIndex = 318
+        Me.Label250.Text = "CPU Board Temp (°C)"
+        '
+        'txtTopCount
+        '
+        Me.txtTopCount.ForeColor = System.Drawing.Color.Green
+        Me.txtTopCount.Location = New System.Drawing.Point(250, 93)
+        Me.txtTopCount.Name = "txtTopCount"
+        Me.txtTopCount.ReadOnly = True
+        Me.txtTopCount.Size = New System.Drawing.Size(145, 26)
+        Me.txtTopCount.TabIndex = 343
+        '
+        'txtDataCount
+        '
+        Me.txtDataCount.ForeColor = System.Drawing.Color.Green
+        Me.txtDataCount.Location = New System.Drawing.Point(250, 57)
+        Me.txtDataCount.Name = "txtDataCount"
+        Me.txtDataCount.ReadOnly = True
+        Me.txtDataCount.Size = New System.Drawing.Size(145, 26)
+        Me.txtDataCount.TabIndex = 345
+        '
+        'Label251
+        '
+        Me.Label251.AutoSize = True
+        Me.Label251.Location = New System.Drawing.Point(25, 93)
+        Me.Label251.Name = "Label251"
+        Me.Label251.Size = New System.Drawing.Size(83, 20)
+        Me.Label251.TabIndex = 341
+        Me.Label251.Text = "Top Count"
+        '
+        'txtWCount1D
+        '
+        Me.txtWCount1D.Location = New System.Drawing.Point(755, 93)
+        Me.txtWCount1D.Name = "txtWCount1D"
+        Me.txtWCount1D.ReadOnly = True
+        Me.txtWCount1D.Size = New System.Drawing.Size(175, 26)
+        Me.txtWCount1D.TabIndex = 352
+        '
+        'Label252
+        '
+        Me.Label252.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label252.AutoSize = True
+        Me.Label252.Location = New System.Drawing.Point(25, 129)
+        Me.Label252.Name = "Label252"
+        Me.Label252.Size = New System.Drawing.Size(104, 20)
+        Me.Label252.TabIndex = 350
+        Me.Label252.Text = "Center Count"
+        '
+        'Label253
+        '
+        Me.Label253.AutoSize = True
+        Me.Label253.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label253.Location = New System.Drawing.Point(515, 93)
+        Me.Label253.Name = "Label253"
+        Me.Label253.Size = New System.Drawing.Size(193, 20)
+        Me.Label253.TabIndex = 353
+        Me.Label253.Text = "Last CPLD Window Count"
+        '
+        'txtLastHVStep1D
+        '
+        Me.txtLastHVStep1D.Location = New System.Drawing.Point(755, 165)
+        Me.txtLastHVStep1D.Name = "txtLastHVStep1D"
+        Me.txtLastHVStep1D.ReadOnly = True
+        Me.txtLastHVStep1D.Size = New System.Drawing.Size(174, 26)
+        Me.txtLastHVStep1D.TabIndex = 333
+        '
+        'txtIBPTempStable
+        '
+        Me.txtIBPTempStable.ForeColor = System.Drawing.Color.Green
+        Me.txtIBPTempStable.Location = New System.Drawing.Point(755, 57)
+        Me.txtIBPTempStable.Name = "txtIBPTempStable"
+        Me.txtIBPTempStable.ReadOnly = True
+        Me.txtIBPTempStable.Size = New System.Drawing.Size(174, 26)
+        Me.txtIBPTempStable.TabIndex = 327
+        '
+        'txtLasHVControl1D
+        '
+        Me.txtLasHVControl1D.Location = New System.Drawing.Point(755, 129)
+        Me.txtLasHVControl1D.Name = "txtLasHVControl1D"
+        Me.txtLasHVControl1D.ReadOnly = True
+        Me.txtLasHVControl1D.Size = New System.Drawing.Size(174, 26)
+        Me.txtLasHVControl1D.TabIndex = 330
+        '
+        'txtCenterCount
+        '
+        Me.txtCenterCount.ForeColor = System.Drawing.Color.Green
+        Me.txtCenterCount.Location = New System.Drawing.Point(250, 129)
+        Me.txtCenterCount.Name = "txtCenterCount"
+        Me.txtCenterCount.ReadOnly = True
+        Me.txtCenterCount.Size = New System.Drawing.Size(145, 26)
+        Me.txtCenterCount.TabIndex = 351
+        '
+        'Label254
+        '
+        Me.Label254.AutoSize = True
+        Me.Label254.Location = New System.Drawing.Point(515, 57)
+        Me.Label254.Name = "Label254"
+        Me.Label254.Size = New System.Drawing.Size(202, 20)
+        Me.Label254.TabIndex = 326
+        Me.Label254.Text = "IBP Board Temp (Stable°C)"
+        '
+        'Label255
+        '
+        Me.Label255.AutoSize = True
+        Me.Label255.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label255.Location = New System.Drawing.Point(515, 165)
+        Me.Label255.Name = "Label255"
+        Me.Label255.Size = New System.Drawing.Size(178, 20)
+        Me.Label255.TabIndex = 338
+        Me.Label255.Text = "Last Hi Voltage #1 Step"
+        '
+        'txtBaseCount
+        '
+        Me.txtBaseCount.ForeColor = System.Drawing.Color.Green
+        Me.txtBaseCount.Location = New System.Drawing.Point(250, 165)
+        Me.txtBaseCount.Name = "txtBaseCount"
+        Me.txtBaseCount.ReadOnly = True
+        Me.txtBaseCount.Size = New System.Drawing.Size(145, 26)
+        Me.txtBaseCount.TabIndex = 342
+        '
+        'Label256
+        '
+        Me.Label256.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label256.AutoSize = True
+        Me.Label256.Location = New System.Drawing.Point(25, 165)
+        Me.Label256.Name = "Label256"
+        Me.Label256.Size = New System.Drawing.Size(93, 20)
+        Me.Label256.TabIndex = 340
+        Me.Label256.Text = "Base Count"
+        '
+        'Label257
+        '
+        Me.Label257.AutoSize = True
+        Me.Label257.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label257.Location = New System.Drawing.Point(515, 129)
+        Me.Label257.Name = "Label257"
+        Me.Label257.Size = New System.Drawing.Size(195, 20)
+        Me.Label257.TabIndex = 337
+        Me.Label257.Text = "Last Hi Voltage #1 Control"
+        '
+        'Label258
+        '
+        Me.Label258.AutoSize = True
+        Me.Label258.Location = New System.Drawing.Point(515, 21)
+        Me.Label258.Name = "Label258"
+        Me.Label258.Size = New System.Drawing.Size(156, 20)
+        Me.Label258.TabIndex = 321
+        Me.Label258.Text = "IBP Board Temp (°C)"
+        '
+        'txtIBPTemp
+        '
+        Me.txtIBPTemp.ForeColor = System.Drawing.Color.Green
+        Me.txtIBPTemp.Location = New System.Drawing.Point(755, 21)
+        Me.txtIBPTemp.Name = "txtIBPTemp"
+        Me.txtIBPTemp.ReadOnly = True
+        Me.txtIBPTemp.Size = New System.Drawing.Size(174, 26)
+        Me.txtIBPTemp.TabIndex = 322
+        '
+        'lblHVMonitor0
+        '
+        Me.lblHVMonitor0.AutoSize = True
+        Me.lblHVMonitor0.Location = New System.Drawing.Point(25, 201)
+        Me.lblHVMonitor0.Name = "lblHVMonitor0"
+        Me.lblHVMonitor0.Size = New System.Drawing.Size(161, 20)
+        Me.lblHVMonitor0.TabIndex = 328
+        Me.lblHVMonitor0.Text = "HV Monitor Voltage 1"
+        '
+        'txtHVMonitor0
+        '
+        Me.txtHVMonitor0.ForeColor = System.Drawing.Color.Green
+        Me.txtHVMonitor0.Location = New System.Drawing.Point(250, 201)
+        Me.txtHVMonitor0.Name = "txtHVMonitor0"
+        Me.txtHVMonitor0.ReadOnly = True
+        Me.txtHVMonitor0.Size = New System.Drawing.Size(145, 26)
+        Me.txtHVMonitor0.TabIndex = 329
+        '
+        'txtHVMonitor1
+        '
+        Me.txtHVMonitor1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.txtHVMonitor1.Location = New System.Drawing.Point(250, 237)
+        Me.txtHVMonitor1.Name = "txtHVMonitor1"
+        Me.txtHVMonitor1.ReadOnly = True
+        Me.txtHVMonitor1.Size = New System.Drawing.Size(145, 26)
+        Me.txtHVMonitor1.TabIndex = 336
+        '
+        'Label259
+        '
+        Me.Label259.AutoSize = True
+        Me.Label259.Enabled = False
+        Me.Label259.Location = New System.Drawing.Point(25, 237)
+        Me.Label259.Name = "Label259"
+        Me.Label259.Size = New System.Drawing.Size(161, 20)
+        Me.Label259.TabIndex = 334
+        Me.Label259.Text = "HV Monitor Voltage 2"
+        '
+        'cboInCalibrationR
+        '
+        Me.cboInCalibrationR.Enabled = False
+        Me.cboInCalibrationR.ItemHeight = 20
+        Me.cboInCalibrationR.Items.AddRange(New Object() {"Normal", "Calibration"})
+        Me.cboInCalibrationR.Location = New System.Drawing.Point(1161, 204)
+        Me.cboInCalibrationR.Name = "cboInCalibrationR"
+        Me.cboInCalibrationR.Size = New System.Drawing.Size(132, 28)
+        Me.cboInCalibrationR.TabIndex = 408
+        Me.cboInCalibrationR.Text = "Normal"
+        Me.cboInCalibrationR.Visible = False
+        '
+        'cboInCalibrationD
+        '
+        Me.cboInCalibrationD.Enabled = False
+        Me.cboInCalibrationD.ItemHeight = 20
+        Me.cboInCalibrationD.Items.AddRange(New Object() {"Normal", "Calibration"})
+        Me.cboInCalibrationD.Location = New System.Drawing.Point(1161, 169)
+        Me.cboInCalibrationD.Name = "cboInCalibrationD"
+        Me.cboInCalibrationD.Size = New System.Drawing.Size(132, 28)
+        Me.cboInCalibrationD.TabIndex = 407
+        Me.cboInCalibrationD.Text = "Normal"
+        Me.cboInCalibrationD.Visible = False
+        '
+        'chartUpdateTimerRTD
+        '
+        Me.chartUpdateTimerRTD.Interval = 900
+        '
+        'cbxDensityUnit4
+        '
+        Me.cbxDensityUnit4.ItemHeight = 20
+        Me.cbxDensityUnit4.Items.AddRange(New Object() {"None", "g/cc", "lb/US gal", "lb/UK gal", "lb/cu ft", "ston/cu yd", "lton/cu yd", "g/l", "oz/cu in", "lb/cu in", "g/cu in", "lb/cu yd", "kg/cu m", "deg API   ", "degBaum lt", "degBaum hv"})
+        Me.cbxDensityUnit4.Location = New System.Drawing.Point(1335, 485)
+        Me.cbxDensityUnit4.Name = "cbxDensityUnit4"
+        Me.cbxDensityUnit4.Size = New System.Drawing.Size(193, 28)
+        Me.cbxDensityUnit4.TabIndex = 102
+        Me.cbxDensityUnit4.Text = "g/cc"
+        Me.cbxDensityUnit4.Visible = False
+        '
+        'Label167
+        '
+        Me.Label167.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label167.Location = New System.Drawing.Point(1074, 489)
+        Me.Label167.Name = "Label167"
+        Me.Label167.Size = New System.Drawing.Size(250, 34)
+        Me.Label167.TabIndex = 108
+        Me.Label167.Text = "Measurement #4 Density Unit"
+        Me.Label167.Visible = False
+        '
+        'cbxDensityUnit3
+        '
+        Me.cbxDensityUnit3.ItemHeight = 20
+        Me.cbxDensityUnit3.Items.AddRange(New Object() {"None", "g/cc", "lb/US gal", "lb/UK gal", "lb/cu ft", "ston/cu yd", "lton/cu yd", "g/l", "oz/cu in", "lb/cu in", "g/cu in", "lb/cu yd", "kg/cu m", "deg API   ", "degBaum lt", "degBaum hv"})
+        Me.cbxDensityUnit3.Location = New System.Drawing.Point(1335, 383)
+        Me.cbxDensityUnit3.Name = "cbxDensityUnit3"
+        Me.cbxDensityUnit3.Size = New System.Drawing.Size(193, 28)
+        Me.cbxDensityUnit3.TabIndex = 100
+        Me.cbxDensityUnit3.Text = "g/cc"
+        Me.cbxDensityUnit3.Visible = False
+        '
+        'Label168
+        '
+        Me.Label168.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label168.Location = New System.Drawing.Point(1074, 388)
+        Me.Label168.Name = "Label168"
+        Me.Label168.Size = New System.Drawing.Size(250, 34)
+        Me.Label168.TabIndex = 107
+        Me.Label168.Text = "Measurement #3 Density Unit"
+        Me.Label168.Visible = False
+        '
+        'cbxDensityUnit2
+        '
+        Me.cbxDensityUnit2.ItemHeight = 20
+        Me.cbxDensityUnit2.Items.AddRange(New Object() {"None", "g/cc", "lb/US gal", "lb/UK gal", "lb/cu ft", "ston/cu yd", "lton/cu yd", "g/l", "oz/cu in", "lb/cu in", "g/cu in", "lb/cu yd", "kg/cu m", "deg API   ", "degBaum lt", "degBaum hv"})
+        Me.cbxDensityUnit2.Location = New System.Drawing.Point(1335, 282)
+        Me.cbxDensityUnit2.Name = "cbxDensityUnit2"
+        Me.cbxDensityUnit2.Size = New System.Drawing.Size(193, 28)
+        Me.cbxDensityUnit2.TabIndex = 98
+        Me.cbxDensityUnit2.Text = "g/cc"
+        Me.cbxDensityUnit2.Visible = False
+        '
+        'Label169
+        '
+        Me.Label169.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label169.Location = New System.Drawing.Point(1074, 286)
+        Me.Label169.Name = "Label169"
+        Me.Label169.Size = New System.Drawing.Size(250, 34)
+        Me.Label169.TabIndex = 106
+        Me.Label169.Text = "Measurement #2 Density Unit"
+        Me.Label169.Visible = False
+        '
+        'cbxMeasurement4
+        '
+        Me.cbxMeasurement4.ItemHeight = 20
+        Me.cbxMeasurement4.Location = New System.Drawing.Point(1335, 432)
+        Me.cbxMeasurement4.Name = "cbxMeasurement4"
+        Me.cbxMeasurement4.Size = New System.Drawing.Size(193, 28)
+        Me.cbxMeasurement4.TabIndex = 101
+        Me.cbxMeasurement4.Text = "Density"
+        Me.cbxMeasurement4.Visible = False
+        '
+        'Label170
+        '
+        Me.Label170.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label170.Location = New System.Drawing.Point(1074, 437)
+        Me.Label170.Name = "Label170"
+        Me.Label170.Size = New System.Drawing.Size(198, 35)
+        Me.Label170.TabIndex = 105
+        Me.Label170.Text = "Measurement #4"
+        Me.Label170.Visible = False
+        '
+        'cbxMeasurement3
+        '
+        Me.cbxMeasurement3.ItemHeight = 20
+        Me.cbxMeasurement3.Location = New System.Drawing.Point(1335, 332)
+        Me.cbxMeasurement3.Name = "cbxMeasurement3"
+        Me.cbxMeasurement3.Size = New System.Drawing.Size(193, 28)
+        Me.cbxMeasurement3.TabIndex = 99
+        Me.cbxMeasurement3.Text = "Density"
+        Me.cbxMeasurement3.Visible = False
+        '
+        'Label171
+        '
+        Me.Label171.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label171.Location = New System.Drawing.Point(1074, 337)
+        Me.Label171.Name = "Label171"
+        Me.Label171.Size = New System.Drawing.Size(198, 35)
+        Me.Label171.TabIndex = 104
+        Me.Label171.Text = "Measurement #3"
+        Me.Label171.Visible = False
+        '
+        'cbxMeasurement2
+        '
+        Me.cbxMeasurement2.ItemHeight = 20
+        Me.cbxMeasurement2.Location = New System.Drawing.Point(1335, 231)
+        Me.cbxMeasurement2.Name = "cbxMeasurement2"
+        Me.cbxMeasurement2.Size = New System.Drawing.Size(193, 28)
+        Me.cbxMeasurement2.TabIndex = 97
+        Me.cbxMeasurement2.Text = "Density"
+        Me.cbxMeasurement2.Visible = False
+        '
+        'Label172
+        '
+        Me.Label172.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label172.Location = New System.Drawing.Point(1074, 235)
+        Me.Label172.Name = "Label172"
+        Me.Label172.Size = New System.Drawing.Size(198, 35)
+        Me.Label172.TabIndex = 103
+        Me.Label172.Text = "Measurement #2"
+        Me.Label172.Visible = False
+        '
+        'cbxPrimary
+        '
+        Me.cbxPrimary.ItemHeight = 20
+        Me.cbxPrimary.Items.AddRange(New Object() {"Density", "Solids content/vol", "Carrier content/vol", "Solids/carrier", "% by weight solids", "% by weight carrier", "% by volume solids", "% by volume carrier"})
+        Me.cbxPrimary.Location = New System.Drawing.Point(1302, 531)
+        Me.cbxPrimary.Name = "cbxPrimary"
+        Me.cbxPrimary.Size = New System.Drawing.Size(174, 28)
+        Me.cbxPrimary.TabIndex = 109
+        Me.cbxPrimary.Text = "Density"
+        Me.cbxPrimary.Visible = False
+        '
+        'lblPrimary
+        '
+        Me.lblPrimary.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblPrimary.Location = New System.Drawing.Point(1095, 531)
+        Me.lblPrimary.Name = "lblPrimary"
+        Me.lblPrimary.Size = New System.Drawing.Size(198, 35)
+        Me.lblPrimary.TabIndex = 110
+        Me.lblPrimary.Text = "Primary measurement"
+        Me.lblPrimary.Visible = False
+        '
+        'cbxDensityUnit1
+        '
+        Me.cbxDensityUnit1.AutoCompleteCustomSource.AddRange(New String() {"Not Used", "100-ohm American RTD", "Manual entry"})
+        Me.cbxDensityUnit1.ItemHeight = 20
+        Me.cbxDensityUnit1.Items.AddRange(New Object() {"None", "g/cc", "lb/US gal", "lb/UK gal", "lb/cu ft", "ston/cu yd", "lton/cu yd", "g/l", "oz/cu in", "lb/cu in", "g/cu in", "lb/cu yd", "kg/cu m", "deg API   ", "degBaum lt", "degBaum hv"})
+        Me.cbxDensityUnit1.Location = New System.Drawing.Point(1310, 594)
+        Me.cbxDensityUnit1.Name = "cbxDensityUnit1"
+        Me.cbxDensityUnit1.Size = New System.Drawing.Size(169, 28)
+        Me.cbxDensityUnit1.TabIndex = 111
+        Me.cbxDensityUnit1.Text = "g/cc"
+        Me.cbxDensityUnit1.Visible = False
+        '
+        'lblDensityUnit
+        '
+        Me.lblDensityUnit.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblDensityUnit.Location = New System.Drawing.Point(1082, 598)
+        Me.lblDensityUnit.Name = "lblDensityUnit"
+        Me.lblDensityUnit.Size = New System.Drawing.Size(128, 34)
+        Me.lblDensityUnit.TabIndex = 112
+        Me.lblDensityUnit.Text = "Density Unit"
+        Me.lblDensityUnit.Visible = False
+        '
+        'cbxMaterialType
+        '
+        Me.cbxMaterialType.ItemHeight = 20
+        Me.cbxMaterialType.Items.AddRange(New Object() {"None", "Slurry", "Solution", "Single Phase", "Emulsion"})
+        Me.cbxMaterialType.Location = New System.Drawing.Point(1324, 658)
+        Me.cbxMaterialType.Name = "cbxMaterialType"
+        Me.cbxMaterialType.Size = New System.Drawing.Size(166, 28)
+        Me.cbxMaterialType.TabIndex = 113
+        Me.cbxMaterialType.Text = "Slurry"
+        Me.cbxMaterialType.Visible = False
+        '
+        'lblMaterialType
+        '
+        Me.lblMaterialType.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblMaterialType.Location = New System.Drawing.Point(1095, 655)
+        Me.lblMaterialType.Name = "lblMaterialType"
+        Me.lblMaterialType.Size = New System.Drawing.Size(198, 35)
+        Me.lblMaterialType.TabIndex = 114
+        Me.lblMaterialType.Text = "Material Type"
+        Me.lblMaterialType.Visible = False
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 3000
+        '
+        'frmDetector1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1072, 705)
+        Me.Controls.Add(Me.cboInCalibrationR)
+        Me.Controls.Add(Me.cbxMaterialType)
+        Me.Controls.Add(Me.cboInCalibrationD)
+        Me.Controls.Add(Me.lblMaterialType)
+        Me.Controls.Add(Me.cbxDensityUnit1)
+        Me.Controls.Add(Me.lblDensityUnit)
+        Me.Controls.Add(Me.alarmThreshold2)
+        Me.Controls.Add(Me.cbxPrimary)
+        Me.Controls.Add(Me.lblPrimary)
+        Me.Controls.Add(Me.cbxDensityUnit4)
+        Me.Controls.Add(Me.Label167)
+        Me.Controls.Add(Me.cbxDensityUnit3)
+        Me.Controls.Add(Me.Label168)
+        Me.Controls.Add(Me.cbxDensityUnit2)
+        Me.Controls.Add(Me.Label169)
+        Me.Controls.Add(Me.cbxMeasurement4)
+        Me.Controls.Add(Me.Label170)
+        Me.Controls.Add(Me.cbxMeasurement3)
+        Me.Controls.Add(Me.Label171)
+        Me.Controls.Add(Me.cbxMeasurement2)
+        Me.Controls.Add(Me.Label172)
+        Me.Controls.Add(Me.TabControl2)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.alarmThreshold)
+        Me.Controls.Add(Me.TabControl3)
+        Me.Controls.Add(Me.valueA)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.simulatedMachineLabel)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label8)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDetector1"
+        Me.Text = "Detector #1"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.TabControl3.ResumeLayout(False)
+        Me.tpDetector2.ResumeLayout(False)
+        CType(Me.WinChartViewer2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.samplePeriod2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.alarmThreshold2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.leftPanel.ResumeLayout(False)
+        CType(Me.nudDetector, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.samplePeriod, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.alarmThreshold, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabControl2.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        CType(Me.WinChartViewer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage2.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.TabPage3.ResumeLayout(False)
+        Me.TabPage3.PerformLayout()
+        Me.TabPage4.ResumeLayout(False)
+        CType(Me.WinChartViewer6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudDetectorRTD, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.WinChartViewer12, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage5.ResumeLayout(False)
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage6.ResumeLayout(False)
+        Me.TabPage6.PerformLayout()
+        Me.TabPage7.ResumeLayout(False)
+        Me.TabPage7.PerformLayout()
+        Me.TabPage8.ResumeLayout(False)
+        Me.TabPage8.PerformLayout()
+        Me.TabPage9.ResumeLayout(False)
+        Me.TabPage9.PerformLayout()
+        Me.TabPage10.ResumeLayout(False)
+        Me.TabPage10.PerformLayout()
+        Me.TabPage11.ResumeLayout(False)
+        Me.TabPage11.PerformLayout()
+        Me.TabPage12.ResumeLayout(False)
+        Me.TabPage12.PerformLayout()
+        Me.TabPage13.ResumeLayout(False)
+        Me.TabPage13.PerformLayout()
+        Me.TabPage14.ResumeLayout(False)
+        Me.TabPage14.PerformLayout()
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        Me.TabPage15.ResumeLayout(False)
+        Me.TabPage15.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.TabPage16.ResumeLayout(False)
+        Me.TabPage16.PerformLayout()
+        Me.TabPage17.ResumeLayout(False)
+        Me.TabPage17.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

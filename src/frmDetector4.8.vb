@@ -1,0 +1,467 @@
+Imports System.Drawing.Graphics
+Imports System.Threading
+Imports System.IO.Directory
+
+
+Partial Public Class frmDetector4
+
+    '-------------------------------------------------------------------------------------------------------------
+    'RTD PAGE
+    '
+    '
+    'DESCRIPTION:
+    '   This Sub handles if any changes are made to the RTD input on the Measurement Selection subroutine
+    '   and will determine how many graphs to make visible or not visible.
+    Private Sub nudDetectorRTD_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudDetectorRTD.ValueChanged
+
+        ' A count outside 1 to 10 matches no branch, so the charts keep whatever visibility they
+        ' already had. Each branch shows the numbered viewers up to the count, redraws RTD1 up to
+        ' that count, and hides the rest up to WinChartViewer10.
+        If nudDetectorRTD.Value = 1 Then 'If Detector has 1 No. of RTD
+            RTD1()
+            ' With one sensor, no viewer is made visible here, and only viewers 2 to 10 are
+            ' hidden.
+            WinChartViewer2.Visible = False
+            WinChartViewer3.Visible = False
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 2 Then
+            WinChartViewer11.Visible = True
+            WinChartViewer2.Visible = True
+            RTD1()
+            RTD1()
+            RTD2()
+            WinChartViewer3.Visible = False
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 3 Then
+            WinChartViewer11.Visible = True
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 4 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 5 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 6 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            RTD6()
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 7 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            RTD6()
+            RTD7()
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 8 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            RTD6()
+            RTD7()
+            RTD8()
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 9 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            WinChartViewer9.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            RTD6()
+            RTD7()
+            RTD8()
+            RTD9()
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 10 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            WinChartViewer9.Visible = True
+            WinChartViewer10.Visible = True
+            RTD1()
+            RTD2()
+            RTD3()
+            RTD4()
+            RTD5()
+            RTD6()
+            RTD7()
+            RTD8()
+            RTD9()
+            RTD10()
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' This redraws only the first sensor's chart, whatever number nudDetectorRTD is set to.
+    ''' </summary>
+    Private Sub btnRefreshRTD_Click(sender As System.Object, e As System.EventArgs) Handles btnRefreshRTD.Click
+        RTD1()
+
+    End Sub
+   
+    Private Sub RefreshOne()
+        ' On Error Resume Next swallows every failure below, such as a device value that is out of
+        ' range for a combo's SelectedIndex. That control keeps its old selection and the read
+        ' carries on, so the cursor is still restored and Submit is still enabled.
+        On Error Resume Next
+
+        ' change cursor to indicate that process is going on
+        Me.Cursor = Cursors.WaitCursor
+
+        ' Reads 64 integers into gIntValStruc.IntVal(0..63), four per alarm for 16 alarms in the
+        ' order source, action delay, action, message. If it fails, nothing on the page is
+        ' touched.
+        If Not MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            ' The cursor has to be put back on each early exit, because the reset at the end of
+            ' the method is skipped.
+            Exit Sub
+        End If
+
+        ' Alarm n uses IntVal(4*(n-1)) through IntVal(4*(n-1)+3). For example, alarm 5 reads
+        ' indexes 16 to 19. The combo indexes must fall within each list's item count, and -1
+        ' leaves a combo with no selection.
+        cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
+        txtActionDelay1.Text = gIntValStruc.IntVal(1)
+            cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
+            cbxMSG1.SelectedIndex = gIntValStruc.IntVal(3)
+            cbxSourceID2.SelectedIndex = gIntValStruc.IntVal(4)
+            txtActionDelay2.Text = gIntValStruc.IntVal(5)
+            cbxAction2.SelectedIndex = gIntValStruc.IntVal(6)
+            cbxMSG2.SelectedIndex = gIntValStruc.IntVal(7)
+            cbxSourceID3.SelectedIndex = gIntValStruc.IntVal(8)
+            txtActionDelay3.Text = gIntValStruc.IntVal(9)
+            cbxAction3.SelectedIndex = gIntValStruc.IntVal(10)
+            cbxMSG3.SelectedIndex = gIntValStruc.IntVal(11)
+            cbxSourceID4.SelectedIndex = gIntValStruc.IntVal(12)
+            txtActionDelay4.Text = gIntValStruc.IntVal(13)
+            cbxAction4.SelectedIndex = gIntValStruc.IntVal(14)
+            cbxMSG4.SelectedIndex = gIntValStruc.IntVal(15)
+            cbxSourceID5.SelectedIndex = gIntValStruc.IntVal(16)
+            txtActionDelay5.Text = gIntValStruc.IntVal(17)
+            cbxAction5.SelectedIndex = gIntValStruc.IntVal(18)
+            cbxMSG5.SelectedIndex = gIntValStruc.IntVal(19)
+            cbxSourceID6.SelectedIndex = gIntValStruc.IntVal(20)
+            txtActionDelay6.Text = gIntValStruc.IntVal(21)
+            cbxAction6.SelectedIndex = gIntValStruc.IntVal(22)
+            cbxMSG6.SelectedIndex = gIntValStruc.IntVal(23)
+            cbxSourceID7.SelectedIndex = gIntValStruc.IntVal(24)
+            txtActionDelay7.Text = gIntValStruc.IntVal(25)
+            cbxAction7.SelectedIndex = gIntValStruc.IntVal(26)
+            cbxMSG7.SelectedIndex = gIntValStruc.IntVal(27)
+            cbxSourceID8.SelectedIndex = gIntValStruc.IntVal(28)
+            txtActionDelay8.Text = gIntValStruc.IntVal(29)
+            cbxAction8.SelectedIndex = gIntValStruc.IntVal(30)
+            cbxMSG8.SelectedIndex = gIntValStruc.IntVal(31)
+            cbxSourceID9.SelectedIndex = gIntValStruc.IntVal(32)
+            txtActionDelay9.Text = gIntValStruc.IntVal(33)
+            cbxAction9.SelectedIndex = gIntValStruc.IntVal(34)
+            cbxMSG9.SelectedIndex = gIntValStruc.IntVal(35)
+            cbxSourceID10.SelectedIndex = gIntValStruc.IntVal(36)
+            txtActionDelay10.Text = gIntValStruc.IntVal(37)
+            cbxAction10.SelectedIndex = gIntValStruc.IntVal(38)
+            cbxMSG10.SelectedIndex = gIntValStruc.IntVal(39)
+            cbxSourceID11.SelectedIndex = gIntValStruc.IntVal(40)
+            txtActionDelay11.Text = gIntValStruc.IntVal(41)
+            cbxAction11.SelectedIndex = gIntValStruc.IntVal(42)
+            cbxMSG11.SelectedIndex = gIntValStruc.IntVal(43)
+            cbxSourceID12.SelectedIndex = gIntValStruc.IntVal(44)
+            txtActionDelay12.Text = gIntValStruc.IntVal(45)
+            cbxAction12.SelectedIndex = gIntValStruc.IntVal(46)
+            cbxMSG12.SelectedIndex = gIntValStruc.IntVal(47)
+            cbxSourceID13.SelectedIndex = gIntValStruc.IntVal(48)
+            txtActionDelay13.Text = gIntValStruc.IntVal(49)
+            cbxAction13.SelectedIndex = gIntValStruc.IntVal(50)
+            cbxMSG13.SelectedIndex = gIntValStruc.IntVal(51)
+            cbxSourceID14.SelectedIndex = gIntValStruc.IntVal(52)
+            txtActionDelay14.Text = gIntValStruc.IntVal(53)
+            cbxAction14.SelectedIndex = gIntValStruc.IntVal(54)
+            cbxMSG14.SelectedIndex = gIntValStruc.IntVal(55)
+            cbxSourceID15.SelectedIndex = gIntValStruc.IntVal(56)
+            txtActionDelay15.Text = gIntValStruc.IntVal(57)
+            cbxAction15.SelectedIndex = gIntValStruc.IntVal(58)
+            cbxMSG15.SelectedIndex = gIntValStruc.IntVal(59)
+            cbxSourceID16.SelectedIndex = gIntValStruc.IntVal(60)
+            txtActionDelay16.Text = gIntValStruc.IntVal(61)
+            cbxAction16.SelectedIndex = gIntValStruc.IntVal(62)
+            cbxMSG16.SelectedIndex = gIntValStruc.IntVal(63)
+
+            ' This blocks the UI thread for 50 ms before the next request goes out, and the form
+            ' does not repaint during the wait.
+            System.Threading.Thread.Sleep(50)
+
+        ' Reads 48 reals into gRealValStruc.RealVal(0..47), three per alarm for 16 alarms in the
+        ' order set point, clear point, hold value. If this fails, the alarm setup fields above
+        ' are already filled from the first read, but these text boxes keep their previous
+        ' contents.
+        If Not MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+            ' Alarm n uses RealVal(3*(n-1)) through RealVal(3*(n-1)+2). For example, alarm 10
+            ' reads indexes 27, 28 and 29.
+            txtSetPoint1.Text = gRealValStruc.RealVal(0)
+            txtClearPoint1.Text = gRealValStruc.RealVal(1)
+            txtHoldValue1.Text = gRealValStruc.RealVal(2)
+            txtSetPoint2.Text = gRealValStruc.RealVal(3)
+            txtClearPoint2.Text = gRealValStruc.RealVal(4)
+            txtHoldValue2.Text = gRealValStruc.RealVal(5)
+            txtSetPoint3.Text = gRealValStruc.RealVal(6)
+            txtClearPoint3.Text = gRealValStruc.RealVal(7)
+            txtHoldValue3.Text = gRealValStruc.RealVal(8)
+            txtSetPoint4.Text = gRealValStruc.RealVal(9)
+            txtClearPoint4.Text = gRealValStruc.RealVal(10)
+            txtHoldValue4.Text = gRealValStruc.RealVal(11)
+            txtSetPoint5.Text = gRealValStruc.RealVal(12)
+            txtClearPoint5.Text = gRealValStruc.RealVal(13)
+            txtHoldValue5.Text = gRealValStruc.RealVal(14)
+            txtSetPoint6.Text = gRealValStruc.RealVal(15)
+            txtClearPoint6.Text = gRealValStruc.RealVal(16)
+            txtHoldValue6.Text = gRealValStruc.RealVal(17)
+            txtSetPoint7.Text = gRealValStruc.RealVal(18)
+            txtClearPoint7.Text = gRealValStruc.RealVal(19)
+            txtHoldValue7.Text = gRealValStruc.RealVal(20)
+            txtSetPoint8.Text = gRealValStruc.RealVal(21)
+            txtClearPoint8.Text = gRealValStruc.RealVal(22)
+            txtHoldValue8.Text = gRealValStruc.RealVal(23)
+            txtSetPoint9.Text = gRealValStruc.RealVal(24)
+            txtClearPoint9.Text = gRealValStruc.RealVal(25)
+            txtHoldValue9.Text = gRealValStruc.RealVal(26)
+            txtSetPoint10.Text = gRealValStruc.RealVal(27)
+            txtClearPoint10.Text = gRealValStruc.RealVal(28)
+            txtHoldValue10.Text = gRealValStruc.RealVal(29)
+            txtSetPoint11.Text = gRealValStruc.RealVal(30)
+            txtClearPoint11.Text = gRealValStruc.RealVal(31)
+            txtHoldValue11.Text = gRealValStruc.RealVal(32)
+            txtSetPoint12.Text = gRealValStruc.RealVal(33)
+            txtClearPoint12.Text = gRealValStruc.RealVal(34)
+            txtHoldValue12.Text = gRealValStruc.RealVal(35)
+            txtSetPoint13.Text = gRealValStruc.RealVal(36)
+            txtClearPoint13.Text = gRealValStruc.RealVal(37)
+            txtHoldValue13.Text = gRealValStruc.RealVal(38)
+            txtSetPoint14.Text = gRealValStruc.RealVal(39)
+            txtClearPoint14.Text = gRealValStruc.RealVal(40)
+            txtHoldValue14.Text = gRealValStruc.RealVal(41)
+            txtSetPoint15.Text = gRealValStruc.RealVal(42)
+            txtClearPoint15.Text = gRealValStruc.RealVal(43)
+            txtHoldValue15.Text = gRealValStruc.RealVal(44)
+            txtSetPoint16.Text = gRealValStruc.RealVal(45)
+            txtClearPoint16.Text = gRealValStruc.RealVal(46)
+            txtHoldValue16.Text = gRealValStruc.RealVal(47)
+            ' This is the same 50 ms blocking gap before the status read.
+            System.Threading.Thread.Sleep(50)
+
+        ' Reads one status word into gUIntValStruc.IntVal(0), with one bit per alarm. On failure,
+        ' both setup blocks are fresh but the status boxes are stale.
+        If Not MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
+        ' Bit k-1 gives the state of alarm k, from &H1 for alarm 1 up to &H8000 for alarm 16. For
+        ' example, a word of &H0005 shows alarms 1 and 3 as Set and all the others as Clear.
+        If gUIntValStruc.IntVal(0) And &H1 Then
+            txtAlarmStatus1.Text = "Set"
+        Else
+            txtAlarmStatus1.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H2 Then
+            txtAlarmStatus2.Text = "Set"
+        Else
+            txtAlarmStatus2.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H4 Then
+            txtAlarmStatus3.Text = "Set"
+        Else
+            txtAlarmStatus3.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H8 Then
+            txtAlarmStatus4.Text = "Set"
+        Else
+            txtAlarmStatus4.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H10 Then
+            txtAlarmStatus5.Text = "Set"
+        Else
+            txtAlarmStatus5.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H20 Then
+            txtAlarmStatus6.Text = "Set"
+        Else
+            txtAlarmStatus6.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H40 Then
+            txtAlarmStatus7.Text = "Set"
+        Else
+            txtAlarmStatus7.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H80 Then
+            txtAlarmStatus8.Text = "Set"
+        Else
+            txtAlarmStatus8.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H100 Then
+            txtAlarmStatus9.Text = "Set"
+        Else
+            txtAlarmStatus9.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H200 Then
+            txtAlarmStatus10.Text = "Set"
+        Else
+            txtAlarmStatus10.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H400 Then
+            txtAlarmStatus11.Text = "Set"
+        Else
+            txtAlarmStatus11.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H800 Then
+            txtAlarmStatus12.Text = "Set"
+        Else
+            txtAlarmStatus12.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H1000 Then
+            txtAlarmStatus13.Text = "Set"
+        Else
+            txtAlarmStatus13.Text = "Clear"
+        End If
+        If gUIntValStruc.IntVal(0) And &H2000 Then
+            txtAlarmStatus14.Text = "Set"
+        Else
+            txtAlarmStatus14.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H4000 Then
+            txtAlarmStatus15.Text = "Set"
+        Else
+            txtAlarmStatus15.Text = "Clear"
+        End If
+
+        If gUIntValStruc.IntVal(0) And &H8000 Then
+            txtAlarmStatus16.Text = "Set"
+        Else
+            txtAlarmStatus16.Text = "Clear"
+        End If
+
+
+        ' This point is reached only when all three reads return True. Submit therefore stays
+        ' disabled after any failed read unless something else enables it.
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = True
+
+    End Sub
+
+    Private Sub btnRefreshArm_Click(sender As System.Object, e As System.EventArgs) Handles btnRefreshArm.Click
+        ReadOnce()
+    End Sub
+
+    Private Sub btnCancelArm_Click(sender As System.Object, e As System.EventArgs) Handles btnCancelArm.Click
+        ' dataRateTimer is disabled before Dispose, so the timer raises no more ticks once the
+        ' form is disposed.
+        gReadContinue = False
+        dataRateTimer.Enabled = False
+        freezePB.Checked = True
+        Me.Dispose()
+    End Sub
+End Class

@@ -1,0 +1,483 @@
+Imports ZENBEZO.clsChartDir2012
+Imports System.DateTime
+Imports ChartDirector
+
+Partial Public Class frmIP2010Det3
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Each value N from 1 to 10 shows WinChartViewer2 through WinChartViewerN, hides the ones
+    ''' above N, and calls t1 through tN. Values outside 1 to 10 match no branch and leave every
+    ''' viewer as it is.
+    ''' </summary>
+    Private Sub nudDetectorRTD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudDetectorRTD.ValueChanged
+        ' With 1 only WinChartViewer2 to WinChartViewer10 are hidden. WinChartViewer11 is not
+        ' touched here.
+        If nudDetectorRTD.Value = 1 Then
+            t1()
+            WinChartViewer2.Visible = False
+            WinChartViewer3.Visible = False
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 2 Then
+            WinChartViewer11.Visible = True
+            WinChartViewer2.Visible = True
+            t1()
+            t1()
+            t2()
+
+            WinChartViewer3.Visible = False
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 3 Then
+            WinChartViewer11.Visible = True
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            t1()
+            t2()
+            t3()
+
+            WinChartViewer4.Visible = False
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 4 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+
+            WinChartViewer5.Visible = False
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 5 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        ElseIf nudDetectorRTD.Value = 6 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 7 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 8 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
+
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 9 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            WinChartViewer9.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
+            t9()
+
+            WinChartViewer10.Visible = False
+
+        ElseIf nudDetectorRTD.Value = 10 Then
+            WinChartViewer2.Visible = True
+            WinChartViewer3.Visible = True
+            WinChartViewer4.Visible = True
+            WinChartViewer5.Visible = True
+            WinChartViewer6.Visible = True
+            WinChartViewer7.Visible = True
+            WinChartViewer8.Visible = True
+            WinChartViewer9.Visible = True
+            WinChartViewer10.Visible = True
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
+            t9()
+            t10()
+
+        End If
+    End Sub
+    ''' <summary>
+    ''' Only t1 runs here, whatever nudDetectorRTD holds.
+    ''' </summary>
+    Private Sub btnRefreshRTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshRTD.Click
+        t1()
+    End Sub
+    ''' <summary>
+    ''' Reads alarm settings, then set and clear points, then alarm states, in three Modbus
+    ''' requests. A failed request beeps, restores the cursor and stops. Fields from earlier
+    ''' requests keep their new values, and later fields keep their old ones.
+    ''' </summary>
+    Private Sub RefreshOne()
+        ' Any runtime error, such as a SelectedIndex outside a combo box's item range, skips that
+        ' statement and the rest still run. No error reaches the caller.
+        On Error Resume Next
+        Me.Cursor = Cursors.WaitCursor
+
+        ' The 64 values are four per alarm for sixteen alarms, in the order source, action delay,
+        ' action, message. Alarm n starts at IntVal(4 * (n - 1)). For example, alarm 5 uses
+        ' IntVal(16) to IntVal(19).
+        If Not MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        ' Each value is used directly as a combo box index, so each list's item order must match
+        ' the device's codes.
+        cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
+        ' The integer is turned into text by implicit conversion.
+        txtActionDelay1.Text = gIntValStruc.IntVal(1)
+        cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
+        cbxMSG1.SelectedIndex = gIntValStruc.IntVal(3)
+
+        cbxSourceID2.SelectedIndex = gIntValStruc.IntVal(4)
+        txtActionDelay2.Text = gIntValStruc.IntVal(5)
+        cbxAction2.SelectedIndex = gIntValStruc.IntVal(6)
+        cbxMSG2.SelectedIndex = gIntValStruc.IntVal(7)
+
+        cbxSourceID3.SelectedIndex = gIntValStruc.IntVal(8)
+        txtActionDelay3.Text = gIntValStruc.IntVal(9)
+        cbxAction3.SelectedIndex = gIntValStruc.IntVal(10)
+        cbxMSG3.SelectedIndex = gIntValStruc.IntVal(11)
+
+        cbxSourceID4.SelectedIndex = gIntValStruc.IntVal(12)
+        txtActionDelay4.Text = gIntValStruc.IntVal(13)
+        cbxAction4.SelectedIndex = gIntValStruc.IntVal(14)
+        cbxMSG4.SelectedIndex = gIntValStruc.IntVal(15)
+
+        cbxSourceID5.SelectedIndex = gIntValStruc.IntVal(16)
+        txtActionDelay5.Text = gIntValStruc.IntVal(17)
+        cbxAction5.SelectedIndex = gIntValStruc.IntVal(18)
+        cbxMSG5.SelectedIndex = gIntValStruc.IntVal(19)
+
+        cbxSourceID6.SelectedIndex = gIntValStruc.IntVal(20)
+        txtActionDelay6.Text = gIntValStruc.IntVal(21)
+        cbxAction6.SelectedIndex = gIntValStruc.IntVal(22)
+        cbxMSG6.SelectedIndex = gIntValStruc.IntVal(23)
+
+        cbxSourceID7.SelectedIndex = gIntValStruc.IntVal(24)
+        txtActionDelay7.Text = gIntValStruc.IntVal(25)
+        cbxAction7.SelectedIndex = gIntValStruc.IntVal(26)
+        cbxMSG7.SelectedIndex = gIntValStruc.IntVal(27)
+
+        cbxSourceID8.SelectedIndex = gIntValStruc.IntVal(28)
+        txtActionDelay8.Text = gIntValStruc.IntVal(29)
+        cbxAction8.SelectedIndex = gIntValStruc.IntVal(30)
+        cbxMSG8.SelectedIndex = gIntValStruc.IntVal(31)
+
+        cbxSourceID9.SelectedIndex = gIntValStruc.IntVal(32)
+        txtActionDelay9.Text = gIntValStruc.IntVal(33)
+        cbxAction9.SelectedIndex = gIntValStruc.IntVal(34)
+        cbxMSG9.SelectedIndex = gIntValStruc.IntVal(35)
+
+        cbxSourceID10.SelectedIndex = gIntValStruc.IntVal(36)
+        txtActionDelay10.Text = gIntValStruc.IntVal(37)
+        cbxAction10.SelectedIndex = gIntValStruc.IntVal(38)
+        cbxMSG10.SelectedIndex = gIntValStruc.IntVal(39)
+
+        cbxSourceID11.SelectedIndex = gIntValStruc.IntVal(40)
+        txtActionDelay11.Text = gIntValStruc.IntVal(41)
+        cbxAction11.SelectedIndex = gIntValStruc.IntVal(42)
+        cbxMSG11.SelectedIndex = gIntValStruc.IntVal(43)
+
+        cbxSourceID12.SelectedIndex = gIntValStruc.IntVal(44)
+        txtActionDelay12.Text = gIntValStruc.IntVal(45)
+        cbxAction12.SelectedIndex = gIntValStruc.IntVal(46)
+        cbxMSG12.SelectedIndex = gIntValStruc.IntVal(47)
+
+        cbxSourceID13.SelectedIndex = gIntValStruc.IntVal(48)
+        txtActionDelay13.Text = gIntValStruc.IntVal(49)
+        cbxAction13.SelectedIndex = gIntValStruc.IntVal(50)
+        cbxMSG13.SelectedIndex = gIntValStruc.IntVal(51)
+
+        cbxSourceID14.SelectedIndex = gIntValStruc.IntVal(52)
+        txtActionDelay14.Text = gIntValStruc.IntVal(53)
+        cbxAction14.SelectedIndex = gIntValStruc.IntVal(54)
+        cbxMSG14.SelectedIndex = gIntValStruc.IntVal(55)
+
+        cbxSourceID15.SelectedIndex = gIntValStruc.IntVal(56)
+        txtActionDelay15.Text = gIntValStruc.IntVal(57)
+        cbxAction15.SelectedIndex = gIntValStruc.IntVal(58)
+        cbxMSG15.SelectedIndex = gIntValStruc.IntVal(59)
+
+        cbxSourceID16.SelectedIndex = gIntValStruc.IntVal(60)
+        txtActionDelay16.Text = gIntValStruc.IntVal(61)
+        cbxAction16.SelectedIndex = gIntValStruc.IntVal(62)
+        cbxMSG16.SelectedIndex = gIntValStruc.IntVal(63)
+
+
+        ' Blocks the UI thread for 50 ms before the next request. The form does not repaint
+        ' meanwhile.
+        Threading.Thread.Sleep(50)
+
+        ' The 48 values are three per alarm: set point, clear point, hold value. Alarm n starts at
+        ' RealVal(3 * (n - 1)). For example, alarm 16 uses RealVal(45) to RealVal(47).
+        If Not MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        txtSetPoint1.Text = gRealValStruc.RealVal(0)
+        txtClearPoint1.Text = gRealValStruc.RealVal(1)
+        txtHoldValue1.Text = gRealValStruc.RealVal(2)
+
+        txtSetPoint2.Text = gRealValStruc.RealVal(3)
+        txtClearPoint2.Text = gRealValStruc.RealVal(4)
+        txtHoldValue2.Text = gRealValStruc.RealVal(5)
+
+        txtSetPoint3.Text = gRealValStruc.RealVal(6)
+        txtClearPoint3.Text = gRealValStruc.RealVal(7)
+        txtHoldValue3.Text = gRealValStruc.RealVal(8)
+
+        txtSetPoint4.Text = gRealValStruc.RealVal(9)
+        txtClearPoint4.Text = gRealValStruc.RealVal(10)
+        txtHoldValue4.Text = gRealValStruc.RealVal(11)
+
+        txtSetPoint5.Text = gRealValStruc.RealVal(12)
+        txtClearPoint5.Text = gRealValStruc.RealVal(13)
+        txtHoldValue5.Text = gRealValStruc.RealVal(14)
+
+        txtSetPoint6.Text = gRealValStruc.RealVal(15)
+        txtClearPoint6.Text = gRealValStruc.RealVal(16)
+        txtHoldValue6.Text = gRealValStruc.RealVal(17)
+
+        txtSetPoint7.Text = gRealValStruc.RealVal(18)
+        txtClearPoint7.Text = gRealValStruc.RealVal(19)
+        txtHoldValue7.Text = gRealValStruc.RealVal(20)
+
+        txtSetPoint8.Text = gRealValStruc.RealVal(21)
+        txtClearPoint8.Text = gRealValStruc.RealVal(22)
+        txtHoldValue8.Text = gRealValStruc.RealVal(23)
+
+        txtSetPoint9.Text = gRealValStruc.RealVal(24)
+        txtClearPoint9.Text = gRealValStruc.RealVal(25)
+        txtHoldValue9.Text = gRealValStruc.RealVal(26)
+
+        txtSetPoint10.Text = gRealValStruc.RealVal(27)
+        txtClearPoint10.Text = gRealValStruc.RealVal(28)
+        txtHoldValue10.Text = gRealValStruc.RealVal(29)
+
+        txtSetPoint11.Text = gRealValStruc.RealVal(30)
+        txtClearPoint11.Text = gRealValStruc.RealVal(31)
+        txtHoldValue11.Text = gRealValStruc.RealVal(32)
+
+        txtSetPoint12.Text = gRealValStruc.RealVal(33)
+        txtClearPoint12.Text = gRealValStruc.RealVal(34)
+        txtHoldValue12.Text = gRealValStruc.RealVal(35)
+
+        txtSetPoint13.Text = gRealValStruc.RealVal(36)
+        txtClearPoint13.Text = gRealValStruc.RealVal(37)
+        txtHoldValue13.Text = gRealValStruc.RealVal(38)
+
+        txtSetPoint14.Text = gRealValStruc.RealVal(39)
+        txtClearPoint14.Text = gRealValStruc.RealVal(40)
+        txtHoldValue14.Text = gRealValStruc.RealVal(41)
+
+        txtSetPoint15.Text = gRealValStruc.RealVal(42)
+        txtClearPoint15.Text = gRealValStruc.RealVal(43)
+        txtHoldValue15.Text = gRealValStruc.RealVal(44)
+
+        txtSetPoint16.Text = gRealValStruc.RealVal(45)
+        txtClearPoint16.Text = gRealValStruc.RealVal(46)
+        txtHoldValue16.Text = gRealValStruc.RealVal(47)
+
+        Threading.Thread.Sleep(50)
+
+        ' One word holds the state of all sixteen alarms. Bit k - 1 belongs to alarm k.
+        If Not MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        ' Mask 2 ^ (n - 1) picks alarm n's bit. For example, a word of 5 (binary 101) shows alarms
+        ' 1 and 3 as Set and the rest as Clear.
+        If CBool(gUIntValStruc.IntVal(0) And 1) Then
+            txtAlarmStatus1.Text = "Set"
+        Else
+            txtAlarmStatus1.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 2) Then
+            txtAlarmStatus2.Text = "Set"
+        Else
+            txtAlarmStatus2.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 4) Then
+            txtAlarmStatus3.Text = "Set"
+        Else
+            txtAlarmStatus3.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 8) Then
+            txtAlarmStatus4.Text = "Set"
+        Else
+            txtAlarmStatus4.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 16) Then
+            txtAlarmStatus5.Text = "Set"
+        Else
+            txtAlarmStatus5.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 32) Then
+            txtAlarmStatus6.Text = "Set"
+        Else
+            txtAlarmStatus6.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 64) Then
+            txtAlarmStatus7.Text = "Set"
+        Else
+            txtAlarmStatus7.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 128) Then
+            txtAlarmStatus8.Text = "Set"
+        Else
+            txtAlarmStatus8.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 256) Then
+            txtAlarmStatus9.Text = "Set"
+        Else
+            txtAlarmStatus9.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 512) Then
+            txtAlarmStatus10.Text = "Set"
+        Else
+            txtAlarmStatus10.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 1024) Then
+            txtAlarmStatus11.Text = "Set"
+        Else
+            txtAlarmStatus11.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 2048) Then
+            txtAlarmStatus12.Text = "Set"
+        Else
+            txtAlarmStatus12.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 4096) Then
+            txtAlarmStatus13.Text = "Set"
+        Else
+            txtAlarmStatus13.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 8192) Then
+            txtAlarmStatus14.Text = "Set"
+        Else
+            txtAlarmStatus14.Text = "Clear"
+        End If
+        If CBool(gUIntValStruc.IntVal(0) And 16384) Then
+            txtAlarmStatus15.Text = "Set"
+        Else
+            txtAlarmStatus15.Text = "Clear"
+        End If
+        ' 32768 is bit 15, the top bit of the word, which belongs to alarm 16.
+        If CBool(gUIntValStruc.IntVal(0) And 32768) Then
+            txtAlarmStatus16.Text = "Set"
+        Else
+            txtAlarmStatus16.Text = "Clear"
+        End If
+        ' This point is reached only when all three requests returned True.
+        Me.Cursor = Cursors.Default
+        ' btnSubmitArm is enabled only after a complete read, so what it acts on comes from the
+        ' device and not from leftover field contents.
+        btnSubmitArm.Enabled = True
+    End Sub
+    Private Sub btnRefreshArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
+        ReadOnce()
+    End Sub
+    Private Sub btnCancelArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelArm.Click
+        ' The continuous read flag and the timer are stopped before Dispose. That way no later
+        ' tick or read loop works on controls that have been disposed.
+        gReadContinue = False
+        dataRateTimer.Enabled = False
+        freezePB.Checked = True
+        ' Dispose closes the form. Nothing on it can be used after this line.
+        Me.Dispose()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmModeSetup
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmSystemStatus
+    Inherits System.Windows.Forms.Form
+
+End Class

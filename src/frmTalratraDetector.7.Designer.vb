@@ -1,0 +1,4 @@
+Partial Class frmTalratraDetector
+    Inherits System.Windows.Forms.Form
+
+End Class
