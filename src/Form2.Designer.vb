@@ -10,15 +10,15 @@ Partial Class Form2
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents gbZALTEVIASetup As System.Windows.Forms.GroupBox
+    Friend WithEvents gbNGNSetup As System.Windows.Forms.GroupBox
     Friend WithEvents lblModbus As System.Windows.Forms.Label
-    Friend WithEvents cboZALTEVIAStopBits As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNGNStopBits As System.Windows.Forms.ComboBox
     Friend WithEvents lblBaudrate As System.Windows.Forms.Label
-    Friend WithEvents cboZALTEVIADataBits As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNGNDataBits As System.Windows.Forms.ComboBox
     Friend WithEvents lblParity As System.Windows.Forms.Label
-    Friend WithEvents cboZALTEVIAParity As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNGNParity As System.Windows.Forms.ComboBox
     Friend WithEvents lblDataBits As System.Windows.Forms.Label
-    Friend WithEvents cboZALTEVIABaudrate As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNGNBaudrate As System.Windows.Forms.ComboBox
     Friend WithEvents lblStopBits As System.Windows.Forms.Label
     Friend WithEvents cboModbusProtocol As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label

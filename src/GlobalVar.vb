@@ -29,14 +29,33 @@ Module GlobalVar
     Public Const CPU_MINOR_VERSION_Low As Integer = 0
     Public Const CPU_MAJOR_VERSION_High As Integer = 4
     Public Const CPU_MINOR_VERSION_High As Integer = 0
+    ''' <summary>
+    ''' gConnectType values: 0 serial port, 1 TCP/IP (the same as the Ethernet constant).
+    ''' </summary>
+    Public Enum ConnectType As Byte
+        eth_serial = 0
+        ethernetwtcp = Ethernet
+    End Enum
+    ''' <summary>
+    ''' gApp while the flash form is open: past the four application blocks 1 to 4.
+    ''' </summary>
+    Public Enum enumApp
+        ApFlash = 5
+    End Enum
+    Public Const TAC_2051_MEMREAD As Integer = 2051
+    Public Const TAC_1_16BIT As Integer = 1
+    Public Const DETECTOR_2241_MEMREAD As Integer = 2241
+    Public Const DETECTOR_64_16BIT As Integer = 64
+    Public Const DETECTOR_4361_MEMREAD As Integer = 4361
+    Public Const DETECTOR_48_16BIT As Integer = 48
 
 #End Region
     ''' <summary>
     ''' The last entry serves as the name for unit code 255 in ReadLevelUnit.
     ''' </summary>
-    Public gLevelUnit() As String
+    Public gLevelUnit() As String = {"%", "ft", "in", "yd", "cm", "m", "Not Used"}
     Public gCascadeLevel As Boolean
-    Public gApplication() As Byte
+    Public gApplication(3) As Byte
     Public gRefresh As Boolean
     Public gRefreshSTD As Boolean
     Public gTryOut As Byte
@@ -44,6 +63,7 @@ Module GlobalVar
     Public gReadContinue As Boolean
     Public gCalibrate As Boolean
     Public gDebugFlag As Boolean
+    Public gDebug As Boolean
     Public gTabpage As Byte
     Public gWizardFinish As Boolean
     Public gCALPoint As Byte
@@ -52,7 +72,7 @@ Module GlobalVar
     ''' <summary>
     ''' ReadTextMsg fills indices 0 to 31.
     ''' </summary>
-    Public gTextMsg() As String
+    Public gTextMsg(31) As String
     Public gMSGUpdate As Boolean
     Public gSendHexString As String
     Public gRecvHexString As String
@@ -1171,10 +1191,10 @@ Module GlobalVar
     ''' <summary>
     ''' These four arrays are indexed by gApp - 1 in ReadLevelUnit.
     ''' </summary>
-    Public gMeasurementUnit1() As String
-    Public gMeasurementUnit2() As String
-    Public gMeasurementUnit3() As String
-    Public gMeasurementUnit4() As String
+    Public gMeasurementUnit1(3) As String
+    Public gMeasurementUnit2(3) As String
+    Public gMeasurementUnit3(3) As String
+    Public gMeasurementUnit4(3) As String
 
     ''' <summary>
     ''' Reads firmware major and minor. STD_CAL_InUSU is set only for major 3 with minor 600 or
@@ -1207,14 +1227,14 @@ Module GlobalVar
     Public gSTDRunning As Boolean
     Public gCALRunning As Boolean
     Public gSTDAutoStart As Boolean
-    Public gM1type1() As String
-    Public gM2type1() As String
-    Public gM3type1() As String
-    Public gM4type1() As String
-    Public gM1Unit1() As String
-    Public gM2Unit1() As String
-    Public gM3Unit1() As String
-    Public gM4Unit1() As String
+    Public gM1type1(3) As String
+    Public gM2type1(3) As String
+    Public gM3type1(3) As String
+    Public gM4type1(3) As String
+    Public gM1Unit1(3) As String
+    Public gM2Unit1(3) As String
+    Public gM3Unit1(3) As String
+    Public gM4Unit1(3) As String
 
 
     Public gM1type2 As String
@@ -1245,7 +1265,7 @@ Module GlobalVar
     Public gM3Unit4 As String
     Public gM4Unit4 As String
 
-    Public gApp As Integer
+    Public gApp As Integer = 1
     Public gStartAddress As Integer
     Public gFunctionCode As Integer
     Public gtempApp As Integer
@@ -1264,7 +1284,7 @@ Module GlobalVar
             ReDim RealVal(i)
         End Sub
     End Structure
-    Public gRealValStruc As RealValType
+    Public gRealValStruc As New RealValType(125)
 
     Public Structure IntValType
 
@@ -1278,7 +1298,7 @@ Module GlobalVar
     ''' ReadTextMsg reads indices 0 to 119 and ReadLevelUnit reads up to 4, so this array must hold
     ''' at least 120 entries before those calls.
     ''' </summary>
-    Public gIntValStruc As IntValType
+    Public gIntValStruc As New IntValType(125)
 
     Public Structure UIntValType
 
@@ -1288,7 +1308,7 @@ Module GlobalVar
             ReDim IntVal(i)
         End Sub
     End Structure
-    Public gUIntValStruc As UIntValType
+    Public gUIntValStruc As New UIntValType(125)
     Public Structure LongValType
 
         Dim LongVal() As Long
@@ -1297,7 +1317,7 @@ Module GlobalVar
             ReDim LongVal(i)
         End Sub
     End Structure
-    Public gLongValStruc As LongValType
+    Public gLongValStruc As New LongValType(125)
 
     Public Structure UnsignLongValType
 
@@ -1307,7 +1327,7 @@ Module GlobalVar
             ReDim LongVal(i)
         End Sub
     End Structure
-    Public gUnsignLongValStruc As UnsignLongValType
+    Public gUnsignLongValStruc As New UnsignLongValType(125)
 
     Public Structure ByteValType
 
@@ -1317,6 +1337,6 @@ Module GlobalVar
             ReDim ByteVal(i)
         End Sub
     End Structure
-    Public gByteValStruc As ByteValType
+    Public gByteValStruc As New ByteValType(255)
 
 End Module

@@ -245,7 +245,7 @@ Partial Public Class MDINGN
 
 
     '---------------------------------------------------------------------
-    Public Function ModbusRead(StartIndex As Integer, NumData As Integer, FnCode As Byte, DataType As Byte, SwapType As Byte) As Boolean
+    Public Function ModbusRead(StartIndex As Integer, NumData As Integer, FnCode As Byte, Optional DataType As Byte = gRealtype, Optional SwapType As Byte = gSwapByte) As Boolean
 
         ' StartIndex=1 /means reading begin at array location of 1 in socket buffer
         ' NumData = number of registers to read
@@ -361,7 +361,7 @@ Partial Public Class MDINGN
         CommTimer.Enabled = True
         gTimeout = False
 
-        If gConnectType = eConnectType.Modbus_TCP Then
+        If gConnectType = Ethernet Then
             ' A failed Ethernet write returns False before the wait loop starts.
             If EthernetWrite(gSendHexString) = False Then Return False 'ptp outgoing msg
         Else
@@ -373,10 +373,10 @@ Partial Public Class MDINGN
         CircleRx.BackColor = System.Drawing.Color.Red
 
         Dim startT As Date = DateTime.Now
-        ' The loop ends when WritedDoneFlag reaches SerialPortEvent.DataReceived or gTimeout is
+        ' The loop ends when WritedDoneFlag reaches ReadOK or gTimeout is
         ' set. The elapsed-time check sets gTimeout itself, so the wait is bounded by gTimeoutsec
         ' even if CommTimer never ticks.
-        Do Until WritedDoneFlag = SerialPortEvent.DataReceived Or gTimeout
+        Do Until WritedDoneFlag = ReadOK Or gTimeout
             Dim elapsed As Date = DateTime.Now
             Dim result As TimeSpan = elapsed.Subtract(startT)
             If result.TotalSeconds > gTimeoutsec Then

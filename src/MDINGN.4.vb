@@ -404,7 +404,7 @@ Partial Public Class MDINGN
 
     End Function
 
-    Public Function ModbusWrite(ByVal StartIndex As Integer, ByVal NumData As Integer, ByVal FnCode As Byte, ByVal DataType As Byte, ByVal SwapType As Byte) As Boolean
+    Public Function ModbusWrite(ByVal StartIndex As Integer, ByVal NumData As Integer, ByVal FnCode As Byte, Optional ByVal DataType As Byte = gRealtype, Optional ByVal SwapType As Byte = gSwapByte) As Boolean
         On Error Resume Next
 
         Thread.Sleep(50)

@@ -228,10 +228,10 @@ ErrHandler:
         panDebug.Visible = DebugMenuItem.Checked
         If panDebug.Visible = True Then
             gDebugFlag = True
-            tslblEnable.Text = "Enable Protocol: Yes"
+            tslblEnable.Text = "View Protocol: Yes"
         Else
             gDebugFlag = False
-            tslblEnable.Text = "Enable Protocol: No"
+            tslblEnable.Text = "View Protocol: No"
         End If
 
     End Sub
@@ -527,8 +527,8 @@ readstream:
         gModbusActive = False
         gRefresh = False
 
-        frmPassword.MdiParent = Me
-        frmPassword.Show()
+        frmCheckPWD.MdiParent = Me
+        frmCheckPWD.Show()
 
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class MDINGN
     ''' changes.
     ''' </summary>
     Private Sub tbGraphic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tbGraphic.Click
-        If gApplication(0) <> enumApplication.NIT Then
+        If gApplication(0) <> NITUSPRO Then
             MsgBox(" For TalratraPro Only")
             Exit Sub
         End If

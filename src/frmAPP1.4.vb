@@ -1,6 +1,12 @@
 Partial Public Class frmAPP1
     Inherits System.Windows.Forms.Form
 
+    ' DataType/SwapType codes of the calls below (the twin calls in frmAPP2-4 pass 0 and 2).
+    Private Enum eAppNO As Byte
+        con_Noapp = 0
+        con_Dos = gInttype
+    End Enum
+
     ''' <summary>
     ''' Nothing is sent to the device until the engineering password is accepted and the high
     ''' voltage is reported stable.

@@ -293,6 +293,7 @@ Partial Class frmAPP3
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmAPP3"
+        Me.Text = "Application #3"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.TabControl1.ResumeLayout(False)
         Me.tpSetup.ResumeLayout(False)

@@ -705,6 +705,13 @@ Partial Public Class frmAPP4
         End Try
     End Function
 
+    ' DataType codes of the writes above (the twin writes in frmAPP1-3 pass 2 and 0): each write
+    ' sends what was staged in gIntValStruc or gRealValStruc.
+    Private Enum Form_DataFormat As Byte
+        _float = gRealtype
+        _2Byte_unsigned_int = gInttype
+    End Enum
+
 
 
 

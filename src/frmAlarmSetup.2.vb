@@ -6,7 +6,7 @@ Partial Public Class frmAlarmSetup
     ''' saves to flash only after both writes return True. Any False stops the whole sequence and
     ''' nothing is flashed.
     ''' </summary>
-    Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
 
         ' With On Error Resume Next, any statement that raises an error is skipped and the next
         ' one runs. A delay, set, clear or hold box whose text does not convert therefore leaves
@@ -167,7 +167,7 @@ Partial Public Class frmAlarmSetup
 
         ' Same exit path as the first write. A False here leaves the device holding the integer
         ' block from the first write, and flash is not written.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -1,7 +1,7 @@
 Partial Public Class frmAlarmSetup
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' Dispose closes the form without writing anything back to the instrument.
         Me.Dispose()
     End Sub
@@ -22,7 +22,7 @@ Partial Public Class frmAlarmSetup
     ''' Owner drawing means this routine draws every tab caption. The selected tab's caption is blue
     ''' and the others use the page's ForeColor.
     ''' </summary>
-    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs)
+    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs) Handles TabControl1.DrawItem
         Dim g As Graphics = e.Graphics
         Dim t As TabPage = Me.TabControl1.TabPages(e.Index)
         Dim strp As New StringFormat()
@@ -48,7 +48,7 @@ Partial Public Class frmAlarmSetup
         End If
     End Sub
 
-    Private Sub btnRefreshArm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRefreshArm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
         ' Each click rereads all sixteen channels in three requests.
         Me.RefreshOne()
     End Sub

@@ -67,7 +67,7 @@ Partial Public Class frmCalibrate
                     result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
                     If result Then
                         ' Three decimals are shown, so a reading of 12.3456 appears as "12.346".
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         ' A failed read beeps, disables Freeze and reopens Start, then leaves the
                         ' loop without clearing gRefresh. The raw box is not written on failure,
@@ -84,7 +84,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -98,7 +98,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -112,7 +112,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -128,7 +128,7 @@ Partial Public Class frmCalibrate
                     'EZ4143 ANALOG IN
                     result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -142,7 +142,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -156,7 +156,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -170,7 +170,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -184,7 +184,7 @@ Partial Public Class frmCalibrate
                     'Read the RSD Drive
                     result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -196,7 +196,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
                     If result Then
                         ' The stepper reading shows one decimal, so 1234.56 appears as "1234.6",
                         ' unlike the three decimals of the other types.
@@ -239,7 +239,7 @@ Partial Public Class frmCalibrate
                     'EZ4143 ANALOG IN
                     result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -253,7 +253,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -267,7 +267,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -281,7 +281,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -295,7 +295,7 @@ Partial Public Class frmCalibrate
                     'EZ4143 ANALOG IN
                     result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -309,7 +309,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -323,7 +323,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -337,7 +337,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -352,7 +352,7 @@ Partial Public Class frmCalibrate
                     'Read the RSD Drive
                     result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -365,7 +365,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.0")
                     Else
@@ -403,7 +403,7 @@ Partial Public Class frmCalibrate
                     'EZ4143 ANALOG IN
                     result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -417,7 +417,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -431,7 +431,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -445,7 +445,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -459,7 +459,7 @@ Partial Public Class frmCalibrate
                     'EZ4143 ANALOG IN
                     result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -473,7 +473,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -487,7 +487,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -501,7 +501,7 @@ Partial Public Class frmCalibrate
                     'EZ4146 ANALOG IN
                     result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -516,7 +516,7 @@ Partial Public Class frmCalibrate
                     'Read the RSD Drive
                     result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
                     If result Then
-                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.000")
+                        txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Cursor = Cursors.Default
@@ -529,7 +529,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.0")
                     Else

@@ -84,4 +84,26 @@ Partial Public Class frmCalibrate
     Private mCalFlag As Boolean
     Private mDetectFlag As Boolean
 
+    ' Values of mCalibrateType set by the type radio buttons: 0-3 the main board inputs (mA #1/#2,
+    ' Vdc #1/#2), 4 detector current, 5 RTD, 6-8 current outputs A/B/C.
+    Private Enum enmCalibrateType
+        AIType401 = 0
+        AIType461 = 1
+        AIType462 = 2
+        AIType462V = 3
+        DORSD1 = 4
+        STEPPER = 5
+        AOIREF = 6
+        AOCREF = 7
+        AOTRANS0 = 8
+        AOTRANS1 = 9
+    End Enum
+    ' Raw-value registers (input registers, real) of main board inputs mA #1, mA #2, Vdc #1, Vdc #2.
+    Private Const ADC1 As Integer = 3005
+    Private Const ADC2 As Integer = 3011
+    Private Const ADC3 As Integer = 3017
+    Private Const ADC4 As Integer = 3023
+    ' DataType of those reads (0 = real).
+    Private Const Channel1 As Byte = 0
+
 End Class

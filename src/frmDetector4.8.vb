@@ -15,10 +15,10 @@ Partial Public Class frmDetector4
     Private Sub nudDetectorRTD_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudDetectorRTD.ValueChanged
 
         ' A count outside 1 to 10 matches no branch, so the charts keep whatever visibility they
-        ' already had. Each branch shows the numbered viewers up to the count, redraws RTD1 up to
+        ' already had. Each branch shows the numbered viewers up to the count, redraws t1 up to
         ' that count, and hides the rest up to WinChartViewer10.
         If nudDetectorRTD.Value = 1 Then 'If Detector has 1 No. of RTD
-            RTD1()
+            t1()
             ' With one sensor, no viewer is made visible here, and only viewers 2 to 10 are
             ' hidden.
             WinChartViewer2.Visible = False
@@ -33,9 +33,9 @@ Partial Public Class frmDetector4
         ElseIf nudDetectorRTD.Value = 2 Then
             WinChartViewer11.Visible = True
             WinChartViewer2.Visible = True
-            RTD1()
-            RTD1()
-            RTD2()
+            t1()
+            t1()
+            t2()
             WinChartViewer3.Visible = False
             WinChartViewer4.Visible = False
             WinChartViewer5.Visible = False
@@ -48,9 +48,9 @@ Partial Public Class frmDetector4
             WinChartViewer11.Visible = True
             WinChartViewer2.Visible = True
             WinChartViewer3.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
+            t1()
+            t2()
+            t3()
             WinChartViewer4.Visible = False
             WinChartViewer5.Visible = False
             WinChartViewer6.Visible = False
@@ -62,10 +62,10 @@ Partial Public Class frmDetector4
             WinChartViewer2.Visible = True
             WinChartViewer3.Visible = True
             WinChartViewer4.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
+            t1()
+            t2()
+            t3()
+            t4()
             WinChartViewer5.Visible = False
             WinChartViewer6.Visible = False
             WinChartViewer7.Visible = False
@@ -77,11 +77,11 @@ Partial Public Class frmDetector4
             WinChartViewer3.Visible = True
             WinChartViewer4.Visible = True
             WinChartViewer5.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
             WinChartViewer6.Visible = False
             WinChartViewer7.Visible = False
             WinChartViewer8.Visible = False
@@ -93,12 +93,12 @@ Partial Public Class frmDetector4
             WinChartViewer4.Visible = True
             WinChartViewer5.Visible = True
             WinChartViewer6.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
-            RTD6()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
             WinChartViewer7.Visible = False
             WinChartViewer8.Visible = False
             WinChartViewer9.Visible = False
@@ -110,13 +110,13 @@ Partial Public Class frmDetector4
             WinChartViewer5.Visible = True
             WinChartViewer6.Visible = True
             WinChartViewer7.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
-            RTD6()
-            RTD7()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
             WinChartViewer8.Visible = False
             WinChartViewer9.Visible = False
             WinChartViewer10.Visible = False
@@ -129,14 +129,14 @@ Partial Public Class frmDetector4
             WinChartViewer6.Visible = True
             WinChartViewer7.Visible = True
             WinChartViewer8.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
-            RTD6()
-            RTD7()
-            RTD8()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
             WinChartViewer9.Visible = False
             WinChartViewer10.Visible = False
         ElseIf nudDetectorRTD.Value = 9 Then
@@ -148,15 +148,15 @@ Partial Public Class frmDetector4
             WinChartViewer7.Visible = True
             WinChartViewer8.Visible = True
             WinChartViewer9.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
-            RTD6()
-            RTD7()
-            RTD8()
-            RTD9()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
+            t9()
             WinChartViewer10.Visible = False
         ElseIf nudDetectorRTD.Value = 10 Then
             WinChartViewer2.Visible = True
@@ -168,16 +168,16 @@ Partial Public Class frmDetector4
             WinChartViewer8.Visible = True
             WinChartViewer9.Visible = True
             WinChartViewer10.Visible = True
-            RTD1()
-            RTD2()
-            RTD3()
-            RTD4()
-            RTD5()
-            RTD6()
-            RTD7()
-            RTD8()
-            RTD9()
-            RTD10()
+            t1()
+            t2()
+            t3()
+            t4()
+            t5()
+            t6()
+            t7()
+            t8()
+            t9()
+            t10()
         End If
 
 
@@ -187,7 +187,7 @@ Partial Public Class frmDetector4
     ''' This redraws only the first sensor's chart, whatever number nudDetectorRTD is set to.
     ''' </summary>
     Private Sub btnRefreshRTD_Click(sender As System.Object, e As System.EventArgs) Handles btnRefreshRTD.Click
-        RTD1()
+        t1()
 
     End Sub
    

@@ -17,6 +17,7 @@ Public Class frmFileConfig
         Dim bFirstLine As Boolean = True
 
         On Error Resume Next
+        System.IO.Directory.CreateDirectory(App_Path() & "CFG")
         ' An existing file with the same name in CFG is never overwritten. Only the list entry is
         ' refreshed.
         If System.IO.File.Exists(App_Path() & "CFG\" & txtFileName.Text) Then
@@ -104,7 +105,7 @@ Public Class frmFileConfig
         Dim iNumCols As Long
         Dim iNumRows As Long
         Dim strFirstChar As String
-        Dim mFile As String = App_Path() & "cfg\FileConfig.ini"
+        Dim mFile As String = App_Path() & "CFG\FileConfig.ini"
 
         If System.IO.File.Exists(mFile) Then
             Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(mFile)

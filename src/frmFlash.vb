@@ -374,7 +374,7 @@ EndCRCCheck:
     ''' </summary>
     Private Sub btnStartFlash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartFlash.Click
 
-        gConnectType = enumComType.Serialport
+        gConnectType = ConnectType.eth_serial
 
         Call CommPortSetup()
         System.Threading.Thread.Sleep(100)

@@ -288,6 +288,8 @@ Partial Public Class frmIP2010Det3
         End If
     End Sub
 
+    Private Const sNameModule As String = "frmIP2010Det3"
+
     Private Sub btnSubmitDet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
 
         On Error GoTo errproc

@@ -5,7 +5,7 @@ Partial Public Class frmModeSetup
     ''' Saves the selected tab's choices to the instrument. The register write must succeed before
     ''' WriteFlash runs, because a failed write returns early and skips the flash save.
     ''' </summary>
-    Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
         ' Any exception skips to the next statement, so one failed step does not stop the rest of
         ' the handler, including the flash save.
         On Error Resume Next
@@ -242,7 +242,7 @@ Partial Public Class frmModeSetup
     ''' <summary>
     ''' Disposing the form closes it and triggers frmModeSetup_Disposed, which refreshes MDINGN.
     ''' </summary>
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Dispose()
     End Sub
 
@@ -265,7 +265,7 @@ Partial Public Class frmModeSetup
     ''' Paints one tab caption. The selected tab is drawn in blue, and the others use their page's
     ''' ForeColor.
     ''' </summary>
-    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
+    Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
 
         Dim g As Graphics = e.Graphics
         Dim br As Brush
@@ -351,7 +351,7 @@ Partial Public Class frmModeSetup
     ''' The instrument is read again on every tab switch while the port is open, so the newly shown
     ''' tab reflects the latest read.
     ''' </summary>
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         If gCommPortOpen = True Then
             Call ReadOnce()
         End If
@@ -360,4 +360,59 @@ Partial Public Class frmModeSetup
     Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
+
+    ' Slot of each mode/alarm setting in the register block 241..290 (and n311..n336 for the
+    ' applications), in the order ReadOnce reads them.
+    Private Enum state
+        STD_MODE
+        STD_ABORT_ACTION
+        CAL_MODE
+        CAL_ABORT_ACTION
+        HOLD_MODE
+        HOLD_ABORT_ACTION
+        ON_XRAY_SAFE
+        ON_XRAY_SAFE_ACTION
+        ON_XRAY_MODE
+        ON_XRAY_ACTION
+        RESET_BP_FAIL
+        RESET_BP_FAIL_ACTION
+        BP_FAIL_ALM
+        BP_FAIL_ACTION
+        ON_TURBINE_FAIL
+        TURBINE_FAIL_ACTION
+        ON_ANY_ALARM
+        ON_ANY_ALARM_ACTION
+        ON_TOTAL_CONC_ALARM
+        ON_TOTAL_CONC_ALARM_ACTION
+        CAL_ABORT_ALARM
+        CAL_ABORT_ALARM_ACTION
+        ON_SENSOR_OVER
+        ON_SENSOR_OVER_ACTION
+        ON_SENSOR_UNDER
+        ON_SENSOR_UNDER_ACTION
+        ON_SSA_MIN
+        ON_SSA_MIN_ACTION
+        ON_SSA_MAX
+        ON_SSA_MAX_ACTION
+        ON_SSB_MIN
+        ON_SSB_MIN_ACTION
+        ON_SSB_MAX
+        ON_SSB_MAX_ACTION
+        ON_SSC_MIN
+        ON_SSC_MIN_ACTION
+        ON_SSC_MAX
+        ON_SSC_MAX_ACTION
+        ON_SSA_LOW
+        ON_SSA_LOW_ACTION
+        ON_SSA_HIGH
+        ON_SSA_HIGH_ACTION
+        ON_SSB_LOW
+        ON_SSB_LOW_ACTION
+        ON_SSB_HIGH
+        ON_SSB_HIGH_ACTION
+        ON_SSC_LOW
+        ON_SSC_LOW_ACTION
+        ON_SSC_HIGH
+        ON_SSC_HIGH_ACTION
+    End Enum
 End Class

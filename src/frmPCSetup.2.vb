@@ -307,7 +307,8 @@ Partial Public Class frmPCSetup
 
         Try
             ' The file is created or overwritten, and the whole list is written each time.
-            Dim s As StreamWriter = New StreamWriter(Application.StartupPath & "\CFG\" & "PCComm.ini")
+            IO.Directory.CreateDirectory(Application.StartupPath & "\CFG")
+            Dim s As StreamWriter = New StreamWriter(Application.StartupPath & "\CFG\" & "pccomm.ini")
             s.WriteLine(sb.ToString)
             s.Flush()
             s.Dispose()
@@ -324,7 +325,7 @@ Partial Public Class frmPCSetup
         Dim sFileLine As IO.StreamReader
 
         '*****Read File
-        sFileName = "CFG\" & "pccomm" & ".ini"
+        sFileName = Application.StartupPath & "\CFG\" & "pccomm" & ".ini"
         If IO.File.Exists(sFileName) Then
             sFileLine = IO.File.OpenText(sFileName)
             Dim sLineData As String = sFileLine.ReadToEnd()

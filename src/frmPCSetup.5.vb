@@ -2,7 +2,9 @@ Imports System.Threading
 Partial Public Class frmPCSetup
     Inherits System.Windows.Forms.Form
 
+#If False Then
     Private Delegate Sub UpdateFormDelegate()
+#End If
 
     Private Sub cbxMeasurement4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxMeasurement4.SelectedIndexChanged
         If cbxMaterialType.Text <> "Single Phase" Then

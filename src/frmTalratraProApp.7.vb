@@ -279,6 +279,7 @@ Partial Public Class frmTalratraProApp
 
     End Sub
 
+#If False Then
     Sub ReadProfileDensity(ByVal StartIndex As Integer)
         On Error Resume Next
         mReadOK = False
@@ -335,6 +336,7 @@ Partial Public Class frmTalratraProApp
         Me.Cursor = Cursors.Default
 
     End Sub
+#End If
 
     Private Sub DataGridView1_RowPrePaint(ByVal sender As Object, ByVal e As DataGridViewRowPrePaintEventArgs) Handles DataGridView1.RowPrePaint
 

@@ -365,7 +365,7 @@ ReadAgain:
         Threading.Thread.Sleep(50)
         ' Register 50106 selects the profile block. A value of 0 reads the block at 52001; any
         ' other value reads the block at 54001.
-        If MDINGN.ModbusRead(50106, 1, 3, , ) = True Then ' For Unit Inch or Cm
+        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) = True Then ' For Unit Inch or Cm
             If gIntValStruc.IntVal(0) = 0 Then
                 bBool = ReadProfileDensity(52001)
                 If bBool = False Then Exit Sub
@@ -379,7 +379,7 @@ ReadAgain:
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        bBool = MDINGN.ModbusRead(50104, 1, 3, , )
+        bBool = MDINGN.ModbusRead(50104, 1, 3, 2, 0)
         If bBool = True Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
             lblDUnit.Text = "(" & cbxDensityUnit.Text & ")"

@@ -56,7 +56,7 @@ Exec2:
         Threading.Thread.Sleep(50)
         gTryOut = 0
 Exec3:
-        If MDINGN.ModbusRead(50105, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else

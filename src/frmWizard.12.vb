@@ -83,7 +83,7 @@ Partial Public Class frmWizard
                     ' gApp is a 1-based index into gApplication. This test, not mStr, decides the
                     ' branch, so "Density Setup" and "General Setup" both land in whichever branch
                     ' gApplication selects. A value of 2 uses the general reads and the
-                    ' Wizard_DensitySetupnp.ini template.
+                    ' Wizard_DensitySetupNP.ini template.
                     If gApplication(gApp - 1) <> 2 Then
 
                         If Not mWizardOffline Then
@@ -768,7 +768,7 @@ Partial Public Class frmWizard
                             Loop
                             Me.Cursor = Cursors.Default
                         End If
-                        FileCopy(App_Path() & "Wizard_DensitySetupnp.ini", fdlg.FileName)
+                        FileCopy(App_Path() & "Wizard_DensitySetupNP.ini", fdlg.FileName)
                         source = New IniConfigSource(fdlg.FileName)
                         sourceConfig = source.Configs(mStrDet)
                         If sourceConfig Is Nothing Then

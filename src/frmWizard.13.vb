@@ -805,5 +805,11 @@ Partial Public Class frmWizard
         ReadBreakPoint()
     End Sub
 
+    ' DataType argument of the reads above: ByteType for the real (f32) blocks read into
+    ' gRealValStruc, IntType for the 16-bit registers read into gIntValStruc.
+    Private Enum PointType As Byte
+        ByteType = 0
+        IntType = 2
+    End Enum
 
 End Class

@@ -142,7 +142,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("192.168.000.001")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.000.000.001")>  _
         Public Property IPAddress() As String
             Get
                 Return CType(Me("IPAddress"),String)
