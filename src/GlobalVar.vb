@@ -355,9 +355,9 @@ Module GlobalVar
         'outputs a directory with the \ on the end of the path
 
         Dim strPath As String
-        ' Whether or not BaseDirectory already ends in a backslash, the result ends in one.
+        ' Whether or not BaseDirectory already ends in a separator, the result ends in one.
         strPath = AppDomain.CurrentDomain.BaseDirectory
-        If Mid$(strPath, Len(strPath), 1) = "\" Then
+        If Mid$(strPath, Len(strPath), 1) = IO.Path.DirectorySeparatorChar Then
             App_Path = strPath
         Else
             App_Path = strPath + "\"

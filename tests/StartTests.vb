@@ -5,10 +5,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainFormShowsTreeToolbarAndPCSetup()
-        Dim main As MDINGN = MyProject.Forms.MDINGN
-        main.Show()
-        Application.DoEvents()
-
+        Dim main As MDINGN = Program.Main
         Dim root As TreeNode = main.TreeView1.Nodes(0)
         Dim texts = root.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToList()
         Assert.Contains("Communication Setup", texts)
@@ -18,7 +15,7 @@ Public Class StartTests
                      root.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Detector").Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
         Assert.True(main.ToolStrip.Items.Contains(main.tbPCComm))
         Assert.True(main.IsMdiContainer)
-        Assert.Same(MyProject.Forms.frmPCSetup, main.ActiveMdiChild)
+        Assert.IsType(Of frmPCSetup)(StartChild)
     End Sub
 
 End Class
