@@ -693,6 +693,7 @@ Partial Class frmDetector1
         Me.Label8.Visible = False
         Me.valueA.Visible = False
         Me.simulatedMachineLabel.Visible = False
+        Me.alarmThreshold2.Visible = False
         'WinChartViewer2: second RTD meter (t2) on the RTD page
         Me.TabPage4.Controls.Add(Me.WinChartViewer2)
         Me.WinChartViewer2.Location = New System.Drawing.Point(104, 23)

@@ -410,7 +410,6 @@ Partial Public Class frmDetector1
         gRefresh = False
         Timer1.Enabled = False
 
-        Me.Dispose()
         MDINGN.Refresh()
     End Sub
 

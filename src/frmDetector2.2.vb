@@ -377,7 +377,6 @@ Partial Public Class frmDetector2
         freezePB.Checked = True
         Timer1.Enabled = False
         gRefresh = False
-        Dispose()
         MDINGN.Refresh()
     End Sub
     Private Sub frmDetector_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

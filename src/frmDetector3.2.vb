@@ -377,7 +377,6 @@ Partial Public Class frmDetector3
 
         Timer1.Enabled = False
         gRefresh = False
-        Dispose()
         MDINGN.Refresh()
 
     End Sub

@@ -369,7 +369,6 @@ Partial Public Class frmDetector4
 
         Timer1.Enabled = False
         gRefresh = False
-        Me.Dispose()
         MDINGN.Refresh()
 
     End Sub

@@ -175,7 +175,6 @@ Partial Public Class frmIP2010Det1
         freezePB.Checked = True
         gRefresh = False
         Timer1.Enabled = False
-        Me.Dispose()
         MDINGN.Refresh()
     End Sub
 

@@ -91,7 +91,6 @@ Partial Public Class frmIP2010Det2
         freezePB.Checked = True
         Timer1.Enabled = False
         gRefresh = False
-        Me.Dispose()
         MDINGN.Refresh()
 
     End Sub

@@ -147,7 +147,6 @@ Partial Public Class frmIP2010Det3
         Timer1.Enabled = False
 
         gRefresh = False
-        Me.Dispose()
         MDINGN.Refresh()
 
     End Sub

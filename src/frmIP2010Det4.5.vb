@@ -153,7 +153,6 @@ Partial Public Class frmIP2010Det4
         ' Set the gREfresh flag to False
         GlobalVar.gRefresh = False
         ' Remove form from memory 
-        Me.Dispose()
         MDINGN.Refresh()
     End Sub
 

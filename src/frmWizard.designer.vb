@@ -656,12 +656,12 @@ Partial Class frmWizard
         Me.PictureBox2.TabIndex = 2
         Me.PictureBox2.TabStop = False
         'tcWizard
-        Me.tcWizard.Controls.Add(Me.TabPage6)
         Me.tcWizard.Controls.Add(Me.TabPage1)
         Me.tcWizard.Controls.Add(Me.TabPage2)
         Me.tcWizard.Controls.Add(Me.TabPage3)
         Me.tcWizard.Controls.Add(Me.TabPage4)
         Me.tcWizard.Controls.Add(Me.TabPage5)
+        Me.tcWizard.Controls.Add(Me.TabPage6)
         Me.tcWizard.Controls.Add(Me.TabPage7)
         Me.tcWizard.Controls.Add(Me.TabPage8)
         Me.tcWizard.Controls.Add(Me.TabPage9)

@@ -13,6 +13,10 @@ Namespace ChartDirector
         Inherits System.Windows.Forms.PictureBox
         Public Event ViewPortChanged(ByVal sender As Object, ByVal e As WinViewPortEventArgs)
         Public Property ImageMap As String
+        ''' <summary>The viewer takes the size of the chart image it shows.</summary>
+        Public Sub New()
+            SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        End Sub
         Public Sub updateViewPort(ByVal needUpdateChart As Boolean, ByVal needUpdateImageMap As Boolean)
             RaiseEvent ViewPortChanged(Me, New WinViewPortEventArgs())
         End Sub
