@@ -32,8 +32,9 @@ Partial Public Class MDINGN
     Public Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
         ' Set ToolStripStatusLabel.Text to the string format of the current date and time
         ToolStripStatusLabel.Text = System.DateTime.Now.ToShortDateString & "  " & System.DateTime.Now.ToLongTimeString
-        ' ReadVersion runs once, on the first tick after the port is marked open.
-        If fReadVersion = False And gCommPortOpen Then
+        ' ReadVersion runs once, on the first tick after the port is marked open while no exchange is running
+        ' (a tick during one's DoEvents would take the other's reply; a flash runs its own exchange).
+        If fReadVersion = False And gCommPortOpen And Not CommTimer.Enabled And Not gFlashFlag Then
             ReadVersion()
             fReadVersion = True
         End If
@@ -134,6 +135,19 @@ Partial Public Class MDINGN
         ' SerialPort raises DataReceived on a secondary thread, not the UI thread.
         AddHandler MySerialPort.DataReceived, AddressOf MySerialPort_DataReceived
         gTimeoutsec = 8
+        ' Mono's SerialPort never raises DataReceived: there a worker thread raises it while bytes wait.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Dim pump As New System.Threading.Thread(Sub()
+                                                        Do
+                                                            System.Threading.Thread.Sleep(10)
+                                                            Try
+                                                                If MySerialPort.IsOpen AndAlso MySerialPort.BytesToRead > 0 Then MySerialPort_DataReceived(MySerialPort, Nothing)
+                                                            Catch
+                                                            End Try
+                                                        Loop
+                                                    End Sub) With {.IsBackground = True}
+            pump.Start()
+        End If
 
     End Sub
 

@@ -700,7 +700,7 @@ Partial Class frmDetector1
         Me.WinChartViewer2.Size = New System.Drawing.Size(81, 108)
         'leftPanel: chart controls under the count chart
         Me.leftPanel.Controls.AddRange(New Control() {Me.separator, Me.btnCancel, Me.Label10, Me.samplePeriod, Me.freezePB, Me.runPB, Me.Label11, Me.nudDetector})
-        Me.leftPanel.Location = New System.Drawing.Point(4, 355)
+        Me.leftPanel.Dock = DockStyle.Bottom
         Me.leftPanel.Size = New System.Drawing.Size(1035, 52)
         Me.separator.BackColor = System.Drawing.Color.Black
         Me.separator.Dock = DockStyle.Right

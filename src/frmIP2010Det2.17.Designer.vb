@@ -713,12 +713,21 @@ Partial Class frmIP2010Det2
         CType(Me.WinChartViewer12, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.TabControl3.Controls.AddRange(New Control() {Me.tpDetector1, Me.tpDetector2, Me.tpDetector3, Me.tpDetector4, Me.tpDetector5, Me.tpDetector6, Me.tpDetector7, Me.tpDetector8, Me.tpDetector9, Me.tpDetector10})
+        'TabControl3 and the sample labels are not shown (as on frmDetector1-4)
+        Me.TabControl3.Visible = False
+        Me.Label4.Visible = False
+        Me.Label5.Visible = False
+        Me.Label6.Visible = False
+        Me.Label7.Visible = False
+        Me.Label8.Visible = False
+        Me.valueA.Visible = False
+        Me.simulatedMachineLabel.Visible = False
         Me.tpDetector2.Controls.AddRange(New Control() {Me.Label1, Me.runPB2, Me.valueA2, Me.freezePB2, Me.Label2, Me.Label3, Me.samplePeriod2, Me.alarmThreshold2})
         Me.TabPage4.Controls.Add(Me.WinChartViewer2)
         Me.WinChartViewer2.Location = New System.Drawing.Point(104, 22)
         Me.WinChartViewer2.Size = New System.Drawing.Size(81, 108)
         Me.leftPanel.Controls.AddRange(New Control() {Me.Label11, Me.nudDetector, Me.separator, Me.freezePB, Me.runPB, Me.Label10, Me.samplePeriod, Me.btnCancel})
-        Me.leftPanel.Location = New System.Drawing.Point(4, 355)
+        Me.leftPanel.Dock = DockStyle.Bottom
         Me.leftPanel.Size = New System.Drawing.Size(1035, 52)
         Me.btnCancel.Location = New System.Drawing.Point(20, 8)
         Me.btnCancel.Size = New System.Drawing.Size(90, 31)

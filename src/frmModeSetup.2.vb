@@ -328,6 +328,8 @@ Partial Public Class frmModeSetup
         gApp = 1
 
         HideTabPage(TabPage1)
+        ' Mono leaves the page that takes the removed page's place hidden; show it.
+        TabControl1.SelectedTab.Show()
 
         ' The combos are filled from the instrument only while the port is open. Otherwise they
         ' keep their design-time selections.

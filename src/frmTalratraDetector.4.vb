@@ -277,7 +277,7 @@ Partial Public Class frmTalratraDetector
         End If
 
         gRealValStruc.RealVal(0) = txtHistogramTimeConstant.Text
-        If MDINGN.ModbusWrite(52355, 2, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52355, 1, 16, 0, 0) = True Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

@@ -339,6 +339,10 @@ Partial Public Class frmTalratraProfile
         Me.samplePeriod.Maximum = 2000
         Me.samplePeriod.Increment = 250
         Me.samplePeriod.Value = 1000
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView2.AllowUserToAddRows = False
+        Me.DataGridView2.ReadOnly = True
         Me.Timer1.Interval = 1000
         Me.Timer2.Interval = 1000
         Me.dataRateTimer.Interval = 1000

@@ -42,6 +42,9 @@ Public Class frmWriteFlash
     End Sub
 
     Private Sub frmWriteFlash_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LostFocus
+        ' Disposing the form takes its focus away and raises LostFocus again; that call must not
+        ' dispose a second time.
+        If Me.Disposing Or Me.IsDisposed Then Exit Sub
         Me.Dispose()
     End Sub
 

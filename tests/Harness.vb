@@ -19,6 +19,7 @@ Public Class Gauge
         l.Stop()
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Gauge.exe")
         proc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --regs ""{1}"" --port {2} {3}", exe, file, Port, extraArgs)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        proc.BeginOutputReadLine()
         For i As Integer = 1 To 100
             Try
                 Using c As New TcpClient("127.0.0.1", Port)

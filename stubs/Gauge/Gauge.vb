@@ -5,20 +5,23 @@
 ' ignored) and the flash bootloader frames `AA FF <len> 00 <cmd> <addr32> [data] <crc>` that frmFlash sends.
 ' Transports: raw RTU over TCP on 127.0.0.1 (no MBAP header) and a serial line (a pty path opened as a file).
 '
-' Usage: mono Gauge.exe [--regs FILE] [--port N] [--serial PATH] [--log] [--flashdump FILE]
+' Usage: mono Gauge.exe [--regs FILE] [--port N] [--serial PATH] [--log] [--flashdump FILE] [--password N]
 '   --port N         TCP port on 127.0.0.1 (default 5002; 0 = no TCP)
 '   --serial PATH    also serve this serial line, e.g. the gauge.tty end of
 '                    socat -d pty,raw,echo=0,link=/dev/ttyUSB9 pty,raw,echo=0,link=gauge.tty
 '   --log            one line per frame on stdout (request -> reply)
 '   --flashdump FILE each flash data frame appends "AAAAAAAA <hex data>" (erase empties the file)
+'   --password N     writing N to the password register (index 227, wire 226) sets the password level
+'                    (input index 201, wire 200) to 3, ENGINEERS
 '
 ' Register file (--regs), one entry a line, '#' starts a comment:
 '   <H|I> <addr> [type] <value> [<value> ...]
 '   H = holding register, I = input register.
 '   addr = the 0-based WIRE address (decimal, or 0x hex). Written as @n it is the program's 1-based index n of
 '          the application-1 block (wire n-1); for block gApp the program uses wire = n - 1 + 4000*(gApp-1).
-'   type = u16 (default) or i16: one register per value; u32, i32, f32: two registers per value, high word
-'          first (big-endian on the wire). Several values fill consecutive registers.
+'   type = u16 (default) or i16: one register per value; u32, i32, f32: two registers per value, u32/i32
+'          high word first, f32 low word first (the gauge's float order, as the program's SwapRxBytes reads
+'          it). Each register is big-endian on the wire. Several values fill consecutive registers.
 '   Values: decimal, negative or 0x hex integers; f32 takes a decimal number (1.5, -2e3).
 '   Examples:  H 2030 0        I @161 15        H 4456 f32 1.5        I 4154 u32 12345
 Public Module Program
@@ -27,6 +30,7 @@ Public Module Program
     ReadOnly Gate As New Object
     Dim LogFrames As Boolean
     Dim FlashDump As String
+    Dim Password As Integer = -1
     Dim FlashFrames As Integer, FlashBytes As Integer
 
     Function Main(ByVal args() As String) As Integer
@@ -40,13 +44,14 @@ Public Module Program
                     Case "--serial" : i += 1 : serial = args(i)
                     Case "--flashdump" : i += 1 : FlashDump = args(i)
                     Case "--log" : LogFrames = True
+                    Case "--password" : i += 1 : Password = CInt(args(i))
                     Case Else : Throw New ArgumentException("unknown argument " & args(i))
                 End Select
                 i += 1
             End While
         Catch ex As Exception
             Console.Error.WriteLine("Gauge: " & ex.Message)
-            Console.Error.WriteLine("usage: mono Gauge.exe [--regs FILE] [--port N] [--serial PATH] [--log] [--flashdump FILE]")
+            Console.Error.WriteLine("usage: mono Gauge.exe [--regs FILE] [--port N] [--serial PATH] [--log] [--flashdump FILE] [--password N]")
             Return 2
         End Try
         If serial IsNot Nothing Then
@@ -97,6 +102,8 @@ Public Module Program
                     End If
                     If type.EndsWith("16") Then
                         table(a) = CUShort(v And &HFFFF) : a += 1
+                    ElseIf type = "f32" Then
+                        table(a) = CUShort(v And &HFFFF) : table(a + 1) = CUShort((v >> 16) And &HFFFF) : a += 2
                     Else
                         table(a) = CUShort((v >> 16) And &HFFFF) : table(a + 1) = CUShort(v And &HFFFF) : a += 2
                     End If
@@ -229,6 +236,7 @@ Public Module Program
                 table(a + i) = CUShort((CInt(f(7 + 2 * i)) << 8) Or f(8 + 2 * i))
             Next
             note = "write H " & a & " x" & qty
+            If Password >= 0 AndAlso a <= 226 AndAlso 226 < a + qty AndAlso Holding(226) = Password Then InputRegs(200) = 3
             Return WithCrc(f(0), f(1), f(2), f(3), f(4), f(5))
         End If
         Dim r As New List(Of Byte) From {id, fc, CByte(qty * 2)}
