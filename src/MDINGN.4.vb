@@ -148,32 +148,32 @@ Partial Public Class MDINGN
         Select Case DataType
             Case 0 ' real
                 I = 0
-                For I = I To Rxbuffc(2) Step 4
+                For I = I To Rxbuffc(2) - 4 Step 4
                     gRealValStruc.RealVal(I / 4) = BitConverter.ToSingle(gByteValStruc.ByteVal, I)
                 Next
 
 
             Case 3 ' Long
                 I = 0
-                For I = I To Rxbuffc(2) Step 4
+                For I = I To Rxbuffc(2) - 4 Step 4
                     gLongValStruc.LongVal(I / 4) = BitConverter.ToInt32(gByteValStruc.ByteVal, I)
                 Next
 
             Case 4 ' Unsigned Long
                 I = 0
-                For I = I To Rxbuffc(2) Step 4
+                For I = I To Rxbuffc(2) - 4 Step 4
                     gUnsignLongValStruc.LongVal(I / 4) = BitConverter.ToUInt32(gByteValStruc.ByteVal, I)
                 Next
 
             Case 2 ' Analog (Int16)
                 I = 0
-                For I = I To Rxbuffc(2) Step 2
+                For I = I To Rxbuffc(2) - 2 Step 2
                     gIntValStruc.IntVal(I / 2) = BitConverter.ToInt16(gByteValStruc.ByteVal, I)
                 Next I
 
             Case 6
                 I = 0
-                For I = I To Rxbuffc(2) Step 2
+                For I = I To Rxbuffc(2) - 2 Step 2
                     gUIntValStruc.IntVal(I / 2) = BitConverter.ToUInt16(gByteValStruc.ByteVal, I)
                 Next I
 
