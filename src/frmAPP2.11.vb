@@ -245,7 +245,8 @@ Partial Public Class frmAPP2
     ''' and the main window's RunTopTimer runs only while it is off.
     ''' </summary>
     Private Sub chkAutot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoT.Click
-        'On Error Resume Next
+        ' Timer3.Interval = 0 below raises an error that the other application views skip.
+        On Error Resume Next
         If chkAutoT.Checked Then
             MDINGN.RunTopTimer.Enabled = False
             Timer3.Interval = 2000

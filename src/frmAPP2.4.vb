@@ -462,6 +462,8 @@ Partial Public Class frmAPP2
             HideTabPage(TabDensitySetup)
             HideTabPage(TabInputConfig)
             HideTabPage(TabTempComp)
+            ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+            TabLevelSetup.Show()
             ' tpTotal is on TabControl1, hence HideTabPage1 rather than HideTabPage.
             HideTabPage1(tpTotal)
             lblSTDValue.Text = "STD Level Value"

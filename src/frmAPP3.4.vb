@@ -448,6 +448,8 @@ Partial Public Class frmAPP3
             HideTabPage(TabDensitySetup)
             HideTabPage(TabInputConfig)
             HideTabPage(TabTempComp)
+            ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+            TabLevelSetup.Show()
             ' HideTabPage1 removes from TabControl1, while HideTabPage only looks in TabControl2.
             HideTabPage1(tpTotal)
             lblSTDValue.Text = "STD Level Value"

@@ -519,6 +519,8 @@ Partial Public Class frmAPP4
             HideTabPage(TabDensitySetup)
             HideTabPage(TabInputConfig)
             HideTabPage(TabTempComp)
+            ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+            TabLevelSetup.Show()
             HideTabPage1(tpTotal)
 
             lblSTDValue.Text = "STD Level Value"

@@ -498,6 +498,8 @@ Partial Public Class frmAPP1
             HideTabPage(TabDensitySetup)
             HideTabPage(TabInputConfig)
             HideTabPage(TabTempComp)
+            ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+            TabLevelSetup.Show()
             ' tpTotal belongs to TabControl1, so the TabControl1 variant is used.
             HideTabPage1(tpTotal)
             lblSTDValue.Text = "STD Level Value"

@@ -13,6 +13,8 @@ Public Class frmWriteFlash
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim tempApp As Integer
+        ' While another exchange waits for its reply (its DoEvents runs this tick), the write waits for the next tick.
+        If MDINGN.CommTimer.Enabled Then Exit Sub
         ' The timer is stopped first so that the write runs only once.
         Timer1.Enabled = False
         Me.TopMost = True
