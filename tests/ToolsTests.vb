@@ -197,15 +197,20 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Public Sub HelpAndToolbarWindowsOpenAndPrintNeedsAPrinter()
+    Public Sub HelpAndToolbarWindowsOpenAndPrintWritesThePage()
         Main.AboutToolStripMenuItem.PerformClick()
         Assert.IsType(Of frmAbout1)(Main.ActiveMdiChild)
         Main.DebugToolStripMenuItem.PerformClick()
         Assert.IsType(Of frmCommDebug)(Main.ActiveMdiChild)
         Main.tbTest.PerformClick()
         Assert.IsType(Of Form1)(Main.ActiveMdiChild)
-        ' File>Print sends the main window to the printer; this machine has none.
-        Assert.Throws(Of Drawing.Printing.InvalidPrinterException)(Sub() Main.PrintToolStripMenuItem.PerformClick())
+        ' File>Print sends the main window to the printer; this machine has none, so the page goes to document.png.
+        File.Delete("document.png")
+        Main.PrintToolStripMenuItem.PerformClick()
+        Using page As Drawing.Image = Drawing.Image.FromFile("document.png")
+            Assert.Equal(Main.Width, page.Width)
+        End Using
+        File.Delete("document.png")
         Main.CloseAllToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Assert.Empty(Main.MdiChildren)

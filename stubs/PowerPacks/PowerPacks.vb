@@ -84,7 +84,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
 End Namespace
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
-    ''' <summary>Prints the picture of Form: to the file PrintFileName, or to the printer.</summary>
+    ''' <summary>Prints the picture of Form: to the file PrintFileName, or to the printer (without one, to DocumentName.png).</summary>
     Public Class PrintForm
         Inherits System.ComponentModel.Component
         Public Property Form As System.Windows.Forms.Form
@@ -100,6 +100,11 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
                 DrawTree(Form, bmp, 0, 0)
                 If PrintAction = System.Drawing.Printing.PrintAction.PrintToFile Then
                     bmp.Save(PrintFileName, System.Drawing.Imaging.ImageFormat.Png)
+                    Return
+                End If
+                ' Where no printer is installed, the page goes to the file DocumentName.png instead.
+                If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
+                    bmp.Save(DocumentName & ".png", System.Drawing.Imaging.ImageFormat.Png)
                     Return
                 End If
                 Using doc As New System.Drawing.Printing.PrintDocument()
