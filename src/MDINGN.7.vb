@@ -342,6 +342,7 @@ ErrHandler:
                 ' gTimeoutsec is in seconds; a value of 3 gives a 3000 ms interval.
                 CommTimer.Interval = gTimeoutsec * 1000
                 CommTimer.Enabled = True
+                Dim startT As Date = DateTime.Now
                 If ns.CanRead Then
                     ' Busy-waits on the UI thread. DoEvents lets queued window messages, including
                     ' CommTimer ticks, run during the wait. The loop leaves only on data, a
@@ -359,6 +360,9 @@ ErrHandler:
                             GoTo readstream
                         End If
 
+                        ' As in ModbusRead, the elapsed time sets gTimeout too: an exchange started by a timer
+                        ' during DoEvents stops CommTimer when it ends.
+                        If DateTime.Now.Subtract(startT).TotalSeconds > gTimeoutsec Then gTimeout = True
                         If gTimeout Then        'timeout
                             CommTimer.Enabled = False
                             If gDebugFlag Then
