@@ -55,7 +55,7 @@ Public Class ApplicationTests
         Dim f = DirectCast(Main.ActiveMdiChild, frmAPP1)
         Assert.True(f.chkAutoT.Checked And f.Timer3.Enabled)
         f.txtMea1ValueA.Text = ""
-        Wait(2300)
+        Pump(Function() f.txtMea1ValueA.Text <> "", 10000)
         Assert.Equal({"1.025", "1.00", "45.2", "22.50"}, {f.txtMea1ValueA.Text, f.txtMea2ValueA.Text, f.txtMea3ValueA.Text, f.txtMea4ValueA.Text})
         Assert.Equal("High Voltage Control is stable", f.lblHVControl.Text)
         Click(f.chkAutoT)
@@ -140,7 +140,7 @@ Public Class ApplicationTests
         f.txtCycleTimeSTD.Text = "30"
         f.txtDensitySTD.Text = "1.2"
         Do_(Sub() f.btnStartSTD.PerformClick())
-        Until_(Function() Not gRefresh, 9000)
+        Pump(Function() Not gRefresh, 9000)
         Assert.Equal({2, 30, 1}, {Int(2171), Int(2172), Int(2173)})
         Assert.False(f.btnStartSTD.Enabled)
         Assert.Equal({"0", "1200.25", ""}, {f.txtTimeLeftSTD.Text, f.txtDetAVGCount.Text, f.lblAutoAbortSTD.Text})
@@ -153,7 +153,7 @@ Public Class ApplicationTests
         Assert.Equal({"0", "False"}, {f.txtDensitySTD.Text, CStr(f.txtDensitySTD.Enabled)})
         ' (Abort or Accept while the run is still polled hang the program: see the report on frmWriteFlash.)
         Do_(Sub() f.btnStartSTD.PerformClick())
-        Until_(Function() Not gRefresh, 9000)
+        Pump(Function() Not gRefresh, 9000)
         Do_(Sub() f.btnAbortSTD.PerformClick())
         Assert.Equal(1, Int(2174))
         Do_(Sub() f.btnReject.PerformClick())
@@ -169,14 +169,14 @@ Public Class ApplicationTests
         f.txtCALDensity.Text = "1.33"
         f.txtCycleTimeCAL.Text = "20"
         Do_(Sub() f.btnStartCAL.PerformClick())
-        Until_(Function() Not gRefresh, 9000)
+        Pump(Function() Not gRefresh, 9000)
         Assert.Equal({0, 20, 1}, {Int(2201), Int(2202), Int(2203)})
         Assert.Equal({"3000.5", "0.875", "24"}, {f.txtDetAVGCountCAL.Text, f.txtCALSTDRatioLatest.Text, f.txtTemperatureCAL.Text})
         f.cbxCALPoint.SelectedIndex = 0
         Do_(Sub() f.btnAcceptCAL.PerformClick())
         Assert.Equal({1.33F, 0.875F, 3000.5F, 1.5F, 1.0F}, {Real(4281), Real(4283), Real(4285), Real(4287), CSng(Int(2205))})
         Do_(Sub() f.btnStartCAL.PerformClick())
-        Until_(Function() Not gRefresh, 9000)
+        Pump(Function() Not gRefresh, 9000)
         Do_(Sub() f.btnAbortCAL.PerformClick())
         Assert.Equal(1, Int(2204))
         Do_(Sub() f.btnRejectCAL.PerformClick())
@@ -239,7 +239,7 @@ Public Class ApplicationTests
         Assert.Equal({"1", "2000", "-2.5"}, {f.txtCALDensityP1.Text, f.txtCountP2.Text, f.txtDensitySlope.Text})
         Do_(Sub() f.TabControl1.SelectedTab = f.tpStandardization)
         Do_(Sub() f.btnStartSTD.PerformClick())
-        Until_(Function() Not gRefresh, 9000)
+        Pump(Function() Not gRefresh, 9000)
         Assert.Equal({"Aborted by System", "False", "False", "True"}, {f.lblAutoAbortSTD.Text, CStr(f.btnAccept.Enabled), CStr(f.btnAbortSTD.Enabled), CStr(f.btnStartSTD.Enabled)})
         Assert.Equal(1, Int(10173))
     End Sub
@@ -248,9 +248,7 @@ Public Class ApplicationTests
     <Fact>
     Public Sub TheApplicationTypeChoosesTheLevelOrDensityLayout()
         For Each type As Integer In {1, 0}
-            gApp = 1
-            gIntValStruc.IntVal(0) = type
-            Assert.True(Main.ModbusWrite(2031, 1, 16, 2, 0))
+            Poke(2031, type)
             Dim f = OpenApp1()
             Dim pages = f.TabControl2.TabPages.Cast(Of TabPage)().Select(Function(p) p.Name).ToList()
             Dim std = f.cboSTDType.Items.Cast(Of String)().ToList()
@@ -283,65 +281,11 @@ Public Class ApplicationTests
         Poke(2035, old)
     End Sub
 
-    Private Sub Poke(ByVal index As Integer, ByVal value As Integer)
-        gApp = 1
-        gIntValStruc.IntVal(0) = value
-        Assert.True(Main.ModbusWrite(index, 1, 16, 2, 0))
-    End Sub
-
     Private Function OpenApp1() As frmAPP1
         Open("Application #1")
         Dim f = DirectCast(Main.ActiveMdiChild, frmAPP1)
         Click(f.chkAutoT)
         Return f
-    End Function
-
-    ' Opens a tree node as a click does.
-    Private Sub Open(ByVal text As String)
-        Dim node As TreeNode = AllNodes(Main.TreeView1.Nodes).First(Function(n) n.Text = text)
-        Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
-    End Sub
-
-    Private Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
-
-    ' Does what the user does, then waits while the "Write to Flash" window is up (it writes 228 from its timer).
-    Private Sub Do_(ByVal act As Action)
-        Answering(act)
-        Until_(Function() Not Application.OpenForms.OfType(Of frmWriteFlash)().Any(), 3000)
-    End Sub
-
-    Private Sub Until_(ByVal done As Func(Of Boolean), ByVal ms As Integer)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop Until done() OrElse sw.ElapsedMilliseconds > ms
-        Application.DoEvents()
-    End Sub
-
-    Private Sub Wait(ByVal ms As Integer)
-        Until_(Function() False, ms)
-    End Sub
-
-    ' Registers read back from the stand-in in the active application's block.
-    Private Function Real(ByVal index As Integer) As Single
-        Dim app As Integer = gApp
-        Assert.True(ReadBack(index, 1, 3, 0))
-        gApp = app
-        Return gRealValStruc.RealVal(0)
-    End Function
-
-    Private Function Int(ByVal index As Integer, Optional ByVal type As Byte = 2) As Integer
-        Dim app As Integer = gApp
-        Assert.True(ReadBack(index, 1, 3, type))
-        gApp = app
-        Return If(type = 6, gUIntValStruc.IntVal(0), gIntValStruc.IntVal(0))
-    End Function
-
-    Private Shared Function Block(ByVal n As Integer, ByVal regs As String) As String
-        Return String.Join(vbLf, regs.Split("|"c).Select(Function(l) Text.RegularExpressions.Regex.Replace(l, "@(\d+)", Function(m) "@" & (CInt(m.Groups(1).Value) + 4000 * (n - 1)))))
     End Function
 
 End Class

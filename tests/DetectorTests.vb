@@ -12,7 +12,7 @@ Public Class DetectorTests
 
     ' Detectors #1, #3 and #4 present (#2 absent). #1 standard (or Talratra while application #1 is of type 2),
     ' #3 IP2010, #4 standard; a value in every block their tabs read. Blocks 3 and 4 are given by index with
-    ' Block(), which turns @n into the wire address n - 1 + 4000 x (block - 1).
+    ' Block(), which moves @n to @(n + 4000 x (block - 1)).
     Public Const Values As String = Start & "I @161 13
 I @2082 1
 H @2141 1 30
@@ -186,7 +186,7 @@ I @2100 9
         f.TabControl2.SelectedTab = f.TabPage2
         f.txtLastTemp.Text = "30.5"
         f.txtMinWCount1.Text = "999"
-        AnsweringNo(Sub() Click(f.btnSubmitHVC))
+        Answering("No", Sub() Click(f.btnSubmitHVC))
         Assert.True(ReadBack(4545, 3, 3, 0))
         Assert.Equal(25.5F, gRealValStruc.RealVal(2))
         Assert.True(Submit(f.btnSubmitHVC))
@@ -235,18 +235,18 @@ I @2100 9
         f.txtAGCTime.Text = "33"
         f.txtAGCHVStabThres.Text = "5.5"
         Assert.True(Submit(f.btnSubmitDet))
-        Assert.True(ReadBlock(3, 4561, 4, 3, 4))
+        Assert.True(ReadBack(4561, 4, 3, 4, block:=3))
         Assert.Equal({21UL, 22UL, 33UL, 24UL}, gUnsignLongValStruc.LongVal.Take(4))
-        Assert.True(ReadBlock(3, 4551, 2, 3, 0))
+        Assert.True(ReadBack(4551, 2, 3, 0, block:=3))
         Assert.Equal({3.25F, 5.5F}, gRealValStruc.RealVal.Take(2))
         ' HV control: "No" sends nothing; otherwise the window counts and HV #2 control go out as well.
         f.txtLastStabCnt.Text = "16"
         f.txtLasHV1Ctrl.Text = "6.5"
-        AnsweringNo(Sub() Click(f.btnSubmitHVC))
-        Assert.True(ReadBlock(3, 4529, 5, 3, 4))
+        Answering("No", Sub() Click(f.btnSubmitHVC))
+        Assert.True(ReadBack(4529, 5, 3, 4, block:=3))
         Assert.Equal(15UL, gUnsignLongValStruc.LongVal(4))
         Assert.True(Submit(f.btnSubmitHVC))
-        Assert.True(ReadBlock(3, 4529, 5, 3, 4))
+        Assert.True(ReadBack(4529, 5, 3, 4, block:=3))
         Assert.Equal({11UL, 12UL, 13UL, 14UL, 16UL}, gUnsignLongValStruc.LongVal.Take(5))
         ' Diagnosis: its own HV time constant, the system's CPU temperature, HV #2's last control (4551).
         f.TabControl2.SelectedTab = f.TabPage17
@@ -318,7 +318,7 @@ I @2100 9
         Assert.Equal("44", f.txtDynamicTC.Text)
         f.txtDynamicTC.Text = "45"
         Assert.True(Submit(f.btnSubmitDet))
-        Assert.True(ReadBlock(4, 2141, 2, 3, 2))
+        Assert.True(ReadBack(2141, 2, 3, 2, block:=4))
         Assert.Equal({1, 45}, gIntValStruc.IntVal.Take(2))
         f.TabControl2.SelectedTab = f.TabPage17
         Assert.Equal({"9", "45.5"}, {f.txtHVControlTC.Text, f.txtCPUTemp.Text})
@@ -360,16 +360,6 @@ I @2100 9
 
     ' ---- helpers ----
 
-    Private Shared Function Block(ByVal n As Integer, ByVal file As String) As String
-        Return System.Text.RegularExpressions.Regex.Replace(file, "@(\d+)", Function(m) CStr(CInt(m.Groups(1).Value) - 1 + 4000 * (n - 1)))
-    End Function
-
-    ''' <summary>Reads registers of block n back through the program's own ModbusRead.</summary>
-    Private Function ReadBlock(ByVal n As Integer, ByVal index As Integer, ByVal count As Integer, ByVal fn As Byte, ByVal type As Byte) As Boolean
-        gApp = n
-        Return Main.ModbusRead(index, count, fn, type, 0)
-    End Function
-
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
     Private Sub AsTalratra(ByVal act As Action)
         gApp = 1
@@ -384,16 +374,6 @@ I @2100 9
             gApplication(0) = 0
         End Try
     End Sub
-
-    ''' <summary>Clicks a tree node as the mouse does.</summary>
-    Private Sub Open(ByVal text As String)
-        Dim node As TreeNode = AllNodes(Main.TreeView1.Nodes).First(Function(n) n.Text = text)
-        Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
-    End Sub
-
-    Private Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
 
     ''' <summary>Presses an enabled Submit button (message boxes closed, input boxes answered with inputs), waits
     ''' for the flash window to finish and tells whether it reported a successful write to flash. (Click, not
@@ -410,37 +390,11 @@ I @2100 9
         Return Main.txtStatus.Text.Contains("Write to Flash Successful")
     End Function
 
-    ''' <summary>Runs an action and answers "No" to the question box it raises.</summary>
-    Private Sub AnsweringNo(ByVal act As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each b As Button In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").SelectMany(Function(x) x.Controls.OfType(Of Button)()).Where(Function(x) x.Text = "No").ToList()
-                                   b.PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     Private Function RedPixels(ByVal img As Image, ByVal area As Rectangle) As Integer
         If img Is Nothing Then Return 0
         Dim b As New Bitmap(img)
         Return Enumerable.Range(area.Left, area.Width).Sum(Function(x) Enumerable.Range(area.Top, area.Height).Count(
             Function(y) b.GetPixel(x, y).R > 200 AndAlso b.GetPixel(x, y).G < 80 AndAlso b.GetPixel(x, y).B < 80))
-    End Function
-
-    ''' <summary>Lets the message loop run until the condition holds or the time is up.</summary>
-    Private Function Pump(ByVal done As Func(Of Boolean), ByVal ms As Integer) As Boolean
-        Dim sw As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
-        While Not done() AndAlso sw.ElapsedMilliseconds < ms
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Return done()
     End Function
 
 End Class

@@ -49,7 +49,7 @@ Public Class FlashTests
         Main.tbFlash.PerformClick()
         Dim f As frmFlash = MyProject.Forms.frmFlash
         f.cboPCPort.Text = pty.Link
-        ToolsTests.Choosing(file, Sub() Click(If(radio = "S19", f.rbSelectS19, CType(f.rbSelectHex, RadioButton))))
+        Choosing(file, Sub() Click(If(radio = "S19", f.rbSelectS19, CType(f.rbSelectHex, RadioButton))))
         Assert.Equal(file, f.txtFileName.Text)
         f.chkProtocol.Checked = True
         f.btnStartFlash.PerformClick()
@@ -135,7 +135,7 @@ Public Class FlashTests
         Dim s19 As String = String.Join(vbLf, {"S00600004844521B"}.Concat(S3s(&H1000, 80, 0)).Concat(S3s(&H40000, 2, 0)).Concat({"S70500000000FA"}))
         Dim file As String = Path.Combine(pty.Dir, "long.S19")
         IO.File.WriteAllText(file, s19)
-        ToolsTests.Choosing(file, Sub() Click(f.rbSelectS19))
+        Choosing(file, Sub() Click(f.rbSelectS19))
         IO.File.Delete(pty.Dump)
         Dim t As New Timer With {.Interval = 20}
         AddHandler t.Tick, Sub()
@@ -160,7 +160,7 @@ Public Class FlashTests
         Dim f As frmFlash = MyProject.Forms.frmFlash
         f.cboPCPort.Text = pty.Link
         Assert.False(f.btnStartFlash.Enabled)
-        ToolsTests.Choosing(Nothing, Sub() Click(f.rbSelectHex))
+        Choosing(Nothing, Sub() Click(f.rbSelectHex))
         Assert.Equal("", f.txtFileName.Text)
         Assert.False(f.btnStartFlash.Enabled)
         IO.File.Delete(pty.Dump)

@@ -85,35 +85,139 @@ Public Module Program
     ''' <summary>Runs what a user does; every message box it raises is read into Messages and closed, and
     ''' every input box is answered with the next of inputs.</summary>
     Public Sub Answering(ByVal act As Action, ByVal ParamArray inputs() As String)
+        Answering(Nothing, act, inputs)
+    End Sub
+
+    ''' <summary>The same, but a message box that has a button of that text ("Yes", "No") is answered with it.</summary>
+    Public Sub Answering(ByVal button As String, ByVal act As Action, ByVal ParamArray inputs() As String)
         Messages.Clear()
         Dim queue As New Queue(Of String)(inputs)
+        Ticking(Sub(t)
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If f.GetType().Name = "MessageBoxForm" Then
+                            Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                            Messages.Add(CStr(fi.GetValue(f)))
+                            Dim b As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text = button)
+                            If b Is Nothing Then f.Close() Else b.PerformClick()
+                        ElseIf f.Modal AndAlso f.Controls.OfType(Of TextBox)().Any() AndAlso f.AcceptButton IsNot Nothing Then
+                            f.Controls.OfType(Of TextBox)().First().Text = If(queue.Count > 0, queue.Dequeue(), "")
+                            f.AcceptButton.PerformClick()
+                        End If
+                    Next
+                End Sub, Sub()
+                             act()
+                             Application.DoEvents()
+                         End Sub)
+    End Sub
+
+    ''' <summary>Runs act while the file dialog it opens is answered with the file name given (typed into the
+    ''' dialog's file name box, then its Open/Save button), or cancelled when name is Nothing; message boxes
+    ''' are read into Messages and closed as in Answering.</summary>
+    Public Sub Choosing(ByVal name As String, ByVal act As Action)
+        Ticking(Sub(t)
+                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If Not f.Modal OrElse f.AcceptButton Is Nothing OrElse f.CancelButton Is Nothing Then Continue For
+                        Dim box As ComboBox = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(b) b.DropDownStyle = ComboBoxStyle.DropDown)
+                        If box Is Nothing Then Continue For
+                        t.Stop()
+                        If name Is Nothing Then
+                            f.CancelButton.PerformClick()
+                        Else
+                            box.Text = name
+                            f.AcceptButton.PerformClick()
+                        End If
+                    Next
+                End Sub, Sub() Answering(act))
+    End Sub
+
+    ''' <summary>Runs act while tick runs from a timer every 100 ms (tick may stop the timer it is given).</summary>
+    Private Sub Ticking(ByVal tick As Action(Of Timer), ByVal act As Action)
         Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.GetType().Name = "MessageBoxForm" Then
-                                       Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       Messages.Add(CStr(fi.GetValue(f)))
-                                       f.Close()
-                                   ElseIf f.Modal AndAlso f.Controls.OfType(Of TextBox)().Any() AndAlso f.AcceptButton IsNot Nothing Then
-                                       f.Controls.OfType(Of TextBox)().First().Text = If(queue.Count > 0, queue.Dequeue(), "")
-                                       f.AcceptButton.PerformClick()
-                                   End If
-                               Next
-                           End Sub
+        AddHandler t.Tick, Sub() tick(t)
         t.Start()
         Try
             act()
-            Application.DoEvents()
         Finally
-            t.Stop()
             t.Dispose()
         End Try
     End Sub
 
-    ''' <summary>Reads registers back from the stand-in through the program's own ModbusRead (block 1).</summary>
-    Public Function ReadBack(ByVal index As Integer, ByVal count As Integer, ByVal fn As Byte, ByVal type As Byte) As Boolean
-        gApp = 1
+    ''' <summary>Lets the message loop run until done holds or ms have passed; tells whether it holds.</summary>
+    Public Function Pump(ByVal done As Func(Of Boolean), ByVal ms As Integer) As Boolean
+        Dim sw As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until done() OrElse sw.ElapsedMilliseconds > ms
+        Application.DoEvents()
+        Return done()
+    End Function
+
+    ''' <summary>Waits until the "Write to Flash" window a submit opened has written 228 and closed, as a user would.</summary>
+    Public Sub Settle()
+        Assert.True(Pump(Function() Not Application.OpenForms.OfType(Of frmWriteFlash)().Any(), 15000), "Write to Flash stays open")
+    End Sub
+
+    ''' <summary>Does what the user does (as Answering does), then waits while the "Write to Flash" window is up.</summary>
+    Public Sub Do_(ByVal act As Action)
+        Answering(act)
+        Settle()
+    End Sub
+
+    ''' <summary>Clicks a tree node of the main window as the mouse does; gives the MDI child then active.</summary>
+    Public Function Open(ByVal text As String) As Form
+        Dim node As TreeNode = AllNodes(Main.TreeView1.Nodes).First(Function(n) n.Text = text)
+        Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
+        Return Main.ActiveMdiChild
+    End Function
+
+    Public Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    ''' <summary>Reads registers back from the stand-in through the program's own ModbusRead (block 1, or the block given).</summary>
+    Public Function ReadBack(ByVal index As Integer, ByVal count As Integer, ByVal fn As Byte, ByVal type As Byte, Optional ByVal block As Integer = 1) As Boolean
+        gApp = block
         Return Main.ModbusRead(index, count, fn, type, 0)
+    End Function
+
+    ''' <summary>Holding registers of block 1 read back once the flash window is gone, as integers (type 2, or 6:
+    ''' unsigned); gApp is kept.</summary>
+    Public Function Ints(ByVal index As Integer, Optional ByVal count As Integer = 1, Optional ByVal type As Byte = 2) As Integer()
+        Settle()
+        Dim app As Integer = gApp
+        Assert.True(ReadBack(index, count, 3, type))
+        gApp = app
+        Return If(type = 6, gUIntValStruc.IntVal.Take(count).Select(Function(v) CInt(v)), gIntValStruc.IntVal.Take(count)).ToArray()
+    End Function
+
+    Public Function Int(ByVal index As Integer, Optional ByVal type As Byte = 2) As Integer
+        Return Ints(index, 1, type)(0)
+    End Function
+
+    ''' <summary>Holding registers read back as floats, as Ints does.</summary>
+    Public Function Reals(ByVal index As Integer, Optional ByVal count As Integer = 1) As Single()
+        Settle()
+        Dim app As Integer = gApp
+        Assert.True(ReadBack(index, count, 3, 0))
+        gApp = app
+        Return gRealValStruc.RealVal.Take(count).ToArray()
+    End Function
+
+    Public Function Real(ByVal index As Integer) As Single
+        Return Reals(index)(0)
+    End Function
+
+    ''' <summary>Writes holding registers of block 1 through the program's own ModbusWrite, as the gauge's own change would show.</summary>
+    Public Sub Poke(ByVal index As Integer, ByVal ParamArray v() As Integer)
+        gApp = 1
+        v.CopyTo(gIntValStruc.IntVal, 0)
+        Assert.True(Main.ModbusWrite(index, v.Length, 16, 2, 0))
+    End Sub
+
+    ''' <summary>Register entries (lines, or split by "|") moved to block n: @i becomes @(i + 4000 x (n - 1)).</summary>
+    Public Function Block(ByVal n As Integer, ByVal regs As String) As String
+        Return Text.RegularExpressions.Regex.Replace(regs, "@(\d+)", Function(m) "@" & (CInt(m.Groups(1).Value) + 4000 * (n - 1))).Replace("|", vbLf)
     End Function
 
 End Module

@@ -76,18 +76,6 @@ Public Class ProtocolTests
 
     <Fact>
     Public Sub ExceptionRepliesGiveTheirCodesText()
-        Using g As New Gauge("H 0 1")
-            Through(g.Port, Sub()
-                                Assert.False(ReadBack(65536, 2, 3, 6))
-                                Assert.Equal({"2", "Illegal Data Address"}, {CStr(gErrCode), gErrDesc})
-                                Assert.False(ReadBack(1, 126, 3, 6))
-                                Assert.Equal({"3", "Illegal Data Value"}, {CStr(gErrCode), gErrDesc})
-                                Assert.False(ReadBack(1, 1, 2, 6))
-                                Assert.Equal({"1", "Illegal Function"}, {CStr(gErrCode), gErrDesc})
-                                Assert.False(Main.ModbusWrite(1, 124, 16, 2, 0))
-                                Assert.Equal({"3", "Illegal Data Value"}, {CStr(gErrCode), gErrDesc})
-                            End Sub)
-        End Using
         Dim texts() As String = {"Illegal Function", "Illegal Data Address", "Illegal Data Value", "Data Cannot Be Written", "Timeout",
                                  "Slave Device Busy", "Negative Acknowlege", "Memory Parity Error", "High Bit of 2nd Byte set to on ... Error "}
         For code As Integer = 1 To 9

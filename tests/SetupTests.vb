@@ -47,64 +47,10 @@ Public Class SetupTests
             "H @82 1 3 0 0 0 0 1 1 0", "H @1008 0x12 0x34 0x56"})
     End Function
 
-    Private Function Open(ByVal text As String) As Form
-        Dim node As TreeNode = Nodes(Main.TreeView1.Nodes).First(Function(n) n.Text = text)
-        Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
-        Return Main.ActiveMdiChild
-    End Function
-
-    Private Function Nodes(ByVal c As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return c.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(Nodes(n.Nodes)))
-    End Function
-
-    Private Function Ints(ByVal index As Integer, ByVal count As Integer) As Integer()
-        Assert.True(ReadBack(index, count, 3, 2))
-        Return gIntValStruc.IntVal.Take(count).ToArray()
-    End Function
-
-    Private Function Reals(ByVal index As Integer, ByVal count As Integer) As Single()
-        Assert.True(ReadBack(index, count, 3, 0))
-        Return gRealValStruc.RealVal.Take(count).ToArray()
-    End Function
-
-    ' Writes holding registers through the program's own ModbusWrite, as the gauge's own change would show.
-    Private Sub Poke(ByVal index As Integer, ByVal ParamArray v() As Integer)
-        gApp = 1
-        v.CopyTo(gIntValStruc.IntVal, 0)
-        Assert.True(Main.ModbusWrite(index, v.Length, 16, 2, 0))
-    End Sub
-
-    Private Sub Pump(ByVal until As Func(Of Boolean), ByVal ms As Integer)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        While Not until() AndAlso sw.ElapsedMilliseconds < ms
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
-
     ' The save to flash frmWriteFlash makes after a Submit: 228 = 54321; cleared again for the next check.
     Private Sub AssertFlashed()
-        Pump(Function() Not Application.OpenForms.OfType(Of frmWriteFlash)().Any(), 5000)
-        Assert.True(ReadBack(228, 1, 3, 6))
-        Assert.Equal(54321UI, gUIntValStruc.IntVal(0))
+        Assert.Equal(54321, Int(228, 6))
         Poke(228, 0)
-    End Sub
-
-    ' Runs an action while each message box is answered Yes (or OK), as a user confirming.
-    Private Sub AnswerYes(ByVal act As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                   fm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
     End Sub
 
     <Fact>
@@ -325,7 +271,7 @@ Public Class SetupTests
         Answering(Sub() f.btnCold.PerformClick())
         Assert.Equal({"Warning!!! All data will be force to system default. Continue???"}, Messages)
         Assert.Equal(0, Ints(211, 1)(0))
-        AnswerYes(Sub() f.btnCold.PerformClick())
+        Answering("Yes", Sub() f.btnCold.PerformClick())
         Assert.Equal(12345, Ints(211, 1)(0))
         Poke(210, 0, 0)
     End Sub
@@ -373,9 +319,9 @@ Public Class SetupTests
             f.txtCommID1.Text = "99"
             Answering(Sub() f.btnSubmit1.PerformClick(), "777")
             Assert.Equal({"Enter Password Communication Fail!!!"}, Messages)
+            Assert.False(Application.OpenForms.OfType(Of frmWriteFlash)().Any())
             Assert.Equal(777, Ints(227, 1)(0))
             Assert.Equal(7, Ints(151, 9)(6))
-            Assert.False(Application.OpenForms.OfType(Of frmWriteFlash)().Any())
             Answering(Sub() f.btnSubmit1.PerformClick(), "4321")
             Assert.Equal(" Password Mode : ENGINEERS", Main.slbPasswordMode.Text)
             AssertFlashed()

@@ -33,9 +33,7 @@ Public Class StartTests
             {"Application #1", GetType(frmAPP1)}, {"Application #2", GetType(frmAPP2)}, {"Application #3", GetType(frmAPP3)},
             {"Application #4", GetType(frmAPP4)}}
         For Each kv In expected
-            Dim node As TreeNode = AllNodes(Main.TreeView1.Nodes).First(Function(n) n.Text = kv.Key)
-            Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
-            Assert.IsType(kv.Value, Main.ActiveMdiChild)
+            Assert.IsType(kv.Value, Open(kv.Key))
         Next
         Dim buttons As New Dictionary(Of ToolStripItem, Type) From {
             {Main.tbPCComm, GetType(frmPCSetup)}, {Main.tbWizard, GetType(frmWizard)}, {Main.tbCalibrate, GetType(frmCalibrate)},
@@ -47,9 +45,5 @@ Public Class StartTests
         Answering(Sub() Main.tbGraphic.PerformClick())
         Assert.Equal({" For TalratraPro Only"}, Messages)
     End Sub
-
-    Private Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
 
 End Class

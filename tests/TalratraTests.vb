@@ -62,9 +62,7 @@ Public Class TalratraTests
         f.cbxDetectorLengthUnit.SelectedIndex = 4
         Do_(Sub() f.btnSubmitUnit.PerformClick())
         Assert.Equal({3, 4}, {Int(50104), Int(50105)})
-        gIntValStruc.IntVal(0) = 0
-        gIntValStruc.IntVal(1) = 1
-        Main.ModbusWrite(50104, 2, 16, 2, 0)
+        Poke(50104, 0, 1)
     End Sub
 
     ' The run follows the gauge's CAL status (holding 50236), which the test moves while the run is polled:
@@ -76,21 +74,21 @@ Public Class TalratraTests
         Assert.Equal({"1", "60"}, {f.cbxCALPoint.Text, f.txtCycleTimeCAL.Text})
         f.txtCycleTimeCAL.Text = "45"
         f.txtCALDensity.Text = "1.2"
-        Soon(Function() gRefresh AndAlso Not f.btnStartCAL.Enabled, Sub() SetStatus(3))
-        Soon(Function() f.lblStatus.Text = "Calibartion  Started.", Sub() SetStatus(4))
+        Soon(Function() gRefresh AndAlso Not f.btnStartCAL.Enabled, Sub() Poke(50236, 3))
+        Soon(Function() f.lblStatus.Text = "Calibartion  Started.", Sub() Poke(50236, 4))
         Do_(Sub() f.btnStartCAL.PerformClick())
-        Until_(Function() Not gRefresh, 12000)
+        Pump(Function() Not gRefresh, 12000)
         Assert.Equal({"Calibration Data Ready", "111", "True"}, {f.lblStatus.Text, f.txtDetAVGCountCAL.Text, CStr(f.btnAcceptCAL.Enabled)})
         Assert.Equal({1, 45, 1}, {Int(50242), Int(50237), Int(50239)})
         Assert.Equal(1.2F, Real(52543))
         Do_(Sub() f.btnAcceptCAL.PerformClick())
         Assert.Equal(1, Int(50241))
         Do_(Sub() f.btnStartCAL.PerformClick())
-        Until_(Function() Not gRefresh, 6000)
+        Pump(Function() Not gRefresh, 6000)
         Do_(Sub() f.btnRejectCAL.PerformClick())
         Assert.Equal(2, Int(50241))
         Do_(Sub() f.btnStartCAL.PerformClick())
-        Until_(Function() Not gRefresh, 6000)
+        Pump(Function() Not gRefresh, 6000)
         Do_(Sub() f.btnAbortCAL.PerformClick())
         Assert.Equal(1, Int(50240))
     End Sub
@@ -166,7 +164,7 @@ Public Class TalratraTests
         ' Log Profile turns Auto Refresh on; the user turns it off once the profile is logged.
         Soon(Function() File.Exists(log), Sub() f.chkAutoTD.Checked = False)
         f.chkLogProfile.Checked = True
-        Until_(Function() Not gRefresh, 8000)
+        Pump(Function() Not gRefresh, 8000)
         Assert.False(f.chkLogProfile.Checked)
         Assert.Equal({"40", "30.000", "1.600"}, {f.txtProgress.Text, CStr(f.DataGridView2.Rows(3).Cells(0).Value), CStr(f.DataGridView2.Rows(3).Cells(1).Value)})
         Assert.Contains("***Profile Data**", File.ReadAllText(log))
@@ -177,33 +175,9 @@ Public Class TalratraTests
     Private Function OpenTal() As frmTalratraProApp
         Soon(Function() TypeOf Main.ActiveMdiChild Is frmTalratraProApp AndAlso gRefresh, Sub() Click(DirectCast(Main.ActiveMdiChild, frmTalratraProApp).chkAutoT))
         Open("Application #1")
-        Until_(Function() Not gRefresh, 5000)
+        Pump(Function() Not gRefresh, 5000)
         Return Assert.IsType(Of frmTalratraProApp)(Main.ActiveMdiChild)
     End Function
-
-    Private Sub Open(ByVal text As String)
-        Dim node As TreeNode = AllNodes(Main.TreeView1.Nodes).First(Function(n) n.Text = text)
-        Answering(Sub() Main.TreeView1_NodeMouseClick(Main.TreeView1, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)))
-    End Sub
-
-    Private Function AllNodes(ByVal nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
-
-    ' Does what the user does, then waits while the "Write to Flash" window is up (it writes 228 from its timer).
-    Private Sub Do_(ByVal act As Action)
-        Answering(act)
-        Until_(Function() Not Application.OpenForms.OfType(Of frmWriteFlash)().Any(), 3000)
-    End Sub
-
-    Private Sub Until_(ByVal done As Func(Of Boolean), ByVal ms As Integer)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop Until done() OrElse sw.ElapsedMilliseconds > ms
-        Application.DoEvents()
-    End Sub
 
     ' Runs act from a timer once ready, while a polling loop of the program runs; never inside a Modbus exchange.
     Private Sub Soon(ByVal ready As Func(Of Boolean), ByVal act As Action)
@@ -215,20 +189,5 @@ Public Class TalratraTests
                            End Sub
         t.Start()
     End Sub
-
-    Private Sub SetStatus(ByVal status As Integer)
-        gUIntValStruc.IntVal(0) = status
-        Assert.True(Main.ModbusWrite(50236, 1, 16, 6, 0))
-    End Sub
-
-    Private Function Real(ByVal index As Integer) As Single
-        Assert.True(ReadBack(index, 1, 3, 0))
-        Return gRealValStruc.RealVal(0)
-    End Function
-
-    Private Function Int(ByVal index As Integer, Optional ByVal type As Byte = 2) As Integer
-        Assert.True(ReadBack(index, 1, 3, type))
-        Return If(type = 6, gUIntValStruc.IntVal(0), gIntValStruc.IntVal(0))
-    End Function
 
 End Class

@@ -40,61 +40,10 @@ Public Class ToolsTests
                                If act IsNot Nothing Then act()
                            End Sub
         t.Start()
-        While Not done
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
+        Pump(Function() done, Integer.MaxValue)
         t.Dispose()
         Assert.True(met, "timed out")
     End Sub
-
-    ' Runs act while the file dialog it opens is answered with the file name given (typed into the dialog's
-    ' file name box, then its Open/Save button), or cancelled when name is Nothing; message boxes are
-    ' read into Messages and closed as in Answering.
-    Friend Shared Sub Choosing(ByVal name As String, ByVal act As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal OrElse f.AcceptButton Is Nothing OrElse f.CancelButton Is Nothing Then Continue For
-                                   Dim box As ComboBox = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(b) b.DropDownStyle = ComboBoxStyle.DropDown)
-                                   If box Is Nothing Then Continue For
-                                   t.Stop()
-                                   If name Is Nothing Then
-                                       f.CancelButton.PerformClick()
-                                   Else
-                                       box.Text = name
-                                       f.AcceptButton.PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Answering(act)
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
-    ' Waits until the "Write to Flash" window a submit opened has written and closed, as a user would.
-    Private Shared Sub Settle()
-        WhenThen(Function() Not Application.OpenForms.OfType(Of frmWriteFlash)().Any())
-    End Sub
-
-    Private Shared Function Real(ByVal index As Integer, ByVal n As Integer) As Single()
-        Settle()
-        Dim app As Integer = gApp
-        Assert.True(ReadBack(index, n, 3, 0))
-        gApp = app
-        Return gRealValStruc.RealVal.Take(n).ToArray()
-    End Function
-
-    Private Shared Function Int(ByVal index As Integer) As Integer
-        Settle()
-        Dim app As Integer = gApp
-        Assert.True(ReadBack(index, 1, 3, 2))
-        gApp = app
-        Return gIntValStruc.IntVal(0)
-    End Function
 
     <Fact>
     Public Sub CalibrateInputTwoPoints()
@@ -108,14 +57,14 @@ Public Class ToolsTests
         WhenThen(Function() c.txtRawMinValue1.Text = "12.346", Sub() c.btnFreezeCount1.PerformClick())
         c.txtEUMinValue1.Text = "4"
         c.btnSubmit1.PerformClick()
-        Assert.Equal({4.0F, 12.346F}, Real(3011, 2))
+        Assert.Equal({4.0F, 12.346F}, Reals(3011, 2))
         Answering(Sub() c.btnNext.PerformClick())
         Assert.True(c.TabControl1.TabPages.Contains(c.TabPage4))
         c.btnStartCAL3.PerformClick()
         WhenThen(Function() c.txtRawMaxValue1.Text = "12.346", Sub() c.btnFreezeCount3.PerformClick())
         c.txtEUMaxValue1.Text = "20"
         c.btnSubmit3.PerformClick()
-        Assert.Equal({20.0F, 12.346F}, Real(3019, 2))
+        Assert.Equal({20.0F, 12.346F}, Reals(3019, 2))
         Assert.Equal(0, Int(6))
         Assert.StartsWith(" Completed", c.txtCALType.Text)
         c.btnCancel.PerformClick()
@@ -130,23 +79,23 @@ Public Class ToolsTests
         Assert.True(c.TabControl1.TabPages.Contains(c.TabPage5))
         Assert.Equal(1, Int(66))
         c.btnStartCAL4.PerformClick()
-        Assert.Equal({4.0F}, Real(3167, 1))
+        Assert.Equal({4.0F}, Reals(3167, 1))
         c.btnFreezeCount4.PerformClick()
         c.txtAORawMinValue1.Text = "4.05"
         c.btnSubmit4.PerformClick()
-        Assert.Equal({4.0F, 4.05F}, Real(3155, 2))
+        Assert.Equal({4.0F, 4.05F}, Reals(3155, 2))
         Answering(Sub() c.btnNext.PerformClick())
         Assert.True(c.TabControl1.TabPages.Contains(c.TabPage7))
         c.btnStartCAL6.PerformClick()
-        Assert.Equal({20.0F}, Real(3167, 1))
+        Assert.Equal({20.0F}, Reals(3167, 1))
         c.btnFreezeCount6.PerformClick()
         c.txtAORawMaxValue1.Text = "19.9"
         c.btnSubmit6.PerformClick()
-        Assert.Equal({20.0F, 19.9F}, Real(3163, 2))
+        Assert.Equal({20.0F, 19.9F}, Reals(3163, 2))
         Answering(Sub() c.btnNext.PerformClick())
         Assert.True(c.TabControl1.TabPages.Contains(c.TabPage8))
         c.btnReject.PerformClick()
-        Assert.Equal({4.0F, 4.1F, 12.0F, 12.2F, 20.0F, 20.3F}, Real(3155, 6))
+        Assert.Equal({4.0F, 4.1F, 12.0F, 12.2F, 20.0F, 20.3F}, Reals(3155, 6))
         Assert.Equal(0, Int(66))
         c.btnCancel.PerformClick()
     End Sub
@@ -289,7 +238,7 @@ Public Class ToolsTests
         Answering(Sub() f.btnDownLoad.PerformClick())
         Assert.Equal("Download configuration file " & name & " to Gauge is Successful!!!", f.lblComplete.Text)
         Assert.Equal(1, Int(2031))
-        Assert.Equal({99.5F, 2.0F}, Real(4457, 2))
+        Assert.Equal({99.5F, 2.0F}, Reals(4457, 2))
         Assert.True(ReadBack(4521, 2, 3, 4))
         Assert.Equal({70000UL, 5UL}, gUnsignLongValStruc.LongVal.Take(2))
         Assert.False(f.btnWrite2Flash.Enabled)
@@ -326,8 +275,7 @@ Public Class ToolsTests
     End Function
 
     Private Shared Sub NextPage(ByVal w As frmWizard)
-        Answering(Sub() w.btnNext.PerformClick())
-        Settle()
+        Do_(Sub() w.btnNext.PerformClick())
     End Sub
 
     <Fact>
@@ -345,18 +293,18 @@ Public Class ToolsTests
         w.txtCarrierGravity.Text = "1.1"
         w.btnBack.PerformClick()
         Assert.Same(w.TabPage4, w.tcWizard.SelectedTab)
-        Assert.Equal({1.0F, 0.077F, 2.65F, 0.08F}, Real(4141, 4))
+        Assert.Equal({1.0F, 0.077F, 2.65F, 0.08F}, Reals(4141, 4))
         Assert.False(w.btnSkip.Visible)
         NextPage(w)
         Assert.Equal("1", w.txtCarrierGravity.Text)
         w.txtCarrierGravity.Text = "1.1"
         NextPage(w)
         Assert.Same(w.TabPage6, w.tcWizard.SelectedTab)
-        Assert.Equal({1.1F, 0.077F, 2.65F, 0.08F}, Real(4141, 4))
+        Assert.Equal({1.1F, 0.077F, 2.65F, 0.08F}, Reals(4141, 4))
         w.txtPipeID.Text = "10.5"
         NextPage(w)
         Assert.Same(w.TabPage2, w.tcWizard.SelectedTab)
-        Assert.Equal({10.5F}, Real(4093, 1))
+        Assert.Equal({10.5F}, Reals(4093, 1))
         Answering(Sub() w.btnMain.PerformClick())
         Assert.Same(w.TabPage1, w.tcWizard.SelectedTab)
         Assert.Equal(1, w.tcWizard.TabCount)
@@ -378,8 +326,8 @@ Public Class ToolsTests
         Assert.True(w.btnAccept.Enabled)
         w.txtDensitySTD.Text = "1.05"
         Answering(Sub() w.btnAccept.PerformClick())
-        Assert.Equal({5000.5F}, Real(4271, 1))
-        Assert.Equal({1.05F}, Real(4281, 1))
+        Assert.Equal({5000.5F}, Reals(4271, 1))
+        Assert.Equal({1.05F}, Reals(4281, 1))
         Assert.Equal(1, Int(2175))
         Assert.Equal("14/03/24  09:05:07", w.txtLastSTDDT.Text)
         Assert.True(w.btnNext.Enabled)
@@ -404,7 +352,7 @@ Public Class ToolsTests
         WhenThen(Function() Not gRefresh, ms:=15000)
         Assert.True(w.btnNext.Enabled)
         Answering(Sub() w.btnAcceptCAL.PerformClick())
-        Assert.Equal({1.2F, 0.95F, 4800.0F}, Real(4281, 3))
+        Assert.Equal({1.2F, 0.95F, 4800.0F}, Reals(4281, 3))
         Assert.Equal(1, Int(2205))
     End Sub
 
@@ -441,10 +389,9 @@ Public Class ToolsTests
         Choosing(saved, Sub() w.btnOpenFileDownload.PerformClick())
         Assert.Equal(Path.GetFileName(saved), w.txtFileName.Text)
         Assert.False(w.btnViewFile.Visible)
-        Answering(Sub() w.btnDownLoad.PerformClick())
-        Settle()
+        Do_(Sub() w.btnDownLoad.PerformClick())
         Assert.Equal(2, Int(2373))
-        Assert.Equal({7.25F}, Real(4093, 1))
+        Assert.Equal({7.25F}, Reals(4093, 1))
 
         ' Upload reads the section back from the gauge into a new file.
         File.Delete(other)
