@@ -31,6 +31,14 @@ Partial Public Class MDINGN
         ' the next line.
         On Error Resume Next
 
+        ' A click that arrives while gModbusActive is set only clears the flag and opens nothing,
+        ' so the user has to click again. It leaves the active child open: the exchange under way
+        ' may be that child's own.
+        If gModbusActive Then
+            gModbusActive = False
+            Exit Sub
+        End If
+
         ' Each check disposes whichever child is active at that moment, so up to two open children
         ' are closed before the new window opens.
         If Me.ActiveMdiChild Is Nothing = False Then
@@ -39,13 +47,6 @@ Partial Public Class MDINGN
 
         If Me.ActiveMdiChild Is Nothing = False Then
             Me.ActiveMdiChild.Dispose()
-        End If
-
-        ' A click that arrives while gModbusActive is set only clears the flag and opens nothing,
-        ' so the user has to click again.
-        If gModbusActive Then
-            gModbusActive = False
-            Exit Sub
         End If
 
         gRefresh = False

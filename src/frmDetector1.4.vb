@@ -425,6 +425,8 @@ Partial Public Class frmDetector1
         HideTabPage(TabPage5)
         HideTabPage(TabPage4)
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
         ' An initial single read happens only when the port is already open.
         If gCommPortOpen = True Then ReadOnce()
     End Sub

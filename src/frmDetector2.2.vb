@@ -391,6 +391,8 @@ Partial Public Class frmDetector2
         HideTabPage(TabPage5)
         HideTabPage(TabPage4)
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
         ' The initial read only happens when the port is already open.
         If gCommPortOpen Then
             ReadOnce()

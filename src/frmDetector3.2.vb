@@ -395,6 +395,8 @@ Partial Public Class frmDetector3
         HideTabPage(TabPage5)
         HideTabPage(TabPage4)
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
 
         ' The first reading is taken only if the port is already open.
         If gCommPortOpen Then ReadOnce()

@@ -384,6 +384,8 @@ Partial Public Class frmDetector4
         HideTabPage(TabPage5)
         HideTabPage(TabPage4)
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
 
 
 

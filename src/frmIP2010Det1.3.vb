@@ -190,6 +190,8 @@ Partial Public Class frmIP2010Det1
         Call HideTabPage(TabPage5)
         Call HideTabPage(TabPage4)
         Call HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
 
         bDetExist = True
         ' Both flags are set on every load, so the AGC block in btnSubmitDet always runs once the

@@ -111,6 +111,8 @@ Partial Public Class frmIP2010Det2
         HideTabPage(TabPage5)
         HideTabPage(TabPage4)
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
 
 
         ' Initial values are read from the gauge only when the port is open; otherwise the fields

@@ -170,6 +170,8 @@ Partial Public Class frmIP2010Det3
         HideTabPage(Me.TabPage5)
         HideTabPage(Me.TabPage4)
         HideTabPage(Me.TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        Me.TabPage2.Show()
 
 
         If gCommPortOpen = True Then

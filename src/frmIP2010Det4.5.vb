@@ -181,6 +181,8 @@ Partial Public Class frmIP2010Det4
 
         'Diagnostic
         HideTabPage(TabPage3)
+        ' The page swapped into the selected place is left hidden by Mono's TabControl; show it.
+        TabPage2.Show()
 
     
         ' The device is read only when the port is open; otherwise nothing is read on load.

@@ -358,6 +358,46 @@ I @2100 9
         End Using
     End Sub
 
+    ' Load swaps Setup into the first place and hides three pages; the Setup page shows at once (Mono left it
+    ' hidden until another tab was chosen).
+    <Fact>
+    Public Sub DetectorViewsOpenShowingTheirSetupPage()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        Assert.Same(f.TabPage2, f.TabControl2.SelectedTab)
+        Assert.True(f.TabPage2.Visible)
+        Open("Detector #3")
+        Dim d As frmIP2010Det3 = DirectCast(Main.ActiveMdiChild, frmIP2010Det3)
+        Assert.True(d.TabPage2.Visible)
+        Click(d.btnCancelDet)
+    End Sub
+
+    ' A tree click that comes while a view's read waits for its reply opens nothing and leaves that view as it
+    ' was; the next click opens the node.
+    <Fact>
+    Public Sub TreeClickDuringAViewsReadLeavesTheViewRunning()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        f.TabControl2.SelectedTab = f.TabPage1
+        f.txtDensityTC.Text = ""
+        Dim clicked As Boolean
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               If clicked OrElse Not New Diagnostics.StackTrace().GetFrames().Any(Function(fr) fr.GetMethod().Name = "EthernetWrite") Then Return
+                               clicked = True
+                               Open("Detector #3")
+                           End Sub
+        t.Start()
+        f.TabControl2.SelectedTab = f.TabPage2
+        t.Dispose()
+        Assert.True(clicked)
+        Assert.Same(f, Main.ActiveMdiChild)
+        Assert.NotEqual("", f.txtDensityTC.Text)
+        Open("Detector #3")
+        Assert.IsType(Of frmIP2010Det3)(Main.ActiveMdiChild)
+        Click(DirectCast(Main.ActiveMdiChild, frmIP2010Det3).btnCancelDet)
+    End Sub
+
     ' ---- helpers ----
 
     Private Shared Function Block(ByVal n As Integer, ByVal file As String) As String
