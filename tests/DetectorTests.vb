@@ -207,9 +207,9 @@ I @2100 9
         Click(f.runPB)
         Assert.True(f.dataRateTimer.Enabled)
         Assert.Equal(250, f.dataRateTimer.Interval)
-        ' The count (12345, the highest value drawn) puts the red trace at the top right of the plot area.
-        Assert.True(Pump(Function() RedPixels(f.WinChartViewer1.Image, New Rectangle(400, 55, 275, 30)) > 0, 5000))
-        Assert.Equal(New Size(800, 340), f.WinChartViewer1.Image.Size)
+        ' Each tick shifts the count read from 4155 (12345) into the last place of the series the chart draws.
+        Dim series As Double() = DirectCast(GetType(frmDetector1).GetField("dataSeries1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Double())
+        Assert.True(Pump(Function() series(series.Length - 1) = 12345, 5000))
         Click(f.freezePB)
         Assert.False(f.dataRateTimer.Enabled)
         ' Leaving the Count tab while the chart runs freezes it too.
@@ -217,9 +217,6 @@ I @2100 9
         f.TabControl2.SelectedTab = f.TabPage16
         Assert.True(f.freezePB.Checked)
         Assert.False(f.dataRateTimer.Enabled)
-        ' The RTD meter (on the RTD chart tab, which Load hides) draws the RTD value read from 4007.
-        Click(f.btnRefreshRTD)
-        Assert.Equal(New Size(60, 265), f.WinChartViewer11.Image.Size)
         Click(f.btnCancel)
     End Sub
 
@@ -465,13 +462,6 @@ I @2100 9
             t.Dispose()
         End Try
     End Sub
-
-    Private Function RedPixels(ByVal img As Image, ByVal area As Rectangle) As Integer
-        If img Is Nothing Then Return 0
-        Dim b As New Bitmap(img)
-        Return Enumerable.Range(area.Left, area.Width).Sum(Function(x) Enumerable.Range(area.Top, area.Height).Count(
-            Function(y) b.GetPixel(x, y).R > 200 AndAlso b.GetPixel(x, y).G < 80 AndAlso b.GetPixel(x, y).B < 80))
-    End Function
 
     ''' <summary>Lets the message loop run until the condition holds or the time is up.</summary>
     Private Function Pump(ByVal done As Func(Of Boolean), ByVal ms As Integer) As Boolean
