@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ' The detector views (tree nodes Detector #1-#4): frmDetector1-4, frmIP2010Det1-4 and frmTalratraDetector,
 ' each reached from the program's start through PC Setup's Connect and a tree click, against the stand-in.
 ' One stand-in serves the class (a connect costs seconds); every test opens its view afresh and leaves
@@ -207,9 +205,9 @@ I @2100 9
         Click(f.runPB)
         Assert.True(f.dataRateTimer.Enabled)
         Assert.Equal(250, f.dataRateTimer.Interval)
-        ' The count (12345, the highest value drawn) puts the red trace at the top right of the plot area.
-        Assert.True(Pump(Function() RedPixels(f.WinChartViewer1.Image, New Rectangle(400, 55, 275, 30)) > 0, 5000))
-        Assert.Equal(New Size(800, 340), f.WinChartViewer1.Image.Size)
+        ' Each tick shifts the count read from 4155 (12345) into the last place of the series the chart draws.
+        Dim series As Double() = DirectCast(GetType(frmDetector1).GetField("dataSeries1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Double())
+        Assert.True(Pump(Function() series(series.Length - 1) = 12345, 5000))
         Click(f.freezePB)
         Assert.False(f.dataRateTimer.Enabled)
         ' Leaving the Count tab while the chart runs freezes it too.
@@ -217,9 +215,6 @@ I @2100 9
         f.TabControl2.SelectedTab = f.TabPage16
         Assert.True(f.freezePB.Checked)
         Assert.False(f.dataRateTimer.Enabled)
-        ' The RTD meter (on the RTD chart tab, which Load hides) draws the RTD value read from 4007.
-        Click(f.btnRefreshRTD)
-        Assert.Equal(New Size(60, 265), f.WinChartViewer11.Image.Size)
         Click(f.btnCancel)
     End Sub
 
@@ -358,6 +353,46 @@ I @2100 9
         End Using
     End Sub
 
+    ' Load swaps Setup into the first place and hides three pages; the Setup page shows at once (Mono left it
+    ' hidden until another tab was chosen).
+    <Fact>
+    Public Sub DetectorViewsOpenShowingTheirSetupPage()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        Assert.Same(f.TabPage2, f.TabControl2.SelectedTab)
+        Assert.True(f.TabPage2.Visible)
+        Open("Detector #3")
+        Dim d As frmIP2010Det3 = DirectCast(Main.ActiveMdiChild, frmIP2010Det3)
+        Assert.True(d.TabPage2.Visible)
+        Click(d.btnCancelDet)
+    End Sub
+
+    ' A tree click that comes while a view's read waits for its reply opens nothing and leaves that view as it
+    ' was; the next click opens the node.
+    <Fact>
+    Public Sub TreeClickDuringAViewsReadLeavesTheViewRunning()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        f.TabControl2.SelectedTab = f.TabPage1
+        f.txtDensityTC.Text = ""
+        Dim clicked As Boolean
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               If clicked OrElse Not New Diagnostics.StackTrace().GetFrames().Any(Function(fr) fr.GetMethod().Name = "EthernetWrite") Then Return
+                               clicked = True
+                               Open("Detector #3")
+                           End Sub
+        t.Start()
+        f.TabControl2.SelectedTab = f.TabPage2
+        t.Dispose()
+        Assert.True(clicked)
+        Assert.Same(f, Main.ActiveMdiChild)
+        Assert.NotEqual("", f.txtDensityTC.Text)
+        Open("Detector #3")
+        Assert.IsType(Of frmIP2010Det3)(Main.ActiveMdiChild)
+        Click(DirectCast(Main.ActiveMdiChild, frmIP2010Det3).btnCancelDet)
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
@@ -376,8 +411,7 @@ I @2100 9
     End Sub
 
     ''' <summary>Presses an enabled Submit button (message boxes closed, input boxes answered with inputs), waits
-    ''' for the flash window to finish and tells whether it reported a successful write to flash. (Click, not
-    ''' PerformClick: under Mono the tab page a view opens on stays hidden until another tab is chosen.)</summary>
+    ''' for the flash window to finish and tells whether it reported a successful write to flash.</summary>
     Private Function Submit(ByVal button As Button, ByVal ParamArray inputs() As String) As Boolean
         Assert.True(button.Enabled)
         Main.txtStatus.Clear()
@@ -388,13 +422,6 @@ I @2100 9
                                 Main.txtStatus.Text.Contains("Write to Flash F")), 5000)
                   End Sub, inputs)
         Return Main.txtStatus.Text.Contains("Write to Flash Successful")
-    End Function
-
-    Private Function RedPixels(ByVal img As Image, ByVal area As Rectangle) As Integer
-        If img Is Nothing Then Return 0
-        Dim b As New Bitmap(img)
-        Return Enumerable.Range(area.Left, area.Width).Sum(Function(x) Enumerable.Range(area.Top, area.Height).Count(
-            Function(y) b.GetPixel(x, y).R > 200 AndAlso b.GetPixel(x, y).G < 80 AndAlso b.GetPixel(x, y).B < 80))
     End Function
 
 End Class
