@@ -503,7 +503,8 @@ Partial Public Class frmAPP2
         End If
         ' Auto refresh starts only with the port open. RunTopTimer is disabled at the same time,
         ' so of the two, only Timer3 runs while this form is polling.
-        If gCommPortOpen Then
+        ' No polling for a window that a click closed during the reads above (they pump messages).
+        If gCommPortOpen And Not IsDisposed Then
             Timer3.Enabled = True
             gRefresh = True
             MDINGN.RunTopTimer.Enabled = False

@@ -487,7 +487,8 @@ Partial Public Class frmAPP3
         End If
         ' With the port open, this form's Timer3 does the refreshing and the main form's
         ' RunTopTimer is switched off. Disposed stops Timer3 and clears gRefresh again.
-        If gCommPortOpen Then
+        ' No polling for a window that a click closed during the reads above (they pump messages).
+        If gCommPortOpen And Not IsDisposed Then
             Timer3.Enabled = True
             gRefresh = True
             MDINGN.RunTopTimer.Enabled = False

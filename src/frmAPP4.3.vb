@@ -558,7 +558,8 @@ Partial Public Class frmAPP4
 
 
         ' With the port open, Timer3 polls and the parent's RunTopTimer is turned off.
-        If gCommPortOpen = True Then
+        ' No polling for a window that a click closed during the reads above (they pump messages).
+        If gCommPortOpen = True And Not IsDisposed Then
             Timer3.Enabled = True
             gRefresh = True
             MDINGN.RunTopTimer.Enabled = False

@@ -538,7 +538,8 @@ Partial Public Class frmAPP1
         End If
         ' While Timer3 runs, MDINGN.RunTopTimer is turned off, so this code never enables both
         ' timers at once.
-        If gCommPortOpen Then
+        ' No polling for a window that a click closed during the reads above (they pump messages).
+        If gCommPortOpen And Not IsDisposed Then
             Timer3.Enabled = True
             gRefresh = True
             MDINGN.RunTopTimer.Enabled = False

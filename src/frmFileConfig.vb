@@ -17,7 +17,6 @@ Public Class frmFileConfig
         Dim bFirstLine As Boolean = True
 
         On Error Resume Next
-        System.IO.Directory.CreateDirectory(App_Path() & "CFG")
         ' An existing file with the same name in CFG is never overwritten. Only the list entry is
         ' refreshed.
         If System.IO.File.Exists(App_Path() & "CFG\" & txtFileName.Text) Then

@@ -307,7 +307,6 @@ Partial Public Class frmPCSetup
 
         Try
             ' The file is created or overwritten, and the whole list is written each time.
-            IO.Directory.CreateDirectory(Application.StartupPath & "\CFG")
             Dim s As StreamWriter = New StreamWriter(Application.StartupPath & "\CFG\" & "pccomm.ini")
             s.WriteLine(sb.ToString)
             s.Flush()

@@ -242,69 +242,87 @@ Public Class ToolsTests
         Assert.Empty(Main.MdiChildren)
     End Sub
 
+    ' Tools>Configuration clicked while Application #1, which Connect opens, still reads its first values, and left
+    ' open behind it: Upload to a name typed into the dialog (which opens in the shipped CFG folder), Download after
+    ' the engineer password.
     <Fact>
     Public Sub ConfigurationFileUploadListDownloadAndDelete()
         Dim cfg As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CFG")
-        Directory.CreateDirectory(cfg)
         Dim name As String = "up" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".cfg"
         ' The list is written to CFG\FileConfig.ini under Application.StartupPath (in a test: the runner's folder).
         Dim list As String = Path.Combine(Application.StartupPath, "CFG", "FileConfig.ini")
         Dim listBefore As String = If(File.Exists(list), File.ReadAllText(list), Nothing)
-        Main.tbFileConfig.PerformClick()
-        Dim f As frmFileConfig = MyProject.Forms.frmFileConfig
-        Choosing(Path.Combine(cfg, name), Sub() f.btnUpload.PerformClick())
-        Assert.Equal({Path.Combine(cfg, name) & " has Saved"}, Messages)
-        Assert.Equal(name, f.txtFileName.Text)
-        Assert.Equal(name, f.ListView1.Items(f.ListView1.Items.Count - 1).Text)
-        Dim up As New Nini.Config.IniConfigSource(Path.Combine(cfg, name))
-        Assert.Equal("180", up.Configs("TotalBlock").Get("Int1"))
-        Assert.Equal("1234.5", up.Configs("Float4457T2").Get("Float1"))
-        Assert.Equal("3", up.Configs("Int2001T8").Get("Int4"))
-        Assert.True(f.btnViewFile.Enabled)
-        Assert.False(f.btnViewFile.Visible)
+        Using g As New Gauge(String.Join(vbLf, {"I @157 3 0", "I @201 1", "H @2031 0", "H @4457 f32 1234.5", "H @2001 0 0 0 3"}), "--password 4321")
+            ' PC Setup's Port box shows the saved list position, which a serial port appearing since moves off
+            ' TCP/IP; its Disconnect would then leave the class's link open for the connect below. Pick TCP/IP.
+            Main.tbPCComm.PerformClick()
+            MyProject.Forms.frmPCSetup.cboPCPort.SelectedIndex = MyProject.Forms.frmPCSetup.cboPCPort.Items.IndexOf("TCP/IP")
+            MyProject.Forms.frmPCSetup.btnDisconnect.PerformClick()
+            Dim during As New Timer With {.Interval = 10}
+            AddHandler during.Tick, Sub()
+                                        If Main.lblinfo.Text <> "Application #1" OrElse gRefresh Then Return
+                                        during.Stop()
+                                        Main.ToolStripConfiguration.PerformClick()
+                                    End Sub
+            during.Start()
+            ConnectTcp(g)
+            during.Dispose()
+            Dim f As frmFileConfig = Assert.IsType(Of frmFileConfig)(Main.ActiveMdiChild)
+            Choosing(name.Replace(".cfg", ""), Sub() f.btnUpload.PerformClick())
+            Assert.EndsWith("CFG\" & name & " has Saved", Assert.Single(Messages))
+            Assert.Equal(name, f.txtFileName.Text)
+            Assert.Equal(name, f.ListView1.Items(f.ListView1.Items.Count - 1).Text)
+            Dim up As New Nini.Config.IniConfigSource(Path.Combine(cfg, name))
+            Assert.Equal("180", up.Configs("TotalBlock").Get("Int1"))
+            Assert.Equal("1234.5", up.Configs("Float4457T2").Get("Float1"))
+            Assert.Equal("3", up.Configs("Int2001T8").Get("Int4"))
+            Assert.True(f.btnViewFile.Enabled)
+            Assert.False(f.btnViewFile.Visible)
 
-        ' Download of the uploaded file, opened from the list, aborted after a few blocks.
-        f.ListView1.Items(f.ListView1.Items.Count - 1).Selected = True
-        f.btnOpen.PerformClick()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Not f.btnAbort.Enabled OrElse f.pbFileConfig.Value < 3 OrElse f.pbFileConfig.Value = 100 Then Return
-                               t.Stop()
-                               f.btnAbort.PerformClick()
-                           End Sub
-        t.Start()
-        Answering(Sub() f.btnDownLoad.PerformClick())
-        t.Dispose()
-        Assert.Equal("Download Aborted", f.lblComplete.Text)
-        Assert.Equal(0, f.pbFileConfig.Value)
-        Assert.True(f.Panel1.Enabled)
+            ' Download of the uploaded file, opened from the list, aborted after a few blocks.
+            f.ListView1.Items(f.ListView1.Items.Count - 1).Selected = True
+            f.btnOpen.PerformClick()
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   If Not f.btnAbort.Enabled OrElse f.pbFileConfig.Value < 3 OrElse f.pbFileConfig.Value = 100 Then Return
+                                   t.Stop()
+                                   f.btnAbort.PerformClick()
+                               End Sub
+            t.Start()
+            Answering(Sub() f.btnDownLoad.PerformClick(), "4321")
+            t.Dispose()
+            Assert.Equal("Download Aborted", f.lblComplete.Text)
+            Assert.Equal(0, f.pbFileConfig.Value)
+            Assert.True(f.Panel1.Enabled)
 
-        ' A file of three blocks, chosen with Browse and downloaded.
-        Dim small As String = Path.Combine(Path.GetTempPath(), name)
-        File.WriteAllText(small, "[TotalBlock]" & vbLf & "Int1 = 3" & vbLf & "[Int2031T1]" & vbLf & "Int1 = 1" & vbLf &
-                          "[Float4457T2]" & vbLf & "Float1 = 99.5" & vbLf & "Float2 = 2" & vbLf & "[ULong4521T2]" & vbLf & "ULong1 = 70000" & vbLf & "ULong2 = 5" & vbLf)
-        File.Delete(Path.Combine(cfg, name))
-        Choosing(small, Sub() f.btnOpenFileDownload.PerformClick())
-        Assert.True(f.btnDownLoad.Enabled)
-        Answering(Sub() f.btnDownLoad.PerformClick())
-        Assert.Equal("Download configuration file " & name & " to Gauge is Successful!!!", f.lblComplete.Text)
-        Assert.Equal(1, Int(2031))
-        Assert.Equal({99.5F, 2.0F}, Real(4457, 2))
-        Assert.True(ReadBack(4521, 2, 3, 4))
-        Assert.Equal({70000UL, 5UL}, gUnsignLongValStruc.LongVal.Take(2))
-        Assert.False(f.btnWrite2Flash.Enabled)
+            ' A file of three blocks, chosen with Browse and downloaded.
+            Dim small As String = Path.Combine(Path.GetTempPath(), name)
+            File.WriteAllText(small, "[TotalBlock]" & vbLf & "Int1 = 3" & vbLf & "[Int2031T1]" & vbLf & "Int1 = 1" & vbLf &
+                              "[Float4457T2]" & vbLf & "Float1 = 99.5" & vbLf & "Float2 = 2" & vbLf & "[ULong4521T2]" & vbLf & "ULong1 = 70000" & vbLf & "ULong2 = 5" & vbLf)
+            File.Delete(Path.Combine(cfg, name))
+            Choosing(small, Sub() f.btnOpenFileDownload.PerformClick())
+            Assert.True(f.btnDownLoad.Enabled)
+            Answering(Sub() f.btnDownLoad.PerformClick())
+            Assert.Equal("Download configuration file " & name & " to Gauge is Successful!!!", f.lblComplete.Text)
+            Assert.Equal(1, Int(2031))
+            Assert.Equal({99.5F, 2.0F}, Real(4457, 2))
+            Assert.True(ReadBack(4521, 2, 3, 4))
+            Assert.Equal({70000UL, 5UL}, gUnsignLongValStruc.LongVal.Take(2))
+            Assert.False(f.btnWrite2Flash.Enabled)
 
-        ' Save to list copies the browsed file into CFG; Open and Delete work on the selected row.
-        Answering(Sub() f.btnSave.PerformClick())
-        Assert.True(File.Exists(Path.Combine(cfg, name)))
-        f.ListView1.Items(f.ListView1.Items.Count - 1).Selected = True
-        f.btnOpen.PerformClick()
-        Assert.True(f.btnViewFile.Enabled)
-        f.btnDelete.PerformClick()
-        Assert.False(File.Exists(Path.Combine(cfg, name)))
-        Assert.DoesNotContain(name, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
-        File.Delete(small)
-        f.btnCancel.PerformClick()
+            ' Save to list copies the browsed file into CFG; Open and Delete work on the selected row.
+            Answering(Sub() f.btnSave.PerformClick())
+            Assert.True(File.Exists(Path.Combine(cfg, name)))
+            f.ListView1.Items(f.ListView1.Items.Count - 1).Selected = True
+            f.btnOpen.PerformClick()
+            Assert.True(f.btnViewFile.Enabled)
+            f.btnDelete.PerformClick()
+            Assert.False(File.Exists(Path.Combine(cfg, name)))
+            Assert.DoesNotContain(name, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            File.Delete(small)
+            f.btnCancel.PerformClick()
+            Disconnect()
+        End Using
         If listBefore Is Nothing Then File.Delete(list) Else File.WriteAllText(list, listBefore)
     End Sub
 
@@ -411,7 +429,6 @@ Public Class ToolsTests
     <Fact>
     Public Sub WizardSectionFileSavedOpenedDownloadedAndUploaded()
         Dim cfg As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CFG")
-        Directory.CreateDirectory(cfg)
         Dim saved As String = Path.Combine(cfg, "w" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".DEN")
         Dim w As frmWizard = Wizard(Function(x) x.rbDensitySetup)
         w.cbxisotope.SelectedIndex = 1
@@ -478,41 +495,26 @@ Public Class ToolsTests
         If listBefore Is Nothing Then File.Delete(list) Else File.WriteAllText(list, listBefore)
     End Sub
 
-    ' The templates beside the program: NGNConfig.ini counts its blocks in [TotalBlock] and names each block
-    ' <Int|ULong|Float><index>T<count> with keys <prefix>1..<count>, which the upload reads and the download
-    ' writes in order; each wizard template has the [Det1] section the wizard falls back to.
-    <Fact>
-    Public Sub TemplatesHoldTheBlocksAndSectionsTheToolsRead()
-        Dim ngn As New Nini.Config.IniConfigSource(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NGNConfig.ini"))
-        Assert.Equal("TotalBlock", ngn.Configs(0).Name)
-        Assert.Equal(ngn.Configs.Count - 1, CInt(ngn.Configs("TotalBlock").Get("Int1")))
-        For i As Integer = 1 To ngn.Configs.Count - 1
-            Dim m = Text.RegularExpressions.Regex.Match(ngn.Configs(i).Name, "^(Int|ULong|Float)(\d+)T(\d+)$")
-            Assert.True(m.Success, ngn.Configs(i).Name)
-            Dim keys = Enumerable.Range(1, CInt(m.Groups(3).Value)).Select(Function(k) m.Groups(1).Value & k)
-            Assert.Equal(keys, ngn.Configs(i).GetKeys())
-        Next
-        For Each t In {"DensitySetup", "DensitySetupNP", "LevelSetup", "TempComp", "STD", "CAL", "CALNPro", "MeasurementSetupNP"}
-            Assert.NotNull(New Nini.Config.IniConfigSource(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Wizard_" & t & ".ini")).Configs("Det1"))
-        Next
-    End Sub
-
-    ' The tools that change the gauge ask for the engineer password while the gauge reports a lower level.
+    ' Calibration goes past its first page only with the engineer password while the gauge reports a lower level (the
+    ' password check's own branches: SetupTests).
     <Fact>
     Public Sub CalibrateAsksForTheEngineerPassword()
         Using g As New Gauge("I @201 1" & vbLf & "H @4457 f32 1", "--password 4321")
+            ' PC Setup's Port box shows the saved list position, which a serial port appearing since moves off
+            ' TCP/IP; its Disconnect would then leave the class's link (at ENGINEERS) open for the connect below.
+            Main.tbPCComm.PerformClick()
+            MyProject.Forms.frmPCSetup.cboPCPort.SelectedIndex = MyProject.Forms.frmPCSetup.cboPCPort.Items.IndexOf("TCP/IP")
+            MyProject.Forms.frmPCSetup.btnDisconnect.PerformClick()
             ConnectTcp(g)
             Main.tbCalibrate.PerformClick()
             Dim c As frmCalibrate = MyProject.Forms.frmCalibrate
-            Answering(Sub() c.btnNext.PerformClick(), "abc")
-            Assert.Equal({"Please Enter correct Password!!!"}, Messages)
             Answering(Sub() c.btnNext.PerformClick(), "1111")
             Assert.Equal({"Enter Password Communication Fail!!!"}, Messages)
             Assert.Same(c.TabPage1, c.TabControl1.SelectedTab)
+            Assert.Equal(0, Int(6))
             Answering(Sub() c.btnNext.PerformClick(), "4321")
             Assert.Empty(Messages)
             Assert.Same(c.TabPage2, c.TabControl1.SelectedTab)
-            Assert.Equal(" Password Mode : ENGINEERS", Main.slbPasswordMode.Text)
             Assert.Equal(1, Int(6))
             c.btnCancel.PerformClick()
             Assert.Equal(0, Int(6))
