@@ -58,7 +58,8 @@ Partial Public Class frmTalratraProApp
             cbxCALPoint.Items.Add("2")
         End If
 
-        If gCommPortOpen = True Then
+        ' No polling for a window that a click closed during the reads above (they pump messages).
+        If gCommPortOpen = True And Not IsDisposed Then
             TimerMeasurement.Enabled = True
             gRefresh = True
             MDINGN.RunTopTimer.Enabled = False
