@@ -826,6 +826,11 @@ TryWrite:
     End Sub
 
     Private Sub txtStatus_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtStatus.MouseClick
+        ' Mono takes no double-click once the first click has grown the panel (the log moved under
+        ' the mouse): there a second left click within the double-click time clears the log.
+        Static lastClick As Date
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.Button = MouseButtons.Left AndAlso (Date.Now - lastClick).TotalMilliseconds < SystemInformation.DoubleClickTime Then txtStatus.Clear()
+        lastClick = Date.Now
         If e.Button = MouseButtons.Left Then
             panDebug.Height += 5
         Else

@@ -178,7 +178,7 @@ Partial Class frmAO
         Me.cbxDensityUnit = New ComboBox With {.Location = New Point(10, 450), .Size = New System.Drawing.Size(150, 21), .Visible = False}
         Me.cbxDetectorLengthUnit = New ComboBox With {.Location = New Point(10, 450), .Size = New System.Drawing.Size(150, 21), .Visible = False}
         Me.btnRefreshAO = New Button With {.Location = New Point(380, 450), .Size = New System.Drawing.Size(105, 28), .Text = "&Refresh"}
-        Me.btnSubmitAO = New Button With {.Location = New Point(495, 450), .Size = New System.Drawing.Size(105, 28), .Text = "&Submit"}
+        Me.btnSubmitAO = New Button With {.Location = New Point(495, 450), .Size = New System.Drawing.Size(105, 28), .Text = "&Submit", .Enabled = False}
         Me.btnCancel = New Button With {.Location = New Point(610, 450), .Size = New System.Drawing.Size(105, 28), .Text = "&Cancel"}
         Me.cbxSourceID1.Items.AddRange(New Object() {"None", "Application #1", "Application #2", "Application #3", "Application #4"})
         Me.cbxMeasurementID1.Items.AddRange(New Object() {"None", "Measurement #1", "Measurement #2", "Measurement #3", "Measurement #4"})

@@ -46,7 +46,7 @@ Partial Public Class frmPCSetup
     Private Sub txtPCId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPCId.TextChanged
         ' Updated on every keystroke, while the serial fields only update their globals on
         ' LostFocus.
-        gUnitAddress = txtPCId.Text
+        gUnitAddress = Val(txtPCId.Text)
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click

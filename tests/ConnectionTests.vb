@@ -102,10 +102,12 @@ Public Class ConnectionTests
             Main.tbPCComm.PerformClick()
             Dim pc As frmPCSetup = MyProject.Forms.frmPCSetup
             pc.cboPCPort.SelectedIndex = pc.cboPCPort.Items.IndexOf("TCP/IP")
-            pc.txtName.Text = ""
+            pc.txtName.Text = "Lab"
+            pc.txtPCId.Text = ""
             Answering(Sub() pc.btnSave.PerformClick())
             Assert.Equal({"Please enter Name and Unit ID"}, Messages)
-            pc.txtName.Text = "Lab"
+            pc.txtPCId.Text = "1"
+            Assert.Equal(1, gUnitAddress)
             pc.mtxtIPAddress.Text = "127.000.000.001"
             pc.txtIPPort.Text = "5109"
             pc.btnSave.PerformClick()
@@ -147,7 +149,10 @@ Public Class ConnectionTests
     Public Sub StatusBarShowsLevelProtocolCountersAndVersion()
         Using g As New Gauge("I @201 1" & vbLf & "H @4457 f32 1" & vbLf & "I @157 3 612")
             ConnectTcp(g)
+            ' PC Setup closes the application window, whose polling keeps the status bar from reading; it comes back
+            ' with the saved list position of the port, which moves as serial ports come and go: pick TCP/IP again.
             Main.tbPCComm.PerformClick()
+            MyProject.Forms.frmPCSetup.cboPCPort.Text = "TCP/IP"
             If Main.panDebug.Visible Then Main.tslblEnable.PerformClick()
             Main.tslblEnable.PerformClick()
             Assert.True(Main.panDebug.Visible AndAlso gDebugFlag)

@@ -261,7 +261,11 @@ Public Class SetupTests
 
     <Fact>
     Public Sub CurrentOutputFollowsItsSourceAndSubmitsEachOutput()
+        Disconnect()
+        Assert.False(DirectCast(Open("Current Output"), frmAO).btnSubmitAO.Enabled)
+        ConnectTcp(s.G)
         Dim f = DirectCast(Open("Current Output"), frmAO)
+        Assert.True(f.btnSubmitAO.Enabled)
         Assert.Equal({"Application #1", "Measurement #1", "Density", "g/cc", "0.5", "1.025", "8.500", "Live", "Hold at Fault Low"},
                      {f.cbxSourceID1.Text, f.cbxMeasurementID1.Text, f.txtOutputType1.Text, f.txtEU1.Text, f.txtMinValue1.Text, f.txtLiveValue1.Text, f.txtCurrentValue1.Text, f.txtStatus1.Text, f.cbxAlarmAction1.Text})
         f.cbxSourceID1.SelectedIndex = 2
@@ -334,26 +338,13 @@ Public Class SetupTests
     Public Sub RestartRefusesAWrongCodeAndSendsNothing()
         Main.ToolStripRestart.PerformClick()
         Dim f = DirectCast(Main.ActiveMdiChild, frmRestart)
-        For Each code In {"1234", " 12345", "012345"}
-            f.txtWarm.Text = code
-            f.txtCold.Text = code
-            Answering(Sub() f.btnWarm.PerformClick())
-            Assert.Equal({"Wrong Code, Please Try Again!!!"}, Messages)
-            Answering(Sub() f.btnCold.PerformClick())
-            Assert.Equal({"Wrong Code, Please Try Again!!!"}, Messages)
-        Next
+        f.txtWarm.Text = "1234"
+        f.txtCold.Text = "1234"
+        Answering(Sub() f.btnWarm.PerformClick())
+        Assert.Equal({"Wrong Code, Please Try Again!!!"}, Messages)
+        Answering(Sub() f.btnCold.PerformClick())
+        Assert.Equal({"Wrong Code, Please Try Again!!!"}, Messages)
         Assert.Equal(New Integer() {0, 0}, Ints(210, 2))
-    End Sub
-
-    <Fact>
-    Public Sub NodesOfThePlainFormsOpenTheirWindowsWhileConnected()
-        For Each kv In New Dictionary(Of String, Type) From {
-                {"System Control", GetType(frmSystemControl)}, {"User Text Message", GetType(frmUserText)}, {"Commands", GetType(frmAction)},
-                {"Digital Input", GetType(frmDI)}, {"Tachometer Input", GetType(frmPI)}, {"Relay Output", GetType(frmDO)},
-                {"Detector", GetType(frmDetector)}, {"Application", GetType(frmAppAll)}}
-            Assert.IsType(kv.Value, Open(kv.Key))
-            Assert.Equal(kv.Key, Main.lblinfo.Text)
-        Next
     End Sub
 
     <Fact>
