@@ -202,11 +202,7 @@ Public Class ToolsTests
         Dim list As String = Path.Combine(Application.StartupPath, "CFG", "FileConfig.ini")
         Dim listBefore As String = If(File.Exists(list), File.ReadAllText(list), Nothing)
         Using g As New Gauge(String.Join(vbLf, {"I @157 3 0", "I @201 1", "H @2031 0", "H @4457 f32 1234.5", "H @2001 0 0 0 3"}), "--password 4321")
-            ' PC Setup's Port box shows the saved list position, which a serial port appearing since moves off
-            ' TCP/IP; its Disconnect would then leave the class's link open for the connect below. Pick TCP/IP.
-            Main.tbPCComm.PerformClick()
-            MyProject.Forms.frmPCSetup.cboPCPort.SelectedIndex = MyProject.Forms.frmPCSetup.cboPCPort.Items.IndexOf("TCP/IP")
-            MyProject.Forms.frmPCSetup.btnDisconnect.PerformClick()
+            Disconnect()
             Dim during As New Timer With {.Interval = 10}
             AddHandler during.Tick, Sub()
                                         If Main.lblinfo.Text <> "Application #1" OrElse gRefresh Then Return
@@ -447,11 +443,6 @@ Public Class ToolsTests
     <Fact>
     Public Sub CalibrateAsksForTheEngineerPassword()
         Using g As New Gauge("I @201 1" & vbLf & "H @4457 f32 1", "--password 4321")
-            ' PC Setup's Port box shows the saved list position, which a serial port appearing since moves off
-            ' TCP/IP; its Disconnect would then leave the class's link (at ENGINEERS) open for the connect below.
-            Main.tbPCComm.PerformClick()
-            MyProject.Forms.frmPCSetup.cboPCPort.SelectedIndex = MyProject.Forms.frmPCSetup.cboPCPort.Items.IndexOf("TCP/IP")
-            MyProject.Forms.frmPCSetup.btnDisconnect.PerformClick()
             ConnectTcp(g)
             Main.tbCalibrate.PerformClick()
             Dim c As frmCalibrate = MyProject.Forms.frmCalibrate
