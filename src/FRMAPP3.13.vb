@@ -10,10 +10,10 @@ Partial Public Class frmAPP3
     ''' enables submission only when all three reads succeed.
     ''' </summary>
     Private Sub ReadAlm()
-        ' Any runtime error is skipped, not raised. If the device returns a source, action or
-        ' setup index outside a combo box's item range, setting SelectedIndex fails and that
-        ' control keeps its previous value, while the remaining fields still load.
-        On Error Resume Next
+        ' Any runtime error stops the load: the form beeps, restores the cursor and leaves
+        ' submission disabled. If the device returns a source, action or setup index outside a
+        ' combo box's item range, setting SelectedIndex fails and the load stops there.
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
         ' Reads 64 integers, four per alarm in the order source, action delay, action, setup.
         ' Alarm n uses IntVal(4*(n-1)) to IntVal(4*(n-1)+3); alarm 5, for example, uses 16 to 19.
@@ -310,6 +310,11 @@ Partial Public Class frmAPP3
         ' Reached only after all three reads succeed, so the submit button is never enabled from a
         ' partial load.
         btnSubmitArm.Enabled = True
+        Exit Sub
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
     End Sub
     ''' <summary>
     ''' Keeps the unit label in step with the chosen source, whether the user or ReadAlm changes it.
