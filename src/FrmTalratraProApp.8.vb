@@ -138,10 +138,16 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtHoldDensity.Text)
         gRealValStruc.RealVal(1) = CSng(txtHoldFlow.Text)
         gRealValStruc.RealVal(2) = CSng(txtHoldMass.Text)
         gRealValStruc.RealVal(3) = CSng(txtHoldTemp.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4501, 4, 16, 0, 0) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
