@@ -1134,9 +1134,13 @@ Module GlobalVar
 
 
         If MDINGN.ModbusRead(2067, 1, gLongtype, 2, gSwapByte) = True Then
-            ' The register value is used as an index into gLevelUnit, so it must lie within that
-            ' array. An out-of-range code throws here, and this method has no handler for it.
-            gMeasurementUnit1(gApp - 1) = gLevelUnit(gIntValStruc.IntVal(0))
+            ' The code 255 maps to the last entry of gLevelUnit. Any other code is used as the
+            ' index, so it must lie within that array.
+            If (gIntValStruc.IntVal(0) = 255) Then
+                gMeasurementUnit1(gApp - 1) = gLevelUnit(UBound(gLevelUnit))
+            Else
+                gMeasurementUnit1(gApp - 1) = gLevelUnit(gIntValStruc.IntVal(0))
+            End If
 
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1215,9 +1219,11 @@ Module GlobalVar
                 Variables.STD_CAL_InUSU = False
 
             End If
+            ReadVersion = True
 
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            ReadVersion = False
 
         End If
     End Function
