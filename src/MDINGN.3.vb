@@ -372,12 +372,19 @@ Partial Public Class MDINGN
         End If
 
 
+        WritedDoneFlag = 0
+        CommTimer.Enabled = False
         CommTimer.Enabled = True
         gTimeout = False
 
         If gConnectType = Ethernet Then
             ' A failed Ethernet write returns False before the wait loop starts.
-            If EthernetWrite(gSendHexString) = False Then Return False 'ptp outgoing msg
+            If EthernetWrite(gSendHexString) = False Then 'ptp outgoing msg
+                CommTimer.Enabled = False
+                Me.Cursor = Cursors.Default
+                gModbusActive = False
+                Return False
+            End If
         Else
             WriteData(gSendHexString)
         End If
@@ -406,12 +413,12 @@ Partial Public Class MDINGN
                 Exit Function
             End If
 
-            ' On timeout, whatever partial reply has arrived is parsed. An empty reply is reported
-            ' as a plain time out.
+            ' On timeout, whatever partial reply has arrived is parsed. An empty or too-short reply
+            ' is reported as a plain time out.
             If gTimeout Then ' no rx happened since tx
                 Rxbuffc = HexToByte(gRecvHexString)
 
-                If (Rxbuffc.Length = 0) Then
+                If (Rxbuffc.Length < 3) Then
                     Log(" Read Data(receiving): Comm Time out " & gErrDesc)
                     slbComStatus.Text = "Comm Status: Time out"
                     If gDebugFlag = True Then
