@@ -258,6 +258,8 @@ Partial Public Class MDINGN
         End If
 
         ' The timer is a one-shot: its Tick sets gTimeout and disables itself.
+        WritedDoneFlag = 0
+        CommTimer.Enabled = False
         CommTimer.Enabled = True
         gTimeout = False
         WriteData(gSendHexString)
@@ -279,7 +281,7 @@ Partial Public Class MDINGN
                 ' reporting a plain timeout.
                 Rxbuffc = GlobalVar.HexToByte(gRecvHexString)
 
-                If Rxbuffc.Length = 0 Then
+                If Rxbuffc.Length < 3 Then
                     GlobalVar.Log(" Write Data(receiving): Comm Time out " & gErrDesc)
                     slbComStatus.Text = "Comm Status: Time out"
                     If GlobalVar.gDebugFlag Then
@@ -338,6 +340,7 @@ Partial Public Class MDINGN
                     Exit Function
                 End If
             End If
+            System.Windows.Forms.Application.DoEvents()
         Loop
 
         CommTimer.Enabled = False
