@@ -53,7 +53,7 @@ Partial Public Class MDINGN
         ' The label takes the node text before any read, so it changes even when a read below
         ' fails.
         lblinfo.Text = e.Node.Text
-        Dim SetA1, SetA2 As Boolean
+        Dim SetA1, SetA2, AppNotUsed As Boolean
 
         If gCommPortOpen Then
             Thread.Sleep(10)
@@ -528,15 +528,14 @@ Partial Public Class MDINGN
                 End If
 
                 ' Each application's type register sits 4000 above the previous one: 2031 + 4000 ×
-                ' (n − 1), giving 2031, 6031, 10031 and 14031 for #1 to #4. The value is still
-                ' written to cbxApplication1 and gApplication(0).
+                ' (n − 1), giving 2031, 6031, 10031 and 14031 for #1 to #4. The value is
+                ' written to this application's own slot in gApplication.
                 If ModbusRead(6031, 1, 3, 2, 0) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
-                        cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1
+                        AppNotUsed = True
                     Else
-                        cbxApplication1.SelectedIndex = gIntValStruc.IntVal(0)
-                        gApplication(0) = CByte(gIntValStruc.IntVal(0))
+                        gApplication(1) = CByte(gIntValStruc.IntVal(0))
                     End If
                 Else
                     My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -547,7 +546,7 @@ Partial Public Class MDINGN
                     MsgBox("Detector doesn't exist", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
-                If SetA1 = True And cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1 Then
+                If SetA1 = True And AppNotUsed Then
                     MsgBox("Application Type is set to" & Chr(34) & "Not Used" & Chr(34) & vbCrLf & "Configure Application using the Setup Wizard", MsgBoxStyle.Exclamation)
 
                 End If
@@ -585,10 +584,9 @@ Partial Public Class MDINGN
                 If ModbusRead(10031, 1, 3, 2, 0) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
-                        cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1
+                        AppNotUsed = True
                     Else
-                        cbxApplication1.SelectedIndex = gIntValStruc.IntVal(0)
-                        gApplication(0) = CByte(gIntValStruc.IntVal(0))
+                        gApplication(2) = CByte(gIntValStruc.IntVal(0))
                     End If
                 Else
                     My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -599,7 +597,7 @@ Partial Public Class MDINGN
                     MsgBox("Detector doesn't exist", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
-                If SetA1 = True And cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1 Then
+                If SetA1 = True And AppNotUsed Then
                     MsgBox("Application Type is set to" & Chr(34) & "Not Used" & Chr(34) & vbCrLf & "Configure Application using the Setup Wizard", MsgBoxStyle.Exclamation)
 
                 End If
@@ -638,10 +636,9 @@ Partial Public Class MDINGN
                 If ModbusRead(14031, 1, 3, 2, 0) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
-                        cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1
+                        AppNotUsed = True
                     Else
-                        cbxApplication1.SelectedIndex = gIntValStruc.IntVal(0)
-                        gApplication(0) = CByte(gIntValStruc.IntVal(0))
+                        gApplication(3) = CByte(gIntValStruc.IntVal(0))
                     End If
                 Else
                     My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -652,7 +649,7 @@ Partial Public Class MDINGN
                     MsgBox("Detector doesn't exist", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
-                If SetA1 = True And cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1 Then
+                If SetA1 = True And AppNotUsed Then
                     MsgBox("Application Type is set to" & Chr(34) & "Not Used" & Chr(34) & vbCrLf & "Configure Application using the Setup Wizard", MsgBoxStyle.Exclamation)
 
                 End If
