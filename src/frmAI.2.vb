@@ -25,6 +25,7 @@ Partial Public Class frmAI
 
         Timer1.Enabled = False
         gRefresh = False
+        MDINGN.RunTopTimer.Enabled = True
 
     End Sub
 
@@ -48,6 +49,7 @@ Partial Public Class frmAI
 
             tabbackcolor = New SolidBrush(Color.Transparent)
             g.FillRectangle(tabbackcolor, e.Bounds)
+            tabbackcolor.Dispose()
             tabbackcolor = New SolidBrush(Color.Blue)
             g.DrawString(titleLabelString, TabControl1.Font, tabbackcolor, rect, sf)
 
@@ -55,10 +57,13 @@ Partial Public Class frmAI
 
             tabbackcolor = New SolidBrush(Color.Transparent)
             g.FillRectangle(tabbackcolor, e.Bounds)
+            tabbackcolor.Dispose()
             tabbackcolor = New SolidBrush(tabpage.ForeColor)
             g.DrawString(titleLabelString, TabControl1.Font, tabbackcolor, rect, sf)
 
         End If
+        tabbackcolor.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -73,6 +78,7 @@ Partial Public Class frmAI
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel4.Click, btnCancel3.Click, btnCancel2.Click, btnCancel1.Click
         gRefresh = False
+        MDINGN.RunTopTimer.Enabled = True
         Me.Dispose()
 
     End Sub
@@ -127,6 +133,8 @@ Partial Public Class frmAI
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
                 chkAuto1.Checked = False
                 chkAuto2.Checked = False
                 chkAuto3.Checked = False
