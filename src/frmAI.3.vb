@@ -5,10 +5,11 @@ Partial Public Class frmAI
     ''' exit path inside the six tab branches puts the cursor back to default.
     ''' </summary>
     Private Sub RefreshOne()
-        ' Any runtime error in this method is skipped and execution goes on with the next line. A
-        ' device value outside a combo box's item range, for example, leaves that box on its
-        ' previous selection with no message, and a failed port Close or Open passes silently.
-        On Error Resume Next
+        ' A device value outside a combo box's item range is skipped and execution goes on with
+        ' the next line, leaving that box on its previous selection with no message. Any other
+        ' runtime error, such as a failed read or port Close or Open, goes to RefreshFailed,
+        ' which shows it unless auto refresh is on (a timed read only beeps, as AutoRefresh means).
+        On Error GoTo RefreshFailed
         Cursor = Cursors.WaitCursor
         'AI 1
         If TabControl1.SelectedTab Is TabPage1 Then
@@ -546,6 +547,13 @@ Partial Public Class frmAI
             btnSubmitAIR.Enabled = True
             Me.Cursor = Cursors.Default
         End If
+        Exit Sub
+
+RefreshFailed:
+        If TypeOf Err.GetException() Is System.ArgumentOutOfRangeException Then Resume Next
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        If Not gRefresh Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 
 
     End Sub
