@@ -14,10 +14,9 @@ Partial Public Class frmAI
     ''' integers on the device but not saved to flash.
     ''' </summary>
     Private Sub btnSubmitAI1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAI1.Click
-        ' With On Error Resume Next, a failing CInt or CSng (empty, non-numeric or out-of-range
-        ' text) skips only that assignment. The slot keeps whatever the last submit from any
-        ' channel left in it, and the write still goes ahead.
-        On Error Resume Next
+        ' A failing CInt or CSng (empty, non-numeric or out-of-range text) jumps to SubmitFailed,
+        ' which beeps and restores the cursor without writing the rest or saving to flash.
+        On Error GoTo SubmitFailed
 
         ' The password check comes before any control is read or any global is touched. A refused
         ' check leaves the device and the shared structures unchanged.
@@ -85,10 +84,15 @@ Partial Public Class frmAI
         ' failed save gives no beep.
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAI2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAI2.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
 
@@ -144,10 +148,15 @@ Partial Public Class frmAI
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAI3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAI3.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
 
@@ -203,10 +212,15 @@ Partial Public Class frmAI
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAI4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAI4.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
 
@@ -262,10 +276,15 @@ Partial Public Class frmAI
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
 
@@ -324,10 +343,15 @@ Partial Public Class frmAI
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
 
@@ -383,6 +407,11 @@ Partial Public Class frmAI
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
