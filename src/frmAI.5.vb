@@ -92,7 +92,7 @@ Partial Public Class frmAI
                 cbxFlowTimeUnit4.Enabled = False
 
             Case 5
-                cboEU4.Enabled = False
+                cbxFlowTimeUnit4.Enabled = False
                 cboEU4.Items.Clear()
                 cboEU4.Items.Add("ft/s")
                 cboEU4.Items.Add("m/s")
@@ -180,7 +180,7 @@ Partial Public Class frmAI
                 cbxFlowTimeUnitD.Enabled = False
 
             Case 5
-                cboEUD.Enabled = False
+                cbxFlowTimeUnitD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
