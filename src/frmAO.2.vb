@@ -31,6 +31,7 @@ Partial Public Class frmAO
         If Me.TabControl1.SelectedIndex = e.Index Then
             oFontBrush = New SolidBrush(Color.Transparent)
             grfx.FillRectangle(oFontBrush, e.Bounds)
+            oFontBrush.Dispose()
 
             oFontBrush = New SolidBrush(Color.Blue)
             grfx.DrawString(strTitle, Me.TabControl1.Font, oFontBrush, oTabRectangle, oStringFormat)
@@ -38,11 +39,14 @@ Partial Public Class frmAO
         Else
             oFontBrush = New SolidBrush(Color.Transparent)
             grfx.FillRectangle(oFontBrush, e.Bounds)
+            oFontBrush.Dispose()
 
             oFontBrush = New SolidBrush(oTabPage.ForeColor)
             grfx.DrawString(strTitle, Me.TabControl1.Font, oFontBrush, oTabRectangle, oStringFormat)
 
         End If
+        oFontBrush.Dispose()
+        oStringFormat.Dispose()
     End Sub
 
 #End Region
