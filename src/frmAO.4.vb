@@ -2,9 +2,9 @@ Partial Public Class frmAO
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAO.Click
-        '  This next line means any errors will be ignored
-        '   If there is an error the program will continue on just as if nothing was wrong
-        On Error Resume Next
+        '  This next line means any error jumps to SubmitError
+        '   If there is an error nothing more is written and flash is not saved
+        On Error GoTo SubmitError
 
         ' The password check comes first, so a refused password returns before the cursor changes
         ' or anything is written.
@@ -39,9 +39,8 @@ Partial Public Class frmAO
                 Return
             End If
 
-            ' Each text is converted to a number on assignment. Under Resume Next, a text that
-            ' does not convert skips its assignment, and that slot keeps the value it held before
-            ' this click.
+            ' Each text is converted to a number on assignment. A text that does not convert
+            ' jumps to SubmitError, so nothing more is written and flash is not saved.
             gRealValStruc.RealVal(0) = txtMinCurrent1.Text
             gRealValStruc.RealVal(1) = txtMaxCurrent1.Text
             gRealValStruc.RealVal(2) = txtMinValue1.Text
@@ -183,6 +182,10 @@ Partial Public Class frmAO
         ' branch matched.
         Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
