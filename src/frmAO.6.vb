@@ -251,12 +251,12 @@ Partial Public Class frmAO
     End Sub
 
     ''' <summary>
-    ''' Output 1 refreshes when its source changes, not when its measurement changes. Only index 0
+    ''' Output 1 refreshes when its source changes, not when its measurement changes. Index 0 or -1
     ''' returns early. There is no gCommPortOpen or ReadTab1 check as in the output 3 handler, so
     ''' the Modbus reads run whenever a source with application 2 is picked.
     ''' </summary>
     Private Sub cbxSourceID1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSourceID1.SelectedIndexChanged
-        If (cbxSourceID1.SelectedIndex = 0) Then
+        If (cbxSourceID1.SelectedIndex <= 0) Then
             Exit Sub
 
         Else
@@ -422,10 +422,10 @@ Partial Public Class frmAO
 
     End Sub
     ''' <summary>
-    ''' Same steps as output 1, written to output 2's fields. Only index 0 returns early.
+    ''' Same steps as output 1, written to output 2's fields. Index 0 or -1 returns early.
     ''' </summary>
     Private Sub cbxSourceID2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSourceID2.SelectedIndexChanged
-        If (cbxSourceID2.SelectedIndex = 0) Then
+        If (cbxSourceID2.SelectedIndex <= 0) Then
             Exit Sub
 
         Else
