@@ -130,22 +130,22 @@ Partial Public Class frmAO
             Else
                 gMeasurementUnit4(cbxSourceID3.SelectedIndex - 1) = "N/A"
             End If
-            Select Case cbxMeasurementID2.SelectedIndex
+            Select Case cbxMeasurementID3.SelectedIndex
                 Case 0
-                    txtEU2.Text = "N/A"
-                    txtOutputType2.Text = "N/A"
+                    txtEU3.Text = "N/A"
+                    txtOutputType3.Text = "N/A"
                 Case 1
-                    txtEU2.Text = gMeasurementUnit1(cbxSourceID3.SelectedIndex - 1)
-                    txtOutputType2.Text = cbxMeasurementType1.Text
+                    txtEU3.Text = gMeasurementUnit1(cbxSourceID3.SelectedIndex - 1)
+                    txtOutputType3.Text = cbxMeasurementType1.Text
                 Case 2
-                    txtEU2.Text = gMeasurementUnit2(cbxSourceID3.SelectedIndex - 1)
-                    txtOutputType2.Text = cbxMeasurementType2.Text
+                    txtEU3.Text = gMeasurementUnit2(cbxSourceID3.SelectedIndex - 1)
+                    txtOutputType3.Text = cbxMeasurementType2.Text
                 Case 3
-                    txtEU2.Text = gMeasurementUnit3(cbxSourceID3.SelectedIndex - 1)
-                    txtOutputType2.Text = cbxMeasurementType3.Text
+                    txtEU3.Text = gMeasurementUnit3(cbxSourceID3.SelectedIndex - 1)
+                    txtOutputType3.Text = cbxMeasurementType3.Text
                 Case 4
-                    txtEU2.Text = gMeasurementUnit4(cbxSourceID3.SelectedIndex - 1)
-                    txtOutputType2.Text = cbxMeasurementType4.Text
+                    txtEU3.Text = gMeasurementUnit4(cbxSourceID3.SelectedIndex - 1)
+                    txtOutputType3.Text = cbxMeasurementType4.Text
             End Select
         End If
     End Sub
