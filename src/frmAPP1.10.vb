@@ -229,7 +229,7 @@ Partial Public Class frmAPP1
                 gM1type1(0) = cbxPrimary.Text
                 gM1Unit1(0) = lblUnit1.Text
             Else
-                lblUnit1.Text = cbxPrimary.Text
+                lblUnit1.Text = gMeasurementUnit1(0)
 
                 gM1type1(0) = cbxPrimary.Text
                 gM1Unit1(0) = lblUnit1.Text
@@ -298,8 +298,12 @@ Partial Public Class frmAPP1
 
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
-        ' Each text box is converted implicitly. If a box is not numeric, the error is skipped and
-        ' that slot keeps its previous buffer value, which is then sent to the device.
+        If Not AllNumeric(txtCALDensityP1, txtCALSTDRatioP1, txtCountP1, txtCALDensityP2, txtCALSTDRatioP2, txtCountP2, txtDensitySlope) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        ' Each text box is converted implicitly, once every box has been checked to be numeric.
         gRealValStruc.RealVal(0) = txtCALDensityP1.Text
         gRealValStruc.RealVal(1) = txtCALSTDRatioP1.Text
         gRealValStruc.RealVal(2) = txtCountP1.Text
@@ -330,6 +334,12 @@ Partial Public Class frmAPP1
 
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        If Not AllNumeric(txtCALB1, txtCALSTDRatioB1, txtCALB2, txtCALSTDRatioB2, txtCALB3, txtCALSTDRatioB3, txtCALB4, txtCALSTDRatioB4, txtCALB5, txtCALSTDRatioB5, _
+                          txtCALB6, txtCALSTDRatioB6, txtCALB7, txtCALSTDRatioB7, txtCALB8, txtCALSTDRatioB8, txtCALB9, txtCALSTDRatioB9, txtCALB10, txtCALSTDRatioB10) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         gRealValStruc.RealVal(0) = txtCALB1.Text
         gRealValStruc.RealVal(1) = txtCALSTDRatioB1.Text
         gRealValStruc.RealVal(2) = txtCALB2.Text
@@ -453,6 +463,11 @@ Partial Public Class frmAPP1
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        If Not AllNumeric(txtBulkDensityValue) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         gIntValStruc.IntVal(0) = cbxDensityInput.SelectedIndex
         gIntValStruc.IntVal(1) = cbxTempInput.SelectedIndex
@@ -497,8 +512,7 @@ Partial Public Class frmAPP1
         End If
 
         System.Threading.Thread.Sleep(10)
-        ' CSng fails on non-numeric text. The error is skipped, so RealVal(0) keeps whatever real
-        ' value it held before.
+        ' The text was checked to be numeric before any write, so CSng converts it here.
         gRealValStruc.RealVal(0) = CSng(txtBulkDensityValue.Text)
         If MDINGN.ModbusWrite(4157, 1, 16, 0, 0) Then
 
@@ -520,6 +534,13 @@ Partial Public Class frmAPP1
     Private Sub btnRefreshDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshDet1.Click
         ReadInputConfig()
     End Sub
+
+    Private Function AllNumeric(ByVal ParamArray boxes() As Control) As Boolean
+        For Each box As Control In boxes
+            If Not IsNumeric(box.Text) Then Return False
+        Next
+        Return True
+    End Function
 
 
 #End Region
