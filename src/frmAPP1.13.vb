@@ -181,12 +181,13 @@ Partial Public Class frmAPP1
 
         System.Threading.Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         ' Four integers go out per alarm in the order source, action delay, action, setup, so
         ' alarm n starts at slot 4*(n-1); alarm 16 fills slots 60 to 63. A combo with nothing
         ' selected sends -1.
         gIntValStruc.IntVal(0) = cbxSourceID1.SelectedIndex
         ' Under On Error Resume Next, delay text that CInt cannot convert skips this assignment,
-        ' and the slot keeps whatever value it held before.
+        ' and the submit then stops before anything is sent.
         gIntValStruc.IntVal(1) = CInt(txtActionDelay1.Text)
         gIntValStruc.IntVal(2) = cbxAction1.SelectedIndex
         gIntValStruc.IntVal(3) = cbxSetup1.SelectedIndex
@@ -263,7 +264,7 @@ Partial Public Class frmAPP1
 
         ' All 64 integer slots are written in one call starting at 2241. A zero result beeps and
         ' stops, so the real values and the flash save are not done.
-        If (MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = 0) Then
+        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -271,7 +272,8 @@ Partial Public Class frmAPP1
 
         ' Three reals go out per alarm in the order set point, clear point, hold value, so alarm n
         ' starts at slot 3*(n-1); alarm 16 fills slots 45 to 47. Text that cannot be converted
-        ' leaves the earlier slot value in place.
+        ' stops the submit before the reals are sent.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtSetPoint1.Text
         gRealValStruc.RealVal(1) = txtClearPoint1.Text
         gRealValStruc.RealVal(2) = txtHoldValue1.Text
@@ -326,7 +328,7 @@ Partial Public Class frmAPP1
 
         ' The 48 reals are written only after the integer block succeeded, so a failure here
         ' leaves the integers already sent but not saved to flash.
-        If (MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = 0) Then
+        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
