@@ -185,6 +185,11 @@ Partial Public Class frmAPP1
             Exit Sub
         End If
 
+        If Not IsNumeric(txtLastSTDCountCAL.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
+
         System.Threading.Thread.Sleep(100)
 
         Me.Cursor = Cursors.WaitCursor
@@ -294,6 +299,15 @@ Partial Public Class frmAPP1
             Exit Sub
         End If
 
+        If Not IsNumeric(txtSourceSerial.Text) OrElse Not IsNumeric(txtSourceTag.Text) _
+            OrElse Not IsNumeric(txtSourceAssay.Text.Replace("/", "")) OrElse Not IsNumeric(txtHalfLife.Text) _
+            OrElse Not IsNumeric(txtDetectorLength1.Text) OrElse Not IsNumeric(txtSourceActivity.Text) _
+            OrElse Not IsNumeric(txtBKGCounts.Text) OrElse Not IsNumeric(txtDetHoldValue.Text) _
+            OrElse Not IsNumeric(txtDetUnderRangeLimit.Text) OrElse Not IsNumeric(txtDetOverRangeLimit.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
+
         System.Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = cbxSourceType.SelectedIndex
@@ -335,8 +349,8 @@ Partial Public Class frmAPP1
         System.Threading.Thread.Sleep(10)
 
 
-        ' Under Resume Next, a CSng or CULng that fails on non-numeric text is skipped. The buffer
-        ' slot then keeps its previous value, and that value is sent.
+        ' Every numeric field is checked before the first write, so a CSng or CULng here does not
+        ' meet non-numeric text.
         gRealValStruc.RealVal(0) = CSng(txtHalfLife.Text)
 
         Me.Cursor = Cursors.WaitCursor
