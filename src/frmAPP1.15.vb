@@ -42,16 +42,23 @@ Partial Public Class frmAPP1
 
     Private Sub btnSubmitLevel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitLevel.Click
 
-        ' On Error Resume Next means a failing statement is skipped and the next one runs. A text
-        ' box that CSng cannot convert leaves RealVal(0) at its previous value, and that value is
-        ' still sent. A ModbusWrite that throws leaves Mres at its last value, so the Mres = 0
-        ' check does not catch it.
+        ' On Error Resume Next means a failing statement is skipped and the next one runs. The
+        ' length and span boxes are checked with IsNumeric before any write, so a box that is not
+        ' numeric stops the submit. A ModbusWrite that throws leaves Mres at its last value, so the
+        ' Mres = 0 check does not catch it.
         On Error Resume Next
         Dim Mres As Integer
 
         ' The password check comes before any write, so a rejected password leaves the device
         ' untouched.
         If Not MDINGN.CheckEngPassword() Then
+            Exit Sub
+        End If
+
+        If Not (IsNumeric(txtDetectorLength1.Text) AndAlso IsNumeric(txtDetectorLength2.Text) AndAlso _
+                IsNumeric(txtDetectorLength3.Text) AndAlso IsNumeric(txtMinSpan.Text) AndAlso _
+                IsNumeric(txtMaxSpan.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
         End If
 
@@ -220,6 +227,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB1.Text) AndAlso IsNumeric(txtCountB1.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         ' For point 1 the point number goes to 2207 before the value pair. Points 2 to 10 send the
         ' value pair first and the point number after.
         gIntValStruc.IntVal(0) = 1
@@ -267,6 +278,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB10.Text) AndAlso IsNumeric(txtCountB10.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         ' The level and count pair is written first, then the point number 10 follows at 2207.
         gRealValStruc.RealVal(0) = CSng(txtCALB10.Text)
@@ -313,6 +328,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB9.Text) AndAlso IsNumeric(txtCountB9.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB9.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB9.Text)
@@ -356,6 +375,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB8.Text) AndAlso IsNumeric(txtCountB8.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB8.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB8.Text)
@@ -399,6 +422,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB7.Text) AndAlso IsNumeric(txtCountB7.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB7.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB7.Text)
@@ -442,6 +469,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB6.Text) AndAlso IsNumeric(txtCountB6.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB6.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB6.Text)
@@ -485,6 +516,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB5.Text) AndAlso IsNumeric(txtCountB5.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB5.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB5.Text)
@@ -528,6 +563,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB4.Text) AndAlso IsNumeric(txtCountB4.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB4.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB4.Text)
@@ -571,6 +610,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB3.Text) AndAlso IsNumeric(txtCountB3.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB3.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB3.Text)
@@ -614,6 +657,10 @@ Partial Public Class frmAPP1
         Thread.Sleep(100)
 
         Thread.Sleep(10)
+        If Not (IsNumeric(txtCALB2.Text) AndAlso IsNumeric(txtCountB2.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB2.Text)
