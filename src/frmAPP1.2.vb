@@ -35,15 +35,20 @@ Partial Public Class frmAPP1
             ' The selected tab is filled with its own page's back colour, so the header blends
             ' into the page below it.
             tabBrush = New SolidBrush(tab.BackColor) 'if the selected tabs backcolor...
+            Dim fillBrush As Brush = tabBrush
             g.FillRectangle(tabBrush, e.Bounds) 'fill RECT w/ brush               
             tabBrush = New SolidBrush(Color.DarkBlue) 'set brush to forecolor  
             g.DrawString(strTitle, TabControl2.Font, tabBrush, paddedBounds, sf)  'draw string
+            fillBrush.Dispose()
         Else
             tabBrush = New SolidBrush(Color.WhiteSmoke) 'if not selected set color to whitesmoke
             g.FillRectangle(tabBrush, e.Bounds)  'fill RECT w/ brush
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black) 'set brush to forecolor
             g.DrawString(strTitle, TabControl2.Font, tabBrush, paddedBounds, sf) 'draw string
         End If
+        tabBrush.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl3_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl3.DrawItem
@@ -63,15 +68,20 @@ Partial Public Class frmAPP1
             ' An alpha-0 colour leaves the pixels under the selected tab as they were. Unlike
             ' TabControl2 and TabControl4, this does not paint the page colour.
             tabBrush = New SolidBrush(Color.Transparent) 'if selected fill transparent
+            Dim fillBrush As Brush = tabBrush
             g.FillRectangle(tabBrush, e.Bounds) 'fill RECT w/ brush               
             tabBrush = New SolidBrush(Color.DarkBlue) 'set brush to forecolor  
             g.DrawString(strTitle, TabControl3.Font, tabBrush, paddedBounds, sf)  'draw string
+            fillBrush.Dispose()
         Else
             tabBrush = New SolidBrush(Color.WhiteSmoke) 'if not selected set color to whitesmoke
             g.FillRectangle(tabBrush, e.Bounds)  'fill RECT w/ brush
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black) 'set brush to forecolor
             g.DrawString(strTitle, TabControl3.Font, tabBrush, paddedBounds, sf) 'draw string
         End If
+        tabBrush.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -91,15 +101,20 @@ Partial Public Class frmAPP1
         If TabControl1.SelectedIndex = e.Index Then
             ' Same transparent fill for the selected tab as TabControl3.
             tabBrush = New SolidBrush(Color.Transparent) 'if selected fill transparent
+            Dim fillBrush As Brush = tabBrush
             g.FillRectangle(tabBrush, e.Bounds) 'fill RECT w/ brush               
             tabBrush = New SolidBrush(Color.DarkBlue) 'set brush to forecolor  
             g.DrawString(strTitle, TabControl1.Font, tabBrush, paddedBounds, sf)  'draw string
+            fillBrush.Dispose()
         Else
             tabBrush = New SolidBrush(Color.WhiteSmoke) 'if not selected set color to whitesmoke
             g.FillRectangle(tabBrush, e.Bounds)  'fill RECT w/ brush
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black) 'set brush to forecolor
             g.DrawString(strTitle, TabControl1.Font, tabBrush, paddedBounds, sf) 'draw string
         End If
+        tabBrush.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl4_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl4.DrawItem
@@ -118,15 +133,20 @@ Partial Public Class frmAPP1
         If TabControl4.SelectedIndex = e.Index Then
             ' Same page-coloured fill for the selected tab as TabControl2.
             tabBrush = New SolidBrush(tab.BackColor) 'if the selected tabs backcolor...
+            Dim fillBrush As Brush = tabBrush
             g.FillRectangle(tabBrush, e.Bounds) 'fill RECT w/ brush               
             tabBrush = New SolidBrush(Color.DarkBlue) 'set brush to forecolor  
             g.DrawString(strTitle, TabControl4.Font, tabBrush, paddedBounds, sf)  'draw string
+            fillBrush.Dispose()
         Else
             tabBrush = New SolidBrush(Color.WhiteSmoke) 'if not selected set color to whitesmoke
             g.FillRectangle(tabBrush, e.Bounds)  'fill RECT w/ brush
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black) 'set brush to forecolor
             g.DrawString(strTitle, TabControl4.Font, tabBrush, paddedBounds, sf) 'draw string
         End If
+        tabBrush.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
