@@ -34,7 +34,13 @@ Partial Public Class frmAPP1
         gIntValStruc.IntVal(0) = Me.cboSTDType.SelectedIndex
         ' gIntValStruc is one shared buffer for reads and writes, so each value must be loaded
         ' right before the write that sends it. Any read in between overwrites it.
+        Err.Clear()
         gIntValStruc.IntVal(1) = CInt(Me.txtCycleTimeSTD.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         ' Sends the type index and cycle time as two registers starting at 2171.
         If MDINGN.ModbusWrite(2171, 2, 16, 2, eAppNO.con_Noapp) = False Then
@@ -99,6 +105,7 @@ Partial Public Class frmAPP1
         gApp = gtempApp  'restore application
         Application.DoEvents()
         gTryOut = 0
+        Dim mStartTry As Integer = 0
         ' Reading the timestamp and starting the run share one loop. Continue Do repeats the read,
         ' and a failed start write loops back through the read before it tries again.
         Do
@@ -147,8 +154,8 @@ Partial Public Class frmAPP1
                 Exit Do
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
-                gTryOut += 1
-                If gTryOut >= 4 Then
+                mStartTry += 1
+                If mStartTry >= 4 Then
                     gRefresh = False
                     gTryOut = 0
                     Me.Cursor = Cursors.Default
@@ -312,6 +319,7 @@ Partial Public Class frmAPP1
             Me.Timer1.Enabled = True
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
+                Me.Timer1.Enabled = False
                 gRefresh = False
                 Me.chkAutoCAL.Checked = False
             End If
@@ -346,7 +354,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.Default
         Dim blnResult As Boolean
 
-        blnResult = MDINGN.ModbusRead(1, 1, 3, 2, 0)
+        blnResult = MDINGN.ModbusRead(2032, 1, 4, 2, 0)
         If blnResult = True Then
             Me.txtTimeLeftSTD.Text = CStr(gIntValStruc.IntVal(0))
         Else
@@ -397,6 +405,17 @@ Partial Public Class frmAPP1
         On Error Resume Next
         If MDINGN.CheckEngPassword = False Then Exit Sub
         Threading.Thread.Sleep(100)
+
+        Err.Clear()
+        Dim mCheck As Single = CSng(Me.txtTempHoldTC.Text) + CSng(Me.txtTemp4mA.Text) + CSng(Me.txtTemp20mA.Text) + _
+            CSng(Me.txtReferenceTemp.Text) + CSng(Me.txtTempCoFactor.Text) + _
+            CSng(Me.txtCoefAeq1.Text) + CSng(Me.txtCoefBeq1.Text) + CSng(Me.txtCoefCeq1.Text) + CSng(Me.txtCoefDeq1.Text) + _
+            CSng(Me.txtCoefAeq2.Text) + CSng(Me.txtCoefBeq2.Text) + CSng(Me.txtCoefCeq2.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         Me.Cursor = Cursors.WaitCursor
         'Temperature sources, unit and polynomial eq
