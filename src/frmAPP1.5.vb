@@ -245,9 +245,10 @@ TRYSTARTCAL:
     Private Sub btnAbortCAL_Click_1(sender As System.Object, e As System.EventArgs) Handles btnAbortCAL.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         ' Flash is written below even when this abort write fails; the buttons change only on
@@ -373,9 +374,10 @@ TRYSTARTCAL:
 
     Private Sub btnAcceptCAL_Click(sender As System.Object, e As System.EventArgs) Handles btnAcceptCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
         ' gCALPoint rises on every accept. In polynomial mode it is clamped back to 2, so the list
         ' holds at most the items 1 and 2.
@@ -483,9 +485,10 @@ TRYSTARTCAL:
     Private Sub btnRejectCAL_Click(sender As System.Object, e As System.EventArgs) Handles btnRejectCAL.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = 2   'REJECT CAL then set to 2 
