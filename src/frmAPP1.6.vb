@@ -450,8 +450,9 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        ' If CSng cannot convert a text, the error is skipped and that RealVal slot keeps whatever
-        ' the shared buffer last held. That value is then written.
+        ' If CSng cannot convert a text, this batch is not written and the submit stops before
+        ' WriteFlash.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtThresholdLimit1.Text)
         gRealValStruc.RealVal(1) = CSng(txtThresholdLimit2.Text)
         gRealValStruc.RealVal(2) = CSng(txtThresholdLimit3.Text)
@@ -460,6 +461,12 @@ Partial Public Class frmAPP1
         gRealValStruc.RealVal(5) = CSng(txtUnitPPulse2.Text)
         gRealValStruc.RealVal(6) = CSng(txtUnitPPulse3.Text)
         gRealValStruc.RealVal(7) = CSng(txtUnitPPulse4.Text)
+        If Err.Number <> 0 Then
+            Err.Clear()
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Return
+        End If
         If Not MDINGN.ModbusWrite(4341, 8, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
