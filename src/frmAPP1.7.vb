@@ -417,12 +417,18 @@ Partial Public Class frmAPP1
 
 
 
-        ' The text is converted to an integer on assignment. If the text does not convert, the
-        ' error is skipped and the slot keeps whatever gIntValStruc already held.
+        ' The text is converted to an integer on assignment. If any text does not convert, the
+        ' routine beeps and exits before the decimal places are written.
+        Err.Clear()
         gIntValStruc.IntVal(0) = txtDecimalPlace1.Text
         gIntValStruc.IntVal(1) = txtDecimalPlace2.Text
         gIntValStruc.IntVal(2) = txtDecimalPlace3.Text
         gIntValStruc.IntVal(3) = txtDecimalPlace4.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         If Not MDINGN.ModbusWrite(2051, 4, 16, 2, 0) Then
@@ -435,13 +441,19 @@ Partial Public Class frmAPP1
         Threading.Thread.Sleep(10)
 
         ' Same slot order as the 4181 read: min then max for channels 2, 3 and 4. If a text does
-        ' not convert to a number, the error is skipped and that slot keeps its earlier content.
+        ' not convert to a number, the routine beeps and exits before the spans are written.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtMinSpan2.Text
         gRealValStruc.RealVal(1) = txtMaxSpan2.Text
         gRealValStruc.RealVal(2) = txtMinSpan3.Text
         gRealValStruc.RealVal(3) = txtMaxSpan3.Text
         gRealValStruc.RealVal(4) = txtMinSpan4.Text
         gRealValStruc.RealVal(5) = txtMaxSpan4.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4181, 6, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
