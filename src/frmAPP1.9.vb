@@ -265,14 +265,14 @@ Partial Public Class frmAPP1
         End If
 
         gMeasurementUnit4(0) = lblUnit4A.Text
-        ' This resets label 1 after the other three are done. In the Else branch it shows the
-        ' measurement name, while gMeasurementUnit1(0) keeps the unit derived above.
+        ' This resets label 1 after the other three are done. In the Else branch it restores the
+        ' unit derived above and kept in gMeasurementUnit1(0).
         If cbxDensityUnit.Enabled = True Then
             lblUnit1A.Text = cbxDensityUnit.Text
             gM1type1(0) = cbxPrimary.Text
             gM1Unit1(0) = lblUnit1A.Text
         Else
-            lblUnit1A.Text = cbxPrimary.Text
+            lblUnit1A.Text = gMeasurementUnit1(0)
             gM1type1(0) = cbxPrimary.Text
             gM1Unit1(0) = lblUnit1A.Text
         End If
@@ -355,6 +355,12 @@ Partial Public Class frmAPP1
 
         Me.Cursor = Cursors.WaitCursor
 
+        If Not (IsNumeric(txtHoldDensity.Text) And IsNumeric(txtHoldFlow.Text) And IsNumeric(txtHoldMass.Text) And IsNumeric(txtHoldTemp.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
         ' The hold indices are placed in the shared integer buffer just before ModbusWrite sends
         ' it. Nothing may overwrite the buffer in between.
         gIntValStruc.IntVal(0) = cbxHoldDensity.SelectedIndex
@@ -372,8 +378,8 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
 
-        ' Text is converted to Single implicitly. If a box cannot be parsed, the assignment is
-        ' skipped under Resume Next and that element keeps whatever it last held.
+        ' Text is converted to Single implicitly. Each box was checked as numeric before any
+        ' write was sent.
         gRealValStruc.RealVal(0) = txtHoldDensity.Text
         gRealValStruc.RealVal(1) = txtHoldFlow.Text
         gRealValStruc.RealVal(2) = txtHoldMass.Text
