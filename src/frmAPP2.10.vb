@@ -218,7 +218,7 @@ Partial Public Class frmAPP2
                 gM1type1(1) = cbxPrimary.Text
                 gM1Unit1(1) = lblUnit1A.Text
             Else
-                lblUnit1A.Text = cbxPrimary.Text
+                lblUnit1A.Text = gMeasurementUnit1(1)
                 gM1type1(1) = cbxPrimary.Text
                 gM1Unit1(1) = lblUnit1A.Text
             End If
@@ -304,6 +304,12 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
 
 
+        If Not (IsNumeric(txtHoldDensity.Text) And IsNumeric(txtHoldFlow.Text) And IsNumeric(txtHoldMass.Text) And IsNumeric(txtHoldTemp.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
         ' A combo with nothing selected gives -1, and -1 is what gets written.
         gIntValStruc.IntVal(0) = cbxHoldDensity.SelectedIndex
         gIntValStruc.IntVal(1) = cbxHoldFlow.SelectedIndex
@@ -320,9 +326,8 @@ Partial Public Class frmAPP2
         End If
         Threading.Thread.Sleep(10)
 
-        ' Text is converted to Single with the current culture. Under On Error Resume Next, text
-        ' that does not convert leaves that slot holding whatever gRealValStruc held before, and
-        ' that value is what gets written.
+        ' Text is converted to Single with the current culture. Text that is not numeric has
+        ' already stopped the submit before anything was written.
         gRealValStruc.RealVal(0) = txtHoldDensity.Text
         gRealValStruc.RealVal(1) = txtHoldFlow.Text
         gRealValStruc.RealVal(2) = txtHoldMass.Text
