@@ -227,13 +227,13 @@ Partial Public Class frmAPP2
             End If
             gMeasurementUnit4(1) = lblUnit4.Text
             ' gMeasurementUnit1 was stored before this block runs. It keeps the unit built above,
-            ' even where this block sets lblUnit1 to the measurement name.
+            ' and this block shows that unit again in lblUnit1.
             If (cbxDensityUnit.Enabled) Then
                 lblUnit1.Text = cbxDensityUnit.Text
                 gM1type1(1) = cbxPrimary.Text
                 gM1Unit1(1) = lblUnit1.Text
             Else
-                lblUnit1.Text = cbxPrimary.Text
+                lblUnit1.Text = gMeasurementUnit1(1)
                 gM1type1(1) = cbxPrimary.Text
                 gM1Unit1(1) = lblUnit1.Text
             End If
@@ -245,7 +245,6 @@ Partial Public Class frmAPP2
     ''' and the main window's RunTopTimer runs only while it is off.
     ''' </summary>
     Private Sub chkAutot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoT.Click
-        ' Timer3.Interval = 0 below raises an error that the other application views skip.
         On Error Resume Next
         If chkAutoT.Checked Then
             MDINGN.RunTopTimer.Enabled = False
@@ -258,7 +257,7 @@ Partial Public Class frmAPP2
             Timer3.Enabled = False
             gRefresh = False
             MDINGN.RunTopTimer.Enabled = True
-            Timer3.Interval = 0
+            Timer3.Interval = 2000
         End If
     End Sub
 
@@ -443,6 +442,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(100)
+        Dim BulkDensity As Single = CType(txtBulkDensityValue.Text, Single)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxDensityInput.SelectedIndex
         gIntValStruc.IntVal(1) = cbxTempInput.SelectedIndex
@@ -482,9 +482,9 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        ' If this text is not a number, CType throws after the earlier registers have already been
-        ' written.
-        gRealValStruc.RealVal(0) = CType(txtBulkDensityValue.Text, Single)
+        ' The bulk density text was converted before the first write, so a non-number stops the
+        ' submit before any register is written.
+        gRealValStruc.RealVal(0) = BulkDensity
         If (MDINGN.ModbusWrite(4157, 1, 16, 0, 0)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
