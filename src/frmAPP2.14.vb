@@ -156,8 +156,8 @@ Partial Public Class frmAPP2
 ''' block is already on the device but is not saved to flash.
 ''' </summary>
 Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-    ' With errors ignored, a text box that does not convert to a number skips its assignment. That
-    ' slot then keeps whatever value the shared buffer held before.
+    ' With errors ignored, a text box that does not convert to a number skips its assignment. Each
+    ' block is checked for that before it is sent, and the submit stops with a beep.
     On Error Resume Next                            ' Turn error checking off.
 
     ' Checked before anything goes into the shared buffers or is sent, so a refused password
@@ -169,6 +169,7 @@ Me.Cursor = Cursors.WaitCursor
     ' Four integers per alarm, in the order source, delay, action, setup. Alarm n starts at slot
     ' 4*(n-1), so alarm 3 fills slots 8 to 11. SelectedIndex is -1 when nothing is chosen, and
     ' that is stored as it is.
+    Err.Clear()
     gIntValStruc.IntVal(0) = cbxSourceID1.SelectedIndex
     gIntValStruc.IntVal(1) = txtActionDelay1.Text
     gIntValStruc.IntVal(2) = cbxAction1.SelectedIndex
@@ -233,6 +234,11 @@ Me.Cursor = Cursors.WaitCursor
     gIntValStruc.IntVal(61) = txtActionDelay16.Text
     gIntValStruc.IntVal(62) = cbxAction16.SelectedIndex
     gIntValStruc.IntVal(63) = cbxSetup16.SelectedIndex
+    If Err.Number <> 0 Then
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        Exit Sub
+    End If
 
     ' The 64 here equals the slots filled above (16 alarms times 4). Changing the fields per alarm
     ' means changing both.
@@ -244,6 +250,7 @@ Me.Cursor = Cursors.WaitCursor
 
     ' Three reals per alarm, in the order set point, clear point, hold value. Alarm n starts at
     ' slot 3*(n-1), so alarm 16 fills slots 45 to 47.
+    Err.Clear()
     gRealValStruc.RealVal(0) = txtSetPoint1.Text
     gRealValStruc.RealVal(1) = txtClearPoint1.Text
     gRealValStruc.RealVal(2) = txtHoldValue1.Text
@@ -292,6 +299,11 @@ Me.Cursor = Cursors.WaitCursor
     gRealValStruc.RealVal(45) = txtSetPoint16.Text
     gRealValStruc.RealVal(46) = txtClearPoint16.Text
     gRealValStruc.RealVal(47) = txtHoldValue16.Text
+    If Err.Number <> 0 Then
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        Exit Sub
+    End If
     System.Threading.Thread.Sleep(10)
 
     ' The 48 here equals 16 alarms times the 3 reals filled above.
