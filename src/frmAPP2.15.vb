@@ -197,7 +197,13 @@ Partial Public Class frmAPP2
 
         System.Threading.Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtLastSTDCountCAL.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
 
@@ -319,6 +325,7 @@ Partial Public Class frmAPP2
 
         ' The masked text is split on "/" and the first two parts are joined, so "03/12" becomes
         ' "0312" and is sent as the integer 312. Anything after a second "/" is dropped.
+        Err.Clear()
         txtAssayT.Text = strArray1(0) & strArray1(1)
 
 
@@ -329,6 +336,11 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(2) = CInt(txtSourceTag.Text)
         gIntValStruc.IntVal(3) = CInt(txtAssayT.Text)
         gIntValStruc.IntVal(4) = cbxDetHoldMode.SelectedIndex
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
 
@@ -340,7 +352,13 @@ Partial Public Class frmAPP2
 
         ' Half life is written alone so the submit skips register 4093, which this form neither
         ' shows nor edits. The next write starts at 4095.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtHalfLife.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         If MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
 
@@ -350,10 +368,16 @@ Partial Public Class frmAPP2
         End If
         System.Threading.Thread.Sleep(10)
 
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
         gRealValStruc.RealVal(1) = CSng(txtSourceActivity.Text)
         gRealValStruc.RealVal(2) = CSng(txtBKGCounts.Text)
         gRealValStruc.RealVal(3) = CSng(txtDetHoldValue.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
 
@@ -366,8 +390,14 @@ Partial Public Class frmAPP2
 
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gUnsignLongValStruc.LongVal(0) = CULng(txtDetUnderRangeLimit.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtDetOverRangeLimit.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
 
 
