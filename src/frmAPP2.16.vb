@@ -56,9 +56,14 @@ Partial Public Class frmAPP2
 
         'detector length
         Thread.Sleep(10)
-        ' If CSng fails here, RealVal(0) keeps whatever the previous real write left in it, and
-        ' that value is sent to 4095.
+        ' If CSng fails here, the handler beeps and returns before anything is sent to 4095.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength2.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         If Not MDINGN.ModbusWrite(4095, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -97,7 +102,13 @@ Partial Public Class frmAPP2
         '=========================================================================================
         Thread.Sleep(10)
         'minSpan
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtMinSpan.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         Cursor = Cursors.WaitCursor
         If Not MDINGN.ModbusWrite(4281, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -108,7 +119,13 @@ Partial Public Class frmAPP2
         'maxSpan
         Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtMaxSpan.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4287, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -166,8 +183,14 @@ Partial Public Class frmAPP2
         ' The reference level and the count go out together as two consecutive reals from 4277,
         ' RealVal(0) first and RealVal(1) second. Every point B1 to B10 uses the same address
         ' pair, so only the number sent to 2207 tells the points apart.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB1.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB1.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -208,8 +231,14 @@ Partial Public Class frmAPP2
 
         'reference B10 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB10.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB10.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -250,8 +279,14 @@ Partial Public Class frmAPP2
 
         'reference B9 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB9.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB9.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -290,8 +325,14 @@ Partial Public Class frmAPP2
 
         'reference B8 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB8.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB8.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -330,8 +371,14 @@ Partial Public Class frmAPP2
 
         'reference B7 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB7.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB7.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -370,8 +417,14 @@ Partial Public Class frmAPP2
 
         'reference B6 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB6.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB6.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -409,8 +462,14 @@ Partial Public Class frmAPP2
 
         'reference B5 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB5.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB5.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -448,8 +507,14 @@ Partial Public Class frmAPP2
 
         'reference B4 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB4.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB4.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -488,8 +553,14 @@ Partial Public Class frmAPP2
 
         'reference B3 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB3.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB3.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -530,8 +601,14 @@ Partial Public Class frmAPP2
 
         'reference B2 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB2.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
