@@ -20,14 +20,18 @@ Partial Public Class frmAPP2
         If TabControl2.SelectedIndex = e.Index Then
             bg = New SolidBrush(Tab.BackColor)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.DarkBlue)
             g.DrawString(s, TabControl2.Font, bg, r, sf)
         Else
             bg = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.Black)
             g.DrawString(s, TabControl2.Font, bg, r, sf)
         End If
+        bg.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl1_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
@@ -46,14 +50,18 @@ Partial Public Class frmAPP2
         If TabControl1.SelectedIndex = e.Index Then
             bg = New SolidBrush(Color.Transparent)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.DarkBlue)
             g.DrawString(s, TabControl1.Font, bg, r, sf)
         Else
             bg = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.Black)
             g.DrawString(s, TabControl1.Font, bg, r, sf)
         End If
+        bg.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl3_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl3.DrawItem
@@ -71,14 +79,18 @@ Partial Public Class frmAPP2
         If TabControl3.SelectedIndex = e.Index Then
             bg = New SolidBrush(Color.Transparent)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.DarkBlue)
             g.DrawString(s, TabControl3.Font, bg, r, sf)
         Else
             bg = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.Black)
             g.DrawString(s, TabControl3.Font, bg, r, sf)
         End If
+        bg.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl4_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl4.DrawItem
@@ -94,14 +106,18 @@ Partial Public Class frmAPP2
         If TabControl4.SelectedIndex = e.Index Then
             bg = New SolidBrush(Tab.BackColor)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.DarkBlue)
             g.DrawString(s, TabControl4.Font, bg, r, sf)
         Else
             bg = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(bg, e.Bounds)
+            bg.Dispose()
             bg = New SolidBrush(Color.Black)
             g.DrawString(s, TabControl4.Font, bg, r, sf)
         End If
+        bg.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub cbxStructureUnit_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbxStructureUnit.SelectedIndexChanged
