@@ -552,6 +552,7 @@ Partial Public Class frmAPP2
             ' A pending error description turns gRefresh off and unchecks the box right after it
             ' was checked.
             If gErrDesc IsNot String.Empty Then
+                Timer2.Enabled = False
                 gRefresh = False
                 chkAutoSTD.Checked = False
             End If
