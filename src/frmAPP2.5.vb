@@ -32,8 +32,13 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
 
         gIntValStruc.IntVal(0) = cboSTDType.SelectedIndex
-        ' The text is converted implicitly. Under On Error Resume Next, a non-numeric value skips
-        ' this assignment and the slot keeps its previous content.
+        If Not IsNumeric(txtCycleTimeSTD.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        ' The text is converted implicitly. A non-numeric value has already ended the start above,
+        ' before anything was written.
         gIntValStruc.IntVal(1) = txtCycleTimeSTD.Text
         If Not MDINGN.ModbusWrite(2171, 2, 16, 2, 0) Then
             Me.Cursor = Cursors.WaitCursor
@@ -91,6 +96,7 @@ Partial Public Class frmAPP2
         gApp = gtempApp
         Application.DoEvents()
         gTryOut = 0
+        Dim iWriteTry As Integer = 0
 
         While 1
             Threading.Thread.Sleep(50)
@@ -142,7 +148,8 @@ Partial Public Class frmAPP2
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 gTryOut += 1
-                If gTryOut >= 4 Then
+                iWriteTry += 1
+                If gTryOut >= 4 Or iWriteTry >= 4 Then
                     gRefresh = False
                     gTryOut = 0
                     Me.Cursor = Cursors.Default
@@ -385,6 +392,12 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
 
+        If Not AllNumeric(txtTempHoldTC, txtTemp4mA, txtTemp20mA, txtReferenceTemp, txtTempCoFactor, _
+                          txtCoefAeq1, txtCoefBeq1, txtCoefCeq1, txtCoefDeq1, txtCoefAeq2, txtCoefBeq2, txtCoefCeq2) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
+
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         ' Four consecutive registers from 2191 are written in this order: source, polynomial 1,
@@ -437,8 +450,8 @@ Partial Public Class frmAPP2
 
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
-        ' Under On Error Resume Next, a CSng that fails on non-numeric text skips its assignment,
-        ' so that slot keeps the value from the previous write and is sent as it is.
+        ' Non-numeric text in any of these fields is refused before anything is written, so each
+        ' CSng below converts a checked value.
         gRealValStruc.RealVal(0) = CSng(txtTempHoldTC.Text)
         If Not MDINGN.ModbusWrite(4231, 1, 16, 0, 0) Then 'write4231
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -535,5 +548,14 @@ Partial Public Class frmAPP2
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
     End Sub
+
+    Private Function AllNumeric(ByVal ParamArray boxes() As TextBox) As Boolean
+        For Each box As TextBox In boxes
+            If Not IsNumeric(box.Text) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Function
 
 End Class
