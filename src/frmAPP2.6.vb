@@ -29,6 +29,11 @@ Partial Public Class frmAPP2
             gRealValStruc.RealVal(0) = 1
             txtLastSTDCount.Text = 1
         Else
+            If Not IsNumeric(txtDetAVGCount.Text) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
@@ -46,8 +51,13 @@ Partial Public Class frmAPP2
 
             Sleep(10)
 
-            ' Under On Error Resume Next, a failed conversion skips only this assignment, and the
-            ' write below still runs.
+            ' Under On Error Resume Next, a failed conversion would skip only this assignment, so
+            ' text that is not a number ends the accept before the write below.
+            If Not IsNumeric(txtDensitySTD.Text) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = CType(txtDensitySTD.Text, Single)
 
             If (MDINGN.ModbusWrite(4281, 1, 16, 0, 0)) = False Then
@@ -62,6 +72,11 @@ Partial Public Class frmAPP2
 
             Sleep(10)
 
+            If Not IsNumeric(txtDensitySTD.Text) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = CType(txtDensitySTD.Text, Single)
 
             If (MDINGN.ModbusWrite(4295, 1, 16, 0, 0)) = False Then
@@ -509,6 +524,13 @@ Start_Calibration:
 
             ' All six values go out on each accept, P1 then P2, each as density, ratio and count.
             ' A point that did not change is rewritten with whatever its boxes show.
+            If Not (IsNumeric(txtCALDensityP1.Text) And IsNumeric(txtCALSTDRatioP1.Text) And _
+                    IsNumeric(txtCountP1.Text) And IsNumeric(txtCALDensityP2.Text) And _
+                    IsNumeric(txtCALSTDRatioP2.Text) And IsNumeric(txtCountP2.Text)) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = CType(txtCALDensityP1.Text, Single)
             gRealValStruc.RealVal(1) = CType(txtCALSTDRatioP1.Text, Single)
             gRealValStruc.RealVal(2) = CType(txtCountP1.Text, Single)
@@ -529,6 +551,7 @@ Start_Calibration:
         Else
             panPoly.Visible = False
             PanBreakTable1.Visible = True
+            Dim CALPointText As String = cbxCALPoint.Text
             cbxCALPoint.Items.Clear()
             ' The list is rebuilt with gCALPoint + 1 entries; for gCALPoint = 3 it holds 1 to 4.
             For i = 0 To gCALPoint
@@ -537,9 +560,15 @@ Start_Calibration:
 
             Sleep(10)
 
-            ' CInt fails on empty or non-numeric text. The error is skipped, IntVal(0) keeps its
-            ' previous value, and the write below still runs.
-            gIntValStruc.IntVal(0) = CInt(cbxCALPoint.Text)
+            ' The point number is the combo text saved before the list was rebuilt. CInt and CType
+            ' fail on empty or non-numeric text, so such a point, density or count ends the accept
+            ' before the writes below.
+            If Not (IsNumeric(CALPointText) And IsNumeric(txtCALDensity.Text) And IsNumeric(txtDetAVGCountCAL.Text)) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
+            gIntValStruc.IntVal(0) = CInt(CALPointText)
 
             ' The point number goes to 2207 before its density and count are written to 4277.
             If (MDINGN.ModbusWrite(2207, 1, 16, 2, 0)) = False Then
