@@ -441,6 +441,7 @@ Partial Public Class frmAPP2
         End If
 
         Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtThresholdLimit1.Text)
         gRealValStruc.RealVal(1) = CSng(txtThresholdLimit2.Text)
         gRealValStruc.RealVal(2) = CSng(txtThresholdLimit3.Text)
@@ -449,6 +450,11 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(5) = CSng(txtUnitPPulse2.Text)
         gRealValStruc.RealVal(6) = CSng(txtUnitPPulse3.Text)
         gRealValStruc.RealVal(7) = CSng(txtUnitPPulse4.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         ' Writes back the block read from &H10F5 in RefreshTotal, in the same order.
         If Not MDINGN.ModbusWrite(&H10F5, &H8, &H10, 0, 0) Then
