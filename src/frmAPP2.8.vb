@@ -364,10 +364,16 @@ Partial Public Class frmAPP2
 
         ' The decimal places reuse the integer buffer after the first write has finished,
         ' replacing the values it held.
+        Err.Clear()
         gIntValStruc.IntVal(0) = txtDecimalPlace1.Text
         gIntValStruc.IntVal(1) = txtDecimalPlace2.Text
         gIntValStruc.IntVal(2) = txtDecimalPlace3.Text
         gIntValStruc.IntVal(3) = txtDecimalPlace4.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         If MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
@@ -378,12 +384,18 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
 
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtMinSpan2.Text
         gRealValStruc.RealVal(1) = txtMaxSpan2.Text
         gRealValStruc.RealVal(2) = txtMinSpan3.Text
         gRealValStruc.RealVal(3) = txtMaxSpan3.Text
         gRealValStruc.RealVal(4) = txtMinSpan4.Text
         gRealValStruc.RealVal(5) = txtMaxSpan4.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' The spans are written as six reals, min then max for channels 2, 3 and 4, in the same
         ' layout as the read.
         If MDINGN.ModbusWrite(4181, 6, 16, 0, 0) = False Then
