@@ -235,13 +235,13 @@ Partial Public Class frmAPP3
         gMeasurementUnit4(2) = lblUnit4A.Text
 
         ' gMeasurementUnit1(2) was already stored above, so it keeps the derived unit. This block
-        ' resets only the label, gM1type1(2) and gM1Unit1(2).
+        ' sets the label back to that unit and resets gM1type1(2) and gM1Unit1(2).
         If cbxDensityUnit.Enabled = True Then
             lblUnit1A.Text = cbxDensityUnit.Text
             gM1type1(2) = cbxPrimary.Text
             gM1Unit1(2) = lblUnit1A.Text
         Else
-            lblUnit1A.Text = cbxPrimary.Text
+            lblUnit1A.Text = gMeasurementUnit1(2)
             gM1type1(2) = cbxPrimary.Text
             gM1Unit1(2) = lblUnit1A.Text
         End If
@@ -336,10 +336,16 @@ Partial Public Class frmAPP3
         End If
         Threading.Thread.Sleep(10)
 
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtHoldDensity.Text)
         gRealValStruc.RealVal(1) = CSng(txtHoldFlow.Text)
         gRealValStruc.RealVal(2) = CSng(txtHoldMass.Text)
         gRealValStruc.RealVal(3) = CSng(txtHoldTemp.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4501, 4, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
