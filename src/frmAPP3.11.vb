@@ -273,7 +273,7 @@ Partial Public Class frmAPP3
             gM1type1(2) = cbxPrimary.Text
             gM1Unit1(2) = lblUnit1.Text
         Else
-            lblUnit1.Text = cbxPrimary.Text
+            lblUnit1.Text = gMeasurementUnit1(2)
             gM1type1(2) = cbxPrimary.Text
             gM1Unit1(2) = lblUnit1.Text
 
@@ -339,6 +339,7 @@ Partial Public Class frmAPP3
 
         ' The order must match the device registers. The 7 registers from 4281 hold point 1
         ' density, STD ratio and count, then the same three for point 2, then the slope.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtCALDensityP1.Text
         gRealValStruc.RealVal(1) = txtCALSTDRatioP1.Text
         gRealValStruc.RealVal(2) = txtCountP1.Text
@@ -348,6 +349,11 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(5) = txtCountP2.Text
 
         gRealValStruc.RealVal(6) = txtDensitySlope.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         ' A failed write returns before WriteFlash, so the calibration stored in flash is left as
         ' it was.
@@ -379,6 +385,7 @@ Partial Public Class frmAPP3
 
         ' The ten points are interleaved: the value at index 2k and its STD ratio at 2k+1. That
         ' makes 20 registers from 4295.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtCALB1.Text
         gRealValStruc.RealVal(1) = txtCALSTDRatioB1.Text
         gRealValStruc.RealVal(2) = txtCALB2.Text
@@ -399,6 +406,11 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(17) = txtCALSTDRatioB9.Text
         gRealValStruc.RealVal(18) = txtCALB10.Text
         gRealValStruc.RealVal(19) = txtCALSTDRatioB10.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If Not MDINGN.ModbusWrite(4295, 20, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -554,7 +566,13 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
 
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtBulkDensityValue.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4157, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
