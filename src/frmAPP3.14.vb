@@ -181,8 +181,8 @@ Partial Public Class frmAPP3
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
 
         ' With Resume Next, a CInt or CSng that fails on blank or non-numeric text skips only that
-        ' assignment. The slot keeps whatever the shared buffer held before, and the write still
-        ' goes ahead with that value.
+        ' assignment. Err is checked before each write, so a failed conversion beeps and leaves
+        ' without sending that block.
         On Error Resume Next
 
         'Check password - added 12/18/2009
@@ -197,6 +197,7 @@ Partial Public Class frmAPP3
 
         Me.Cursor = Cursors.WaitCursor
 
+        Err.Clear()
         'Set the setup integer array to the values of the combobox
         gIntValStruc.IntVal(0) = cbxSourceID1.SelectedIndex
         ' Each alarm n takes four integer slots starting at 4*(n-1): source, action delay, action,
@@ -266,6 +267,12 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(62) = cbxAction16.SelectedIndex
         gIntValStruc.IntVal(63) = cbxSetup16.SelectedIndex
 
+        If Err.Number <> 0 Then
+            Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+
         ' All 64 slots, 0 to 63, go out in one block starting at 2241, so the count must stay
         ' equal to the number of slots filled above. A False return beeps and leaves before the
         ' real values are built or flash is written.
@@ -278,6 +285,7 @@ Partial Public Class frmAPP3
         ' Each alarm n takes three real slots starting at 3*(n-1): set point, clear point, hold
         ' value. For example, alarm 9 fills 24 to 26 and alarm 16 fills 45 to 47. CSng parses with
         ' the current culture's decimal separator.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtSetPoint1.Text)
         gRealValStruc.RealVal(1) = CSng(txtClearPoint1.Text)
         gRealValStruc.RealVal(2) = CSng(txtHoldValue1.Text)
@@ -326,6 +334,12 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(45) = CSng(txtSetPoint16.Text)
         gRealValStruc.RealVal(46) = CSng(txtClearPoint16.Text)
         gRealValStruc.RealVal(47) = CSng(txtHoldValue16.Text)
+
+        If Err.Number <> 0 Then
+            Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         Thread.Sleep(10)
 
