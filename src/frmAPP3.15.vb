@@ -177,7 +177,14 @@ Partial Public Class frmAPP3
         Thread.Sleep(100)
 
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtLastSTDCountCAL.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
