@@ -10,8 +10,7 @@ Partial Public Class frmAPP3
     ''' </summary>
     Private Sub btnSubmitB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB1.Click
         ' A blank or non-numeric text box makes CSng raise an error. Execution resumes at the next
-        ' line, so that RealVal slot keeps whatever it held from the previous write, and that
-        ' value is sent.
+        ' line, and the Err check after the conversions stops the handler before any write.
         On Error Resume Next
         ' This is cleared before the password prompt and is never set back in this handler. It
         ' stays False after a rejected password or a failed write as well.
@@ -26,6 +25,15 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
 
+        Cursor = Cursors.WaitCursor
+        Err.Clear()
+        gRealValStruc.RealVal(0) = CSng(txtCALB1.Text)
+        gRealValStruc.RealVal(1) = CSng(txtCountB1.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' ModbusWrite takes no data argument, so the value it sends is loaded into gIntValStruc
         ' first. Function code 16 is the Modbus Write Multiple Registers code. On this form the
         ' fourth argument is 2 with gIntValStruc and 0 with gRealValStruc.
@@ -37,8 +45,6 @@ Partial Public Class frmAPP3
         End If
         Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
-        gRealValStruc.RealVal(0) = CSng(txtCALB1.Text)
-        gRealValStruc.RealVal(1) = CSng(txtCountB1.Text)
         ' The point number 1 has already been written to 2207 above. If this write fails, the
         ' handler exits with that number sent, no values sent and no flash save.
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
@@ -80,8 +86,14 @@ Partial Public Class frmAPP3
         ' RealVal(0) takes the calibration value and RealVal(1) the count. The write below sends
         ' both as a two-item block starting at 4277, so the order of these two assignments
         ' matters.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB10.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB10.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' If this write fails, nothing for point 10 has reached the instrument yet. The handler
         ' stops before the point number write and the flash save.
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
@@ -128,8 +140,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB9.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB9.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -168,8 +186,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB8.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB8.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -208,8 +232,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB7.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB7.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -247,8 +277,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB6.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB6.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -287,8 +323,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB5.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB5.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -326,8 +368,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB4.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB4.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -365,8 +413,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB3.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB3.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -404,8 +458,14 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtCALB2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB2.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
