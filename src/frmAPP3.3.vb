@@ -31,14 +31,18 @@ Partial Public Class frmAPP3
         If TabControl2.SelectedIndex = e.Index Then
             brush = New SolidBrush(page.BackColor)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         Else
             brush = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.Black)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         End If
+        brush.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
@@ -63,14 +67,18 @@ Partial Public Class frmAPP3
             ' was painted under it rather than the page colour.
             brush = New SolidBrush(Color.Transparent)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         Else
             brush = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.Black)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         End If
+        brush.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
@@ -93,14 +101,18 @@ Partial Public Class frmAPP3
         If TabControl1.SelectedIndex = e.Index Then
             brush = New SolidBrush(Color.Transparent)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         Else
             brush = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.Black)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         End If
+        brush.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
@@ -123,14 +135,18 @@ Partial Public Class frmAPP3
         If TabControl4.SelectedIndex = e.Index Then
             brush = New SolidBrush(page.BackColor)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         Else
             brush = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.Black)
             g.DrawString(strTitle, textFont, brush, tabTextArea, sf)
         End If
+        brush.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
