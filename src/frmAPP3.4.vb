@@ -262,13 +262,14 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
         ' The text is converted implicitly. Text that is not a number raises an error, and On
-        ' Error Resume Next skips that assignment, so the element keeps whatever it held before
-        ' and that value is the one written.
+        ' Error Resume Next skips that assignment; the error is checked below and the block is
+        ' not written.
+        Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtCarrierGravity.Text
         gRealValStruc.RealVal(1) = Me.txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = Me.txtSolidGravity.Text
         gRealValStruc.RealVal(3) = Me.txtSolidMAC.Text
-        If Not MDINGN.ModbusWrite(4141, 4, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4141, 4, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -311,8 +312,9 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtPipeID.Text
-        If Not MDINGN.ModbusWrite(4093, 1, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4093, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -322,11 +324,12 @@ Partial Public Class frmAPP3
         'PolyA, B, C, D
         Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(100)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtSolPolyA.Text
         gRealValStruc.RealVal(1) = txtSolPolyB.Text
         gRealValStruc.RealVal(2) = txtSolPolyC.Text
         gRealValStruc.RealVal(3) = txtSolPolyD.Text
-        If Not MDINGN.ModbusWrite(4149, 4, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4149, 4, 16, 0, 0) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -543,6 +546,7 @@ Partial Public Class frmAPP3
             ' When gErrDesc is not String.Empty, the box is unchecked again and gRefresh is
             ' cleared.
             If gErrDesc IsNot String.Empty Then
+                Timer2.Enabled = False
                 gRefresh = False
                 chkAutoSTD.Checked = False
             End If
