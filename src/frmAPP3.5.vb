@@ -27,7 +27,13 @@ Partial Public Class frmAPP3
         ' starting at 2171. The count argument must match the slots filled, and any later read
         ' overwrites the buffer.
         gIntValStruc.IntVal(0) = cboSTDType.SelectedIndex
+        Err.Clear()
         gIntValStruc.IntVal(1) = CInt(txtCycleTimeSTD.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' The third argument is the Modbus function code: 3 reads holding registers, 4 reads input
         ' registers, 16 writes multiple registers. These calls pass 2 with gIntValStruc and 0 with
         ' gRealValStruc; keep that pairing.
@@ -86,6 +92,7 @@ Partial Public Class frmAPP3
         gApp = gtempApp
         Application.DoEvents()
         gTryOut = 0
+        Dim startTryOut As Integer = 0
         Do
             Thread.Sleep(50)
             ' The six values read from 2177 are used as IntVal(0) day, 1 month, 2 year, 3 hours, 4
@@ -129,8 +136,8 @@ Partial Public Class frmAPP3
                 Exit Do
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
-                gTryOut = gTryOut + 1
-                If gTryOut >= 4 Then
+                startTryOut = startTryOut + 1
+                If startTryOut >= 4 Then
                     gRefresh = False
                     gTryOut = 0
                     Me.Cursor = Cursors.Default
@@ -323,7 +330,7 @@ Partial Public Class frmAPP3
     Private Sub btnRefreshSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshSTD.Click
         Dim result As Boolean
         Me.Cursor = Cursors.Default
-        result = MDINGN.ModbusRead(1, 1, 3, 2, 0)
+        result = MDINGN.ModbusRead(2032, 1, 4, 2, 0)
         If result = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
@@ -493,13 +500,13 @@ Partial Public Class frmAPP3
         On Error Resume Next
         ' gRefresh is cleared before the password prompt, so the polling loop stops even when the
         ' password check fails.
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         Dim engPasswordOk As Boolean = False
         engPasswordOk = MDINGN.CheckEngPassword()
         If Not engPasswordOk Then Exit Sub '//Check engineer password
         System.Threading.Thread.Sleep(100)
-        gSTDRunning = False
         gIntValStruc.IntVal(0) = 1
         ' Writing 1 to 2174 aborts the run. The buttons return to idle only when the write
         ' succeeds, but WriteFlash below runs either way.
@@ -510,7 +517,10 @@ Partial Public Class frmAPP3
             btnReject.Enabled = True
             chkSTD.Enabled = True
             btnReadSTDOnce.Enabled = True
+            gSTDRunning = False
             gRefresh = False
+        Else
+            gRefresh = wasRefreshing
         End If
         Me.Cursor = Cursors.WaitCursor
         Call MDINGN.WriteFlash()
