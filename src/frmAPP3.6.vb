@@ -272,6 +272,7 @@ Partial Public Class frmAPP3
         On Error Resume Next
 
         ' Polling is stopped before the abort whether or not the password check passes.
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
@@ -286,9 +287,13 @@ Partial Public Class frmAPP3
             btnRejectCAL.Enabled = True
             gCALRunning = False
             gRefresh = False
+        Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            gRefresh = wasRefreshing
+            Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        ' This runs whether or not the abort write at 2204 succeeded.
+        ' This runs only after the abort write at 2204 succeeded.
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
 
