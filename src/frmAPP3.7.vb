@@ -421,6 +421,13 @@ Partial Public Class frmAPP3
     Private Sub btnSubmitTotal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitTotal.Click
         On Error Resume Next
         If MDINGN.CheckEngPassword() = False Then Exit Sub
+        If Not (IsNumeric(txtThresholdLimit1.Text) AndAlso IsNumeric(txtThresholdLimit2.Text) AndAlso _
+                IsNumeric(txtThresholdLimit3.Text) AndAlso IsNumeric(txtThresholdLimit4.Text) AndAlso _
+                IsNumeric(txtUnitPPulse1.Text) AndAlso IsNumeric(txtUnitPPulse2.Text) AndAlso _
+                IsNumeric(txtUnitPPulse3.Text) AndAlso IsNumeric(txtUnitPPulse4.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         'Sleep 100 ms
         System.Threading.Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
