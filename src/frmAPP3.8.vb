@@ -369,6 +369,14 @@ Partial Public Class frmAPP3
     Private Sub btnSubmitAddition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAddition.Click
         On Error Resume Next
         If Not MDINGN.CheckEngPassword Then Exit Sub
+        If Not (IsNumeric(txtDecimalPlace1.Text) AndAlso IsNumeric(txtDecimalPlace2.Text) AndAlso IsNumeric(txtDecimalPlace3.Text) AndAlso IsNumeric(txtDecimalPlace4.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
+        If Not (IsNumeric(txtMinSpan2.Text) AndAlso IsNumeric(txtMaxSpan2.Text) AndAlso IsNumeric(txtMinSpan3.Text) AndAlso IsNumeric(txtMaxSpan3.Text) AndAlso IsNumeric(txtMinSpan4.Text) AndAlso IsNumeric(txtMaxSpan4.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         ' Inverse of the read mapping: the last item goes out as 255 and any other item as its own
