@@ -195,7 +195,7 @@ Partial Public Class frmAPP4
                 gM1type1(3) = cbxPrimary.Text
                 gM1Unit1(3) = lblUnit1.Text
             Else
-                lblUnit1.Text = cbxPrimary.Text
+                lblUnit1.Text = gMeasurementUnit1(3)
                 gM1type1(3) = cbxPrimary.Text
                 gM1Unit1(3) = lblUnit1.Text
             End If
@@ -264,7 +264,14 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' The slot order must match the gauge layout from 4281: density, STD ratio and count for
         ' point 1, the same three for point 2, then the slope. A text box that CSng cannot convert
-        ' leaves its slot holding the value from the previous use of gRealValStruc.
+        ' stops the submit before anything is sent.
+        If Not (IsNumeric(txtCALDensityP1.Text) AndAlso IsNumeric(txtCALSTDRatioP1.Text) AndAlso IsNumeric(txtCountP1.Text) AndAlso _
+                IsNumeric(txtCALDensityP2.Text) AndAlso IsNumeric(txtCALSTDRatioP2.Text) AndAlso IsNumeric(txtCountP2.Text) AndAlso _
+                IsNumeric(txtDensitySlope.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         gRealValStruc.RealVal(0) = CSng(txtCALDensityP1.Text)
         gRealValStruc.RealVal(1) = CSng(txtCALSTDRatioP1.Text)
         gRealValStruc.RealVal(2) = CSng(txtCountP1.Text)
