@@ -11,10 +11,9 @@ Partial Public Class frmAPP4
     Private Sub ReadAlm()
 
 
-        ' Any run-time error, such as a device value outside a combo box's item range, skips only
-        ' the failing statement and execution continues, so the cursor reset at the end still
-        ' runs.
-        On Error Resume Next
+        ' Any run-time error, such as a device value outside a combo box's item range, jumps to
+        ' the handler at the end, which beeps, restores the cursor and disables submitting.
+        On Error GoTo ReadAlmError
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -268,6 +267,11 @@ Partial Public Class frmAPP4
         ' This line is reached only when all three reads returned True, so submitting is offered
         ' only after a complete read.
         btnSubmitArm.Enabled = True
+        Exit Sub
+ReadAlmError:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
     End Sub
 
     ''' <summary>
