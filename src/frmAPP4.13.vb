@@ -226,9 +226,8 @@ Partial Public Class frmAPP4
     ''' registers starting at 4361. Flash is written only if both writes succeed.
     ''' </summary>
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' With On Error Resume Next, a text box that CInt or CSng cannot convert skips only that
-        ' assignment. The slot then keeps whatever the shared buffer held before, and the write
-        ' still goes ahead.
+        ' A text box that CInt or CSng cannot convert jumps to BadInput, which beeps and stops
+        ' before the block holding that value is sent. Other errors are passed over.
         On Error Resume Next
 
         ' Nothing is written to the device unless the engineering password check passes.
@@ -240,6 +239,7 @@ Partial Public Class frmAPP4
         ' Alarm n takes four integer slots starting at 4*(n-1): source, delay, action, setup. For
         ' example, alarm 8 uses slots 28 to 31. Adding or reordering a field changes the count
         ' passed to ModbusWrite.
+        On Error GoTo BadInput
         gIntValStruc.IntVal(0) = Me.cbxSourceID1.SelectedIndex
         gIntValStruc.IntVal(1) = CInt(Me.txtActionDelay1.Text)
         gIntValStruc.IntVal(2) = Me.cbxAction1.SelectedIndex
@@ -323,6 +323,7 @@ Partial Public Class frmAPP4
 
         ' The count of 64 must match the slots filled above (16 alarms x 4). If this write fails,
         ' the real values are not sent and nothing is saved to flash.
+        On Error Resume Next
         If Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -331,6 +332,7 @@ Partial Public Class frmAPP4
 
         ' Alarm n takes three real slots starting at 3*(n-1): set point, clear point, hold value.
         ' For example, alarm 8 uses slots 21 to 23.
+        On Error GoTo BadInput
         gRealValStruc.RealVal(0) = CSng(Me.txtSetPoint1.Text) '1
         gRealValStruc.RealVal(1) = CSng(Me.txtClearPoint1.Text)
         gRealValStruc.RealVal(2) = CSng(Me.txtHoldValue1.Text)
@@ -402,6 +404,7 @@ Partial Public Class frmAPP4
         ' The count of 48 must match the real slots filled above (16 x 3). By this point the
         ' integer block has already reached the device, so a failure here leaves it sent but not
         ' saved to flash.
+        On Error Resume Next
         If Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -411,6 +414,11 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' Flash is saved once, after both blocks, so that one save covers the whole alarm table.
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+BadInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
 
