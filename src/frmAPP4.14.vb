@@ -186,7 +186,13 @@ Partial Public Class frmAPP4
 
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtLastSTDCountCAL.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' Function 16 writes; 3 and 4 read, which matches the standard Modbus function codes.
         If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -304,6 +310,7 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
         ' The masked assay text is turned back into digits by joining the pieces around "/". For
         ' example, "12/34" becomes "1234", which is then written as 1234.
+        Err.Clear()
         Dim assay As String = txtSourceAssay.Text
         Dim parts() As String = assay.Split(Char.Parse("/"))
         txtAssayT.Text = parts(0) & parts(1)
@@ -314,6 +321,11 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(2) = CInt(txtSourceTag.Text)
         gIntValStruc.IntVal(3) = CInt(txtAssayT.Text)
         gIntValStruc.IntVal(4) = cbxDetHoldMode.SelectedIndex
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -321,7 +333,13 @@ Partial Public Class frmAPP4
         End If
 
         System.Threading.Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtHalfLife.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         ' Only the half-life is written at 4091, and the next write starts at 4095. The register
         ' pair at 4093 is skipped, so it is never overwritten from this screen.
@@ -332,10 +350,16 @@ Partial Public Class frmAPP4
         End If
 
         System.Threading.Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
         gRealValStruc.RealVal(1) = CSng(txtSourceActivity.Text)
         gRealValStruc.RealVal(2) = CSng(txtBKGCounts.Text)
         gRealValStruc.RealVal(3) = CSng(txtDetHoldValue.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -344,8 +368,14 @@ Partial Public Class frmAPP4
 
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gUnsignLongValStruc.LongVal(0) = CULng(txtDetUnderRangeLimit.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtDetOverRangeLimit.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
