@@ -15,6 +15,11 @@ Partial Public Class frmAPP4
 
         If Not EngPasswordAccepted() Then Exit Sub
 
+        If Not IsNumeric(Me.txtDetectorLength4.Text) OrElse Not IsNumeric(Me.txtMinSpan.Text) OrElse Not IsNumeric(Me.txtMaxSpan.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
+
         ' This blocks the UI thread for 100 ms before the first write.
         Thread.Sleep(100)
 
@@ -51,9 +56,8 @@ Partial Public Class frmAPP4
         End If
 
         Thread.Sleep(10)
-        ' The text is converted to a real implicitly. If it does not convert, the assignment is
-        ' skipped under Resume Next and RealVal(0) keeps the value it last held, which is then
-        ' written.
+        ' The text is converted to a real implicitly. Text that does not convert was refused
+        ' above before any write.
         gRealValStruc.RealVal(0) = Me.txtDetectorLength4.Text
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         If MDINGN.ModbusWrite(4095, 1, 16, Form_DataFormat._float, 0) = False Then
@@ -133,6 +137,10 @@ Partial Public Class frmAPP4
 
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB1.Text) OrElse Not IsNumeric(Me.txtCountB1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         '=======================================================
@@ -149,8 +157,8 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         ' RealVal(0) holds the calibration value and RealVal(1) the count, filling the two
-        ' elements that the count of 2 covers. Text that does not convert leaves the previous
-        ' element value in place.
+        ' elements that the count of 2 covers. Text that does not convert was refused above
+        ' before any write.
         gRealValStruc.RealVal(0) = Me.txtCALB1.Text
         gRealValStruc.RealVal(1) = Me.txtCountB1.Text
         If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
