@@ -21,14 +21,18 @@ Partial Public Class frmAPP4
             ' page beneath it.
             br = New SolidBrush(tp.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, TabControl2.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, TabControl2.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -46,14 +50,18 @@ Partial Public Class frmAPP4
             ' already there. Only the text is drawn over it.
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, TabControl3.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, TabControl3.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -70,14 +78,18 @@ Partial Public Class frmAPP4
             ' selected tab in place.
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -94,14 +106,18 @@ Partial Public Class frmAPP4
             ' Same scheme as TabControl2: the selected tab takes the page's back colour.
             br = New SolidBrush(tp.BackColor)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.DarkBlue)
             g.DrawString(strTitle, TabControl4.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, TabControl4.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
