@@ -269,8 +269,9 @@ Partial Public Class frmAPP4
 
     ' Event is Invoked when button Submit Density Setup is clicked
     Private Sub btnSubmitD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitD.Click
-        ' If a text box holds text that cannot be assigned into the buffer, that assignment is
-        ' skipped and the slot keeps its previous contents, which are then written.
+        ' The density, pipe ID and solution polynomial text boxes are checked before the first of
+        ' their writes, so a text box that cannot be assigned into the buffer stops the submit
+        ' before a stale slot is written.
         On Error Resume Next
 
         ' The password is checked before anything is written, and a refusal leaves the device
@@ -307,6 +308,13 @@ Partial Public Class frmAPP4
         '4141
         Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(10)
+        If Not (IsNumeric(txtCarrierGravity.Text) And IsNumeric(txtCarrierMAC.Text) And _
+                IsNumeric(txtSolidGravity.Text) And IsNumeric(txtSolidMAC.Text) And IsNumeric(txtPipeID.Text) And _
+                IsNumeric(txtSolPolyA.Text) And IsNumeric(txtSolPolyB.Text) And IsNumeric(txtSolPolyC.Text) And IsNumeric(txtSolPolyD.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         gRealValStruc.RealVal(0) = txtCarrierGravity.Text
         gRealValStruc.RealVal(1) = txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = txtSolidGravity.Text
