@@ -4,7 +4,8 @@ Partial Public Class frmAPP4
     Private Sub btnStartSTD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStartSTD.Click
 
         ' With Resume Next, a failed conversion or call moves on to the next line. Only the
-        ' Boolean results of ModbusRead/ModbusWrite stop this routine.
+        ' Boolean results of ModbusRead/ModbusWrite and a cycle time that doesn't convert stop
+        ' this routine.
         On Error Resume Next
 
         If Not MDINGN.CheckEngPassword Then Exit Sub
@@ -17,17 +18,15 @@ Partial Public Class frmAPP4
         End If
         Threading.Thread.Sleep(100)
 
-        ' The retry counter is shared by every read and write below. It is reset before each new
-        ' step.
+        ' The retry counter is shared by every read below. It is reset before each new step. The
+        ' start write keeps its own count.
         gTryOut = 0
         lblAutoAbortSTD.Text = ""
 
-        ' Accept and Reject are enabled before the run starts. chkSTD and single reads stay locked
-        ' until the run ends or is aborted.
+        ' Accept and Reject are enabled before the run starts. chkSTD and single reads are locked
+        ' once the start write succeeds, until the run ends or is aborted.
         btnAccept.Enabled = True
         btnReject.Enabled = True
-        chkSTD.Enabled = False
-        btnReadSTDOnce.Enabled = False
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -35,7 +34,13 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(0) = cboSTDType.SelectedIndex
         ' Slots 0 and 1 fill the two consecutive registers written at 2171: type first, then cycle
         ' time.
+        Err.Clear()
         gIntValStruc.IntVal(1) = txtCycleTimeSTD.Text
+        If Err.Number <> 0 Then
+            Me.Cursor = Cursors.Default
+            MsgBox(" Cycle time is not a valid number!!!")
+            Exit Sub
+        End If
 
         If MDINGN.ModbusWrite(2171, 2, 16, 2, 0) Then
         Else
@@ -96,6 +101,7 @@ Partial Public Class frmAPP4
         Application.DoEvents()
 
         gTryOut = 0
+        Dim startTries As Integer = 0
         While True
             'After successful upload, update last STD date and time
             Threading.Thread.Sleep(50)
@@ -134,8 +140,8 @@ Partial Public Class frmAPP4
                 ' without a date read first.
                 GoTo Contin
             End If
-            ' Each pass through the loop re-reads the date before retrying the start write. Both
-            ' share gTryOut.
+            ' Each pass through the loop re-reads the date before retrying the start write. The
+            ' date read uses gTryOut; the start write keeps its own count across passes.
             gTryOut = 0
             Threading.Thread.Sleep(50)
             gIntValStruc.IntVal(0) = 1
@@ -146,6 +152,8 @@ Partial Public Class frmAPP4
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
                 btnReject.Enabled = True
+                chkSTD.Enabled = False
+                btnReadSTDOnce.Enabled = False
                 ' RunTopTimer is paused while this form polls the run. Timer2 then starts the
                 ' polling loop.
                 MDINGN.RunTopTimer.Enabled = False
@@ -154,8 +162,8 @@ Partial Public Class frmAPP4
                 Exit While
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
-                gTryOut = gTryOut + 1
-                If gTryOut > 3 Then
+                startTries = startTries + 1
+                If startTries > 3 Then
                     gRefresh = False
                     gTryOut = 0
                     Me.Cursor = Cursors.Default
@@ -345,7 +353,7 @@ Contin:
 
     Private Sub btnRefreshSTD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefreshSTD.Click
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(1, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -393,11 +401,21 @@ Contin:
 
     Private Sub btnSubmitTemp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSubmitTemp.Click
 
-        ' Text that doesn't convert leaves the struct slot holding its previous value, and that
-        ' value is then written to the device.
+        ' Every text box is converted once before any write. Text that doesn't convert stops
+        ' the routine before anything is sent to the device.
         On Error Resume Next
 
         If Not MDINGN.CheckEngPassword Then Exit Sub
+
+        Err.Clear()
+        Dim tempChk As Double = CDbl(txtTempHoldTC.Text) + CDbl(txtTemp4mA.Text) + CDbl(txtTemp20mA.Text) _
+            + CDbl(txtReferenceTemp.Text) + CDbl(txtTempCoFactor.Text) + CDbl(txtCoefAeq1.Text) _
+            + CDbl(txtCoefBeq1.Text) + CDbl(txtCoefCeq1.Text) + CDbl(txtCoefDeq1.Text) _
+            + CDbl(txtCoefAeq2.Text) + CDbl(txtCoefBeq2.Text) + CDbl(txtCoefCeq2.Text)
+        If Err.Number <> 0 Then
+            MsgBox(" Temperature values must be valid numbers!!!")
+            Exit Sub
+        End If
 
         Threading.Thread.Sleep(100)
 
