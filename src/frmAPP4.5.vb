@@ -23,6 +23,10 @@ Partial Public Class frmAPP4
             gRealValStruc.RealVal(0) = 1
             txtLastSTDCount.Text = 1
         Else
+            If Not IsNumeric(txtDetAVGCount.Text) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
@@ -434,6 +438,7 @@ Partial Public Class frmAPP4
         Else
             panPoly.Visible = False
             PanBreakTable1.Visible = True
+            Dim CALPointText As String = cbxCALPoint.Text
             cbxCALPoint.Items.Clear()
             ' The list is rebuilt as 1 to gCALPoint + 1. With gCALPoint = 2 it holds 1, 2, 3.
             For I As Integer = 0 To gCALPoint
@@ -441,9 +446,9 @@ Partial Public Class frmAPP4
             Next
 
             Threading.Thread.Sleep(10)
-            ' The point number is taken from the combo text and written to &H8AF before its
-            ' density and count are sent.
-            gIntValStruc.IntVal(0) = cbxCALPoint.Text
+            ' The point number is taken from the combo text saved before the list was rebuilt and
+            ' written to &H8AF before its density and count are sent.
+            gIntValStruc.IntVal(0) = CALPointText
             If MDINGN.ModbusWrite(&H8AF, 1, &H10, &H2, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
