@@ -462,8 +462,9 @@ Partial Public Class frmAPP4
         End If
         System.Threading.Thread.Sleep(10)
 
-        ' Each text is converted to a real. If a conversion fails, the error is skipped and that
-        ' entry keeps whatever the shared buffer last held.
+        ' Each text is converted to a real. If any conversion fails, nothing more is written and
+        ' nothing is stored to flash.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtThresholdLimit1.Text
         gRealValStruc.RealVal(1) = txtThresholdLimit2.Text
         gRealValStruc.RealVal(2) = txtThresholdLimit3.Text
@@ -472,6 +473,12 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(5) = txtUnitPPulse2.Text
         gRealValStruc.RealVal(6) = txtUnitPPulse3.Text
         gRealValStruc.RealVal(7) = txtUnitPPulse4.Text
+        If Err.Number <> 0 Then
+            Err.Clear()
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If MDINGN.ModbusWrite(4341, 8, 16, 0, 0) Then
         Else
