@@ -415,10 +415,16 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
         ' Decimal places for measurements 1 to 4 go to four consecutive words from 2051, the same
         ' layout read in ReadAdditionalMeas.
+        Err.Clear()
         gIntValStruc.IntVal(0) = txtDecimalPlace1.Text
         gIntValStruc.IntVal(1) = txtDecimalPlace2.Text
         gIntValStruc.IntVal(2) = txtDecimalPlace3.Text
         gIntValStruc.IntVal(3) = txtDecimalPlace4.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         If Not MDINGN.ModbusWrite(2051, 4, 16, 2, 0) Then
@@ -434,12 +440,18 @@ Partial Public Class frmAPP4
 
 
         'additional measure span write
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtMinSpan2.Text)
         gRealValStruc.RealVal(1) = CSng(txtMaxSpan2.Text)
         gRealValStruc.RealVal(2) = CSng(txtMinSpan3.Text)
         gRealValStruc.RealVal(3) = CSng(txtMaxSpan3.Text)
         gRealValStruc.RealVal(4) = CSng(txtMinSpan4.Text)
         gRealValStruc.RealVal(5) = CSng(txtMaxSpan4.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If Not MDINGN.ModbusWrite(4181, 6, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
