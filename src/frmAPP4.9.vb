@@ -206,7 +206,7 @@ Partial Public Class frmAPP4
                 gM1Unit1(3) = lblUnit1A.Text
             Else
 
-                lblUnit1A.Text = cbxPrimary.Text
+                lblUnit1A.Text = gMeasurementUnit1(3)
                 gM1type1(3) = cbxPrimary.Text
                 gM1Unit1(3) = lblUnit1A.Text
 
@@ -271,6 +271,10 @@ Partial Public Class frmAPP4
         On Error Resume Next
         ' Nothing is written to the gauge when the engineer password check fails.
         If MDINGN.CheckEngPassword = False Then Exit Sub 'Engineer password
+        If Not (IsNumeric(txtHoldDensity.Text) And IsNumeric(txtHoldFlow.Text) And IsNumeric(txtHoldMass.Text) And IsNumeric(txtHoldTemp.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         'Hold
