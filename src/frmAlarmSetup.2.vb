@@ -8,10 +8,10 @@ Partial Public Class frmAlarmSetup
     ''' </summary>
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
 
-        ' With On Error Resume Next, any statement that raises an error is skipped and the next
-        ' one runs. A delay, set, clear or hold box whose text does not convert therefore leaves
-        ' that slot holding whatever it held before, and no message is shown.
-        On Error Resume Next
+        ' Any statement that raises an error jumps to the handler at the end. A delay, set, clear
+        ' or hold box whose text does not convert therefore shows a message and nothing more is
+        ' written or flashed.
+        On Error GoTo ErrHandler
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -181,6 +181,11 @@ Partial Public Class frmAlarmSetup
         MDINGN.WriteFlash()
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+ErrHandler:
+        Me.Cursor = Cursors.Default
+        MsgBox("Each delay, set, clear and hold box must hold a number." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
 
