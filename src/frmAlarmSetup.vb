@@ -38,14 +38,18 @@ Partial Public Class frmAlarmSetup
             b = New SolidBrush(Color.Transparent)
             ' The background fill happens before the text so the caption is drawn on top.
             g.FillRectangle(b, e.Bounds)
+            b.Dispose()
             b = New SolidBrush(Color.Blue)
             g.DrawString(strt, Me.TabControl1.Font, b, rec, strp)
         Else
             b = New SolidBrush(Color.Transparent)
             g.FillRectangle(b, e.Bounds)
+            b.Dispose()
             b = New SolidBrush(t.ForeColor)
             g.DrawString(strt, Me.TabControl1.Font, b, rec, strp)
         End If
+        b.Dispose()
+        strp.Dispose()
     End Sub
 
     Private Sub btnRefreshArm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
@@ -57,6 +61,7 @@ Partial Public Class frmAlarmSetup
         ' Any runtime error, such as an index outside a combo box's item list, skips only that
         ' statement. The control keeps its old value and the rest of the channels still fill.
         On Error Resume Next
+        Dim blnFailed As Boolean = False
         ' The wait cursor is reset before every exit below.
         Me.Cursor = Cursors.WaitCursor
         ' 64 values means 16 channels with 4 values each: source, delay, action and message.
@@ -70,6 +75,7 @@ Partial Public Class frmAlarmSetup
         Else
             ' The first channel's fields come from gIntValStruc right after the read returns True.
             ' The stored value is used directly as the list position.
+            Err.Clear()
             Me.cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
             Me.txtActionDelay1.Text = gIntValStruc.IntVal(1)
             Me.cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
@@ -150,6 +156,7 @@ Partial Public Class frmAlarmSetup
             Me.txtActionDelay16.Text = gIntValStruc.IntVal(61)
             Me.cbxAction16.SelectedIndex = gIntValStruc.IntVal(62)
             Me.cbxMSG16.SelectedIndex = gIntValStruc.IntVal(63)
+            If Err.Number <> 0 Then blnFailed = True
         End If
         ' This waits 50 ms on the UI thread before the next request, so each refresh blocks for at
         ' least 100 ms.
@@ -323,9 +330,12 @@ Partial Public Class frmAlarmSetup
 
 
         Me.Cursor = Cursors.Default
-        ' Submit is enabled only when all three reads succeed. Any failed read exits earlier and
-        ' leaves the button as it was.
-        Me.btnSubmitArm.Enabled = True
+        ' Submit is enabled only when all three reads succeed and every field was filled. Any
+        ' failed read exits earlier and leaves the button as it was.
+        If blnFailed Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        End If
+        Me.btnSubmitArm.Enabled = Not blnFailed
     End Sub
 
 
