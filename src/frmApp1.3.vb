@@ -294,12 +294,14 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.WaitCursor
 
         Thread.Sleep(10)
-        ' Text is converted to a number using the current culture. A conversion error is skipped
-        ' by On Error Resume Next.
+        ' Text is converted to a number using the current culture. A conversion error beeps and
+        ' stops the submit before that value is written.
+        On Error GoTo SubmitFail
         gRealValStruc.RealVal(0) = txtCarrierGravity.Text
         gRealValStruc.RealVal(1) = txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = txtSolidGravity.Text
         gRealValStruc.RealVal(3) = txtSolidMAC.Text
+        On Error Resume Next
         ' Uses the same four-value order as the read at 4141.
         If MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -343,7 +345,9 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.WaitCursor
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
+        On Error GoTo SubmitFail
         gRealValStruc.RealVal(0) = txtPipeID.Text
+        On Error Resume Next
         If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -354,10 +358,12 @@ Partial Public Class frmAPP1
         Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor
         Thread.Sleep(100)
+        On Error GoTo SubmitFail
         gRealValStruc.RealVal(0) = txtSolPolyA.Text
         gRealValStruc.RealVal(1) = txtSolPolyB.Text
         gRealValStruc.RealVal(2) = txtSolPolyC.Text
         gRealValStruc.RealVal(3) = txtSolPolyD.Text
+        On Error Resume Next
         ' A failed write stops here, before WriteFlash. Registers already written in this run are
         ' then not followed by a flash save.
         If MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
@@ -391,6 +397,10 @@ Partial Public Class frmAPP1
             gM1Unit1(0) = lblUnit1.Text
         End If
 
+        Exit Sub
+SubmitFail:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub cbxTempInputSource_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTempInputSource.SelectedIndexChanged
@@ -583,6 +593,7 @@ Partial Public Class frmAPP1
             Timer2.Enabled = True
             gRefresh = True
             If Not gErrDesc Is String.Empty Then
+                Timer2.Enabled = False
                 gRefresh = False
                 chkAutoSTD.Checked = False
 
