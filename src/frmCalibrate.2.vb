@@ -53,6 +53,7 @@ Partial Public Class frmCalibrate
             ' Clicks are handled only here while the loop runs, so this is where the Freeze button
             ' can clear gRefresh. The loop then ends at its next test of gRefresh.
             Application.DoEvents()
+            If Not gRefresh Then Exit Do
             ' Start stays off on every pass so a second session can't begin while this one runs.
             ' In this routine only a failed read enables it again.
             btnStartCAL1.Enabled = False
@@ -230,6 +231,7 @@ Partial Public Class frmCalibrate
         Dim result As Boolean
         Do While gRefresh
             Application.DoEvents()
+            If Not gRefresh Then Exit Do
             btnStartCAL2.Enabled = False
 
             On Error Resume Next
@@ -394,6 +396,7 @@ Partial Public Class frmCalibrate
         Dim result As Boolean
         Do While gRefresh
             Application.DoEvents()
+            If Not gRefresh Then Exit Do
             btnStartCAL3.Enabled = False
 
             On Error Resume Next
