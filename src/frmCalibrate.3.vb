@@ -393,7 +393,7 @@ Partial Public Class frmCalibrate
         btnBack.Enabled = False
         ' The label is saved without the " Completed" prefix so btnNext can restore it when the
         ' wizard wraps back to TabPage1.
-        mstrtemp = txtCALType.Text
+        If Not txtCALType.Text.StartsWith(" Completed") Then mstrtemp = txtCALType.Text
         txtCALType.Text = " Completed" & mstrtemp
 
 
