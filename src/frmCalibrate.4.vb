@@ -331,14 +331,19 @@ Partial Public Class frmCalibrate
         If (Me.TabControl1.SelectedIndex = e.Index) Then	 'If this tab is selected, highlight font text.
             lpoBrush = New SolidBrush(Color.Transparent)
             g.FillRectangle(lpoBrush, e.Bounds)	 'Draw the button.
+            lpoBrush.Dispose()
             lpoBrush = New SolidBrush(Color.Blue)
             g.DrawString(sText, Me.TabControl1.Font, lpoBrush, rectangle, _stringFlags)	 'Write the text.
+            lpoBrush.Dispose()
         Else
             lpoBrush = New SolidBrush(Color.Transparent)
             g.FillRectangle(lpoBrush, e.Bounds)	 'Draw the button.
+            lpoBrush.Dispose()
             lpoBrush = New SolidBrush(p.ForeColor)
             g.DrawString(sText, Me.TabControl1.Font, lpoBrush, rectangle, _stringFlags)	 'Write the text.
+            lpoBrush.Dispose()
         End If
+        _stringFlags.Dispose()
 
     End Sub
 
@@ -376,6 +381,12 @@ Partial Public Class frmCalibrate
         ' Freeze is enabled before the write. On failure only Start is enabled again.
         btnFreezeCount4.Enabled = True
         btnStartCAL4.Enabled = False
+        If Not IsNumeric(txtAOMinValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            btnStartCAL4.Enabled = True
+            Exit Sub
+        End If
 
         ' ModbusWrite takes no value argument. The target entered for this point is staged in the
         ' shared gRealValStruc.RealVal(0) before the write and sent to the start register of the
@@ -419,6 +430,12 @@ Partial Public Class frmCalibrate
         Me.Cursor = Cursors.WaitCursor
         btnFreezeCount5.Enabled = True
         btnStartCAL5.Enabled = False
+        If Not IsNumeric(txtAOMidValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            btnStartCAL5.Enabled = True
+            Exit Sub
+        End If
 
         gRealValStruc.RealVal(0) = CSng(txtAOMidValue1.Text)
 
@@ -456,6 +473,12 @@ Partial Public Class frmCalibrate
         Me.Cursor = Cursors.WaitCursor
         btnFreezeCount6.Enabled = True
         btnStartCAL6.Enabled = False
+        If Not IsNumeric(txtAOMaxValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            btnStartCAL6.Enabled = True
+            Exit Sub
+        End If
 
         gRealValStruc.RealVal(0) = CSng(txtAOMaxValue1.Text)
 
@@ -495,6 +518,11 @@ Partial Public Class frmCalibrate
 
         Me.Cursor = Cursors.WaitCursor
 
+        If Not IsNumeric(txtAORawMinValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit4.Enabled = False
         btnFreezeCount4.Enabled = False
         txtAORawMinValue1.Enabled = False
@@ -545,6 +573,11 @@ Partial Public Class frmCalibrate
 
         Me.Cursor = Cursors.WaitCursor
 
+        If Not IsNumeric(txtAORawMidValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit5.Enabled = False
         btnFreezeCount5.Enabled = False
         txtAORawMidValue1.Enabled = False
@@ -612,6 +645,11 @@ Partial Public Class frmCalibrate
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
 
+        If Not IsNumeric(txtAORawMaxValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit6.Enabled = False
         btnFreezeCount6.Enabled = False
         txtAORawMaxValue1.Enabled = False
