@@ -10,7 +10,7 @@ Partial Public Class frmCheckPWD
         On Error Resume Next
 
         ' IsNumeric also accepts decimals, so "1.5" passes and CInt rounds it to 2.
-        If IsNumeric(txtpasswordRegister.Text) Then
+        If IsNumeric(txtpasswordRegister.Text) AndAlso Math.Round(CDbl(Me.txtpasswordRegister.Text)) >= Integer.MinValue AndAlso Math.Round(CDbl(Me.txtpasswordRegister.Text)) <= Integer.MaxValue Then
             gIntValStruc.IntVal(0) = CInt(Me.txtpasswordRegister.Text)
         Else
             MsgBox("Please Enter correct Password!!!")
@@ -26,10 +26,10 @@ Partial Public Class frmCheckPWD
             gApp = lApp
             Exit Sub
         End If
-        lPassword = MDINGN.slbPasswordMode.Text
+        lPassword = MDINGN.slbPasswordMode.Text.Replace(" Password Mode : ", "")
         System.Threading.Thread.Sleep(50)
         If MDINGN.ModbusRead(&HC9, 1, 4, 2, 0) = True Then
-            ' Codes outside 0 to 3 leave lPassword as the status text captured before the read.
+            ' Codes outside 0 to 3 leave lPassword as the mode shown before the read.
             Select Case gIntValStruc.IntVal(0)
                 Case 0
                     lPassword = "DISPLAYLIST"
