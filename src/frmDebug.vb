@@ -22,6 +22,7 @@ Public Class frmDebug
     Dim mOldProfileCount As Integer
     Dim mLogdata As Boolean
     Dim intBinNumber As Integer
+    Dim mReadFailed As Boolean
     ''' <summary>
     ''' Configures the timer, writes the column title line for the chosen mode, and for histogram
     ''' mode reads the profile counter and bin count once before the first tick.
@@ -131,6 +132,8 @@ Public Class frmDebug
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
+                Timer1.Enabled = False
+                btnStop_Click(sender, e)
                 Exit Sub
             End If
             System.Threading.Thread.Sleep(10)
@@ -142,6 +145,8 @@ Public Class frmDebug
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
+                Timer1.Enabled = False
+                btnStop_Click(sender, e)
                 Exit Sub
             End If
             Me.Cursor = Cursors.Default
@@ -436,6 +441,7 @@ Public Class frmDebug
                 ' mLogdata is cleared only after the row is written. If a read below exits the
                 ' tick early, the next tick tries the same profile again.
                 If mLogdata = True Then
+                    mReadFailed = False
                     ReadHistogram()
                     ReadElevation(52833)
                     ' A value of 0 selects the density block at 52001; any other value selects
@@ -481,6 +487,7 @@ Public Class frmDebug
                     For i = 0 To intBinNumber - 1
                         strLog = strLog & "  " & sngCAL1(i) & "  "
                     Next
+                    If mReadFailed Then Exit Sub
                     LogHistogram(strLog)
                     mLogdata = False
 
@@ -525,6 +532,7 @@ Public Class frmDebug
                         sngHistogram(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -536,6 +544,7 @@ Public Class frmDebug
                         sngHistogram(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -627,6 +636,7 @@ Public Class frmDebug
                         sngProfile(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -638,6 +648,7 @@ Public Class frmDebug
                         sngProfile(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -670,6 +681,7 @@ Public Class frmDebug
                         sngElevation(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -681,6 +693,7 @@ Public Class frmDebug
                         sngElevation(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -712,6 +725,7 @@ Public Class frmDebug
                         sngCAL1(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -723,6 +737,7 @@ Public Class frmDebug
                         sngCAL1(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
                 Else
+                    mReadFailed = True
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
