@@ -89,14 +89,18 @@ Partial Public Class frmDetector1
         If TabControl2.SelectedIndex = e.Index Then
             brush = New SolidBrush(Color.Transparent)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(Color.Blue)
             g.DrawString(highLighted, TabControl2.Font, brush, r, sf)
         Else
             brush = New SolidBrush(Color.Transparent)
             g.FillRectangle(brush, e.Bounds)
+            brush.Dispose()
             brush = New SolidBrush(tp.ForeColor)
             g.DrawString(highLighted, TabControl2.Font, brush, r, sf)
         End If
+        brush.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub runPB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles freezePB.CheckedChanged, runPB.CheckedChanged
