@@ -12,9 +12,9 @@ Partial Public Class frmDetector1
     ''' and the flash save are skipped.
     ''' </summary>
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        ' A runtime error in any statement, such as turning text into a number, does not stop the
-        ' handler; execution moves on to the next line.
-        On Error Resume Next
+        ' A runtime error in any statement, such as turning text into a number, stops the handler
+        ' before anything more is written; it beeps and restores the cursor.
+        On Error GoTo ErrSubmit
         ' The password is checked before the cursor changes, so a rejected password leaves the
         ' form as it was.
         If Not MDINGN.CheckEngPassword Then Exit Sub
@@ -125,6 +125,10 @@ Partial Public Class frmDetector1
         ' This is reached only when every write above returned True. The result of the flash save
         ' is not checked, and the cursor is restored either way.
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+ErrSubmit:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
