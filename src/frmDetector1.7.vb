@@ -5,12 +5,18 @@ Partial Public Class frmDetector1
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet1.Click
-        ' Under On Error Resume Next a failing statement, such as CSng on text that is not a
-        ' number, is skipped and the handler carries on with the next one.
+        ' Under On Error Resume Next a failing statement is skipped and the handler carries on
+        ' with the next one. The manual value boxes are checked as numbers before anything is
+        ' written, so a non-numeric entry writes nothing.
         On Error Resume Next
 
         ' Nothing is sent to the device unless the engineering password check passes.
         If MDINGN.CheckEngPassword = False Then Exit Sub
+
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
 
         Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
@@ -212,6 +218,14 @@ Partial Public Class frmDetector1
         ' The spin value n decides how many gauges are drawn. Branch n calls t1 through tn and
         ' shows viewers 2 through n. Values outside 1 to 10 match no branch, so nothing is drawn
         ' or hidden on that tick.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
+
         If nudDetectorRTD.Value = 1 Then
             t1()
             WinChartViewer2.Visible = False
