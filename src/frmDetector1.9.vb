@@ -2,10 +2,9 @@ Partial Public Class frmDetector1
     Inherits Form
 
     Private Sub btnSubmitArm_Click(sender As Object, e As System.EventArgs) Handles btnSubmitArm.Click
-        ' Under On Error Resume Next, a text box that does not convert to a number skips only its
-        ' own assignment, so that slot keeps whatever the shared buffer last held and is sent as
-        ' is.
-        On Error Resume Next
+        ' A text box that does not convert to a number jumps to SubmitArmError, which beeps and
+        ' stops before the block holding that value is written or anything is saved to flash.
+        On Error GoTo SubmitArmError
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         Threading.Thread.Sleep(100)
 
@@ -153,6 +152,11 @@ Partial Public Class frmDetector1
         MDINGN.WriteFlash()
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
     Private Sub TabPage13_Click(sender As Object, e As System.EventArgs) Handles TabPage13.Click
@@ -268,7 +272,7 @@ Partial Public Class frmDetector1
     End Sub
 
     Private Sub btnSubmitHVC_Click(sender As Object, e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         ' The confirmation comes before the password check, so answering No never prompts for the
         ' password.
@@ -313,6 +317,10 @@ Partial Public Class frmDetector1
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
@@ -345,6 +353,8 @@ Partial Public Class frmDetector1
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto1.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             ' Reads once at once, so the first values appear without waiting a full interval.
             AutoRefresh()
@@ -364,6 +374,8 @@ Partial Public Class frmDetector1
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto2.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
@@ -501,6 +513,7 @@ Partial Public Class frmDetector1
                 cboEUD.Items.Add("m/s")
 
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
 
         End Select
         Dim ua As Integer
