@@ -56,14 +56,18 @@ Partial Public Class frmDetector2
         If TabControl2.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, TabControl2.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(selectedTab.ForeColor)
             g.DrawString(strTitle, TabControl2.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
