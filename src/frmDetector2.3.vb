@@ -8,7 +8,7 @@ Partial Public Class frmDetector2
     ''' beeps and ends the save, and the flash save runs only when every write succeeds.
     ''' </summary>
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        On Error Resume Next
+        On Error GoTo SubmitError
         ' Nothing is sent unless the engineer password check passes.
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -106,6 +106,10 @@ Partial Public Class frmDetector2
         Me.Cursor = Cursors.WaitCursor
         ' This point is reached only after all seven writes have returned True.
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
