@@ -3,11 +3,15 @@ Partial Public Class frmDetector2
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet1.Click
-        ' With errors resumed, a manual reading that is not a number leaves its RealVal slot
-        ' unchanged, and the write below sends that slot as it stands.
+        ' With errors resumed, a failing statement skips only itself. The manual readings are
+        ' checked as numbers before anything is written, so a non-numeric reading writes nothing.
         On Error Resume Next
         ' Nothing is staged or written unless the engineering password check passes.
         If MDINGN.CheckEngPassword() = False Then Exit Sub
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
 
@@ -178,6 +182,13 @@ Partial Public Class frmDetector2
 
         ' The spinner sets how many meters are drawn, from 1 to 10. Any other value draws nothing.
         ' Each branch shows the viewers up to that count and hides the next ones.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If nudDetectorRTD.Value = 1 Then
             t1()
             WinChartViewer2.Visible = False
