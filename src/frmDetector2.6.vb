@@ -188,9 +188,9 @@ Partial Public Class frmDetector2
     ''' alarms. Each read starts only after the one before it succeeded.
     ''' </summary>
     Private Sub RefreshOne()
-        ' Any run-time error skips only the statement that failed. A device value outside a combo
-        ' box's item range leaves that box unchanged, and the remaining fields still fill in.
-        On Error Resume Next
+        ' Any run-time error, including a device value outside a combo box's item range, stops the
+        ' load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
         Cursor = Cursors.WaitCursor
         ' Sixty-four values come back, 4 per alarm for 16 alarms: source ID, action delay, action
         ' and message. Alarm n starts at index 4*(n-1), so alarm 3 uses indexes 8 to 11.
@@ -431,6 +431,12 @@ Partial Public Class frmDetector2
         ' Submit is enabled only after all three reads have succeeded, so it is never turned on by
         ' a partial load.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
 
     Private Sub btnRefreshArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
