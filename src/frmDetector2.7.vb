@@ -6,10 +6,9 @@ Partial Public Class frmDetector2
 
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
 
-        ' Under On Error Resume Next, an empty or non-numeric delay box makes CInt fail. That
-        ' assignment is then skipped, and its slot keeps whatever an earlier write left in the
-        ' shared buffer.
-        On Error Resume Next
+        ' An empty or non-numeric delay or point box makes the conversion fail and jumps to
+        ' SubmitArmError, which beeps and stops before that block is written or flash is saved.
+        On Error GoTo SubmitArmError
         If MDINGN.CheckEngPassword() = False Then Exit Sub
         System.Threading.Thread.Sleep(100)  'add this due to Modbus cannot response quick enough
 
@@ -185,6 +184,10 @@ Partial Public Class frmDetector2
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
     Private Sub TabPage13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage13.Click
@@ -290,7 +293,7 @@ Partial Public Class frmDetector2
         Me.Dispose()
     End Sub
     Private Sub btnSubmitHVC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         ' The confirmation comes before the password check, so declining never triggers a password
         ' prompt. A YesNo box only returns Yes or No.
@@ -311,8 +314,8 @@ Partial Public Class frmDetector2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(50)  'add this due to Modbus cannot response quick enough
-        ' The text is converted implicitly to an integer. Under On Error Resume Next, a failed
-        ' conversion leaves slot 0 with its previous value.
+        ' The text is converted implicitly to an integer. A failed conversion ends the submit
+        ' before this write.
         gIntValStruc.IntVal(0) = txtLastTC.Text
         If MDINGN.ModbusWrite(2376, 1, 16, 2, 0) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -321,8 +324,8 @@ Partial Public Class frmDetector2
 
         End If
         System.Threading.Thread.Sleep(50)  'add this due to Modbus cannot response quick enough
-        ' Both counts are converted implicitly. A failed conversion leaves the slot's earlier
-        ' value.
+        ' Both counts are converted implicitly. A failed conversion ends the submit before this
+        ' write.
         gUnsignLongValStruc.LongVal(0) = txtWCount1.Text
         gUnsignLongValStruc.LongVal(1) = txtMinWCount1.Text
         If MDINGN.ModbusWrite(4521, 2, 16, 4, 0) = False Then
@@ -332,6 +335,10 @@ Partial Public Class frmDetector2
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -357,15 +364,17 @@ Partial Public Class frmDetector2
             ' Timer1, so the box clicked last sets the interval.
             Timer1.Interval = 3000
             Timer1.Enabled = True
-            ' The main window's timer is stopped while this form polls and is re-enabled only when
-            ' auto refresh is turned off.
+            ' The main window's timer is stopped while this form polls and is re-enabled when
+            ' auto refresh is turned off or cannot start.
             MDINGN.RunTopTimer.Enabled = False
             gRefresh = True
-            ' A pending error description clears the refresh flag and unchecks the box, but the
-            ' single read below still runs.
+            ' A pending error description clears the refresh flag, unchecks the box, stops Timer1
+            ' and restores the main window's timer, but the single read below still runs.
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto1.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
@@ -385,6 +394,8 @@ Partial Public Class frmDetector2
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto2.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
@@ -512,6 +523,7 @@ Partial Public Class frmDetector2
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
         End Select
         Dim ua As Integer
     End Sub
