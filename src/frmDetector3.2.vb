@@ -56,14 +56,18 @@ Partial Public Class frmDetector3
         If tabCtl.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, tabCtl.Font, br, rec, stringF)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, tabCtl.Font, br, rec, stringF)
         End If
+        br.Dispose()
+        stringF.Dispose()
 
     End Sub
 
