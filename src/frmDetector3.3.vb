@@ -7,7 +7,7 @@ Partial Public Class frmDetector3
     ''' the instrument but not saved to flash.
     ''' </summary>
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
         ' If the password check is refused, nothing is sent.
         If Not (MDINGN.CheckEngPassword()) Then Exit Sub
         System.Threading.Thread.Sleep(100)
@@ -90,6 +90,11 @@ Partial Public Class frmDetector3
         Me.Cursor = Cursors.WaitCursor
         ' This is reached only when every write above returned True.
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
