@@ -3,13 +3,19 @@ Partial Public Class frmDetector3
 
     '******************************* SUBMIT AND CANCEL ******************************************
     Private Sub btnSubmitDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet1.Click
-        ' With this in force, a CSng below that fails on non-numeric text skips only its own
-        ' assignment. That RealVal slot keeps whatever it held before, and the write still goes
-        ' out.
+        ' With this in force, a failing statement below skips only itself. The manual value boxes
+        ' are checked as numbers before anything is written, so a non-numeric entry writes
+        ' nothing.
         On Error Resume Next
 
         ' Unless the engineering password check passes, nothing is written to the device.
         If Not MDINGN.CheckEngPassword() Then
+            Exit Sub
+        End If
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso
+                IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso
+                IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -199,6 +205,13 @@ Partial Public Class frmDetector3
         ' The spinner value sets how many gauges are drawn on this tick. Each branch redraws
         ' gauges 1 to n and makes their viewers visible. A value outside 1 to 10 matches no
         ' branch, and nothing is redrawn.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If nudDetectorRTD.Value = 1 Then
             t1()
             WinChartViewer2.Visible = False
