@@ -223,11 +223,10 @@ Partial Public Class frmDetector3
     ''' </summary>
     Private Sub RefreshOne()
 
-        ' Any runtime error here is skipped and execution goes on at the next line. A device value
-        ' outside a combo box's item range therefore leaves that box unchanged instead of ending
-        ' the refresh. If a ModbusRead call itself throws, execution resumes inside its Then
-        ' block, not the Else; the Else branches run only when a read returns False.
-        On Error Resume Next
+        ' Any runtime error here, such as a device value outside a combo box's item range or a
+        ' ModbusRead call that throws, ends the refresh: beep, restore the cursor and disable
+        ' btnSubmitArm.
+        On Error GoTo RefreshFailed
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -482,6 +481,12 @@ Partial Public Class frmDetector3
         ' Reached only after all three reads returned True; every failure path exits before this
         ' line.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+RefreshFailed:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
 
     End Sub
 
