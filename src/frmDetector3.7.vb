@@ -5,10 +5,9 @@ Partial Public Class frmDetector3
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' On Error Resume Next means a text box that does not convert to a number skips only that
-        ' assignment. The slot then keeps whatever the shared buffer held from the previous write,
-        ' and the handler carries on to the Modbus writes.
-        On Error Resume Next
+        ' A text box that does not convert to a number sends control to SubmitArmError, which
+        ' beeps and resets the cursor without sending any further Modbus write.
+        On Error GoTo SubmitArmError
         Dim IntCount As Integer
         ' The password check comes before any buffer or register is touched, so a refusal leaves
         ' the instrument unchanged.
@@ -197,6 +196,10 @@ Partial Public Class frmDetector3
         MDINGN.WriteFlash()
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub TabPage13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage13.Click
@@ -327,7 +330,7 @@ Partial Public Class frmDetector3
     End Sub
 
     Private Sub btnSubmitHVC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         Dim IntCount As Integer
 
         ' The confirmation comes before the password, so declining never prompts for it.
@@ -379,6 +382,10 @@ Partial Public Class frmDetector3
         MDINGN.WriteFlash()
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub TabPage16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage16.Click
@@ -410,6 +417,8 @@ Partial Public Class frmDetector3
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto1.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             ' The first reading happens immediately instead of waiting one full interval for the
             ' first tick.
@@ -432,6 +441,8 @@ Partial Public Class frmDetector3
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto2.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
@@ -553,6 +564,7 @@ Partial Public Class frmDetector3
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
         End Select
 
     End Sub
