@@ -295,7 +295,8 @@ Partial Class frmDetector4
             "Clear All Totalizers", "Inhibit All Totalizers", "Enable All Totalizers", "Inhibit Totalizer 1", _
             "Enable Totalizer 1", "Zero Totalizer 1", "Inhibit Totalizer 2", "Enable Totalizer 2", _
             "Zero Totalizer 2", "Inhibit Totalizer 3", "Enable Totalizer 3", "Zero Totalizer 3", _
-            "Inhibit Totalizer 4", "Enable Totalizer 4", "Zero Totalizer 4"})
+            "Inhibit Totalizer 4", "Enable Totalizer 4", "Zero Totalizer 4", "Show Custom Message on display", _
+            "Stop Custom Message on display"})
         Me.cbxAction1.Location = New System.Drawing.Point(308, 42)
         Me.cbxAction1.Name = "cbxAction1"
         Me.cbxAction1.Size = New System.Drawing.Size(349, 28)
