@@ -80,14 +80,18 @@ Partial Public Class frmDetector4
         If (Me.TabControl2.SelectedIndex = e.Index) Then
             br = New System.Drawing.SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New System.Drawing.SolidBrush(Color.Blue)
             g.DrawString(text, Me.TabControl2.Font, br, rf, sf)
         Else
             br = New System.Drawing.SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New System.Drawing.SolidBrush(tp.ForeColor)
             g.DrawString(text, Me.TabControl2.Font, br, rf, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
     ''' <summary>
