@@ -9,9 +9,9 @@ Partial Public Class frmDetector4
     ''' </summary>
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
 
-        ' A runtime error, such as text that CInt or CSng cannot convert, is skipped and the next
-        ' statement runs, so the write still goes ahead.
-        On Error Resume Next
+        ' A runtime error, such as text that CInt or CSng cannot convert, beeps and exits before
+        ' the block holding that field is written.
+        On Error GoTo SubmitError
 
         ' A failed password check leaves the instrument untouched and the cursor unchanged.
         If MDINGN.CheckEngPassword = False Then Exit Sub
@@ -103,6 +103,11 @@ Partial Public Class frmDetector4
         ' written but not saved to flash.
         MDINGN.WriteFlash()
 
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
