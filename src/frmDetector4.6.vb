@@ -621,8 +621,8 @@ Partial Public Class frmDetector4
                 Dim cnt_T As Integer = 0
                 Dim cnt_E As Integer = 0
                 ' Bits &H1 to &H10 count when set. &H20 (under voltage) and &H40 (over voltage)
-                ' are active low, so they count when clear. Example: &H61 gives only "SW1 (1 of
-                ' 1)", while 0 gives two entries, Under Voltage and Over Voltage.
+                ' are active low, so they count when clear. Example: &H61 gives "None" then "SW1 (1
+                ' of 1)", while 0 gives two entries, Under Voltage and Over Voltage.
                 If gIntValStruc.IntVal(3) And &H1 Then cnt_T = cnt_T + 1 'SW1
                 If gIntValStruc.IntVal(3) And &H2 Then cnt_T = cnt_T + 1 'SW2
                 If gIntValStruc.IntVal(3) And &H4 Then cnt_T = cnt_T + 1 'SW4
@@ -632,7 +632,7 @@ Partial Public Class frmDetector4
                 If (gIntValStruc.IntVal(3) And &H40) = 0 Then cnt_T = cnt_T + 1 'Over Voltage Alarm the bit is active low
 
                 Me.cbxCPLDStatus.Items.Clear()
-                If (gIntValStruc.IntVal(3) And &H20) = 1 And (gIntValStruc.IntVal(3) And &H40) = 1 Then
+                If (gIntValStruc.IntVal(3) And &H20) <> 0 And (gIntValStruc.IntVal(3) And &H40) <> 0 Then
                     Me.cbxCPLDStatus.Items.Add("None")
                     Me.cbxCPLDStatus.Text = "None"
                 End If
