@@ -4,12 +4,16 @@ Partial Public Class frmDetector4
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet1.Click
-        ' With On Error Resume Next, a statement that fails is skipped and the next one runs. A
-        ' CSng on non-numeric text below leaves that RealVal slot with whatever it held before,
-        ' and the write still goes ahead.
+        ' With On Error Resume Next, a statement that fails is skipped and the next one runs. The
+        ' manual value boxes are checked as numbers before anything is written, so a non-numeric
+        ' entry writes nothing.
         On Error Resume Next
         ' Nothing is sent unless the engineering password check passes.
         If MDINGN.CheckEngPassword = False Then Exit Sub
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
 
@@ -183,6 +187,13 @@ Partial Public Class frmDetector4
 
         ' nudDetectorRTD chooses how many meters are drawn: t1 to tN for a value of N. A value
         ' outside 1 to 10 matches no branch, so nothing is drawn that tick.
+        If Me.nudDetectorRTD.Value >= 1 AndAlso Me.nudDetectorRTD.Value <= 5 Then
+            Me.WinChartViewer6.Visible = False
+            Me.WinChartViewer7.Visible = False
+            Me.WinChartViewer8.Visible = False
+            Me.WinChartViewer9.Visible = False
+            Me.WinChartViewer10.Visible = False
+        End If
         If Me.nudDetectorRTD.Value = 1 Then
             t1()
             Me.WinChartViewer2.Visible = False
