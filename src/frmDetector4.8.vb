@@ -192,10 +192,9 @@ Partial Public Class frmDetector4
     End Sub
    
     Private Sub RefreshOne()
-        ' On Error Resume Next swallows every failure below, such as a device value that is out of
-        ' range for a combo's SelectedIndex. That control keeps its old selection and the read
-        ' carries on, so the cursor is still restored and Submit is still enabled.
-        On Error Resume Next
+        ' Any failure below, such as a device value that is out of range for a combo's
+        ' SelectedIndex, jumps to ReadFailed, which beeps, restores the cursor and disables Submit.
+        On Error GoTo ReadFailed
 
         ' change cursor to indicate that process is going on
         Me.Cursor = Cursors.WaitCursor
@@ -449,6 +448,12 @@ Partial Public Class frmDetector4
         ' disabled after any failed read unless something else enables it.
         Me.Cursor = Cursors.Default
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
 
     End Sub
 
