@@ -8,10 +8,9 @@ Partial Public Class frmDetector4
 
     '---------- frmDetector page ----------
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' With On Error Resume Next, a text box that CInt or CSng cannot convert (empty or
-        ' non-numeric) skips only that assignment. Its slot keeps the value last left in the
-        ' shared buffer, and the write still goes ahead.
-        On Error Resume Next
+        ' With On Error GoTo, a text box that CInt or CSng cannot convert (empty or
+        ' non-numeric) ends the submit before the next write, and nothing is flashed.
+        On Error GoTo InvalidInput
         ' The password check comes first, so a refusal leaves the buffers and the device
         ' untouched.
         If Not MDINGN.CheckEngPassword Then Exit Sub
@@ -162,6 +161,10 @@ Partial Public Class frmDetector4
         ' Flash is only written once every write above has returned True.
         MDINGN.WriteFlash()
         Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
 
     Private Sub TabPage13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage13.Click
@@ -279,7 +282,7 @@ Partial Public Class frmDetector4
     End Sub
 
     Private Sub btnSubmitHVC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         ' YesNo offers only Yes and No, so any answer but No continues to the password check.
         If MsgBox("Please Note: Change these parameters may cause system unstable, to continue???", _
                     MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -308,8 +311,8 @@ Partial Public Class frmDetector4
         End If
         System.Threading.Thread.Sleep(50)
 
-        ' CULng rejects negative or non-numeric text; under Resume Next that slot keeps its
-        ' previous value.
+        ' CULng rejects negative or non-numeric text, which ends the submit before this
+        ' write.
         gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
         ' Two unsigned longs from 4521, using buffer selector 4.
@@ -321,6 +324,10 @@ Partial Public Class frmDetector4
 
         Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
@@ -360,11 +367,13 @@ Partial Public Class frmDetector4
                 MDINGN.RunTopTimer.Enabled = False
                 gRefresh = True
                 ' Setting Checked in code does not raise Click, so the Case False branch does not
-                ' run here. Timer1 stays enabled, RunTopTimer stays disabled, and AutoRefresh
+                ' run here; Timer1 and RunTopTimer are restored in this block. AutoRefresh
                 ' below still runs once.
                 If Not gErrDesc = vbNullString Then
                     gRefresh = False
                     chkAuto1.Checked = False
+                    Timer1.Enabled = False
+                    MDINGN.RunTopTimer.Enabled = True
                 End If
                 AutoRefresh()
             Case False
@@ -384,6 +393,8 @@ Partial Public Class frmDetector4
                 If Not gErrDesc = vbNullString Then
                     gRefresh = False
                     chkAuto2.Checked = False
+                    Timer1.Enabled = False
+                    MDINGN.RunTopTimer.Enabled = True
                 End If
                 AutoRefresh()
             Case False
@@ -509,6 +520,7 @@ Partial Public Class frmDetector4
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
         End Select
 
     End Sub
