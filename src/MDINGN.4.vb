@@ -562,6 +562,8 @@ Partial Public Class MDINGN
 
         End If
 
+        WritedDoneFlag = 0
+        CommTimer.Enabled = False
         CommTimer.Enabled = True
 
         gTimeout = False
@@ -613,7 +615,7 @@ Partial Public Class MDINGN
             Else
                 If gTimeout Then
                     Rxbuffc = HexToByte(gRecvHexString)
-                    If Rxbuffc.Length = 0 Then
+                    If Rxbuffc.Length < 3 Then
 
                         Log(" Write Data(receiving): Comm Time out " & gErrDesc)
 
