@@ -43,6 +43,17 @@ Public Class ConnectionTests
         Assert.Equal("No Comm Port Open", Main.slblPort.Text)
     End Sub
 
+    ' A read whose link is lost fails and leaves the bus free for the next tree click.
+    <Fact>
+    Public Sub ALinkLostAfterConnectFailsTheReadAndFreesTheBus()
+        Dim g As New Gauge(Regs)
+        ConnectTcp(g)
+        g.Dispose()
+        Open("System Status")
+        Assert.False(gModbusActive)
+        Disconnect()
+    End Sub
+
     ' The serial line: a socat pty pair in a temp dir; the user types the program's end into the Port box.
     ' Mono's SerialPort.Open needs the modem-line shim (stubs/ptyshim) in LD_PRELOAD of this process.
     <Fact>

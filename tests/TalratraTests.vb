@@ -13,7 +13,7 @@ Public Class TalratraTests
     ' 50236 (CAL status) starts at 1, idle; 50105 (length unit) 1 = ft; 50106 = 1 shows the Self CAL page.
     Private Const Regs As String =
         "I @157 3 600 0 0|I @161 1|I @201 3|H @209 1|I @4137 u32 0x400|I @4021 f32 1.234 2.5 35.5 4.75|H @2031 2|" &
-        "H @6031 255|H @10031 255|H @14031 255|H @4457 f32 1234.5|H @2051 3 2 1 2|H @50101 0 1 0|H @50104 0 1|" &
+        "H @6031 0|H @10031 255|H @14031 255|H @4457 f32 1234.5|H @2051 3 2 1 2|H @50101 0 1 0|H @50104 0 1|" &
         "H @50105 1|H @50106 1|H @50107 1|H @50108 0 1 2 3 6|H @50113 10|H @50115 0 1 0 1|H @50119 1 0|H @50121 1|" &
         "H @50019 5|H @50245 1|H @52357 f32 0.5 1.5 2.5 3.5 4.5 5.5 6.5 7.5 8.5 9.5|H @52349 f32 0.05 12|" &
         "H @52341 f32 0.9 0.8 0.7 0.6 0.5 0.4 0.3|H @52317 f32 0 100 2 0 3 1 0 45 10 30 5 120|H @50242 1|H @50237 60|" &
@@ -138,14 +138,15 @@ Public Class TalratraTests
         Assert.Equal(2.25F, Real(4361))
     End Sub
 
-    ' Graphic opens only for a Talratra application #1 and reads the vessel at once (radius = (OD - insulation -
-    ' wall - liner) / 2); a dead zone that is no number becomes 0; a density refresh with Log Profile appends
-    ' to Profile.txt beside the program.
+    ' Graphic opens only for a Talratra application #1 (application #2's node, of another type, leaves #1's as it
+    ' is) and reads the vessel at once (radius = (OD - insulation - wall - liner) / 2); a dead zone that is no
+    ' number becomes 0; a density refresh with Log Profile appends to Profile.txt beside the program.
     <Fact>
     Public Sub ProfileGraphicShowsTheVesselBinsAndDensityProfile()
         Dim log As String = Path.Combine(App_Path(), "Profile.txt")
         If File.Exists(log) Then File.Delete(log)
         OpenTal()
+        Open("Application #2")
         Do_(Sub() Main.tbGraphic.PerformClick())
         Dim f = DirectCast(Main.ActiveMdiChild, frmTalratraProfile)
         Assert.Equal({"10", "100", "47", "ft", "0.5"}, {f.txtBinNumber.Text, f.txtVesselOuterDiameter.Text, f.txtVesselRadius.Text, f.cbxDetectorLengthUnit.Text, f.txtMinRagLayerDensity.Text})
