@@ -524,9 +524,9 @@ SubmitFailed:
                 cbxFlowTimeUnit1.Enabled = False
 
             Case 5 'Velocity
-                ' The EU combo is locked for velocity, so the user cannot change the ft/s default.
-                ' The flow/time combo stays enabled and its list is not refilled.
-                cboEU1.Enabled = False
+                ' Velocity is not a flow, so the flow/time combo is locked and the EU combo offers
+                ' ft/s (the default) and m/s.
+                cbxFlowTimeUnit1.Enabled = False
                 cboEU1.Items.Clear()
                 cboEU1.Items.Add("ft/s")
                 cboEU1.Items.Add("m/s")
@@ -611,7 +611,7 @@ SubmitFailed:
                 cbxFlowTimeUnit2.Enabled = False
 
             Case 5 'Velocity
-                cboEU2.Enabled = False
+                cbxFlowTimeUnit2.Enabled = False
                 cboEU2.Items.Clear()
                 cboEU2.Items.Add("ft/s")
                 cboEU2.Items.Add("m/s")
@@ -696,7 +696,7 @@ SubmitFailed:
                 cbxFlowTimeUnit3.Enabled = False
 
             Case 5 'Velocity
-                cboEU3.Enabled = False
+                cbxFlowTimeUnit3.Enabled = False
                 cboEU3.Items.Clear()
                 cboEU3.Items.Add("ft/s")
                 cboEU3.Items.Add("m/s")
