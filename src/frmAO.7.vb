@@ -7,7 +7,7 @@ Partial Public Class frmAO
     ''' reads element 2).
     ''' </summary>
     Private Sub cbxSourceID3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSourceID3.SelectedIndexChanged
-        If cbxSourceID3.SelectedIndex = 0 Then Exit Sub
+        If cbxSourceID3.SelectedIndex <= 0 Then Exit Sub
         Select Case cbxMeasurementID3.SelectedIndex
             Case 0
                 txtEU3.Text = "N/A"
