@@ -9,6 +9,11 @@ Partial Public Class frmCalibrate
     Private Sub btnSubmit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit1.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        If Not IsNumeric(txtEUMinValue1.Text) OrElse Not IsNumeric(txtRawMinValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit1.Enabled = False
         btnFreezeCount1.Enabled = False
         ' Start CAL is re-enabled first so the point can be captured again. The failure paths
@@ -236,6 +241,11 @@ Partial Public Class frmCalibrate
     Private Sub btnSubmit2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit2.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        If Not IsNumeric(txtEUMidValue1.Text) OrElse Not IsNumeric(txtRawMidValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit2.Enabled = False
         btnFreezeCount2.Enabled = False
         btnStartCAL2.Enabled = True
@@ -323,6 +333,11 @@ Partial Public Class frmCalibrate
     Private Sub btnSubmit3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit3.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        If Not IsNumeric(txtEUMaxValue1.Text) OrElse Not IsNumeric(txtRawMaxValue1.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         btnSubmit3.Enabled = False
         btnFreezeCount3.Enabled = False
         btnStartCAL3.Enabled = True
