@@ -30,15 +30,19 @@ Partial Public Class frmSystemStatus
             'this tab is selected:
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(t, TabControl1.Font, br, rect, sf)
         Else
             'this tab is not selected:
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(page.ForeColor)
             g.DrawString(t, TabControl1.Font, br, rect, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
 
@@ -61,10 +65,11 @@ Partial Public Class frmSystemStatus
         ' Timed refresh is stopped before the single read, so no tick reads alongside it.
         If gCommPortOpen Then
             gRefresh = False
-            ' Setting Checked in code does not raise Click, so the main window's timer is left as
-            ' it is.
+            ' Setting Checked in code does not raise Click, so the main window's timer is turned
+            ' back on here.
             chkAuto1.Checked = False
             Timer1.Enabled = False
+            MDINGN.RunTopTimer.Enabled = True
             Application.DoEvents()
             Threading.Thread.Sleep(50)
             Call ReadOnce()
@@ -92,6 +97,8 @@ Partial Public Class frmSystemStatus
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
                 chkAuto1.Checked = False
             End If
             Call ReadOnce()
