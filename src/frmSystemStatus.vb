@@ -3,6 +3,7 @@ Partial Public Class frmSystemStatus
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         gRefresh = False
+        MDINGN.RunTopTimer.Enabled = True
         ' Dispose raises the Disposed handler below, which also clears the caption and repaints
         ' the main window.
         Me.Dispose()
