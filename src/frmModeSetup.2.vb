@@ -282,6 +282,7 @@ Partial Public Class frmModeSetup
             'erase the rectangle
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, TabControl1.Font, br, rf, sf)
         Else
@@ -290,9 +291,12 @@ Partial Public Class frmModeSetup
             'draw text
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(TabControl1.TabPages(e.Index).ForeColor)
             g.DrawString(strTitle, TabControl1.Font, br, rf, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
