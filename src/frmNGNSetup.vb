@@ -22,14 +22,18 @@ Public Class frmNGNSetup
         If TabControl1.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(t.ForeColor)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -211,7 +215,9 @@ Public Class frmNGNSetup
 
     Private Sub btnSubmit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit1.Click
         Dim astrAddr(5) As String
-        On Error Resume Next
+        ' A value that does not convert jumps to SubmitFailed, which beeps and restores the cursor
+        ' without writing the rest or saving to flash.
+        On Error GoTo SubmitFailed
 
         ' Nothing is written unless the password check passes. Only the selected tab's settings
         ' are sent.
@@ -227,8 +233,6 @@ Public Class frmNGNSetup
             gIntValStruc.IntVal(3) = cbxCommParity1.SelectedIndex
             gIntValStruc.IntVal(4) = cbxCommStopBits1.SelectedIndex
             gIntValStruc.IntVal(5) = cbxCommPortMode1.SelectedIndex
-            ' Non-numeric text fails the conversion, and Resume Next skips it, so IntVal(6) keeps
-            ' its previous value.
             gIntValStruc.IntVal(6) = txtCommID1.Text
             gIntValStruc.IntVal(7) = cbXCommProtocol1.SelectedIndex
             gIntValStruc.IntVal(8) = cbxCommFloatFormat1.SelectedIndex
@@ -303,6 +307,11 @@ Public Class frmNGNSetup
         ' saving to flash, even if an earlier Ethernet block was already written.
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+SubmitFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
