@@ -139,6 +139,10 @@ Public Class SetupTests
         f.txtSetPoint16.Text = "250.5"
         f.txtClearPoint2.Text = "abc"
         Answering(Sub() f.btnSubmitArm.PerformClick())
+        Assert.Single(Messages)
+        Assert.Equal(145.0F, Reals(4361, 48)(45))
+        f.txtClearPoint2.Text = "104"
+        Answering(Sub() f.btnSubmitArm.PerformClick())
         AssertFlashed()
         Assert.Empty(Messages)
         Dim i = Ints(2241, 64)
@@ -203,6 +207,17 @@ Public Class SetupTests
         f.TabControl1.SelectedTab = f.TabPage1
         Assert.False(f.Timer1.Enabled)
         Assert.False(f.chkAuto4.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub CurrentInputSubmitSendsNoStaleValueForAnEmptyBox()
+        Dim f = DirectCast(Open("Current/Vdc Input"), frmAI)
+        f.TabControl1.SelectedTab = f.TabPage4
+        Dim before = Reals(3097, 5)
+        f.btnRefreshAI4.PerformClick()
+        f.txtMinVolt4.Text = ""
+        Answering(Sub() f.btnSubmitAI4.PerformClick())
+        Assert.Equal(before, Reals(3097, 5))
     End Sub
 
     <Fact>
