@@ -30,14 +30,18 @@ Partial Public Class frmTalratraProApp
             'since changing the color of the selected tab is bound to cause drawing issues as is, paint the existing backing as well
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue) 'set to whatever color you want
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
 
@@ -54,14 +58,18 @@ Partial Public Class frmTalratraProApp
             'since changing the color of the selected tab is bound to cause drawing issues as is, paint the existing backing as well
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue) 'set to whatever color you want
             g.DrawString(strTitle, TabControl3.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, TabControl3.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub TabControl4_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl4.DrawItem
@@ -77,14 +85,18 @@ Partial Public Class frmTalratraProApp
             'since changing the color of the selected tab is bound to cause drawing issues as is, paint the existing backing as well
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue) 'set to whatever color you want
             g.DrawString(strTitle, TabControl4.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, TabControl4.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub panTalratraPro_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles panTalratraPro.Paint
