@@ -121,6 +121,7 @@ Partial Public Class frmTalratraProfile
             br = New SolidBrush(Color.Transparent)
 
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
 
             br = New SolidBrush(Color.Blue)
 
@@ -131,12 +132,15 @@ Partial Public Class frmTalratraProfile
             br = New SolidBrush(Color.Transparent)
 
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
 
             br = New SolidBrush(tp.ForeColor)
 
             g.DrawString(headerText, TabControl1.Font, br, r, sf)
 
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
