@@ -820,14 +820,18 @@ Partial Public Class frmWizard
         If Me.tcWizard.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Green)
             g.DrawString(strTitle, Me.tcWizard.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, Me.tcWizard.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
 
     End Sub
 
