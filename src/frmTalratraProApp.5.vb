@@ -518,6 +518,8 @@ Partial Public Class frmTalratraProApp
             If Not TabControl1.SelectedTab Is TabPage2 Then
                 chkAutoT.Checked = False
                 gRefresh = False
+                TimerMeasurement.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
                 TabControl1.SelectedTab = TabPage2
                 Exit Sub
             End If
