@@ -207,7 +207,7 @@ Partial Public Class frmTalratraProApp
 
     End Sub
     Private Sub ReadAlm()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Cursor = Cursors.WaitCursor
 
         If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
@@ -460,6 +460,11 @@ Partial Public Class frmTalratraProApp
         End If
         Cursor = Cursors.Default
         btnSubmitArm.Enabled = True
+        Exit Sub
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
     End Sub
 
     Private Sub cbxSourceID1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSourceID1.SelectedIndexChanged
