@@ -633,9 +633,9 @@ Partial Public Class frmTalratraProApp
         RefreshAction()
     End Sub
     Private Sub RefreshAction()
-        On Error Resume Next
-        ' RefreshMeasurementDataAction runs first, and with On Error Resume Next an error there
-        ' does not stop the hold reads.
+        On Error GoTo ReadFailed
+        ' RefreshMeasurementDataAction runs first, and with its own On Error Resume Next an error
+        ' there does not stop the hold reads.
         RefreshMeasurementDataAction()
         Thread.Sleep(10)
 
@@ -671,6 +671,11 @@ Partial Public Class frmTalratraProApp
 
         ' Submit is enabled only when both hold reads succeeded.
         btnSubmitAction.Enabled = True
+        Exit Sub
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitAction.Enabled = False
 
 
     End Sub
