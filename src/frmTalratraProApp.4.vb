@@ -187,10 +187,9 @@ Partial Public Class frmTalratraProApp
 
     End Sub
     Public Sub RefreshMeaSetup()
-        ' Any runtime error resumes at the next statement. A failed assignment, such as a
-        ' SelectedIndex outside a combo's item range, is skipped silently and the old value stays
-        ' on screen.
-        On Error Resume Next
+        ' Any runtime error, such as a SelectedIndex outside a combo's item range, stops the
+        ' refresh: it beeps, restores the cursor and leaves btnSubmitMeaSetup disabled.
+        On Error GoTo ReadFailed
 
         ' The UI thread sleeps 10 ms before each Modbus request and is blocked meanwhile.
         Thread.Sleep(10)
@@ -241,8 +240,7 @@ Partial Public Class frmTalratraProApp
 
         Thread.Sleep(10)
         If MDINGN.ModbusRead(50115, 4, 3, 2, 0) = True Then
-            ' There is no 255 mapping here, so a value outside the item range is skipped by On
-            ' Error Resume Next.
+            ' There is no 255 mapping here, so a value outside the item range stops the refresh.
             cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxElevationBasedType2.SelectedIndex = gIntValStruc.IntVal(1)
             cbxElevationBasedType3.SelectedIndex = gIntValStruc.IntVal(2)
@@ -284,6 +282,11 @@ Partial Public Class frmTalratraProApp
         ' This runs only after the setup reads, because it formats with the decimal places and
         ' picks units from the measurement types set here.
         RefreshMeasurementData1()
+        Exit Sub
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitMeaSetup.Enabled = False
 
     End Sub
 
