@@ -11,7 +11,7 @@ Partial Public Class frmTalratraProApp
     Private Sub btnSubmitMeaSetup_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitMeaSetup.Click
 
         ' Under On Error Resume Next, a text that does not convert raises no message. That
-        ' statement is skipped, and its slot keeps whatever it held from the previous transfer.
+        ' statement is skipped, and the submit then stops with a beep before that block is sent.
         On Error Resume Next
 
         ' If the engineering password is refused, nothing is sent to the device.
@@ -20,11 +20,12 @@ Partial Public Class frmTalratraProApp
         ' Each Modbus transfer is separated from the next by a short pause.
         Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
+        Err.Clear()
         gINTValStruc.IntVal(0) = CInt(txtDecimalPlace1.Text)
         gINTValStruc.IntVal(1) = CInt(txtDecimalPlace2.Text)
         gINTValStruc.IntVal(2) = CInt(txtDecimalPlace3.Text)
         gINTValStruc.IntVal(3) = CInt(txtDecimalPlace4.Text)
-        If MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -71,6 +72,7 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(10)
 
+        Err.Clear()
         gREALValStruc.RealVal(0) = txtMinRagLayerDensity.Text
         gREALValStruc.RealVal(1) = txtMaxRagLayerDensity.Text
         gREALValStruc.RealVal(2) = txtDBCPElevation1.Text
@@ -84,7 +86,7 @@ Partial Public Class frmTalratraProApp
 
         ' Ten REAL values go to 52357 in this order: min and max rag layer density, elevations 1
         ' to 4, then densities 1 to 4. Text is converted to Single implicitly.
-        If MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
