@@ -12,7 +12,7 @@ Partial Public Class frmTalratraProApp
 
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
         ' With On Error Resume Next, a delay or point text that CInt or CSng cannot convert skips
-        ' that assignment. The slot keeps its previous content and the write still goes ahead.
+        ' that assignment, and the submit then stops with a beep before that block is written.
         On Error Resume Next
 
         ' Nothing is sent to the device unless the engineer password check passes.
@@ -26,6 +26,7 @@ Partial Public Class frmTalratraProApp
 
         ' Channel n uses IntVal(4*(n-1)) to IntVal(4*(n-1)+3) for source, delay, action and setup.
         ' Channel 5 fills 16–19 and channel 16 fills 60–63.
+        Err.Clear()
         gIntValStruc.IntVal(0) = cbxSourceID1.SelectedIndex
         gIntValStruc.IntVal(1) = CInt(txtActionDelay1.Text)
         gIntValStruc.IntVal(2) = cbxAction1.SelectedIndex
@@ -109,7 +110,7 @@ Partial Public Class frmTalratraProApp
 
         ' Sends the 64 integers just filled, starting at 2241. If the write is refused, it beeps
         ' and returns before the setpoints or the flash save are touched.
-        If Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -117,6 +118,7 @@ Partial Public Class frmTalratraProApp
 
         ' Channel n uses RealVal(3*(n-1)) to RealVal(3*(n-1)+2) for set, clear and hold. Channel
         ' 16 fills 45–47.
+        Err.Clear()
         gRealValStruc.RealVal(0) = CSng(txtSetPoint1.Text)
         gRealValStruc.RealVal(1) = CSng(txtClearPoint1.Text)
         gRealValStruc.RealVal(2) = CSng(txtHoldValue1.Text)
@@ -182,7 +184,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(47) = CSng(txtHoldValue16.Text)
 
         System.Threading.Thread.Sleep(10)
-        If Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
