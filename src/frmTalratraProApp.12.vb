@@ -164,9 +164,8 @@ Partial Public Class frmTalratraProApp
     ''' </summary>
     Private Sub btnSubmitSelf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitSelf.Click
         ' Under On Error Resume Next, a statement that raises an error is skipped and the next one
-        ' runs. A text box whose text does not convert to the slot's type leaves that slot holding
-        ' its earlier value. For example, if txtEndBin3 does not convert, IntVal(2) still holds
-        ' txtStartBin3's value when the end bins are written.
+        ' runs. A text box whose text does not convert to the slot's type stops the submit with a
+        ' beep before its block is written.
         On Error Resume Next
 
         If Not MDINGN.CheckEngPassword Then Exit Sub
@@ -177,6 +176,7 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(50)
         ' Every block refills all 16 slots because the buffer still holds whatever the previous
         ' block put there.
+        Err.Clear()
         gUIntValStruc.IntVal(0) = Me.txtStartBin1.Text
         gUIntValStruc.IntVal(1) = Me.txtStartBin2.Text
         gUIntValStruc.IntVal(2) = Me.txtStartBin3.Text
@@ -195,7 +195,7 @@ Partial Public Class frmTalratraProApp
         gUIntValStruc.IntVal(15) = Me.txtStartBin16.Text
         ' Function code 16 is the Modbus write multiple registers request. The second argument
         ' matches the number of slots filled: 16 here, and 1 for the density value.
-        If Not MDINGN.ModbusWrite(50301, 16, 16, 6, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50301, 16, 16, 6, 0) Then
             ' A failed write stops here without calling WriteFlash. Blocks written before it are
             ' not saved to flash by this click.
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -204,6 +204,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(50)
+        Err.Clear()
         gUIntValStruc.IntVal(0) = Me.txtEndBin1.Text
         gUIntValStruc.IntVal(1) = Me.txtEndBin2.Text
         gUIntValStruc.IntVal(2) = Me.txtEndBin3.Text
@@ -220,13 +221,14 @@ Partial Public Class frmTalratraProApp
         gUIntValStruc.IntVal(13) = Me.txtEndBin14.Text
         gUIntValStruc.IntVal(14) = Me.txtEndBin15.Text
         gUIntValStruc.IntVal(15) = Me.txtEndBin16.Text
-        If Not MDINGN.ModbusWrite(50685, 16, 16, 6, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50685, 16, 16, 6, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         Thread.Sleep(50)
+        Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtElevation1.Text
         gRealValStruc.RealVal(1) = Me.txtElevation2.Text
         gRealValStruc.RealVal(2) = Me.txtElevation3.Text
@@ -243,13 +245,14 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtElevation14.Text
         gRealValStruc.RealVal(14) = Me.txtElevation15.Text
         gRealValStruc.RealVal(15) = Me.txtElevation16.Text
-        If Not MDINGN.ModbusWrite(55701, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(55701, 16, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         Thread.Sleep(50)
+        Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtCAL1Self1.Text
         gRealValStruc.RealVal(1) = Me.txtCAL1Self2.Text
         gRealValStruc.RealVal(2) = Me.txtCAL1Self3.Text
@@ -266,13 +269,14 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtCAL1Self14.Text
         gRealValStruc.RealVal(14) = Me.txtCAL1Self15.Text
         gRealValStruc.RealVal(15) = Me.txtCAL1Self16.Text
-        If Not MDINGN.ModbusWrite(52545, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52545, 16, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         Thread.Sleep(50)
+        Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtCAL2Self1.Text
         gRealValStruc.RealVal(1) = Me.txtCAL2Self2.Text
         gRealValStruc.RealVal(2) = Me.txtCAL2Self3.Text
@@ -289,7 +293,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtCAL2Self14.Text
         gRealValStruc.RealVal(14) = Me.txtCAL2Self15.Text
         gRealValStruc.RealVal(15) = Me.txtCAL2Self16.Text
-        If Not MDINGN.ModbusWrite(54087, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(54087, 16, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -321,9 +325,10 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         ' Only RealVal(0) is sent because the count is 1. If the text does not convert, the error
-        ' is skipped and slot 0 keeps whatever value it last held.
+        ' is skipped and the submit stops with a beep before anything is written.
+        Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtCALDensity1.Text
-        If Not MDINGN.ModbusWrite(52543, 1, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52543, 1, 16, 0, 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
