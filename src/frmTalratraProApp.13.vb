@@ -19,15 +19,16 @@ Partial Public Class frmTalratraProApp
 
         Cursor = Cursors.WaitCursor
 
-        ' Non-numeric text fails conversion here; the error is skipped and CalDensity stays 0,
-        ' which then gets written.
+        ' Non-numeric text fails conversion here; the error is skipped and the submit stops with
+        ' a beep before anything is written.
+        Err.Clear()
         CalDensity = txtCALDensity2.Text
 
         GlobalVar.gRealValStruc.RealVal(0) = CalDensity
 
         ' A failed write restores the cursor and exits, so flash is saved only after a successful
         ' write.
-        If MDINGN.ModbusWrite(54085, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(54085, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)  ' Error sound
             Cursor = Cursors.Default
             Exit Sub
