@@ -165,7 +165,13 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(50)
 
+        Err.Clear()
         gIntValStruc.IntVal(0) = txtCycleTimeCAL.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' Each calibration point has its own cycle-time and density registers, so these writes
         ' must follow the point chosen above.
         If cbxCALPoint.Text = "1" Then
@@ -194,7 +200,13 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(50)
 
 
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtCALDensity.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If cbxCALPoint.Text = "1" Then
             If (MDINGN.ModbusWrite(52543, 1, 16, 0, 0) = True) Then
             Else
