@@ -43,8 +43,8 @@ Partial Public Class frmTalratraProfile
     End Sub
 
     Private Sub btnSumitDG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDG.Click
-        ' Errors raised by the text conversions do not stop the routine; execution resumes at the
-        ' next statement.
+        ' Errors raised by the text conversions resume at the next statement, and the submit then
+        ' stops with a beep before the write.
         On Error Resume Next
 
         If Not MDINGN.CheckEngPassword() Then
@@ -53,10 +53,11 @@ Partial Public Class frmTalratraProfile
 
         Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gIntValStruc.IntVal(0) = txtBinNumber.Text
         ' Function code 16 writes a single holding register holding the bin count. A failed write
         ' returns before WriteFlash.
-        If Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, 0) Then 'Set the Detector Bin Number
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, 0) Then 'Set the Detector Bin Number
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -160,6 +161,7 @@ Partial Public Class frmTalratraProfile
         Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(50)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtVesselRadius.Text
         gRealValStruc.RealVal(1) = txtVesselOuterDiameter.Text
         gRealValStruc.RealVal(2) = txtVesselWallThickness.Text
@@ -174,7 +176,7 @@ Partial Public Class frmTalratraProfile
         ' The writes run in a fixed order: vessel geometry, length unit (50105), orientation
         ' (50107), then rag densities. Any failure beeps and exits, which skips every later write
         ' and the flash write.
-        If Not MDINGN.ModbusWrite(52317, 12, 16, , ) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52317, 12, 16, , ) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -201,10 +203,11 @@ Partial Public Class frmTalratraProfile
         Threading.Thread.Sleep(10)
         ' RealVal(0) and RealVal(1) are reused here. They replaced the radius and diameter only
         ' after the geometry write had already gone out.
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtMinRagLayerDensity.Text
         gRealValStruc.RealVal(1) = txtMaxRagLayerDensity.Text
 
-        If Not MDINGN.ModbusWrite(52357, 10, 16, , ) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52357, 10, 16, , ) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
