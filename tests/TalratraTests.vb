@@ -138,6 +138,20 @@ Public Class TalratraTests
         Assert.Equal(2.25F, Real(4361))
     End Sub
 
+    ' An emptied hold value stops the action submit: the value an earlier read left in the buffer is not written.
+    <Fact>
+    Public Sub AnEmptyHoldValueIsNotWrittenFromAnEarlierRead()
+        Dim f = OpenTal()
+        Do_(Sub() f.TabControl1.SelectedTab = f.TabPage8)
+        f.cbxHoldFlow.SelectedIndex = 1
+        f.txtHoldFlow.Text = ""
+        Dim held As Single = Reals(4501, 2)(1)
+        Reals(4361, 2)
+        Assert.True(f.btnSubmitAction.Enabled)
+        Do_(Sub() f.btnSubmitAction.PerformClick())
+        Assert.Equal(held, Reals(4501, 2)(1))
+    End Sub
+
     ' Graphic opens only for a Talratra application #1 (application #2's node, of another type, leaves #1's as it
     ' is) and reads the vessel at once (radius = (OD - insulation - wall - liner) / 2); a dead zone that is no
     ' number becomes 0; a density refresh with Log Profile appends to Profile.txt beside the program.
