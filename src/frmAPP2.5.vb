@@ -314,6 +314,7 @@ Partial Public Class frmAPP2
             Timer1.Enabled = True
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
+                Timer1.Enabled = False
                 gRefresh = False
                 chkAutoCAL.Checked = False
             End If
