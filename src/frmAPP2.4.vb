@@ -259,6 +259,12 @@ Partial Public Class frmAPP2
         If MDINGN.CheckEngPassword() = False Then Return
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        If Not AllNumeric(txtCarrierGravity, txtCarrierMAC, txtSolidGravity, txtSolidMAC, txtPipeID, _
+                          txtSolPolyA, txtSolPolyB, txtSolPolyC, txtSolPolyD) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' The shared buffer is loaded immediately before each write. Whatever IntVal(0) holds at
         ' the call is what gets sent.
         gIntValStruc.IntVal(0) = cbxSourceHead.SelectedIndex
@@ -277,8 +283,8 @@ Partial Public Class frmAPP2
         Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
-        ' With Option Strict Off the text converts implicitly. Text that fails to convert is
-        ' skipped by On Error Resume Next, and that slot keeps whatever it held before.
+        ' With Option Strict Off the text converts implicitly. Text that is not numeric has
+        ' already stopped the submit before the first write.
         gRealValStruc.RealVal(0) = txtCarrierGravity.Text
         gRealValStruc.RealVal(1) = txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = txtSolidGravity.Text
