@@ -13,10 +13,9 @@ Partial Public Class frmAPP2
     ''' </summary>
     Private Sub ReadAlm()
 
-        ' Any runtime error from here on is skipped and execution continues with the next
-        ' statement. A device value that is not a valid SelectedIndex leaves that combo box
-        ' unchanged instead of aborting the load.
-        On Error Resume Next
+        ' Any runtime error stops the load: the form beeps, restores the cursor and leaves
+        ' submission disabled. A device value that is not a valid SelectedIndex stops it there.
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
 
         ' Four integers per alarm, in the order source, action delay, action, setup. Alarm n uses
@@ -315,7 +314,11 @@ Partial Public Class frmAPP2
 
         ' Reached only when all three reads returned True.
         btnSubmitArm.Enabled = True
-
+        Exit Sub
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
     End Sub
 
    
