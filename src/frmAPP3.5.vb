@@ -299,6 +299,7 @@ Partial Public Class frmAPP3
             Timer1.Enabled = True
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
+                Timer1.Enabled = False
                 gRefresh = False
                 chkAutoCAL.Checked = False
                 Exit Sub
