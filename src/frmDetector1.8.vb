@@ -176,10 +176,9 @@ Partial Public Class frmDetector1
     End Sub
 
     Private Sub RefreshOne()
-        ' Any runtime error continues at the next statement. A code outside a combo's item range
-        ' makes SelectedIndex throw, so that one control keeps its old selection while the rest
-        ' still fill in.
-        On Error Resume Next
+        ' Any runtime error, such as a code outside a combo's item range, jumps to ReadFailed,
+        ' which stops the load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
         ' Every exit must reset this cursor. Each failure branch does so before Exit Sub, and the
         ' normal path does so at the end.
         Me.Cursor = Cursors.WaitCursor
@@ -450,6 +449,12 @@ Partial Public Class frmDetector1
         ' This line is reached only when none of the three reads took its failure branch. After a
         ' partial refresh the submit button stays as it was.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnRefreshArm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefreshArm.Click
