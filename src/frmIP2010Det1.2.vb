@@ -66,15 +66,19 @@ Partial Public Class frmIP2010Det1
         If TabControl2.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, TabControl2.Font, br, rect, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, TabControl2.Font, br, rect, sf)
 
         End If
+        br.Dispose()
+        sf.Dispose()
 
 
     End Sub
