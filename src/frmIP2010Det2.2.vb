@@ -80,6 +80,7 @@ Partial Public Class frmIP2010Det2
             br = New SolidBrush(Color.Transparent)
             ' Draw a background for the selected tab.
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             ' Draw text for selected tab with custom color and font.
             br = New SolidBrush(Color.Blue)
             g.DrawString(s, Me.TabControl2.Font, br, rf, sf)
@@ -87,9 +88,12 @@ Partial Public Class frmIP2010Det2
             br = New SolidBrush(Color.Transparent)
             ' Paint the rest of the tabs normally.
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(s, Me.TabControl2.Font, br, rf, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
