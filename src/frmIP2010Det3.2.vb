@@ -81,14 +81,18 @@ Partial Public Class frmIP2010Det3
         If TabControl2.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(ts, Me.TabControl2.Font, br, tr, sf)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New System.Drawing.SolidBrush(t.ForeColor)
             g.DrawString(ts, Me.TabControl2.Font, br, tr, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
