@@ -147,15 +147,19 @@ Partial Public Class frmIP2010Det4
             br = New SolidBrush(Color.Transparent)
             'Draw background of the tabitem 
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             'Draw title of the tabitem 
             g.DrawString(strTitle, TabControl2.Font, br, rec, strFmt)
         Else
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(myTabPage.ForeColor)
             g.DrawString(strTitle, TabControl2.Font, br, rec, strFmt)
         End If
+        br.Dispose()
+        strFmt.Dispose()
 
     End Sub
 
