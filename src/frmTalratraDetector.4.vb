@@ -393,15 +393,19 @@ Partial Public Class frmTalratraDetector
             ' Filling with a transparent colour leaves the existing tab background unchanged.
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Blue)
             g.DrawString(strTitle, Me.TabControl1.Font, br, r, sf)
         Else
 
             br = New SolidBrush(Color.Transparent)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(tp.ForeColor)
             g.DrawString(strTitle, Me.TabControl1.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     Public Sub New()
