@@ -411,6 +411,8 @@ Partial Public Class frmIP2010Det1
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto1.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             ' Reads once right away, so the first values appear without waiting a full interval.
             AutoRefresh()
@@ -434,6 +436,8 @@ Partial Public Class frmIP2010Det1
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto2.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
