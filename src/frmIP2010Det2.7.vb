@@ -489,6 +489,8 @@ Partial Public Class frmIP2010Det2
                 If GlobalVar.gErrDesc IsNot String.Empty Then
                     GlobalVar.gRefresh = False
                     chkAuto1.Checked = False
+                    Timer1.Enabled = False
+                    MDINGN.RunTopTimer.Enabled = True
                 End If
 
                 AutoRefresh()
@@ -515,6 +517,8 @@ Partial Public Class frmIP2010Det2
                 If GlobalVar.gErrDesc IsNot String.Empty Then
                     GlobalVar.gRefresh = False
                     chkAuto2.Checked = False
+                    Timer1.Enabled = False
+                    MDINGN.RunTopTimer.Enabled = True
                 End If
 
                 AutoRefresh()
