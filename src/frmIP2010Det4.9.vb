@@ -369,13 +369,15 @@ Partial Public Class frmIP2010Det4
         If chkAuto1.Checked = True Then
             Timer1.Interval = 3000
             Timer1.Enabled = True
-            ' The main form's RunTopTimer is paused while this form polls, and only the unchecked
-            ' branch turns it back on.
+            ' The main form's RunTopTimer is paused while this form polls; the unchecked branch, or
+            ' a pending error description, turns it back on.
             MDINGN.RunTopTimer.Enabled = False
             gRefresh = True
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto1.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             ' One read runs at once so the fields update without waiting a full interval for the
             ' first tick.
@@ -396,6 +398,8 @@ Partial Public Class frmIP2010Det4
             If gErrDesc IsNot String.Empty Then
                 gRefresh = False
                 chkAuto2.Checked = False
+                Timer1.Enabled = False
+                MDINGN.RunTopTimer.Enabled = True
             End If
             AutoRefresh()
         Else
