@@ -87,6 +87,7 @@ Partial Public Class frmIP2010Det2
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
 
         End Select
     End Sub
