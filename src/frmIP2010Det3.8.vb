@@ -79,6 +79,7 @@ Partial Public Class frmIP2010Det3
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
         End Select
     End Sub
 
