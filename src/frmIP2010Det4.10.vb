@@ -90,6 +90,7 @@ Partial Public Class frmIP2010Det4
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
                 cboEUD.Text = "ft/s"
+                cbxFlowTimeUnitD.Enabled = False
 
         End Select
 
