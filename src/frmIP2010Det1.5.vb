@@ -203,8 +203,14 @@ Partial Public Class frmIP2010Det1
         v10 = Format(28 * random.NextDouble + 71, "##.##")
 
         ' The spinner value N draws meters t1 through tN and hides the higher viewers. Values 1 to
-        ' 5 only toggle viewers 2 to 5, so viewers 6 to 10 keep whatever visibility they already
-        ' had. A value outside 1 to 10 draws nothing.
+        ' 5 hide viewers 6 to 10 first. A value outside 1 to 10 draws nothing.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If nudDetectorRTD.Value = 1 Then
 
             t1()
