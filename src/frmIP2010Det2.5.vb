@@ -213,7 +213,14 @@ Partial Public Class frmIP2010Det2
         v10 = CDbl(Format((28 * random.NextDouble) + 71, "##.##"))
 
         ' Only values 1 to 10 match a branch; any other value draws nothing on this tick. Each
-        ' branch returns, so at most one of them runs.
+        ' branch returns, so at most one of them runs. Values 1 to 5 hide viewers 6 to 10 first.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If nudDetectorRTD.Value = 1 Then
             t1()
             WinChartViewer2.Visible = False
