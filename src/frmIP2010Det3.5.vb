@@ -229,8 +229,15 @@ Partial Class frmIP2010Det3
         v10 = Format((28 * random.NextDouble) + 71, "##.##")
 
         ' The spinner picks how many meters are drawn. A value outside 1 to 10 changes nothing.
-        ' Branches 1 to 5 never touch viewers 6 to 10, so those keep the visibility an earlier
-        ' tick left. WinChartViewer11, drawn by t1, is never hidden here.
+        ' Values 1 to 5 hide viewers 6 to 10 first. WinChartViewer11, drawn by t1, is never
+        ' hidden here.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If nudDetectorRTD.Value = 1 Then
             t1()
             WinChartViewer2.Visible = False
