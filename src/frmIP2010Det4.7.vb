@@ -218,9 +218,16 @@ Partial Public Class frmIP2010Det4
         v9 = Format(27 * random.NextDouble + 72, "##.##")
         v10 = Format(28 * random.NextDouble + 71, "##.##")
 
-        ' Branches 1 to 5 never change WinChartViewer6 to WinChartViewer10, so those keep whatever
-        ' visibility they had before. WinChartViewer11, which t1 draws into, is never hidden here.
-        ' For a value outside 1 to 10, no branch runs and nothing is redrawn.
+        ' Values 1 to 5 hide WinChartViewer6 to WinChartViewer10 first. WinChartViewer11, which
+        ' t1 draws into, is never hidden here. For a value outside 1 to 10, no branch runs and
+        ' nothing is redrawn.
+        If nudDetectorRTD.Value >= 1 AndAlso nudDetectorRTD.Value <= 5 Then
+            WinChartViewer6.Visible = False
+            WinChartViewer7.Visible = False
+            WinChartViewer8.Visible = False
+            WinChartViewer9.Visible = False
+            WinChartViewer10.Visible = False
+        End If
         If (nudDetectorRTD.Value = 1) Then
             Call t1()
             WinChartViewer2.Visible = False
