@@ -190,10 +190,9 @@ Partial Public Class frmIP2010Det1
     ''' before it stay updated and the later ones keep their old contents.
     ''' </summary>
     Private Sub RefreshOne()
-        ' A failed control assignment does not stop the method. For example, a SelectedIndex
-        ' outside a combo box's item range is skipped and the next line runs. A value that cannot
-        ' be applied leaves that control unchanged, with no error shown.
-        On Error Resume Next
+        ' A failed control assignment, such as a SelectedIndex outside a combo box's item range,
+        ' jumps to ReadFailed, which stops the load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
         ' Every exit path below resets the cursor to Default. Any new early exit must do the same,
         ' or the wait cursor stays on.
         Me.Cursor = Cursors.WaitCursor
@@ -469,6 +468,12 @@ Partial Public Class frmIP2010Det1
         ' This is the only place in this method that enables btnSubmitArm. A partial or failed
         ' read leaves its state unchanged.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
 
