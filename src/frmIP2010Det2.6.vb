@@ -185,10 +185,9 @@ Partial Public Class frmIP2010Det2
     End Sub
 
     Private Sub RefreshOne()
-        ' On Error Resume Next skips any failing statement and carries on with the next one. If a
-        ' value read from the device is outside the item range of its combo box, that box keeps
-        ' its old selection and the remaining fields are still filled.
-        On Error Resume Next
+        ' A failing statement, such as a value read from the device outside the item range of its
+        ' combo box, jumps to ReadFailed, which stops the load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
 
         ' Every path out of this method puts the cursor back to Default, including the three early
         ' exits after a failed read.
@@ -486,6 +485,12 @@ Partial Public Class frmIP2010Det2
         ' Submit is only enabled when all three reads succeed. After a failed read it stays in
         ' whatever state it had before.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
 
 
     End Sub
