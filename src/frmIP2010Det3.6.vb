@@ -199,9 +199,9 @@ Partial Public Class frmIP2010Det3
     ''' requests keep their new values, and later fields keep their old ones.
     ''' </summary>
     Private Sub RefreshOne()
-        ' Any runtime error, such as a SelectedIndex outside a combo box's item range, skips that
-        ' statement and the rest still run. No error reaches the caller.
-        On Error Resume Next
+        ' Any runtime error, such as a SelectedIndex outside a combo box's item range, jumps to
+        ' ReadFailed, which stops the load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
 
         ' The 64 values are four per alarm for sixteen alarms, in the order source, action delay,
@@ -467,6 +467,12 @@ Partial Public Class frmIP2010Det3
         ' btnSubmitArm is enabled only after a complete read, so what it acts on comes from the
         ' device and not from leftover field contents.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
     Private Sub btnRefreshArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
         ReadOnce()
