@@ -201,10 +201,9 @@ Partial Public Class frmIP2010Det4
     ''' is enabled only when all three reads succeed.
     ''' </summary>
     Private Sub RefreshOne()
-        ' Any exception is swallowed and execution goes on with the next statement. A value
-        ' outside a combo box's item range therefore leaves that box unchanged without stopping
-        ' the rest of the refresh.
-        On Error Resume Next
+        ' Any exception, such as a value outside a combo box's item range, jumps to ReadFailed,
+        ' which stops the load and leaves btnSubmitArm disabled.
+        On Error GoTo ReadFailed
         Cursor = Cursors.WaitCursor
         If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
             ' Four values per alarm, in the order source, delay, action, message. Alarm n starts
@@ -445,6 +444,12 @@ Partial Public Class frmIP2010Det4
         ' Reached only when all three reads returned True. This lets the settings be submitted
         ' only after a complete set of values has been loaded.
         btnSubmitArm.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        btnSubmitArm.Enabled = False
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
 
     Private Sub btnRefreshArm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefreshArm.Click
