@@ -285,10 +285,9 @@ Partial Public Class frmIP2010Det1
     End Sub
 
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        ' On Error Resume Next skips any statement that raises, so a text box that will not
-        ' convert leaves the previous value in that buffer slot and the write still goes ahead
-        ' with it.
-        On Error Resume Next
+        ' A text box that will not convert jumps to SubmitError, which beeps and stops before
+        ' the block holding that value is written or anything is saved to flash.
+        On Error GoTo SubmitError
         ' Without the engineering password nothing is written.
         If Not (MDINGN.CheckEngPassword) Then Exit Sub
 
@@ -445,6 +444,10 @@ Partial Public Class frmIP2010Det1
         ' Flash is written only after every preceding block succeeded. The sleeps before it add
         ' 400 ms of blocked UI thread, plus the write times.
         Call MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
