@@ -210,10 +210,9 @@ Partial Public Class frmIP2010Det2
     End Sub
 
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        ' With On Error Resume Next, a failing statement such as a CInt or CSng on non-numeric
-        ' text is skipped and the sequence carries on; only a False return from ModbusWrite stops
-        ' it.
-        On Error Resume Next
+        ' A failing statement such as a CInt or CSng on non-numeric text jumps to SubmitError,
+        ' which beeps and stops the sequence, as a False return from ModbusWrite does.
+        On Error GoTo SubmitError
         Static EnableSubmit As Boolean = True
         ' The engineering password check runs before any value is staged or sent; a failed check
         ' exits with nothing written.
@@ -330,6 +329,10 @@ Partial Public Class frmIP2010Det2
             MDINGN.WriteFlash()
             Me.Cursor = Cursors.Default
         End If
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnRefreshDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshDet1.Click
