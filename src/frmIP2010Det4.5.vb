@@ -312,15 +312,13 @@ Partial Public Class frmIP2010Det4
     End Sub
 
     Private Sub btnSubmitDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet.Click
-        ' With On Error Resume Next, any statement that throws is skipped and the next one runs.
         ' If CInt, CSng or CULng cannot convert a text box (empty, letters, out of range, or a
-        ' negative value for CULng), that buffer slot keeps whatever an earlier write left in it,
-        ' and that old value is sent.
-        On Error Resume Next
+        ' negative value for CULng), SubmitError beeps and stops before that block is written or
+        ' anything is saved to flash.
+        On Error GoTo SubmitError
         'If password is invalid then exit the procedure
         Dim bPasswordValid As Boolean = False
-        ' If CheckEngPassword throws, bPasswordValid stays False and the sub exits before anything
-        ' is written.
+        ' If CheckEngPassword throws, SubmitError ends the sub before anything is written.
         bPasswordValid = MDINGN.CheckEngPassword()
         If (Not bPasswordValid) Then Exit Sub
 
@@ -457,6 +455,10 @@ Partial Public Class frmIP2010Det4
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnRefreshDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshDet1.Click
