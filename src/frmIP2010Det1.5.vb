@@ -4,11 +4,15 @@ Partial Public Class frmIP2010Det1
     Private Sub btnSubmitDet1_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitDet1.Click
 
         ' Errors never abort this handler: a failing statement is skipped and the next one runs.
-        ' So empty or non-numeric manual text makes CSng throw, that RealVal slot keeps whatever
-        ' it held before, and the write still goes out.
+        ' The manual value boxes are checked as numbers before anything is written, so empty or
+        ' non-numeric manual text writes nothing.
         On Error Resume Next
         'Password to write to the instrument.
         If MDINGN.CheckEngPassword = False Then
+            Exit Sub
+        End If
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Exit Sub
         End If
 
