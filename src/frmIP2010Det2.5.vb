@@ -10,12 +10,15 @@ Partial Public Class frmIP2010Det2
     ''' it succeeded.
     ''' </summary>
     Private Sub btnSubmitDet1_Click(sender As Object, e As EventArgs) Handles btnSubmitDet1.Click
-        ' Any runtime error skips only the failing statement. A CSng on an empty or non-numeric
-        ' box leaves that RealVal slot holding whatever it held before, and the write still goes
-        ' ahead.
+        ' Any runtime error skips only the failing statement. The manual value boxes are checked
+        ' as numbers before anything is written, so an empty or non-numeric box writes nothing.
         On Error Resume Next
         If Not MDINGN.CheckEngPassword Then
             Return
+        End If
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
         End If
 
         Threading.Thread.Sleep(100)
