@@ -10,10 +10,15 @@ Partial Class frmIP2010Det3
     Private Sub btnSubmitDet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDet1.Click
 
         ' On Error Resume Next makes any failing statement below fall through to the next line, so
-        ' a step that raises an error is skipped silently rather than ending the handler.
+        ' a step that raises an error is skipped silently rather than ending the handler. The
+        ' manual value boxes are checked as numbers before anything is written.
         On Error Resume Next
         ' Nothing is written to the device unless the engineering password check passes.
         If MDINGN.CheckEngPassword = False Then Exit Sub
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
 
@@ -42,8 +47,7 @@ Partial Class frmIP2010Det3
 
         Thread.Sleep(50)
 
-        ' The text boxes feed the shared gRealValStruc slots. If assigning a text fails, that line
-        ' is skipped because of On Error Resume Next, and the slot keeps whatever it held before.
+        ' The text boxes feed the shared gRealValStruc slots; they were checked as numbers above.
         gRealValStruc.RealVal(0) = txtManualDensity.Text
         gRealValStruc.RealVal(1) = txtManualTemp.Text
         gRealValStruc.RealVal(2) = txtManualPressure.Text
