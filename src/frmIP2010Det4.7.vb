@@ -16,6 +16,10 @@ Partial Public Class frmIP2010Det4
         If Not (MDINGN.CheckEngPassword) Then
             Return
         End If
+        If Not (IsNumeric(txtManualDensity.Text) AndAlso IsNumeric(txtManualTemp.Text) AndAlso IsNumeric(txtManualPressure.Text) AndAlso IsNumeric(txtManualFlow.Text) AndAlso IsNumeric(txtManualMass.Text)) Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Exit Sub
+        End If
 
         System.Threading.Thread.Sleep(100)
         ' Start of Integer Inputs
@@ -44,10 +48,7 @@ Partial Public Class frmIP2010Det4
 
         ' --------Real val-----------------
         System.Threading.Thread.Sleep(50)
-        ' With On Error Resume Next, a text box that does not parse as a number skips its
-        ' assignment, so that RealVal slot keeps whatever it held before. That can be a value left
-        ' there by an earlier ModbusRead, such as RealVal(0) from the RTD temperature read at
-        ' register 4007.
+        ' The manual value boxes were checked as numbers above, so no stale RealVal slot is sent.
         gRealValStruc.RealVal(0) = CSng(txtManualDensity.Text)
         gRealValStruc.RealVal(1) = CSng(txtManualTemp.Text)
         gRealValStruc.RealVal(2) = CSng(txtManualPressure.Text)
