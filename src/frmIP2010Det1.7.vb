@@ -10,9 +10,9 @@ Partial Public Class frmIP2010Det1
     ''' succeed. Any failed write beeps, restores the cursor and leaves without calling WriteFlash.
     ''' </summary>
     Private Sub btnSubmitArm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' Under On Error Resume Next, a text that CInt or CSng cannot convert raises no message,
-        ' and execution goes on with the following statement.
-        On Error Resume Next
+        ' A text that CInt or CSng cannot convert jumps to SubmitArmError, which beeps and stops
+        ' before that block is written or anything is saved to flash.
+        On Error GoTo SubmitArmError
 
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -166,6 +166,10 @@ Partial Public Class frmIP2010Det1
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
 
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
@@ -304,7 +308,7 @@ Partial Public Class frmIP2010Det1
     ''' Flash is written only if every write attempted returned True.
     ''' </summary>
     Private Sub btnSubmitHVC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MsgBox("Please Note: Change these parameters may cause system unstable, to continue???", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -378,6 +382,10 @@ Partial Public Class frmIP2010Det1
 
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
