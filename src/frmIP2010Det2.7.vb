@@ -9,10 +9,9 @@ Partial Public Class frmIP2010Det2
     Private Sub btnSubmitArm_Click(sender As System.Object, _
         e As System.EventArgs) _
         Handles btnSubmitArm.Click
-        ' Any statement that raises is skipped. A delay, set point or clear point whose text does
-        ' not convert leaves its buffer slot holding whatever the last use of that buffer put
-        ' there, and that value is sent.
-        On Error Resume Next
+        ' A delay, set point or clear point whose text does not convert jumps to SubmitArmError,
+        ' which beeps and stops before that block is written or anything is saved to flash.
+        On Error GoTo SubmitArmError
 
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -200,6 +199,10 @@ Partial Public Class frmIP2010Det2
         MDINGN.WriteFlash()
 
         Cursor = Cursors.Default
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
 
@@ -365,7 +368,7 @@ Partial Public Class frmIP2010Det2
     ''' </summary>
     Private Sub btnSubmitHVC_Click(sender As System.Object, _
          e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MsgBox("Please Note: Change these parameters may cause system unstable, to continue???", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -399,8 +402,7 @@ Partial Public Class frmIP2010Det2
         End If
         System.Threading.Thread.Sleep(50)
 
-        ' CULng rejects negative or non-numeric text. Under Resume Next the slot then keeps its
-        ' earlier content.
+        ' CULng rejects negative or non-numeric text, which ends the submit before this write.
         GlobalVar.gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         GlobalVar.gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
 
@@ -450,6 +452,10 @@ Partial Public Class frmIP2010Det2
         MDINGN.WriteFlash()
 
         Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
 
