@@ -14,9 +14,9 @@ Partial Public Class frmIP2010Det3
     ''' flash only when both writes succeed. A failed password check sends nothing.
     ''' </summary>
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' With On Error Resume Next, a text box that does not convert to a number skips only its
-        ' own assignment. That slot keeps its earlier value and the writes still go ahead.
-        On Error Resume Next
+        ' A text box that does not convert to a number jumps to SubmitArmError, which beeps and
+        ' stops before that block is written or anything is saved to flash.
+        On Error GoTo SubmitArmError
         If MDINGN.CheckEngPassword = False Then Exit Sub
         Thread.Sleep(100)
 
@@ -196,6 +196,10 @@ Partial Public Class frmIP2010Det3
         ' Save data to flash
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
@@ -333,7 +337,7 @@ Partial Public Class frmIP2010Det3
     ''' are not saved.
     ''' </summary>
     Private Sub btnSubmitHVC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         ' The confirmation comes before the password prompt, so answering No never asks for the
         ' password.
         If MsgBox("Please Note: Change these parameters may cause system unstable, to continue???", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -405,6 +409,10 @@ Partial Public Class frmIP2010Det3
         Me.Cursor = Cursors.WaitCursor
         ' Save data to flash
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
