@@ -3,9 +3,9 @@ Partial Public Class frmIP2010Det4
     Inherits System.Windows.Forms.Form
 
     Private Sub btnSubmitArm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitArm.Click
-        ' Under On Error Resume Next any failing statement is skipped and execution carries on, so
-        ' only the ModbusWrite result checks below stop the sequence.
-        On Error Resume Next
+        ' A failing statement, such as a conversion of a box that is not a number, jumps to
+        ' SubmitArmError, which beeps and stops the sequence as a failed ModbusWrite does.
+        On Error GoTo SubmitArmError
 
         ' The password check runs before any shared buffer is filled, so a refused check leaves
         ' the buffers and the device untouched.
@@ -155,6 +155,10 @@ Partial Public Class frmIP2010Det4
         ' without it, though blocks already sent stay on the device.
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitArmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub TabPage13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage13.Click
@@ -274,7 +278,7 @@ Partial Public Class frmIP2010Det4
     End Sub
 
     Private Sub btnSubmitHVC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitHVC.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         ' Answering No returns before the password prompt, so nothing is sent to the device.
         If MsgBox("Please Note: Change these parameters may cause system unstable, to continue???", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
@@ -344,6 +348,10 @@ Partial Public Class frmIP2010Det4
         ' and the unflagged path.
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
