@@ -187,7 +187,7 @@ Partial Public Class frmTalratraDetector
 
     Private Sub btnSubmitSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitSetup.Click
         '在做写操作时，需要验证工程师密码。
-        On Error Resume Next
+        On Error GoTo SubmitError
         ' Nothing is sent to the device unless the engineer password check passes.
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -343,6 +343,10 @@ Partial Public Class frmTalratraDetector
         Me.Cursor = Cursors.WaitCursor
         '只有写都完成后，再写flash
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
