@@ -6,10 +6,9 @@ Partial Public Class frmTalratraDetector
 
 
     Private Sub btnSubmitGeneral_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitGeneral.Click
-        ' With On Error Resume Next, a box whose text will not convert does not stop this handler.
-        ' That buffer slot keeps whatever it held before, and the write still goes out with that
-        ' value.
-        On Error Resume Next
+        ' A box whose text will not convert jumps to SubmitError, which beeps and stops before
+        ' that block is written or anything is saved to flash.
+        On Error GoTo SubmitError
 
         ' Nothing is sent unless the engineering password check passes. Sleep blocks the UI
         ' thread, so the form is unresponsive during each pause.
@@ -85,6 +84,10 @@ Partial Public Class frmTalratraDetector
         ' Runs only after both writes above have succeeded.
         MDINGN.WriteFlash()
 
+        Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
