@@ -393,6 +393,31 @@ I @2100 9
         Click(DirectCast(Main.ActiveMdiChild, frmIP2010Det3).btnCancelDet)
     End Sub
 
+    ' A setup box that holds no number stops Submit before its block: nothing is flashed and the density time
+    ' constant keeps its value instead of taking the slot the block before left in the buffer.
+    <Fact>
+    Public Sub SubmitWithABoxThatIsNotANumberWritesNoStaleValue()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        f.txtDensityTC.Text = "abc"
+        Assert.False(Submit(f.btnSubmitDet))
+        Assert.True(ReadBack(2145, 2, 3, 2))
+        Assert.Equal({5, 10}, gIntValStruc.IntVal.Take(2))
+        Click(f.btnCancelDet)
+    End Sub
+
+    ' HV control likewise: a last time constant that holds no number sends no stale value to 2376 and nothing to
+    ' flash.
+    <Fact>
+    Public Sub HvControlWithABoxThatIsNotANumberWritesNoStaleValue()
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        f.txtLastTC.Text = ""
+        Assert.False(Submit(f.btnSubmitHVC))
+        Assert.Equal(20, Int(2376))
+        Click(f.btnCancelDet)
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
