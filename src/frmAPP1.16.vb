@@ -9,7 +9,8 @@ Partial Public Class frmAPP1
         ' Any runtime error from here on skips to the next statement; if ModbusWrite throws, succ
         ' keeps its default False and the failure branch runs.
         On Error Resume Next
-        ' gRefresh stays False on every exit from this handler, including a rejected password.
+        ' gRefresh is cleared here; a rejected password puts it back as it was.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         ' These sleeps run on the UI thread, so the form does not respond while they last: 100 ms
         ' here and 110 ms after the password check.
@@ -17,6 +18,7 @@ Partial Public Class frmAPP1
 
         ' A rejected password exits with no beep or message.
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -39,10 +41,12 @@ Partial Public Class frmAPP1
     Private Sub btnDeleteB5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB5.Click
 
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
 
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -63,10 +67,12 @@ Partial Public Class frmAPP1
     Private Sub btnDeleteB4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB4.Click
 
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
 
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -87,10 +93,12 @@ Partial Public Class frmAPP1
     Private Sub btnDeleteB3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB3.Click
 
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
 
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -111,10 +119,12 @@ Partial Public Class frmAPP1
     Private Sub btnDeleteB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB2.Click
 
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
 
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
@@ -135,10 +145,12 @@ Partial Public Class frmAPP1
     Private Sub btnDeleteB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB1.Click
 
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
 
         If (My.Forms.MDINGN.CheckEngPassword = False) Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
