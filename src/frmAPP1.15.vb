@@ -216,12 +216,14 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
-        ' gRefresh is cleared before the password check, so it stays False even if the check
-        ' fails. None of these handlers set it back to True.
+        ' gRefresh is cleared before the password check. A failed check puts it back as it was,
+        ' so a running calibration is still polled.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -269,10 +271,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -319,10 +323,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -366,10 +372,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -413,10 +421,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -460,10 +470,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -507,10 +519,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -554,10 +568,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -601,10 +617,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -648,10 +666,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -696,10 +716,12 @@ Partial Public Class frmAPP1
         Dim Mres As Integer
 
         ' Delete handlers do not switch to the wait cursor but still reset it on failure.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -726,10 +748,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -752,10 +776,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
@@ -778,10 +804,12 @@ Partial Public Class frmAPP1
         On Error Resume Next
         Dim Mres As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword() Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         Thread.Sleep(100)
