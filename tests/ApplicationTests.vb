@@ -105,7 +105,7 @@ Public Class ApplicationTests
         Assert.Equal(29.9F, Real(4091))
     End Sub
 
-    ' A hold value that is no number keeps the value the page read, as the other slots are written.
+    ' A hold value that is no number stops the hold submit before anything is written.
     <Fact>
     Public Sub TotalsActionsAndAlarmsAreWrittenBack()
         Dim f = OpenApp1()
@@ -121,6 +121,9 @@ Public Class ApplicationTests
         Assert.Equal({"Live", "1.1", "Hold"}, {f.cbxHoldDensity.Text, f.txtHoldDensity.Text, f.cbxHoldFlow.Text})
         f.txtHoldDensity.Text = "abc"
         f.txtHoldFlow.Text = "7.5"
+        Do_(Sub() f.btnSubmitAction.PerformClick())
+        Assert.Equal({1.1F, 2.2F}, {Real(4501), Real(4503)})
+        f.txtHoldDensity.Text = "1.1"
         Do_(Sub() f.btnSubmitAction.PerformClick())
         Assert.Equal({1.1F, 7.5F}, {Real(4501), Real(4503)})
         Do_(Sub() f.TabControl1.SelectedTab = f.tpProcessAlarm)
