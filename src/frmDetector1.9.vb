@@ -172,7 +172,7 @@ SubmitArmError:
     End Sub
 
     Private Sub btnSubmitAID_Click(sender As Object, e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         Threading.Thread.Sleep(100)
 
@@ -209,11 +209,15 @@ SubmitArmError:
 
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
     Private Sub btnSubmitAIR_Click(sender As Object, e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         Threading.Thread.Sleep(100)
 
@@ -249,6 +253,10 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
 
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
