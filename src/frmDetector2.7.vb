@@ -203,7 +203,7 @@ SubmitArmError:
     End Sub
 
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MDINGN.CheckEngPassword() = False Then Exit Sub
         System.Threading.Thread.Sleep(100)  'add this due to Modbus cannot response quick enough
         Me.Cursor = Cursors.WaitCursor
@@ -240,9 +240,13 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MDINGN.CheckEngPassword() = False Then Exit Sub
         System.Threading.Thread.Sleep(100)  'add this due to Modbus cannot response quick enough
         Me.Cursor = Cursors.WaitCursor
@@ -271,6 +275,10 @@ SubmitArmError:
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
