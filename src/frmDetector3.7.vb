@@ -215,7 +215,7 @@ SubmitArmError:
     End Sub
 
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         Dim IntCount As Integer
         If MDINGN.CheckEngPassword() = False Then Exit Sub
         System.Threading.Thread.Sleep(100)
@@ -258,10 +258,14 @@ SubmitArmError:
         MDINGN.WriteFlash()
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         Dim IntCount As Integer
         If MDINGN.CheckEngPassword() = False Then Exit Sub
         System.Threading.Thread.Sleep(100)
@@ -298,6 +302,10 @@ SubmitArmError:
 
         MDINGN.WriteFlash()
 
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
