@@ -177,7 +177,7 @@ InvalidInput:
         ReadOnce()
     End Sub
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If Not MDINGN.CheckEngPassword Then Exit Sub
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
@@ -214,9 +214,13 @@ InvalidInput:
         Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If Not MDINGN.CheckEngPassword Then Exit Sub
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
@@ -249,6 +253,10 @@ InvalidInput:
 
         Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
