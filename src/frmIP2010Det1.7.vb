@@ -195,7 +195,7 @@ SubmitArmError:
     ''' then flash is saved. Failure handling is the same as in btnSubmitArm_Click.
     ''' </summary>
     Private Sub btnSubmitAID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
         End If
@@ -235,6 +235,10 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
@@ -242,7 +246,7 @@ SubmitArmError:
     ''' wire type instead of the flow time unit.
     ''' </summary>
     Private Sub btnSubmitAIR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -278,6 +282,10 @@ SubmitArmError:
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
