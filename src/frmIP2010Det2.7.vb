@@ -237,7 +237,7 @@ SubmitArmError:
     Private Sub btnSubmitAID_Click(sender As System.Object, _
           e As System.EventArgs) _
           Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -282,6 +282,10 @@ SubmitArmError:
         MDINGN.WriteFlash()
 
         Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
@@ -291,7 +295,7 @@ SubmitArmError:
     Private Sub btnSubmitAIR_Click(sender As System.Object, _
          e As System.EventArgs) _
          Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         If MDINGN.CheckEngPassword() = False Then
             Exit Sub
@@ -335,6 +339,10 @@ SubmitArmError:
         Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
 
+        Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
