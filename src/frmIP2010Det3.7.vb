@@ -224,7 +224,7 @@ SubmitArmError:
     ''' then the flash save.
     ''' </summary>
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MDINGN.CheckEngPassword = False Then Exit Sub
         Thread.Sleep(100)
 
@@ -260,6 +260,10 @@ SubmitArmError:
         ' Save data to flash
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
@@ -268,7 +272,7 @@ SubmitArmError:
     ''' the flow time unit.
     ''' </summary>
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
         If MDINGN.CheckEngPassword = False Then Exit Sub
         Thread.Sleep(100)
 
@@ -301,6 +305,10 @@ SubmitArmError:
 
         ' Save data to flash
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
