@@ -175,7 +175,7 @@ SubmitArmError:
     End Sub
 
     Private Sub btnSubmitAID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         If Not MDINGN.CheckEngPassword() Then
             Exit Sub
@@ -213,10 +213,14 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo InvalidInput
 
         If Not MDINGN.CheckEngPassword() Then
             Exit Sub
@@ -248,6 +252,10 @@ SubmitArmError:
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
+        Me.Cursor = Cursors.Default
+        Exit Sub
+InvalidInput:
+        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
