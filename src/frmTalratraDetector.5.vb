@@ -191,7 +191,7 @@ SubmitError:
         Cursor = Cursors.Default
     End Sub
     Private Sub btnSubmitAIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
-        On Error Resume Next
+        On Error GoTo SubmitError
 
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         System.Threading.Thread.Sleep(100)
@@ -230,6 +230,10 @@ SubmitError:
         Cursor = Cursors.WaitCursor
         ' Reached only when both writes succeeded.
         MDINGN.WriteFlash()
+        Cursor = Cursors.Default
+        Exit Sub
+SubmitError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
     Private Sub btnCancelR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelR.Click
