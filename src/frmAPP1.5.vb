@@ -7,10 +7,11 @@ Partial Public Class frmAPP1
         On Error Resume Next
 
         ' Clearing gRefresh ends the AutoRefreshCAL polling loop, so its reads do not interleave
-        ' with the writes below.
+        ' with the writes below. A refused password puts it back as it was.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
         MDINGN.RunTopTimer.Enabled = False
 
@@ -21,6 +22,11 @@ Partial Public Class frmAPP1
             gRealValStruc.RealVal(0) = 1
             txtLastSTDCount.Text = 1
         Else
+            If Not IsNumeric(txtDetAVGCount.Text) Then
+                My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
@@ -41,6 +47,11 @@ Partial Public Class frmAPP1
 
             Thread.Sleep(10)
             'write std density to RAM
+            If Not IsNumeric(txtDensitySTD.Text) Then
+                My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
             ' 4281 is also the start address of the polynomial P1 density.
             If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
@@ -56,6 +67,11 @@ Partial Public Class frmAPP1
         If cboSTDType.Text = "Not Empty" Then
             Thread.Sleep(10)
             'write std density to RAM
+            If Not IsNumeric(txtDensitySTD.Text) Then
+                My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
             If MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
                 Me.Cursor = Cursors.WaitCursor
@@ -147,9 +163,10 @@ Partial Public Class frmAPP1
     Private Sub btnReject_Click(sender As System.Object, e As System.EventArgs) Handles btnReject.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
         MDINGN.RunTopTimer.Enabled = False
 
@@ -200,9 +217,16 @@ Partial Public Class frmAPP1
         btnRejectCAL.Enabled = True
         Me.Cursor = Cursors.WaitCursor
         ' The method index and the cycle time go as two consecutive integers starting at 2201.
-        ' They are saved with WriteFlash1 before the start command.
+        ' They are saved with WriteFlash1 before the start command. A cycle time that does not
+        ' convert stops the start before anything is written.
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
+        Err.Clear()
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -251,8 +275,8 @@ TRYSTARTCAL:
         If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
-        ' Flash is written below even when this abort write fails; the buttons change only on
-        ' success.
+        ' Flash is written and the buttons change only when this abort write succeeds; a failed
+        ' write puts the polling flag back, since the calibration goes on.
         gIntValStruc.IntVal(0) = 1   'ABORT CAL then set to 1 
         If MDINGN.ModbusWrite(2204, 1, 16, 2, 0) = True Then
             btnStartCAL.Enabled = True
@@ -261,6 +285,10 @@ TRYSTARTCAL:
             btnRejectCAL.Enabled = True
             gCALRunning = False
             gRefresh = False
+        Else
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            gRefresh = tempRefresh
+            Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
@@ -411,6 +439,13 @@ TRYSTARTCAL:
             Me.Cursor = Cursors.WaitCursor
             ' Six reals go to 4281 in the order density, ratio, count for P1 and then for P2.
             ' btnRefreshPOL reads back this same layout plus the slope.
+            If Not (IsNumeric(txtCALDensityP1.Text) And IsNumeric(txtCALSTDRatioP1.Text) And _
+                    IsNumeric(txtCountP1.Text) And IsNumeric(txtCALDensityP2.Text) And _
+                    IsNumeric(txtCALSTDRatioP2.Text) And IsNumeric(txtCountP2.Text)) Then
+                My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtCALDensityP1.Text
             gRealValStruc.RealVal(1) = txtCALSTDRatioP1.Text
             gRealValStruc.RealVal(2) = txtCountP1.Text
@@ -429,6 +464,7 @@ TRYSTARTCAL:
         Else
             panPoly.Visible = False
             PanBreakTable1.Visible = True
+            Dim CALPointText As String = cbxCALPoint.Text
             cbxCALPoint.Items.Clear()
 
 
@@ -438,8 +474,14 @@ TRYSTARTCAL:
                 cbxCALPoint.Items.Add(aa + 1)
             Next
             Thread.Sleep(10)
-            ' The point index written is whatever text the combo shows.
-            gIntValStruc.IntVal(0) = cbxCALPoint.Text   'parameter for break table point index  
+            ' The point index written is the text the combo showed before the list was rebuilt.
+            ' It, the density and the count must be numbers before anything is written.
+            If Not (IsNumeric(CALPointText) And IsNumeric(txtCALDensity.Text) And IsNumeric(txtDetAVGCountCAL.Text)) Then
+                My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
+            gIntValStruc.IntVal(0) = CALPointText   'parameter for break table point index  
             If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
