@@ -26,8 +26,6 @@ Partial Public Class frmAPP1
         Me.lblAutoAbortSTD.Text = ""
         Me.btnAccept.Enabled = True
         Me.btnReject.Enabled = True
-        Me.chkSTD.Enabled = False
-        Me.btnReadSTDOnce.Enabled = False
         Me.Cursor = Cursors.WaitCursor
 
         'Select new App
@@ -146,6 +144,8 @@ Partial Public Class frmAPP1
                 Me.btnAbortSTD.Enabled = True
                 Me.btnAccept.Enabled = True
                 Me.btnReject.Enabled = True
+                Me.chkSTD.Enabled = False
+                Me.btnReadSTDOnce.Enabled = False
                 ' RunTopTimer is switched off while the run is polled. Timer2 hands control to
                 ' AutoRefreshSTD, and gRefresh = True is what keeps that loop going.
                 MDINGN.RunTopTimer.Enabled = False
@@ -335,7 +335,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.Default
         Dim blnResult As Boolean
 
-        blnResult = MDINGN.ModbusRead(1, 1, 3, 2, 0)
+        blnResult = MDINGN.ModbusRead(2041, 1, 4, 2, 0)
         If blnResult = True Then
             Me.txtTimeLeftCAL.Text = CStr(gIntValStruc.IntVal(0))
         Else
@@ -548,11 +548,12 @@ Partial Public Class frmAPP1
 
     Private Sub btnAbortSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortSTD.Click
         On Error Resume Next
-        ' gRefresh is cleared before the password prompt, so the polling loop stops at its next
-        ' check even if the password is refused.
+        ' gRefresh is cleared before the password prompt; a refused password or a failed abort
+        ' write puts it back as it was, since the run goes on.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
 
         System.Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 1 'stop Standard
@@ -565,6 +566,10 @@ Partial Public Class frmAPP1
             Me.btnReadSTDOnce.Enabled = True
             gRefresh = False 'close down Refresh
             gSTDRunning = False
+        Else
+            My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+            gRefresh = tempRefresh
+            Exit Sub
         End If
 
         'Flash Write
