@@ -9,13 +9,13 @@ Partial Public Class frmAPP1
     ''' real-valued points, then the status word. The unit labels are set last, and btnSubmitArm is
     ''' enabled only if all three reads succeed. On any failed read the method beeps and stops.
     ''' Controls already filled keep their new values, and the submit button keeps its previous
-    ''' state.
+    ''' state. A run-time error, such as a value outside a combo's range, also stops it and
+    ''' disables the submit button.
     ''' </summary>
     Private Sub ReadAlm()
-        ' With this in force, an error on any line skips just that line. A device value outside a
-        ' combo's item range leaves that combo unchanged and does not stop the rest of the page
-        ' from loading.
-        On Error Resume Next
+        ' Any run-time error, such as a device value outside a combo's item range, jumps to the
+        ' handler at the end, which beeps, restores the cursor and disables submitting.
+        On Error GoTo ReadAlmError
 
         ' Every exit path below resets the cursor. Any new early exit must reset it too.
         Me.Cursor = Cursors.WaitCursor
@@ -342,7 +342,11 @@ Partial Public Class frmAPP1
 
         ' This is reached only after all three reads succeed.
         btnSubmitArm.Enabled = True
-
+        Exit Sub
+ReadAlmError:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
+        btnSubmitArm.Enabled = False
     End Sub
 
     ''' <summary>
