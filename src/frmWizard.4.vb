@@ -16,9 +16,10 @@ Partial Public Class frmWizard
     ''' appear, and then commits with WriteFlash.
     ''' </summary>
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
-        ' With On Error Resume Next no exception leaves this handler. A CSng, CInt or CUInt on
-        ' text that is not a number, or a SelectedIndex outside a combo's range, just skips that
-        ' statement. The struct slot or combo keeps its previous value and the step carries on.
+        ' With On Error Resume Next no exception leaves this handler. A SelectedIndex outside a
+        ' combo's range just skips that statement and the combo keeps its previous value. A CSng,
+        ' CInt or CUInt on text that is not a number ends the step before that write, as a failed
+        ' write does.
         On Error Resume Next
         ' Online only, a failed engineer password check leaves gTabpage and the visible page
         ' unchanged.
@@ -152,34 +153,38 @@ Partial Public Class frmWizard
                         End If
                     ElseIf gApplication(gApp - 1) = 2 Then
                         If mWizardOffline = False Then
+                            Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPLowThreshold0.Text)
                             ' The per-length threshold tables are indexed by
                             ' cbxDetectorLength.SelectedIndex, one register per entry; with index
                             ' 3 this writes 50025, 50033 and 50041. The tables start 8 apart, so
                             ' index 8 would reach the first entry of the next table.
-                            If MDINGN.ModbusWrite(50022 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50022 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             ' The pauses separate consecutive Modbus transactions. Thread.Sleep
                             ' blocks the UI thread, so the form does not repaint while they run.
                             Thread.Sleep(50)
+                            Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPHighThreshold0.Text)
-                            If MDINGN.ModbusWrite(50030 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50030 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
+                            Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPSumThreshold0.Text)
-                            If MDINGN.ModbusWrite(50038 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50038 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtResistanceRatio0.Text)
                             ' Real values take two registers each, hence index * 2: index 3
                             ' addresses 52207.
-                            If MDINGN.ModbusWrite(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -191,11 +196,12 @@ Partial Public Class frmWizard
                         If mWizardOffline = False Then
                             ' The four solids polynomial values, read into these boxes at
                             ' LEVELSETUP, go back to the same 4149 block.
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtSolPolyA.Text)
                             gRealValStruc.RealVal(1) = CSng(txtSolPolyB.Text)
                             gRealValStruc.RealVal(2) = CSng(txtSolPolyC.Text)
                             gRealValStruc.RealVal(3) = CSng(txtSolPolyD.Text)
-                            If MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
                                 Cursor = Cursors.WaitCursor
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
@@ -209,20 +215,22 @@ Partial Public Class frmWizard
                 ' 4233, and the three equation 2 coefficients to 4249.
                 Case Is = "Temp Compensation"
                     If mWizardOffline = False Then
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtCoefAeq1.Text)
                         gRealValStruc.RealVal(1) = CSng(txtCoefBeq1.Text)
                         gRealValStruc.RealVal(2) = CSng(txtCoefCeq1.Text)
                         gRealValStruc.RealVal(3) = CSng(txtCoefDeq1.Text)
-                        If MDINGN.ModbusWrite(4233, 4, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4233, 4, 16, 0, 0) = False Then
                             Cursor = Cursors.WaitCursor
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtCoefAeq2.Text)
                         gRealValStruc.RealVal(1) = CSng(txtCoefBeq2.Text)
                         gRealValStruc.RealVal(2) = CSng(txtCoefCeq2.Text)
-                        If MDINGN.ModbusWrite(4249, 3, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4249, 3, 16, 0, 0) = False Then
                             Cursor = Cursors.WaitCursor
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
@@ -244,9 +252,10 @@ Partial Public Class frmWizard
                         Thread.Sleep(10)
                         ' Only the first two reals of the 52357 block are written here; STEP10NP
                         ' sends all ten.
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtMinRagLayerDensityNP.Text)
                         gRealValStruc.RealVal(1) = CSng(txtMaxRagLayerDensityNP.Text)
-                        If MDINGN.ModbusWrite(52357, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 2, 16, 0, 0) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -486,8 +495,9 @@ Partial Public Class frmWizard
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtSampleTime.Text)
-                        If MDINGN.ModbusWrite(52353 + 2, 1, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52353 + 2, 1, 16, 0, 0) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -669,9 +679,10 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -682,9 +693,10 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength2.Text)
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusWrite(8095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(8095, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -695,9 +707,10 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength3.Text)
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusWrite(12095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(12095, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -708,9 +721,10 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -785,14 +799,16 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtSourceElevation.Text)
-                            If MDINGN.ModbusWrite(52331, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52331, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtStartPosition.Text)
-                            If MDINGN.ModbusWrite(52333, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52333, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -804,16 +820,18 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtBFMaxDenError.Text)
                             gRealValStruc.RealVal(1) = CSng(txtBFMAXSCalLen.Text)
-                            If MDINGN.ModbusWrite(52349, 2, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52349, 2, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
+                            Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtNumberBFP.Text)
-                            If MDINGN.ModbusWrite(50019, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50019, 1, 16, 6, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -871,11 +889,12 @@ Partial Public Class frmWizard
                             Cursor = Cursors.WaitCursor
                             ' The four gravity and MAC values from step 2 go back as one block to
                             ' 4141, the block they were read from.
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtCarrierGravity.Text)
                             gRealValStruc.RealVal(1) = CSng(txtCarrierMAC.Text)
                             gRealValStruc.RealVal(2) = CSng(txtSolidGravity.Text)
                             gRealValStruc.RealVal(3) = CSng(txtSolidMAC.Text)
-                            If MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -927,24 +946,27 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default
                         Cursor = Cursors.WaitCursor
                         Thread.Sleep(50)
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtVesselOuterDiameter.Text)
                         gRealValStruc.RealVal(1) = CSng(txtVesselWallThickness.Text)
-                        If MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtInsulationThickness.Text)
                         ' Insulation is written alone at 52325 (52319 + 3 * 2), so the real at
                         ' 52323 is left untouched.
-                        If MDINGN.ModbusWrite(52325, 1, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52325, 1, 16, 0, 0) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
+                        Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtTouchAngle.Text)
                         gRealValStruc.RealVal(1) = CSng(txtTouchPosition.Text)
-                        If MDINGN.ModbusWrite(52335, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52335, 2, 16, 0, 0) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -983,16 +1005,18 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtMinSpan.Text)
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
                             Cursor = Cursors.WaitCursor
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtMaxSpan.Text)
-                            If MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1049,8 +1073,9 @@ Partial Public Class frmWizard
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
+                            Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtPipeID.Text)
-                            If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1484,17 +1509,19 @@ Partial Public Class frmWizard
                         End If
                     End If
                     Thread.Sleep(50)
+                    Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtTempHoldTC.Text)
-                    If MDINGN.ModbusWrite(4231, 1, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4231, 1, 16, 0, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
+                    Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtTemp4mA.Text)
                     gRealValStruc.RealVal(1) = CSng(txtTemp20mA.Text)
                     ' The 4 mA and 20 mA temperatures are two consecutive reals at 4005, the pair
                     ' read in Case 10.
-                    If MDINGN.ModbusWrite(4005, 2, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4005, 2, 16, 0, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1536,9 +1563,10 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
+                    Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtReferenceTemp.Text)
                     gRealValStruc.RealVal(1) = CSng(txtTempCoFactor.Text)
-                    If MDINGN.ModbusWrite(4265, 2, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4265, 2, 16, 0, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1755,8 +1783,9 @@ Partial Public Class frmWizard
                     gIntValStruc.IntVal(0) = cboSTDType.SelectedIndex
                     ' STD type and cycle time are two consecutive integers at 2171, the pair read
                     ' in Case 24.
+                    Err.Clear()
                     gIntValStruc.IntVal(1) = CInt(txtCycleTimeSTD.Text)
-                    If MDINGN.ModbusWrite(2171, 2, 16, 2, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2171, 2, 16, 2, 0) = False Then
                         Cursor = Cursors.WaitCursor
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
@@ -2005,6 +2034,7 @@ STEP6DT:
                     Cursor = Cursors.Default : Exit Sub
                 End If
                 Thread.Sleep(10)
+                Err.Clear()
                 gRealValStruc.RealVal(0) = CSng(txtDetectorCoeffa0.Text)
                 gRealValStruc.RealVal(1) = CSng(txtDetectorCoeffa1.Text)
                 gRealValStruc.RealVal(2) = CSng(txtDetectorCoeffa2.Text)
@@ -2015,7 +2045,7 @@ STEP6DT:
                 gRealValStruc.RealVal(7) = CSng(txtDetectorCoeffa7.Text)
                 gRealValStruc.RealVal(8) = CSng(txtDetectorCoeffa8.Text)
                 gRealValStruc.RealVal(9) = CSng(txtDetectorCoeffa9.Text)
-                If MDINGN.ModbusWrite(52377, 10, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52377, 10, 16, 0, 0) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
@@ -2079,10 +2109,11 @@ STEP7NP:
             If gApplication(gApp - 1) <> 2 Then
                 ''----------------------CAL-----------------------------------
                 gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
+                Err.Clear()
                 gIntValStruc.IntVal(1) = CInt(txtCycleTimeCAL.Text)
                 ' Method and cycle time are two consecutive integers at 2201, the pair read in
                 ' Case 15.
-                If MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
                     Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
@@ -2189,6 +2220,7 @@ STEP8NP:
                 ' also stops this write and its WriteFlash.
                 If cbxCALMethod.Text = "Polynomial" Then
                     Cursor = Cursors.WaitCursor
+                    Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtCALDensityP1.Text)
                     gRealValStruc.RealVal(1) = CSng(txtCALSTDRatioP1.Text)
                     gRealValStruc.RealVal(2) = CSng(txtCountP1.Text)
@@ -2199,7 +2231,7 @@ STEP8NP:
                     Cursor = Cursors.WaitCursor
                     ' Seven reals from 4281: two points of value, STD ratio and count, then the
                     ' slope.
-                    If MDINGN.ModbusWrite(4281, 7, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 7, 16, 0, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -2239,11 +2271,12 @@ STEP10NP:
             Thread.Sleep(50)
             Cursor = Cursors.WaitCursor
             ' The decimal places go back as four integers from 2051, the block read in Case 29.
+            Err.Clear()
             gIntValStruc.IntVal(0) = CInt(txtDecimalPlace1.Text)
             gIntValStruc.IntVal(1) = CInt(txtDecimalPlace2.Text)
             gIntValStruc.IntVal(2) = CInt(txtDecimalPlace3.Text)
             gIntValStruc.IntVal(3) = CInt(txtDecimalPlace4.Text)
-            If MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If
@@ -2285,6 +2318,7 @@ STEP10NP:
                 Cursor = Cursors.Default : Exit Sub
             End If
             Thread.Sleep(10)
+            Err.Clear()
             gRealValStruc.RealVal(0) = CSng(txtMinRagLayerDensityNP.Text)
             gRealValStruc.RealVal(1) = CSng(txtMaxRagLayerDensityNP.Text)
             gRealValStruc.RealVal(2) = CSng(txtDBCPElevation1.Text)
@@ -2295,7 +2329,7 @@ STEP10NP:
             gRealValStruc.RealVal(7) = CSng(txtEBCPDensity2.Text)
             gRealValStruc.RealVal(8) = CSng(txtEBCPDensity3.Text)
             gRealValStruc.RealVal(9) = CSng(txtEBCPDensity4.Text)
-            If MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If
