@@ -141,11 +141,12 @@ Partial Public Class frmWizard
                 ' Method and cycle time go out in one two-register write starting at 2201. Both
                 ' IntVal slots must be filled before the call.
                 gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
+                Err.Clear()
                 gIntValStruc.IntVal(1) = CInt(txtCycleTimeCAL.Text)
                 InstAddress = 2201
                 ObjectID = 16
                 InstLength = 2
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -217,7 +218,13 @@ Partial Public Class frmWizard
             End If
 
             Threading.Thread.Sleep(50)
+            Err.Clear()
             gIntValStruc.IntVal(0) = CInt(txtCycleTimeCALNP.Text)
+            If Err.Number <> 0 Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             ' Only points 1 and 2 have cycle-time and density registers. Any other point skips
             ' both writes but still sends start.
             If cbxCALPoint.Text = "1" Then
@@ -244,7 +251,13 @@ Partial Public Class frmWizard
             Threading.Thread.Sleep(50)
             ' The density is written as a real value (type 0), while the neighbouring writes use
             ' type 2 integers.
+            Err.Clear()
             gRealValStruc.RealVal(0) = CSng(txtCALDensity.Text)
+            If Err.Number <> 0 Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             If cbxCALPoint.Text = "1" Then
                 InstAddress = 52543     'CALDEN(1)
                 ObjectID = 16
