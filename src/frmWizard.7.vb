@@ -100,10 +100,11 @@ Partial Public Class frmWizard
 
     Private Sub btnAbortCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         ' ------ setEdit Enable Password
-        If Not (MDINGN.CheckEngPassword()) Then Exit Sub
+        If Not (MDINGN.CheckEngPassword()) Then gRefresh = tempRefresh : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         If mWizardOffline = True Then Exit Sub
@@ -180,10 +181,11 @@ Comm_Error:
     ''' </summary>
     Private Sub btnAbortSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortSTD.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         ' ------ setEdit Enable Password
-        If Not (MDINGN.CheckEngPassword()) Then Exit Sub
+        If Not (MDINGN.CheckEngPassword()) Then gRefresh = tempRefresh : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         gRefresh = False
@@ -213,15 +215,17 @@ Comm_Error:
     ''' </summary>
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         ' ------ setEdit Enable Password
-        If Not (MDINGN.CheckEngPassword()) Then Exit Sub
+        If Not (MDINGN.CheckEngPassword()) Then gRefresh = tempRefresh : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         gRefresh = False
         System.Threading.Thread.Sleep(50)
         '** Single Value*****************
+        Err.Clear()
         If cboSTDType.Text = "Bypassed" Then
             ' When bypassed, the standard count is set to 1 rather than to the measured average.
             gRealValStruc.RealVal(0) = 1
@@ -231,7 +235,7 @@ Comm_Error:
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
 
-        If (MDINGN.ModbusWrite(4271, 1, 16, 0, 0)) Then   ' xxx save Standard count
+        If Err.Number = 0 AndAlso (MDINGN.ModbusWrite(4271, 1, 16, 0, 0)) Then   ' xxx save Standard count
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -256,8 +260,9 @@ Comm_Error:
         ' and the accept flag.
         If (cboSTDType.Text = "Pipe Full") Then '1- "Pipe Full"
             System.Threading.Thread.Sleep(50)
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Not (MDINGN.ModbusWrite(4281, 1, 16, 0, 0)) Then   'Density value penStd
+            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4281, 1, 16, 0, 0)) Then   'Density value penStd
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -267,8 +272,9 @@ Comm_Error:
 
         If (cboSTDType.Text = "Not Empty") Then '2- "Not Empty"
             System.Threading.Thread.Sleep(10)
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Not (MDINGN.ModbusWrite(4295, 1, 16, 0, 0)) Then   'Density value penStdNotEmpty
+            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4295, 1, 16, 0, 0)) Then   'Density value penStdNotEmpty
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -334,10 +340,11 @@ Comm_Error:
     Private Sub btnReject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReject.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         ' ------ setEdit Enable Password
-        If Not (MDINGN.CheckEngPassword()) Then Exit Sub
+        If Not (MDINGN.CheckEngPassword()) Then gRefresh = tempRefresh : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         ' A value of 2 in 2175 rejects the run. No count or density is written on this path.
