@@ -135,9 +135,10 @@ Partial Public Class frmWizard
 
     Private Sub btnRejectCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRejectCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
 
         Thread.Sleep(100)
         ' ModbusWrite sends IntVal(0). Reject sends 2, and Accept sends 1 to the same register.
@@ -226,12 +227,13 @@ Re_Read:
     Private Sub btnAcceptCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcceptCAL.Click
         Dim i As Integer
         ' With On Error Resume Next, a CSng failure on blank or non-numeric text skips only that
-        ' assignment. Execution continues, and that RealVal slot keeps whatever it held before.
+        ' assignment; the write that would send it is then not made.
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
         gRefresh = False
         If gApplication(gApp - 1) <> 2 Then
@@ -266,6 +268,7 @@ Re_Read:
                 ' The six values go out in one write starting at 4281. Keep this order in step
                 ' with btnRefreshPOL_Click, which reads the same block back plus a seventh value
                 ' for the slope.
+                Err.Clear()
                 gRealValStruc.RealVal(0) = CSng(txtCALDensityP1.Text)
                 gRealValStruc.RealVal(1) = CSng(txtCALSTDRatioP1.Text)
                 gRealValStruc.RealVal(2) = CSng(txtCountP1.Text)
@@ -274,7 +277,7 @@ Re_Read:
                 gRealValStruc.RealVal(5) = CSng(txtCountP2.Text)
                 Me.Cursor = Cursors.WaitCursor
 
-                If MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -307,10 +310,11 @@ Re_Read:
                 End If
                 Thread.Sleep(10)
                 Me.Cursor = Cursors.WaitCursor
+                Err.Clear()
                 gRealValStruc.RealVal(0) = CSng(txtCALDensity.Text)
                 gRealValStruc.RealVal(1) = CSng(txtDetAVGCountCAL.Text)
 
-                If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
