@@ -348,6 +348,16 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub WizardStandardizationEmptyCycleTimeWritesNothing()
+        Dim w As frmWizard = Wizard(Function(x) x.rbStandardization)
+        Dim before As Integer() = Ints(2171, 2)
+        w.cboSTDType.SelectedIndex = 2
+        w.txtCycleTimeSTD.Text = ""
+        NextPage(w)
+        Assert.Equal(before, Ints(2171, 2))
+    End Sub
+
+    <Fact>
     Public Sub WizardCalibrationRunAbortedThenAccepted()
         Dim w As frmWizard = Wizard(Function(x) x.rbGaugeCalibration)
         Assert.Same(w.TabPage17, w.tcWizard.SelectedTab)
