@@ -25,10 +25,8 @@ Partial Public Class frmAPP2
         lblAutoAbortSTD.Text = ""
         btnAccept.Enabled = True
         btnReject.Enabled = True
-        ' These stay disabled on every failure exit from this method. The abort handler and the
-        ' system-abort path re-enable them.
-        chkSTD.Enabled = False
-        btnReadSTDOnce.Enabled = False
+        ' chkSTD and btnReadSTDOnce are disabled only once the start write succeeds. The abort
+        ' handler and the system-abort path re-enable them.
         Me.Cursor = Cursors.WaitCursor
 
         gIntValStruc.IntVal(0) = cboSTDType.SelectedIndex
@@ -139,6 +137,8 @@ Partial Public Class frmAPP2
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
                 btnReject.Enabled = True
+                chkSTD.Enabled = False
+                btnReadSTDOnce.Enabled = False
                 MDINGN.RunTopTimer.Enabled = False
                 ' Timer2 fires once and hands over to AutoRefreshSTD, so this click handler can
                 ' return first.
