@@ -524,16 +524,18 @@ Partial Public Class frmAPP2
 
     Private Sub btnAbortSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortSTD.Click
         On Error Resume Next
-        ' Cleared before the password prompt, so polling stops even if the password is refused.
+        ' Cleared before the password prompt; a refused password or a failed abort write puts it
+        ' back as it was, so a running standardization is still polled.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
 
-        ' gSTDRunning is cleared before the abort write, whether or not that write succeeds.
-        gSTDRunning = False
+        ' gSTDRunning is cleared only when the abort write succeeds.
         gIntValStruc.IntVal(0) = 1
         If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) Then
             btnStartSTD.Enabled = True
@@ -542,10 +544,15 @@ Partial Public Class frmAPP2
             btnReject.Enabled = True
             chkSTD.Enabled = True
             btnReadSTDOnce.Enabled = True
+            gSTDRunning = False
             gRefresh = False
+        Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            gRefresh = tempRefresh
+            Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        ' WriteFlash runs even when the abort write failed.
+        ' WriteFlash runs only after the abort write succeeded.
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
     End Sub
