@@ -255,7 +255,12 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
 
         ' The method index and cycle time are written together as two values starting at 2201,
-        ' before the start command.
+        ' before the start command. A cycle time that is not a number ends the start first.
+        If Not IsNumeric(txtCycleTimeCAL.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text
 
