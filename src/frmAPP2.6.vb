@@ -8,12 +8,14 @@ Partial Public Class frmAPP2
         On Error Resume Next
         Dim i As Byte
 
-        ' gRefresh is cleared before the password check, so calibration polling stops even when
-        ' the check fails.
+        ' gRefresh is cleared before the password check; a refused password puts it back as it
+        ' was, so a running poll goes on.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Sleep(100)
 
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -188,10 +190,12 @@ Partial Public Class frmAPP2
 
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Sleep(100)
 
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -326,10 +330,12 @@ Start_Calibration:
     Private Sub btnAbortCAL_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortCAL.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Sleep(100)
 
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -344,9 +350,13 @@ Start_Calibration:
             btnRejectCAL.Enabled = True
             gCALRunning = False
             gRefresh = False
+        Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            gRefresh = tempRefresh
+            Exit Sub
         End If
 
-        ' WriteFlash runs whether or not the abort write succeeded.
+        ' WriteFlash runs only after the abort write succeeded.
         Me.Cursor = Cursors.WaitCursor
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
@@ -485,10 +495,12 @@ Start_Calibration:
 
         Dim i As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Sleep(100)
 
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -629,10 +641,12 @@ Start_Calibration:
 
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Sleep(100)
 
         If Not MDINGN.CheckEngPassword Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
