@@ -149,13 +149,13 @@ Partial Public Class frmAPP2
     ''' </summary>
     Private Sub btnSubmitB1_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB1.Click
         On Error Resume Next
-        ' gRefresh is cleared before any write, and none of the handlers in this file set it back
-        ' to True. This holds on the success path and also when the password check or a write
-        ' fails.
+        ' gRefresh is cleared before any write. Only a refused password puts it back as it was;
+        ' it stays False on the success path and when a write fails.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -220,10 +220,11 @@ Partial Public Class frmAPP2
     ''' </summary>
     Private Sub btnSubmitB10_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB10.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -268,10 +269,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB9_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB9.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -314,10 +316,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB8_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB8.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -360,10 +363,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB7_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB7.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -406,10 +410,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB6_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB6.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -451,10 +456,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB5_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB5.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -496,10 +502,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB4_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB4.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -541,11 +548,12 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB3_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB3.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -590,10 +598,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnSubmitB2_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitB2.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -638,10 +647,11 @@ Partial Public Class frmAPP2
     ''' </summary>
     Private Sub btnDeleteB10_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB10.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -661,10 +671,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB9_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB9.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -680,11 +691,12 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB8_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB8.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -700,11 +712,12 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB7_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB7.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -720,11 +733,12 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB6_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB6.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -740,10 +754,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB5_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB5.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
@@ -759,10 +774,11 @@ Partial Public Class frmAPP2
 
     Private Sub btnDeleteB4_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteB4.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
 
