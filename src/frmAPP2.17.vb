@@ -15,13 +15,13 @@ Partial Public Class frmAPP2
         ' the form.
         On Error Resume Next
 
-        ' Nothing here sets gRefresh back to True, so it stays False on every exit, even after a
-        ' rejected password.
+        ' A rejected password puts gRefresh back as it was; every other exit leaves it False.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         System.Threading.Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword Then Exit Sub 'only PI above can access
+        If Not MDINGN.CheckEngPassword Then gRefresh = tempRefresh : Exit Sub 'only PI above can access
 
         System.Threading.Thread.Sleep(100)
 
@@ -42,11 +42,12 @@ Partial Public Class frmAPP2
     Private Sub btnDeleteB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB2.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         System.Threading.Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword Then Exit Sub 'only PI above can access
+        If Not MDINGN.CheckEngPassword Then gRefresh = tempRefresh : Exit Sub 'only PI above can access
 
         System.Threading.Thread.Sleep(100)
 
@@ -65,11 +66,12 @@ Partial Public Class frmAPP2
     Private Sub btnDeleteB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB1.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
         System.Threading.Thread.Sleep(100)
 
-        If Not MDINGN.CheckEngPassword Then Exit Sub 'only PI above can access
+        If Not MDINGN.CheckEngPassword Then gRefresh = tempRefresh : Exit Sub 'only PI above can access
 
         System.Threading.Thread.Sleep(100)
 
