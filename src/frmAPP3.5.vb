@@ -20,8 +20,6 @@ Partial Public Class frmAPP3
         lblAutoAbortSTD.Text = ""
         btnAccept.Enabled = True
         btnReject.Enabled = True
-        chkSTD.Enabled = False
-        btnReadSTDOnce.Enabled = False
         Me.Cursor = Cursors.WaitCursor
         ' Both values are staged in the shared gIntValStruc buffer and sent as two registers
         ' starting at 2171. The count argument must match the slots filled, and any later read
@@ -128,6 +126,8 @@ Partial Public Class frmAPP3
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
                 btnReject.Enabled = True
+                chkSTD.Enabled = False
+                btnReadSTDOnce.Enabled = False
                 ' While the run is active, RunTopTimer is stopped and Timer2 hands over to the
                 ' standardization polling loop.
                 MDINGN.RunTopTimer.Enabled = False
