@@ -499,14 +499,14 @@ Partial Public Class frmAPP3
 
     Private Sub btnAbortSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortSTD.Click
         On Error Resume Next
-        ' gRefresh is cleared before the password prompt, so the polling loop stops even when the
-        ' password check fails.
+        ' gRefresh is cleared before the password prompt and put back when the password check
+        ' fails, so the polling loop goes on.
         Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         Dim engPasswordOk As Boolean = False
         engPasswordOk = MDINGN.CheckEngPassword()
-        If Not engPasswordOk Then Exit Sub '//Check engineer password
+        If Not engPasswordOk Then gRefresh = wasRefreshing : Exit Sub '//Check engineer password
         System.Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 1
         ' Writing 1 to 2174 aborts the run. The buttons return to idle only when the write
