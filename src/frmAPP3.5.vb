@@ -509,8 +509,8 @@ Partial Public Class frmAPP3
         If Not engPasswordOk Then gRefresh = wasRefreshing : Exit Sub '//Check engineer password
         System.Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 1
-        ' Writing 1 to 2174 aborts the run. The buttons return to idle only when the write
-        ' succeeds, but WriteFlash below runs either way.
+        ' Writing 1 to 2174 aborts the run. The buttons return to idle and WriteFlash runs only
+        ' when the write succeeds.
         If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) = True Then
             btnStartSTD.Enabled = True
             btnAbortSTD.Enabled = False
@@ -521,7 +521,9 @@ Partial Public Class frmAPP3
             gSTDRunning = False
             gRefresh = False
         Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             gRefresh = wasRefreshing
+            Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
         Call MDINGN.WriteFlash()
