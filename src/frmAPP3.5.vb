@@ -313,7 +313,7 @@ Partial Public Class frmAPP3
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFreshCal.Click
         Dim result As Boolean
         Me.Cursor = Cursors.Default
-        result = MDINGN.ModbusRead(1, 1, 3, 2, 0)
+        result = MDINGN.ModbusRead(2041, 1, 4, 2, 0)
         If result = True Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
