@@ -380,6 +380,17 @@ Partial Public Class frmAPP3
         engPasswordOk = MDINGN.CheckEngPassword()
         If Not engPasswordOk Then Exit Sub '//Check engineer password
         System.Threading.Thread.Sleep(100)
+        ' Every value box is converted once before the first write, so text that doesn't convert
+        ' stops the submit before anything is sent.
+        Err.Clear()
+        Dim tempCheck As Single = CSng(txtTempHoldTC.Text) + CSng(txtTemp4mA.Text) + CSng(txtTemp20mA.Text) + _
+            CSng(txtReferenceTemp.Text) + CSng(txtTempCoFactor.Text) + _
+            CSng(txtCoefAeq1.Text) + CSng(txtCoefBeq1.Text) + CSng(txtCoefCeq1.Text) + CSng(txtCoefDeq1.Text) + _
+            CSng(txtCoefAeq2.Text) + CSng(txtCoefBeq2.Text) + CSng(txtCoefCeq2.Text)
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxTempInputSourceTC.SelectedIndex
         gIntValStruc.IntVal(1) = cboPolyeq1.SelectedIndex
