@@ -6,11 +6,12 @@ Partial Public Class frmAPP3
         On Error Resume Next
 
         ' Clears gRefresh so that a polling loop, if one is running, stops once this handler
-        ' returns instead of starting another pass.
+        ' returns instead of starting another pass. A refused password puts it back.
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = wasRefreshing : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         gSTDRunning = False
@@ -152,10 +153,11 @@ Partial Public Class frmAPP3
     Private Sub btnReject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReject.Click
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = wasRefreshing : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         gSTDRunning = False
@@ -271,12 +273,12 @@ Partial Public Class frmAPP3
     Private Sub btnAbortCAL_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbortCAL.Click
         On Error Resume Next
 
-        ' Polling is stopped before the abort whether or not the password check passes.
+        ' Polling is stopped before the abort; a refused password puts it back.
         Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = wasRefreshing : Exit Sub
         System.Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = 1
@@ -417,10 +419,11 @@ Partial Public Class frmAPP3
     Private Sub btnAcceptCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcceptCAL.Click
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = wasRefreshing : Exit Sub
         System.Threading.Thread.Sleep(100)
 
 
@@ -535,10 +538,11 @@ Partial Public Class frmAPP3
     Private Sub btnRejectCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRejectCAL.Click
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         System.Threading.Thread.Sleep(100)
         'check password
-        If Not MDINGN.CheckEngPassword() Then Exit Sub
+        If Not MDINGN.CheckEngPassword() Then gRefresh = wasRefreshing : Exit Sub
         System.Threading.Thread.Sleep(100)
 
 
