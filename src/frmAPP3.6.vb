@@ -18,6 +18,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
 
 
+        Err.Clear()
         If cboSTDType.Text = "Bypassed" Then
             gRealValStruc.RealVal(0) = 1
             txtLastSTDCount.Text = 1
@@ -27,10 +28,10 @@ Partial Public Class frmAPP3
         End If
 
         ' Register 4271 always receives the standardization count, which is 1 when bypassed; the
-        ' type-specific writes follow. A failure at any step exits before the accept flag at 2175
-        ' is written, so Accept and Reject stay enabled, but the earlier writes have already been
-        ' sent.
-        If MDINGN.ModbusWrite(4271, 1, 16, 0, 0) = False Then
+        ' type-specific writes follow. A failure at any step, or a count or density that doesn't
+        ' convert, exits before the accept flag at 2175 is written, so Accept and Reject stay
+        ' enabled, but the earlier writes have already been sent.
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4271, 1, 16, 0, 0) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -42,8 +43,9 @@ Partial Public Class frmAPP3
             System.Threading.Thread.Sleep(10)
 
             ' 4281 is the same register the polynomial accept uses for the point 1 density.
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -56,8 +58,9 @@ Partial Public Class frmAPP3
         If cboSTDType.Text = "Not Empty" Then
             System.Threading.Thread.Sleep(10)
 
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -218,8 +221,9 @@ Partial Public Class frmAPP3
         ' The method combo's index is sent as the calibration type, so its item order has to match
         ' the device's codes.
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex    'STD Cal Type
+        Err.Clear()
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text  'STD Cycle Time
-        If MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -458,6 +462,7 @@ Partial Public Class frmAPP3
             End Select
 
             Me.Cursor = Cursors.WaitCursor
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtCALDensityP1.Text
             gRealValStruc.RealVal(1) = txtCALSTDRatioP1.Text
             gRealValStruc.RealVal(2) = txtCountP1.Text
@@ -467,7 +472,7 @@ Partial Public Class frmAPP3
             Me.Cursor = Cursors.WaitCursor
             ' Six reals starting at 4281: density, ratio and count for point 1, then the same for
             ' point 2. The refresh button reads a seventh value, the slope.
-            If MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -478,6 +483,7 @@ Partial Public Class frmAPP3
 
             panPoly.Visible = False
             PanBreakTable1.Visible = True
+            Dim CALPointText As String = cbxCALPoint.Text
             cbxCALPoint.Items.Clear()
             ' Rebuilds the list as 1 to gCALPoint + 1; for example, 3 accepted points give entries
             ' 1-4.
@@ -487,10 +493,11 @@ Partial Public Class frmAPP3
 
             System.Threading.Thread.Sleep(10)
 
-            ' The chosen point number goes to 2207 before its density and count are written to
-            ' 4277-4278.
-            gIntValStruc.IntVal(0) = CInt(cbxCALPoint.Text)
-            If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+            ' The chosen point number, taken before the list was rebuilt, goes to 2207 before its
+            ' density and count are written to 4277-4278.
+            Err.Clear()
+            gIntValStruc.IntVal(0) = CInt(CALPointText)
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -500,9 +507,10 @@ Partial Public Class frmAPP3
 
 
             Me.Cursor = Cursors.WaitCursor
+            Err.Clear()
             gRealValStruc.RealVal(0) = txtCALDensity.Text
             gRealValStruc.RealVal(1) = txtDetAVGCountCAL.Text
-            If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
