@@ -295,6 +295,7 @@ Partial Public Class frmAPP3
         Thread.Sleep(10)
         ' The assay is shown with a "/" between its two parts, which are joined into one number
         ' before writing. For example "12/34" is written as 1234.
+        Err.Clear()
         i = txtSourceAssay.Text.Split("/")
         txtAssayT.Text = i(0) & i(1)
         ' The write at 2036 covers all five addresses, so IntVal(0) must carry the detector length
@@ -304,22 +305,24 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(2) = txtSourceTag.Text
         gIntValStruc.IntVal(3) = txtAssayT.Text
         gIntValStruc.IntVal(4) = cbxDetHoldMode.SelectedIndex
-        If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtHalfLife.Text
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtDetectorLength1.Text
         gRealValStruc.RealVal(1) = txtSourceActivity.Text
         gRealValStruc.RealVal(2) = txtBKGCounts.Text
@@ -327,7 +330,7 @@ Partial Public Class frmAPP3
         ' This write starts at 4095, two addresses past the half-life. RealVal(0) lands on the
         ' detector length, and RealVal(1) to RealVal(3) land on the activity, background and hold
         ' value that the read at 4091 returns as RealVal(3) to RealVal(5).
-        If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -335,9 +338,10 @@ Partial Public Class frmAPP3
         End If
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gUnsignLongValStruc.LongVal(0) = txtDetUnderRangeLimit.Text
         gUnsignLongValStruc.LongVal(1) = txtDetOverRangeLimit.Text
-        If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -646,9 +650,10 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtDetectorLength3.Text
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -674,9 +679,10 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         Thread.Sleep(10)
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtMinSpan.Text
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -684,8 +690,9 @@ Partial Public Class frmAPP3
         End If
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
+        Err.Clear()
         gRealValStruc.RealVal(0) = txtMaxSpan.Text
-        If MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
