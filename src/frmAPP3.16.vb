@@ -12,15 +12,16 @@ Partial Public Class frmAPP3
         ' A blank or non-numeric text box makes CSng raise an error. Execution resumes at the next
         ' line, and the Err check after the conversions stops the handler before any write.
         On Error Resume Next
-        ' This is cleared before the password prompt and is never set back in this handler. It
-        ' stays False after a rejected password or a failed write as well.
+        ' This is cleared before the password prompt and set back only when the password is
+        ' refused. It stays False after a failed write.
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         ' These sleeps run on the UI thread and freeze the form. Together they add 210 ms before
         ' the first write.
         Threading.Thread.Sleep(100)
 
         ' If the engineering password check fails, the handler exits and nothing is written.
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -74,10 +75,11 @@ Partial Public Class frmAPP3
     Private Sub btnSubmitB10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB10.Click
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -131,10 +133,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -177,10 +180,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -223,10 +227,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -268,10 +273,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -314,10 +320,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -359,10 +366,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -404,10 +412,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -449,10 +458,11 @@ Partial Public Class frmAPP3
 
         On Error Resume Next
 
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -501,10 +511,11 @@ Partial Public Class frmAPP3
     ''' </summary>
     Private Sub btnDeleteB10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB10.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -524,10 +535,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB9.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -545,10 +557,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB8.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -566,10 +579,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB7.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -587,10 +601,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB6.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -608,10 +623,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB5.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -629,10 +645,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB4.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -650,10 +667,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB3.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -671,10 +689,11 @@ Partial Public Class frmAPP3
 
     Private Sub btnDeleteB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB2.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
@@ -696,10 +715,11 @@ Partial Public Class frmAPP3
     ''' </summary>
     Private Sub btnDeleteB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB1.Click
         On Error Resume Next
+        Dim wasRefreshing As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
 
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = wasRefreshing : Exit Sub
 
         Threading.Thread.Sleep(100)
         Threading.Thread.Sleep(10)
