@@ -298,7 +298,7 @@ Partial Public Class frmAPP3
             Timer3.Enabled = False
             gRefresh = False
             MDINGN.RunTopTimer.Enabled = True
-            Timer3.Interval = 0
+            Timer3.Interval = 2000
         End If
     End Sub
 
