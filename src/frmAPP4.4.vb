@@ -335,7 +335,7 @@ Contin:
 
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFreshCal.Click
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(1, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
