@@ -323,6 +323,7 @@ Contin:
             gRefresh = True
             ' A set error description cancels the auto refresh that was just switched on.
             If gErrDesc IsNot String.Empty Then
+                Timer1.Enabled = False
                 gRefresh = False
                 chkAutoCAL.Checked = False
             End If
