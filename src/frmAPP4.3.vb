@@ -616,6 +616,7 @@ Partial Public Class frmAPP4
             ' An error description already in gErrDesc turns auto refresh back off at once and
             ' unchecks the box.
             If gErrDesc IsNot String.Empty Then
+                Timer2.Enabled = False
                 gRefresh = False
                 chkAutoSTD.Checked = False
             End If
