@@ -223,7 +223,7 @@ Partial Public Class frmAPP4
             Timer3.Enabled = False
             GlobalVar.gRefresh = False
             MDINGN.RunTopTimer.Enabled = True
-            Timer3.Interval = 0
+            Timer3.Interval = 2000
         End If
 
     End Sub
