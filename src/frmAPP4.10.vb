@@ -299,6 +299,16 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' There are ten points, each sent as a B value followed by its STD ratio. Point n goes to
         ' RealVal(2n-2) and RealVal(2n-1), so point 3 goes to 4 and 5, giving 20 values from 4295.
+        ' A text box that CSng cannot convert stops the submit before anything is sent.
+        If Not (IsNumeric(txtCALB1.Text) AndAlso IsNumeric(txtCALSTDRatioB1.Text) AndAlso IsNumeric(txtCALB2.Text) AndAlso IsNumeric(txtCALSTDRatioB2.Text) AndAlso _
+                IsNumeric(txtCALB3.Text) AndAlso IsNumeric(txtCALSTDRatioB3.Text) AndAlso IsNumeric(txtCALB4.Text) AndAlso IsNumeric(txtCALSTDRatioB4.Text) AndAlso _
+                IsNumeric(txtCALB5.Text) AndAlso IsNumeric(txtCALSTDRatioB5.Text) AndAlso IsNumeric(txtCALB6.Text) AndAlso IsNumeric(txtCALSTDRatioB6.Text) AndAlso _
+                IsNumeric(txtCALB7.Text) AndAlso IsNumeric(txtCALSTDRatioB7.Text) AndAlso IsNumeric(txtCALB8.Text) AndAlso IsNumeric(txtCALSTDRatioB8.Text) AndAlso _
+                IsNumeric(txtCALB9.Text) AndAlso IsNumeric(txtCALSTDRatioB9.Text) AndAlso IsNumeric(txtCALB10.Text) AndAlso IsNumeric(txtCALSTDRatioB10.Text)) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         gRealValStruc.RealVal(0) = CSng(txtCALB1.Text)
         gRealValStruc.RealVal(1) = CSng(txtCALSTDRatioB1.Text)
         gRealValStruc.RealVal(2) = CSng(txtCALB2.Text)
