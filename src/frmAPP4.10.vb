@@ -428,6 +428,12 @@ Partial Public Class frmAPP4
 
         Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
+        ' A bulk density that CSng cannot convert stops the submit before anything is sent.
+        If Not IsNumeric(txtBulkDensityValue.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         gIntValStruc.IntVal(0) = cbxDensityInput.SelectedIndex
         gIntValStruc.IntVal(1) = cbxTempInput.SelectedIndex
         gIntValStruc.IntVal(2) = cbxPressureInput.SelectedIndex
