@@ -197,6 +197,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB10.Text) OrElse Not IsNumeric(Me.txtCountB10.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -239,6 +243,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB9.Text) OrElse Not IsNumeric(Me.txtCountB9.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -279,6 +287,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB8.Text) OrElse Not IsNumeric(Me.txtCountB8.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -320,6 +332,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB7.Text) OrElse Not IsNumeric(Me.txtCountB7.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -360,6 +376,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB6.Text) OrElse Not IsNumeric(Me.txtCountB6.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -400,6 +420,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB5.Text) OrElse Not IsNumeric(Me.txtCountB5.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -440,6 +464,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB4.Text) OrElse Not IsNumeric(Me.txtCountB4.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -480,6 +508,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB3.Text) OrElse Not IsNumeric(Me.txtCountB3.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -519,6 +551,10 @@ Partial Public Class frmAPP4
         gRefresh = False
         Thread.Sleep(100)
         If Not EngPasswordAccepted() Then Exit Sub
+        If Not IsNumeric(Me.txtCALB2.Text) OrElse Not IsNumeric(Me.txtCountB2.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
         Thread.Sleep(100)
 
         Thread.Sleep(10)
