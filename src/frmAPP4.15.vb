@@ -130,13 +130,14 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB1.Click
         On Error Resume Next
 
-        ' This is cleared before the password check, so it stays False even when the password is
-        ' refused or a write fails. This handler never sets it back.
+        ' This is cleared before the password check. A refused password puts it back as it was, so
+        ' a running calibration is still polled; after a failed write it stays False.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
 
 
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB1.Text) OrElse Not IsNumeric(Me.txtCountB1.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -194,9 +195,10 @@ Partial Public Class frmAPP4
         On Error Resume Next
 
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB10.Text) OrElse Not IsNumeric(Me.txtCountB10.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -240,9 +242,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB9.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB9.Text) OrElse Not IsNumeric(Me.txtCountB9.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -284,9 +287,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB8.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB8.Text) OrElse Not IsNumeric(Me.txtCountB8.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -329,9 +333,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB7.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB7.Text) OrElse Not IsNumeric(Me.txtCountB7.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -373,9 +378,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB6.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB6.Text) OrElse Not IsNumeric(Me.txtCountB6.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -417,9 +423,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB5.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB5.Text) OrElse Not IsNumeric(Me.txtCountB5.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -461,9 +468,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB4.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB4.Text) OrElse Not IsNumeric(Me.txtCountB4.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -505,9 +513,10 @@ Partial Public Class frmAPP4
     Private Sub btnSubmitB3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB3.Click
         On Error Resume Next
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB3.Text) OrElse Not IsNumeric(Me.txtCountB3.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -548,9 +557,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnSubmitB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitB2.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         If Not IsNumeric(Me.txtCALB2.Text) OrElse Not IsNumeric(Me.txtCountB2.Text) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -595,9 +605,10 @@ Partial Public Class frmAPP4
     ''' </summary>
     Private Sub btnDeleteB10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB10.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -619,9 +630,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB9.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -639,9 +651,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB8.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -659,9 +672,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB7.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -679,9 +693,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB6.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -699,9 +714,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB5.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
@@ -719,9 +735,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnDeleteB4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteB4.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
-        If Not EngPasswordAccepted() Then Exit Sub
+        If Not EngPasswordAccepted() Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
 
         Thread.Sleep(10)
