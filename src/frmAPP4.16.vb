@@ -16,13 +16,15 @@ Partial Public Class frmAPP4
         Dim j As Integer
         Dim InitPt As Integer
 
-        ' gRefresh is cleared before the password prompt, so it stays False even when the check
-        ' fails and the handler exits.
+        ' gRefresh is cleared before the password prompt. A failed check puts it back as it was, so
+        ' a running calibration is still polled.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
 
         If MDINGN.CheckEngPassword() = False Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -48,10 +50,12 @@ Partial Public Class frmAPP4
         Dim j As Integer
         Dim InitPt As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
         If MDINGN.CheckEngPassword() = False Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
@@ -73,10 +77,12 @@ Partial Public Class frmAPP4
         Dim j As Integer
         Dim InitPt As Integer
 
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Thread.Sleep(100)
 
         If MDINGN.CheckEngPassword() = False Then
+            gRefresh = tempRefresh
             Exit Sub
         End If
 
