@@ -557,15 +557,14 @@ Contin:
     Private Sub btnAbortSTD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbortSTD.Click
         On Error Resume Next
         ' Cleared before the password prompt. This click is handled from the DoEvents in
-        ' AutoRefreshSTD, so polling ends even if the password is refused or the abort write
-        ' fails.
+        ' AutoRefreshSTD; a refused password or a failed abort write puts it back as it was, so
+        ' polling goes on.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If Not MDINGN.CheckEngPassword Then Exit Sub
+        If Not MDINGN.CheckEngPassword Then gRefresh = tempRefresh : Exit Sub
 
         Threading.Thread.Sleep(100)
-        ' Cleared before the abort command, so it is False even if the write fails.
-        gSTDRunning = False
         gIntValStruc.IntVal(0) = 1
         If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) Then
             btnStartSTD.Enabled = True
@@ -574,7 +573,10 @@ Contin:
             btnReject.Enabled = True
             chkSTD.Enabled = True
             btnReadSTDOnce.Enabled = True
+            gSTDRunning = False
             gRefresh = False
+        Else
+            gRefresh = tempRefresh
         End If
         Me.Cursor = Cursors.WaitCursor
         ' Runs whether or not the abort write succeeded.
