@@ -10,10 +10,11 @@ Partial Public Class frmAPP4
         ' the buffer holding its previous value, and that value is still written.
         On Error Resume Next
         ' Stops the calibration polling loop before this handler reuses the shared value buffers.
-        ' It stays stopped even if the password check below fails.
+        ' A refused password below puts the flag back as it was, so polling goes on.
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Threading.Thread.Sleep(100)
         gSTDRunning = False
         Threading.Thread.Sleep(10)
@@ -143,9 +144,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnReject_Click(sender As Object, e As System.EventArgs) Handles btnReject.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Threading.Thread.Sleep(100)
         gSTDRunning = False
 
@@ -252,9 +254,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnAbortCAL_Click_1(sender As Object, e As System.EventArgs) Handles btnAbortCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = &H1
@@ -388,9 +391,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnAcceptCAL_Click(sender As System.Object, e As System.EventArgs) Handles btnAcceptCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Threading.Thread.Sleep(100)
         ' Counts the accepted points. The polynomial branch caps it at 2.
         gCALPoint = gCALPoint + 1
@@ -493,9 +497,10 @@ Partial Public Class frmAPP4
 
     Private Sub btnRejectCAL_Click(sender As System.Object, e As System.EventArgs) Handles btnRejectCAL.Click
         On Error Resume Next
+        Dim tempRefresh As Boolean = gRefresh
         gRefresh = False
         Threading.Thread.Sleep(100)
-        If MDINGN.CheckEngPassword = False Then Exit Sub
+        If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = &H2
