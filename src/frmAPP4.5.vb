@@ -261,7 +261,8 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = &H1
-        ' Writing 1 to &H89C aborts. Flash is written below whether or not this write succeeded.
+        ' Writing 1 to &H89C aborts. Flash is written below only after this write succeeded; a
+        ' failed write puts the polling flag back as it was.
         If MDINGN.ModbusWrite(&H89C&, 1, &H10&, 2, 0) = True Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
@@ -269,6 +270,10 @@ Partial Public Class frmAPP4
             btnRejectCAL.Enabled = True
             gCALRunning = False
             gRefresh = False
+        Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            gRefresh = tempRefresh
+            Exit Sub
         End If
 
         Me.Cursor = Cursors.WaitCursor
