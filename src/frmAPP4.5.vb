@@ -6,8 +6,8 @@ Partial Public Class frmAPP4
     Inherits System.Windows.Forms.Form
 
     Private Sub btnAccept_Click(sender As Object, e As System.EventArgs) Handles btnAccept.Click
-        ' Any runtime error is skipped and the next statement runs. A non-numeric text box leaves
-        ' the buffer holding its previous value, and that value is still written.
+        ' Any runtime error is skipped and the next statement runs. A non-numeric count or density
+        ' box is refused below before anything is written.
         On Error Resume Next
         ' Stops the calibration polling loop before this handler reuses the shared value buffers.
         ' A refused password below puts the flag back as it was, so polling goes on.
@@ -18,6 +18,12 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(100)
         gSTDRunning = False
         Threading.Thread.Sleep(10)
+
+        ' A density standard that does not convert stops the accept before anything is written.
+        If (cboSTDType.Text = "Pipe Full" Or cboSTDType.Text = "Not Empty") And Not IsNumeric(txtDensitySTD.Text) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Exit Sub
+        End If
 
         If cboSTDType.Text = "Bypassed" Then
             ' A bypassed standard stores a count of 1 instead of the measured average.
