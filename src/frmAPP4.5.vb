@@ -207,7 +207,13 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' SelectedIndex is -1 when no method is selected, and that -1 is what gets written.
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex ' CheckMethod
+        Err.Clear()
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text ' cycle time for validation
+        If Err.Number <> 0 Then
+            Me.Cursor = Cursors.Default
+            MsgBox(" Cycle time is not a valid number!!!")
+            Exit Sub
+        End If
         If MDINGN.ModbusWrite(&H899&, 2, &H10&, 2, 0) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
