@@ -440,7 +440,14 @@ Partial Public Class frmAPP4
             End Select
             Me.Cursor = Cursors.WaitCursor
             ' Both points are always sent together as six reals from &H10B9, in the order
-            ' btnRefreshPOL_Click reads them back.
+            ' btnRefreshPOL_Click reads them back. A box that does not convert stops the accept
+            ' before the write.
+            If Not (IsNumeric(txtCALDensityP1.Text) And IsNumeric(txtCALSTDRatioP1.Text) And IsNumeric(txtCountP1.Text) And _
+                    IsNumeric(txtCALDensityP2.Text) And IsNumeric(txtCALSTDRatioP2.Text) And IsNumeric(txtCountP2.Text)) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             gRealValStruc.RealVal(0) = txtCALDensityP1.Text
             gRealValStruc.RealVal(1) = txtCALSTDRatioP1.Text
             gRealValStruc.RealVal(2) = txtCountP1.Text
@@ -467,6 +474,13 @@ Partial Public Class frmAPP4
             Next
 
             Threading.Thread.Sleep(10)
+            ' A point number, density or count that does not convert stops the accept before
+            ' anything is written.
+            If Not (IsNumeric(CALPointText) And IsNumeric(txtCALDensity.Text) And IsNumeric(txtDetAVGCountCAL.Text)) Then
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             ' The point number is taken from the combo text saved before the list was rebuilt and
             ' written to &H8AF before its density and count are sent.
             gIntValStruc.IntVal(0) = CALPointText
