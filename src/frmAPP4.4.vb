@@ -576,10 +576,12 @@ Contin:
             gSTDRunning = False
             gRefresh = False
         Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             gRefresh = tempRefresh
+            Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        ' Runs whether or not the abort write succeeded.
+        ' Runs only after the abort write succeeded.
         MDINGN.WriteFlash()
         Me.Cursor = Cursors.Default
     End Sub
