@@ -401,8 +401,7 @@ I @2100 9
         Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
         f.txtDensityTC.Text = "abc"
         Assert.False(Submit(f.btnSubmitDet))
-        Assert.True(ReadBack(2145, 2, 3, 2))
-        Assert.Equal({5, 10}, gIntValStruc.IntVal.Take(2))
+        Assert.Equal({5, 10}, Ints(2145, 2))
         Click(f.btnCancelDet)
     End Sub
 
