@@ -62,6 +62,7 @@ Public Class frmFileConfig
             ' The item's Text can still be read after it is removed from the list.
             item.Remove()
             mFileName = item.Text
+            System.IO.File.Delete(App_Path() & "CFG\" & mFileName)
         Next
         ' The index is deleted and then rebuilt from the list, which no longer holds the removed
         ' item. An old index of 8 bytes or less is not rebuilt and stays absent.
@@ -189,6 +190,7 @@ Public Class frmFileConfig
             Dim j As Integer = CType(mConfig.Get("Int1"), Integer)
             j = CheckCPUVersion(j)
             mConfig.Set("Int1", j)
+            mAbort = False
             btnAbort.Enabled = True
             btnAbort.Text = "&Abort"
             For I As Byte = 1 To j
@@ -325,9 +327,8 @@ Retry_6:
             mFileName = swFile.FileName
             MsgBox(swFile.FileName & " has Saved")
             mName = App_Path() & "CFG\"
-            ' The CFG folder prefix is cut off by length, so this is a bare file name only when
-            ' the file was saved inside that folder.
-            txtFileName.Text = swFile.FileName.Remove(0, mName.Length)
+            ' Only the bare file name is kept, wherever the file was saved.
+            txtFileName.Text = System.IO.Path.GetFileName(swFile.FileName)
             btnViewFile.Enabled = True
             lblComplete.Text = "Upload configuration file " + txtFileName.Text + " from Gauge is completed"
         End If
@@ -343,6 +344,7 @@ Retry_6:
         If txtFileName.Text = "" Then
             MsgBox("no file available")
             btnViewFile.Enabled = False
+            Exit Sub
         End If
         System.Diagnostics.Process.Start("notepad.exe", mFileName)
     End Sub
@@ -363,6 +365,7 @@ Retry_6:
 
         System.Threading.Thread.Sleep(100)
         Panel1.Enabled = False
+        source = Nothing
         source = New IniConfigSource(mFileName)
 
         mConfig = source.Configs("TotalBlock")
@@ -375,6 +378,7 @@ Retry_6:
             j = CType(mConfig.Get("Int1"), Integer)
         End If
 
+        mAbort = False
         btnAbort.Enabled = True
         btnAbort.Text = "&Abort"
 

@@ -448,6 +448,22 @@ Public Class ToolsTests
         If listBefore Is Nothing Then File.Delete(list) Else File.WriteAllText(list, listBefore)
     End Sub
 
+    ' A configuration file opened for download and then deleted: Download writes nothing, not the file opened before.
+    <Fact>
+    Public Sub ConfigurationFileDownloadOfADeletedFileWritesNothing()
+        Main.tbFileConfig.PerformClick()
+        Dim f As frmFileConfig = MyProject.Forms.frmFileConfig
+        Dim before As Integer = Int(2031)
+        Dim gone As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cfg")
+        File.WriteAllText(gone, "[TotalBlock]" & vbLf & "Int1 = 1" & vbLf & "[Int2031T1]" & vbLf & "Int1 = " & (before + 1) & vbLf)
+        Choosing(gone, Sub() f.btnOpenFileDownload.PerformClick())
+        File.Delete(gone)
+        Answering(Sub() f.btnDownLoad.PerformClick())
+        Assert.Equal({"Select wrong CFG file!!!"}, Messages)
+        Assert.Equal(before, Int(2031))
+        f.btnCancel.PerformClick()
+    End Sub
+
     ' Calibration goes past its first page only with the engineer password while the gauge reports a lower level (the
     ' password check's own branches: SetupTests).
     <Fact>
