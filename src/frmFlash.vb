@@ -256,6 +256,7 @@ Public Class frmFlash
                 End If
                 MDINGN.slbComStatus.Text = "Comm Status: " & gErrDesc
                 SendHex = False
+                Me.CommTimer.Enabled = False
                 Me.Cursor = Cursors.Default
                 GoTo EndCRCCheck
             End If
@@ -313,7 +314,7 @@ EndCRCCheck:
     End Function
 
     Private Sub txtTimeOut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTimeOut.LostFocus
-        If IsNumeric(txtTimeOut.Text) = True Then
+        If IsNumeric(txtTimeOut.Text) = True AndAlso CDbl(txtTimeOut.Text) * 1000 >= 1 Then
             ' The box is in seconds and Interval is in milliseconds, so 8 gives 8000, the
             ' designer's default.
             CommTimer.Interval = CDbl(txtTimeOut.Text) * 1000
@@ -376,7 +377,15 @@ EndCRCCheck:
 
         gConnectType = ConnectType.eth_serial
 
+        If Not System.IO.File.Exists(mFileName) Then
+            WriteMessage("File not found: " & mFileName)
+            Exit Sub
+        End If
+
         Call CommPortSetup()
+        If Not MDINGN.MySerialPort.IsOpen Then
+            Exit Sub
+        End If
         System.Threading.Thread.Sleep(100)
 
         ' The port index is stored in settings but not saved here; it is saved when a file is
@@ -428,9 +437,8 @@ EndCRCCheck:
             End If
 
             mRetryCount = 0
-            ' SendHex is called at most txtRetry times in all. The first call counts, and the run
-            ' stops when the failure count equals the value, so the default of 5 means one send
-            ' and four resends.
+            ' SendHex is called until the failure count reaches txtRetry. The first call counts, so
+            ' the default of 5 means one send and four resends.
             While SendHex() = False
 
                 Application.DoEvents()
@@ -447,9 +455,9 @@ EndCRCCheck:
                 mRetryCount = mRetryCount + 1
                 WriteMessage("Retry " & mRetryCount & " Times")
 
-                ' Only an exact match ends the retries, so the value must be a whole number of at
-                ' least 1 for this test to be met.
-                If mRetryCount = CDbl(txtRetry.Text) Then
+                ' The retries end once the count reaches the value, or the largest count a Byte
+                ' holds.
+                If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                     WriteMessage("Retry " & mRetryCount & " Times already")
                     btnStop.Enabled = False
                     WriteMessage("Flash Fail, Please Try again")
@@ -506,7 +514,7 @@ EndCRCCheck:
                         mLength = Convert.ToInt16(Mid(line, 3, 2), 16)
 
                         If "4000" = Mid(line, 8, 4) Then
-                            Exit Do
+                            GoTo S19TailRecords
                         End If
 
                         ' This takes the last 6 address digits and the data, leaving out the
@@ -571,7 +579,7 @@ EndCRCCheck:
                             mRetryCount = mRetryCount + 1
                             WriteMessage("Retry " & mRetryCount & " Times")
 
-                            If mRetryCount = CDbl(txtRetry.Text) Then
+                            If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                                 WriteMessage("Retry " & mRetryCount & " Times already")
                                 gFlashFlag = False
                                 btnStop.Enabled = False
@@ -596,9 +604,9 @@ EndCRCCheck:
 
                         ' Progress is 10 (erase done) plus the sent frame characters as a
                         ' percentage of the file size in bytes. For example, 5,000 characters of a
-                        ' 50,000-byte file give 10 + 10 = 20. A Value above the bar's Maximum of
-                        ' 100 throws ArgumentOutOfRangeException, which the Catch below takes.
-                        ProgressBar1.Value = ((myFileLen / (myfileinfo.Length)) * 100) + 10
+                        ' 50,000-byte file give 10 + 10 = 20. The value is held at the bar's
+                        ' Maximum of 100.
+                        ProgressBar1.Value = Math.Min(100, ((myFileLen / (myfileinfo.Length)) * 100) + 10)
 
                     Loop Until line Is Nothing
 
@@ -634,7 +642,7 @@ EndCRCCheck:
                         mRetryCount = mRetryCount + 1
                         WriteMessage("Retry " & mRetryCount & " Times")
 
-                        If mRetryCount = CDbl(txtRetry.Text) Then
+                        If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                             WriteMessage("Retry " & mRetryCount & " Times already")
                             gFlashFlag = False
                             btnStop.Enabled = False
@@ -655,8 +663,9 @@ EndCRCCheck:
 
                     MDINGN.slbComStatus.Text = "Comm Status: Flashing"
                     myFileLen = myFileLen + Len(gSendHexString)
-                    ProgressBar1.Value = ((myFileLen / (myfileinfo.Length)) * 100) + 10
+                    ProgressBar1.Value = Math.Min(100, ((myFileLen / (myfileinfo.Length)) * 100) + 10)
 
+S19TailRecords:
                     ' Records from the one whose address digits 8–11 read 4000 up to the first
                     ' non-S3 line are sent as a single frame. There is no contiguity check and no
                     ' 8-record limit, and the address comes from that first record only.
@@ -678,7 +687,7 @@ EndCRCCheck:
                     gSendHexString = gSendHexString & mTempCRC2
 
                     myFileLen = myFileLen + Len(gSendHexString)
-                    ProgressBar1.Value = ((myFileLen / (myfileinfo.Length)) * 100) + 10
+                    ProgressBar1.Value = Math.Min(100, ((myFileLen / (myfileinfo.Length)) * 100) + 10)
 
                     If chkProtocol.Checked = True Then
                         WriteMessage("Sending-> " & HexToHexwithSpace(gSendHexString))
@@ -700,7 +709,7 @@ EndCRCCheck:
                         mRetryCount = mRetryCount + 1
                         WriteMessage("Retry " & mRetryCount & " Times")
 
-                        If mRetryCount = CDbl(txtRetry.Text) Then
+                        If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                             WriteMessage("Retry " & mRetryCount & " Times already")
                             gFlashFlag = False
                             btnStop.Enabled = False
@@ -742,7 +751,7 @@ EndCRCCheck:
                     End If
                     mRetryCount = mRetryCount + 1
                     WriteMessage("Retry " & mRetryCount & " Times")
-                    If mRetryCount = CDbl(txtRetry.Text) Then
+                    If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                         WriteMessage("Retry " & mRetryCount & " Times already")
                         gFlashFlag = False
                         btnStop.Enabled = False
@@ -783,7 +792,7 @@ EndCRCCheck:
                     mRetryCount = mRetryCount + 1
                     WriteMessage("Retry " & mRetryCount & " Times")
 
-                    If mRetryCount = CDbl(txtRetry.Text) Then
+                    If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                         WriteMessage("Retry " & mRetryCount & " Times already")
                         gFlashFlag = False
                         btnStop.Enabled = False
@@ -825,10 +834,15 @@ EndCRCCheck:
 
             Catch myinDataError As ArgumentException
                 ' Only ArgumentException and its subclasses are caught, such as a bad path or
-                ' ArgumentOutOfRangeException from ProgressBar.Value. The message goes to gErrDesc
-                ' only, and gFlashFlag and btnStop keep their values. A missing file or a
+                ' ArgumentOutOfRangeException from an empty hex field. The message goes to gErrDesc
+                ' and the log, and the flash is ended as failed. A missing file or a
                 ' malformed hex field raises other exceptions that are not caught here.
                 gErrDesc = myinDataError.Message
+                gFlashFlag = False
+                btnStop.Enabled = False
+                WriteMessage(gErrDesc)
+                WriteMessage("Flash Fail, Please Try again")
+                MDINGN.slbComStatus.Text = "Comm Status: Flash Fail"
             End Try
 
         Else
@@ -866,7 +880,7 @@ EndCRCCheck:
                 mRetryCount = mRetryCount + 1
                 WriteMessage("Retry " & mRetryCount & " Times")
 
-                If mRetryCount = CDbl(txtRetry.Text) Then
+                If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                     WriteMessage("Retry " & mRetryCount & " Times already")
                     btnStop.Enabled = False
                     WriteMessage("Flash Fail, Please Try again")
@@ -917,11 +931,11 @@ EndCRCCheck:
                             line = myReader.ReadLine
                         End If
 
-                        ' A 05 (start linear address) record ends the data. When it is reached
-                        ' here, mRecordCount is not set to 9999, so the run ends with the fail
-                        ' message.
-                        If Mid(line, 8, 2) = "05" Then
-                            Exit Do
+                        ' A 05 (start linear address) or 01 (end of file) record ends the data.
+                        ' When it is reached here, the previous block has already been sent.
+                        If Mid(line, 8, 2) = "05" OrElse Mid(line, 8, 2) = "01" Then
+                            mRecordCount = 9999
+                            GoTo HexRecordsSent
                         End If
 
                         ' A 04 (extended linear address) record sets the upper 16 address bits for
@@ -956,10 +970,10 @@ EndCRCCheck:
                                 Exit For
                             End If
 
-                            If "05" = Mid(line, 8, 2) Then
-                                ' Meeting a 05 record inside a block is the only place the success
-                                ' marker is set. A 05 read as the first record of a block (checked
-                                ' above) exits without it.
+                            If "05" = Mid(line, 8, 2) OrElse "01" = Mid(line, 8, 2) Then
+                                ' Meeting a 05 or 01 record inside a block sets the success
+                                ' marker. One read as the first record of a block (checked
+                                ' above) sets it too.
                                 mRecordCount = 9999
                                 Exit Do
                             End If
@@ -1016,7 +1030,7 @@ EndCRCCheck:
                             mRetryCount = mRetryCount + 1
                             WriteMessage("Retry " & mRetryCount & " Times")
 
-                            If mRetryCount = CDbl(txtRetry.Text) Then
+                            If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                                 WriteMessage("Retry " & mRetryCount & " Times already")
                                 gFlashFlag = False
                                 btnStop.Enabled = False
@@ -1037,7 +1051,7 @@ EndCRCCheck:
 
                         MDINGN.slbComStatus.Text = "Comm Status: Flashing"
                         myFileLen = myFileLen + Len(gSendHexString)
-                        ProgressBar1.Value = ((myFileLen / (myfileinfo.Length)) * 100) + 10
+                        ProgressBar1.Value = Math.Min(100, ((myFileLen / (myfileinfo.Length)) * 100) + 10)
 
                     Loop Until line Is Nothing
 
@@ -1070,7 +1084,7 @@ EndCRCCheck:
                         mRetryCount = mRetryCount + 1
                         WriteMessage("Retry " & mRetryCount & " Times")
 
-                        If mRetryCount = CDbl(txtRetry.Text) Then
+                        If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                             WriteMessage("Retry " & mRetryCount & " Times already")
                             gFlashFlag = False
                             btnStop.Enabled = False
@@ -1091,8 +1105,9 @@ EndCRCCheck:
 
                     MDINGN.slbComStatus.Text = "Comm Status: Flashing"
                     myFileLen = myFileLen + Len(gSendHexString)
-                    ProgressBar1.Value = ((myFileLen / (myfileinfo.Length)) * 100) + 10
+                    ProgressBar1.Value = Math.Min(100, ((myFileLen / (myfileinfo.Length)) * 100) + 10)
 
+HexRecordsSent:
                 End Using
 
                 gSendHexString = "AAFF0B0003FFFFFFFF3C07"
@@ -1114,7 +1129,7 @@ EndCRCCheck:
                     End If
                     mRetryCount = mRetryCount + 1
                     WriteMessage("Retry " & mRetryCount & " Times")
-                    If mRetryCount = CDbl(txtRetry.Text) Then
+                    If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                         WriteMessage("Retry " & mRetryCount & " Times already")
                         gFlashFlag = False
                         btnStop.Enabled = False
@@ -1155,7 +1170,7 @@ EndCRCCheck:
                     mRetryCount = mRetryCount + 1
                     WriteMessage("Retry " & mRetryCount & " Times")
 
-                    If mRetryCount = CDbl(txtRetry.Text) Then
+                    If mRetryCount >= CDbl(txtRetry.Text) OrElse mRetryCount = Byte.MaxValue Then
                         WriteMessage("Retry " & mRetryCount & " Times already")
                         gFlashFlag = False
                         btnStop.Enabled = False
@@ -1192,6 +1207,11 @@ EndCRCCheck:
 
             Catch myinDataError As ArgumentException
                 gErrDesc = myinDataError.Message
+                gFlashFlag = False
+                btnStop.Enabled = False
+                WriteMessage(gErrDesc)
+                WriteMessage("Flash Fail, Please Try again")
+                MDINGN.slbComStatus.Text = "Comm Status: Flash Fail"
             End Try
         End If
     End Sub
@@ -1217,7 +1237,7 @@ EndCRCCheck:
             dlg.Filter = "S19 File (*.S19)|*.S19"
             Me.txtFileName.Text = ""
             If My.Settings.S19Folder <> "" Then
-                dlg.InitialDirectory = My.Settings.S19Folder
+                dlg.InitialDirectory = System.IO.Path.GetDirectoryName(My.Settings.S19Folder)
             Else
                 dlg.InitialDirectory = App_Path() & "CFG\"
             End If
@@ -1228,8 +1248,8 @@ EndCRCCheck:
                 Me.btnDownLoad.Enabled = True
                 Me.btnStartFlash.Enabled = True
 
-                ' The full file path is stored and reused as the dialog's InitialDirectory next
-                ' time.
+                ' The full file path is stored, and its folder becomes the dialog's
+                ' InitialDirectory next time.
                 My.Settings.S19Folder = mFileName
                 My.Settings.FlashCom = cboPCPort.SelectedIndex
                 My.Settings.Save()
@@ -1246,7 +1266,7 @@ EndCRCCheck:
             dlg.DefaultExt = "Hex"
             dlg.Filter = "Hex File (*.Hex)|*.Hex"
             If My.Settings.HexFolder <> "" Then
-                dlg.InitialDirectory = My.Settings.HexFolder
+                dlg.InitialDirectory = System.IO.Path.GetDirectoryName(My.Settings.HexFolder)
             Else
                 dlg.InitialDirectory = App_Path() & "CFG\"
             End If
@@ -1281,13 +1301,15 @@ EndCRCCheck:
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            ' Finally also runs after a failed Open, so the log and status bar still read as open
-            ' in that case.
-            WriteMessage("Port opened at " & Now)
-            MDINGN.slblPort.Text = "Port Open: " & cboPCPort.Text & " " & 57600 & " N81"
-            If gDebugFlag Then
-                txtStatus.ForeColor = Color.DarkSeaGreen
-                MDINGN.WriteMessage(Now & "-> " & "Port Open: " & cboPCPort.Text & "  N81")
+            ' Finally also runs after a failed Open, so the log and status bar are written only
+            ' when the port is open.
+            If MDINGN.MySerialPort.IsOpen Then
+                WriteMessage("Port opened at " & Now)
+                MDINGN.slblPort.Text = "Port Open: " & cboPCPort.Text & " " & 57600 & " N81"
+                If gDebugFlag Then
+                    txtStatus.ForeColor = Color.DarkSeaGreen
+                    MDINGN.WriteMessage(Now & "-> " & "Port Open: " & cboPCPort.Text & "  N81")
+                End If
             End If
         End Try
     End Sub
@@ -1330,7 +1352,7 @@ EndCRCCheck:
             dlg.Filter = "S19 File (*.S19)|*.S19"
             Me.txtFileName.Text = ""
             If My.Settings.S19Folder <> "" Then
-                dlg.InitialDirectory = My.Settings.S19Folder
+                dlg.InitialDirectory = System.IO.Path.GetDirectoryName(My.Settings.S19Folder)
             Else
                 dlg.InitialDirectory = App_Path() & "CFG\"
             End If
@@ -1351,7 +1373,7 @@ EndCRCCheck:
             dlg.DefaultExt = "Hex"
             dlg.Filter = "Hex File (*.Hex)|*.Hex"
             If My.Settings.HexFolder <> "" Then
-                dlg.InitialDirectory = My.Settings.HexFolder
+                dlg.InitialDirectory = System.IO.Path.GetDirectoryName(My.Settings.HexFolder)
             Else
                 dlg.InitialDirectory = App_Path() & "CFG\"
             End If

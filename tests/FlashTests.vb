@@ -116,6 +116,25 @@ Public Class FlashTests
                       block("00010000", 0, 13), block("000100D0", 208, 13), block("000101A0", 416, 13), block("00010270", 624, 1)}, Frames())
     End Sub
 
+    ' The record with address digits 4000 right after a full block of 8 starts the final region; the full block
+    ' is sent once.
+    <Fact>
+    Public Sub S19FullBlockBeforeTheFinalRegionIsSentOnce()
+        Dim s19 As String = String.Join(vbLf, {"S00600004844521B"}.Concat(S3s(&H1000, 8, 0)).Concat(S3s(&H40000, 2, 128)).Concat({"S70500000000FA"}))
+        Dim f As frmFlash = Flash("S19", "eight.S19", s19)
+        Assert.EndsWith("Flash Successful!!!" & vbCrLf, f.txtStatus.Text)
+        Assert.Equal({"00001000 " & Bytes(0, 128), "00040000 " & Bytes(128, 32)}, Frames())
+    End Sub
+
+    ' A small Hex file: one full block of 13 records, then the end-of-file record and no type 05 record.
+    <Fact>
+    Public Sub SmallHexFileEndingWithItsEndRecordFlashes()
+        Dim hex As String = String.Join(vbCrLf, {IHex(0, 4, "0000")}.Concat(Enumerable.Range(0, 13).Select(Function(k) IHex(16 * k, 0, Bytes(16 * k, 16)))).Concat({IHex(0, 1, "")}))
+        Dim f As frmFlash = Flash("Hex", "small.Hex", hex)
+        Assert.EndsWith("Flash Successful!!!" & vbCrLf, f.txtStatus.Text)
+        Assert.Equal({"00000000 " & Bytes(0, 208)}, Frames())
+    End Sub
+
     <Fact>
     Public Sub AnEmptyBlockIsRefusedAndTheFlashFailsAfterItsRetries()
         Dim f As frmFlash = Flash("S19", "empty.S19", String.Join(vbLf, {"S00600004844521B", S3(&H1000, ""), "S70500000000FA"}))
@@ -171,7 +190,8 @@ Public Class FlashTests
 
     ' The frame's length is one byte (two hex digits). Eight S3 records of 32 bytes make a 267-byte frame
     ' whose length takes three digits: the frame's hex text is then one digit long, cannot be turned into
-    ' bytes, and the flash stops after the erase without sending it (the run's ArgumentException catch).
+    ' bytes, and the flash stops after the erase without sending it and reports the failure (the run's
+    ' ArgumentException catch).
     ' The fixed frames carry the CRC-16 of their first 9 bytes, low byte first.
     <Fact>
     Public Sub FrameLengthAndCrcRules()
@@ -180,9 +200,9 @@ Public Class FlashTests
         Dim f As frmFlash = Flash("S19", "wide.S19", String.Join(vbLf, {"S00600004844521B"}.Concat(recs).Concat(S3s(&H40000, 2, 0)).Concat({"S70500000000FA"})))
         Assert.Contains("Sending-> AA FF 10 B0 00 30 00 01 00 00 00 10 20", f.txtStatus.Text)
         Assert.DoesNotContain("Receiving", f.txtStatus.Text.Substring(f.txtStatus.Text.IndexOf("AA FF 10 B0")))
-        Assert.DoesNotContain("Flash Fail", f.txtStatus.Text)
+        Assert.EndsWith("Flash Fail, Please Try again" & vbCrLf, f.txtStatus.Text)
         Assert.Empty(Frames())
-        Assert.Equal("Comm Status: Flashing", Main.slbComStatus.Text)
+        Assert.Equal("Comm Status: Flash Fail", Main.slbComStatus.Text)
         Assert.IsType(Of ArgumentOutOfRangeException)(Record.Exception(Sub() HexToByte("AAF")))
     End Sub
 
