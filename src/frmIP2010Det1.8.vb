@@ -85,9 +85,7 @@ Partial Public Class frmIP2010Det1
 
             Case 5
 
-                ' The velocity units are filled but the selector is disabled, so the unit stays at
-                ' the "ft/s" set below.
-                cboEUD.Enabled = False
+                ' The velocity units are filled and "ft/s" is set below as the default.
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
