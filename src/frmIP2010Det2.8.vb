@@ -80,9 +80,8 @@ Partial Public Class frmIP2010Det2
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
             Case 5 'VELO
-                ' Velocity fills the list but locks the box, so ft/s is shown and cannot be
-                ' changed here.
-                cboEUD.Enabled = False
+                ' Velocity fills the list with ft/s shown first; either unit can be chosen
+                ' here.
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
