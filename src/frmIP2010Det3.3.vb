@@ -87,7 +87,7 @@ Partial Public Class frmIP2010Det3
             End If
 
             If gNumberofDetector >= 5 Then
-                layer.addDataSet(dataSeries5, &HCC00, "D5: <*bgColor=66FF66*>" + _
+                layer.addDataSet(dataSeries5, &H66FF66, "D5: <*bgColor=66FF66*>" + _
                     objchart1.formatValue(dataSeries5(UBound(dataSeries5)), " {value|2} "))
 
 
@@ -469,6 +469,7 @@ errproc:
 
         ' Conversion errors and runtime errors in any write block end here, reporting the module
         ' name with the error text.
+        Me.Cursor = Cursors.Default
         MsgBox(ErrorToString() & ". " & "Modbus writing error encountered from " & sNameModule & ".")
 
 
