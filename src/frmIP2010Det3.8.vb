@@ -73,8 +73,8 @@ Partial Public Class frmIP2010Det3
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
             Case 5
-                ' The list is still filled, so the disabled box shows ft/s.
-                cboEUD.Enabled = False
+                ' The list is filled and ft/s is the default unit.
+                cbxFlowTimeUnitD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
