@@ -85,7 +85,7 @@ Partial Public Class frmIP2010Det4
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
             Case 5 'velocity
-                cboEUD.Enabled = False
+                cbxFlowTimeUnitD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
