@@ -2,10 +2,10 @@ Partial Public Class frmModeSetup
     Inherits System.Windows.Forms.Form
 
     Private Sub ReadOnce()
-        ' Any runtime error is skipped and the next statement runs. For example, an instrument
-        ' value outside a combo box's item range makes SelectedIndex throw, but only that box is
-        ' left unchanged and the cursor is still reset at the end.
-        On Error Resume Next
+        ' Any runtime error ends the read the same way as a failed read. For example, an
+        ' instrument value outside a combo box's item range makes SelectedIndex throw, so the
+        ' handler beeps, resets the cursor and stops before Submit is enabled.
+        On Error GoTo ReadFailed
         ' Every early exit below restores the default cursor before Exit Sub, so the wait cursor
         ' does not stay on after a failed read.
         Cursor = Cursors.WaitCursor
@@ -332,6 +332,11 @@ Partial Public Class frmModeSetup
         End If
         ' Reached only when every read for the selected tab succeeded, or when no listed tab is
         ' selected.
+        Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 End Class

@@ -183,6 +183,16 @@ Public Class SetupTests
         Assert.True(f.IsDisposed)
     End Sub
 
+    ' A mode the gauge holds outside its list ends the read: Submit stays off over the box it could not set.
+    <Fact>
+    Public Sub ModeSetupKeepsSubmitOffWhenAValueIsOutOfItsList()
+        Poke(241, 99)
+        Dim f = DirectCast(Open("Mode/Fault Alarm Setup"), frmModeSetup)
+        Assert.False(f.btnSubmit.Enabled)
+        f.btnCancel.PerformClick()
+        Poke(241, 0)
+    End Sub
+
     <Fact>
     Public Sub CurrentInputShowsEachTabAndSubmitsIt()
         Dim f = DirectCast(Open("Current/Vdc Input"), frmAI)
