@@ -257,6 +257,9 @@ checkFirstLaunch:
                 gConnectType = 1
 
                 If MDINGN.EthernetConnect = False Then
+                    ckPort.Checked = False
+                    ckPort.Enabled = True
+                    btnDisconnect.Enabled = False
                     Exit Sub
                 End If
                 MDINGN.WriteMessage(gIPAddress & " is Connected")
@@ -349,6 +352,7 @@ checkFirstLaunch1:
             ckPort.Checked = False
             ckPort.Enabled = True
             btnDisconnect.Enabled = False
+            Me.Cursor = System.Windows.Forms.Cursors.Default
         End If
     End Sub
 
@@ -445,12 +449,13 @@ checkFirstLaunch1:
     End Sub
 
     Private Sub txtTimeout_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTimeout.LostFocus
-        If IsNumeric(txtTimeout.Text) Then
+        If IsNumeric(txtTimeout.Text) AndAlso CInt(txtTimeout.Text) > 0 Then
 
             gTimeoutsec = txtTimeout.Text
             MDINGN.CommTimer.Interval = gTimeoutsec * 1000
         Else
-            ' Non-numeric input falls back to 8 seconds, an 8000 ms timer interval.
+            ' Non-numeric input, or input that rounds to zero or less, falls back to 8 seconds, an
+            ' 8000 ms timer interval.
             txtTimeout.Text = 8
             gTimeoutsec = txtTimeout.Text
             MDINGN.CommTimer.Interval = gTimeoutsec * 1000

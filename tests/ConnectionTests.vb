@@ -37,9 +37,9 @@ Public Class ConnectionTests
         Assert.EndsWith("Unable to connect,Time out..." & vbCrLf, Main.txtStatus.Text)
         Assert.False(gCommPortOpen)
         Dim pc As frmPCSetup = MyProject.Forms.frmPCSetup
-        Assert.False(pc.ckPort.Enabled)
-        pc.btnDisconnect.PerformClick()
         Assert.True(pc.ckPort.Enabled)
+        Assert.False(pc.ckPort.Checked)
+        Assert.False(pc.btnDisconnect.Enabled)
         Assert.Equal("No Comm Port Open", Main.slblPort.Text)
     End Sub
 
