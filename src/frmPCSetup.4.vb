@@ -98,9 +98,21 @@ read1:
             If MDINGN.ModbusRead(2035, 1, 3, 2, 0) = True Then
                 ' Setting this index raises cbxMaterialType_SelectedIndexChanged whenever the
                 ' index changes. That handler clears and refills cbxPrimary and cbxMeasurement2 to
-                ' 4 and selects "Density" in each. The indices set above from registers 2063 and
-                ' 2091 are applied to whichever lists are in place before this step.
+                ' 4 and selects "Density" in each. When the index changes, registers 2091 and 2063
+                ' are read again so their indices apply to the new lists.
+                Dim iOldMaterial As Integer = cbxMaterialType.SelectedIndex
                 cbxMaterialType.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
+                If cbxMaterialType.SelectedIndex <> iOldMaterial Then
+                    Call ReadAdditionalMeas()
+                    Threading.Thread.Sleep(50)
+                    If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+                        cbxPrimary.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
+                    End If
+                End If
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default

@@ -43,6 +43,17 @@ Public Class ConnectionTests
         Assert.Equal("No Comm Port Open", Main.slblPort.Text)
     End Sub
 
+    ' A gauge of another material than PC Setup shows keeps its primary and second measurement.
+    <Fact>
+    Public Sub ConnectKeepsTheMeasurementsOfAGaugeOfAnotherMaterial()
+        Using g As New Gauge("H @2031 0" & vbLf & "H @4457 f32 0" & vbLf & "H @2035 1" & vbLf & "H @2063 4" & vbLf & "H @2091 9 0")
+            ConnectTcp(g)
+            Assert.IsType(Of frmWizard)(Main.ActiveMdiChild)
+            Assert.Equal({"% by weight Solute", "Temperature"}, {gM1type1(0), gM2type1(0)})
+            Disconnect()
+        End Using
+    End Sub
+
     ' A read whose link is lost fails and leaves the bus free for the next tree click.
     <Fact>
     Public Sub ALinkLostAfterConnectFailsTheReadAndFreesTheBus()
