@@ -415,8 +415,9 @@ Partial Public Class frmSystemStatus
             End Select
             System.Threading.Thread.Sleep(50)
             ' The bootloader build date is read only when the system version shown above is
-            ' greater than 3.
-            If CSng(txtSystemVersion.Text) > 3 Then
+            ' greater than 3. Only the number up to the three minor digits is compared, not the
+            ' two characters after it.
+            If Val(Mid(txtSystemVersion.Text, 1, InStr(txtSystemVersion.Text, ".") + 3)) > 3 Then
                 Select Case True
                     Case MDINGN.ModbusRead(1725, 19, 4, 2, 0)
                         txtBootloaderDT.Text = ""

@@ -129,6 +129,19 @@ Public Class SetupTests
         Assert.Equal("", Main.lblinfo.Text)
     End Sub
 
+    ' Up to system version 3 (here 03.000 with its two letters) the bootloader build date is not read.
+    <Fact>
+    Public Sub SystemStatusReadsNoBootloaderDateUpToVersionThree()
+        Using g As New Gauge("H @2031 0" & vbLf & "H @4457 " & F(1) & vbLf & "I @157 3 0 65 66" & vbLf & "I @1725 " & Seq(19, Function(i) "50"))
+            ConnectTcp(g)
+            Dim f = DirectCast(Open("System Status"), frmSystemStatus)
+            Assert.Equal("03.000AB", f.txtSystemVersion.Text)
+            Assert.Equal("", f.txtBootloaderDT.Text)
+            f.btnCancel.PerformClick()
+            Disconnect()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ProcessAlarmsSubmitWritesTheIntegersAndTheReals()
         Dim f = DirectCast(Open("Process Alarm Setup"), frmAlarmSetup)
