@@ -564,6 +564,7 @@ SysErr1Read:
       If (CLng(txtSoftwareErr.Text) And &H200) = &H200 Then x = x + 1
       If (CLng(txtSoftwareErr.Text) And &H400) = &H400 Then x = x + 1
       If (CLng(txtSoftwareErr.Text) And &H800) = &H800 Then x = x + 1
+      If (CLng(txtSoftwareErr.Text) And &H1000) = &H1000 Then x = x + 1
       If (CLng(txtSoftwareErr.Text) And &H2000) = &H2000 Then x = x + 1
       If (CLng(txtSoftwareErr.Text) And &H4000) = &H4000 Then x = x + 1
       If (CLng(txtSoftwareErr.Text) And &H8000) = &H8000 Then x = x + 1
@@ -695,6 +696,8 @@ SysErr1Read:
 
       Threading.Thread.Sleep(10)
 SysEvent:
+      x = 0
+      y = 0
 
       ' The summary is one 32-bit value, and the sixteen lowest bits are decoded. Unlike the error
       ' words, the bits are tested on the buffer value itself rather than on the box text. The raw
