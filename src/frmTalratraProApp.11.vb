@@ -372,6 +372,7 @@ Partial Public Class frmTalratraProApp
         ' plus the time of the three reads.
         Do While gRefresh
             Application.DoEvents()
+            If Not gRefresh Then Exit Do
             Call RefreshHGData()
             Thread.Sleep(1000)
         Loop
