@@ -89,6 +89,7 @@ Partial Public Class frmTalratraProApp
         On Error Resume Next
         While gRefresh = True
             Application.DoEvents()
+            If gRefresh = False Then Exit While
             RefreshMeasurementData()
             Thread.Sleep(1000)
         End While
@@ -281,6 +282,7 @@ RetryStartCAL:
         On Error Resume Next
         While gRefresh = True
             Application.DoEvents()
+            If gRefresh = False Then Exit While
             RefreshCAL()
             Thread.Sleep(1000)
         End While
@@ -413,6 +415,7 @@ retryAutoAbortCALbycommError:
                 End If
 
             Else
+                gTryOut = 0
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
@@ -477,9 +480,11 @@ retryAutoAbortCALdbyIdle:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
+        Dim mSelectedCALPoint As String = cbxCALPoint.Text
         cbxCALPoint.Items.Clear()
         cbxCALPoint.Items.Add("1")
         cbxCALPoint.Items.Add("2")
+        cbxCALPoint.Text = mSelectedCALPoint
 
         mTryOut = 0
 
@@ -564,6 +569,7 @@ retyCALSampling4:
             Exit Sub
         End If
 
+        mTryOut = 0
 retryCheckStatusRejectCAL:
         Thread.Sleep(1000)
         Me.Cursor = Cursors.Default
