@@ -90,6 +90,10 @@ Partial Public Class frmTalratraProApp
         ReDim sngElevation(txtBinNumber.Text)
         Thread.Sleep(50)
         Call ReadHistogram(54855)
+        If gTryOut >= 3 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Thread.Sleep(50)
         Me.Cursor = Cursors.Default
         ''''''''''''''''''
