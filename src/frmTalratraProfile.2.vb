@@ -73,6 +73,8 @@ Partial Public Class frmTalratraProfile
         For i As Int32 = 1 To 8
             g.DrawLine(p, 46, 237 - i * 26, 52, 237 - i * 26)
         Next
+        p.Dispose()
+        g.Dispose()
     End Sub
     Sub RefreshVessel()
         ' Any failing statement, such as a non-numeric text box in the arithmetic below, is
@@ -179,6 +181,7 @@ Partial Public Class frmTalratraProfile
         Dim WallThickness, InsulationThickness, LinerThickness, nsngArc, sngRatio, sngArc As Single
         Dim g As Graphics = pcGraphic.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
 
         ' Vessel units per pixel; dividing a thickness by it gives pixels. For a radius of 46.5
         ' drawn at 133.3 px the ratio is about 0.349, so a wall of 4 is about 11.5 px.
@@ -214,7 +217,7 @@ Partial Public Class frmTalratraProfile
             ' bottom of the box.
             Call DrawArcVertical(pcGraphic, sngRadius, 15, Color.Red, WallThickness)
             InsulationThickness = txtInsulationThickness.Text / sngPixelRatio
-            DrawArcVertical(pcGraphic, sngRadius + WallThickness / 2, 15 - WallThickness / 2, Color.Black, InsulationThickness)
+            DrawArcVertical(pcGraphic, sngRadius + WallThickness / 2 + InsulationThickness / 2, 15 - WallThickness / 2 - InsulationThickness / 2, Color.Black, InsulationThickness)
 
             LinerThickness = txtLinerThickness.Text / sngPixelRatio
             DrawArcVertical(pcGraphic, sngRadius - WallThickness / 2 - LinerThickness / 2, 15 + WallThickness / 2 + LinerThickness / 2, Color.DarkCyan, LinerThickness)
@@ -282,6 +285,9 @@ Partial Public Class frmTalratraProfile
         g.DrawLine(LineColor, sngCx + 1, sngCy + sngH + 4, sngCx + sngW - 1, sngCy + sngH + 4)
         g.DrawLine(LineColor, sngCx, sngCy + sngH + 6, sngCx + sngW / 2, sngCy + sngH + 12)
         g.DrawLine(LineColor, sngCx + sngW / 2, sngCy + sngH + 12, sngCx + sngW, sngCy + sngH + 6)
+        brGreen.Dispose()
+        LineColor.Dispose()
+        g.Dispose()
     End Sub
 
     Sub DrawChart(ByVal viewer As WinChartViewer)
@@ -428,7 +434,7 @@ Partial Public Class frmTalratraProfile
         Dim P As New Pen(color, WallThickness)
         Dim AngleStep As Single
         Dim SectorNum As Integer = 360
-        Dim x1, x2, y1 As Single, currH As Single
+        Dim currH As Single
 
         AngleStep = Math.Abs(AngleStart - AngleEnd) / SectorNum
 
@@ -436,7 +442,6 @@ Partial Public Class frmTalratraProfile
         For intTemp As Integer = 1 To SectorNum
             currH = AngleStep * intTemp
 
-            g.DrawLine(P, x1, y1, x2, currH)
             g.DrawLine(P, Xc - Radius, pc.Height - TopBotttom - currH, Xc + Radius, pc.Height - TopBotttom - currH)
         Next
         g.Dispose()
