@@ -5,8 +5,8 @@ Partial Public Class frmTalratraProfile
 
     ''' <summary>
     ''' Saves both dead zones to the instrument and then to its flash. Needs the engineering
-    ''' password. With On Error Resume Next, a failed conversion of either text box is skipped
-    ''' instead of raised.
+    ''' password. A failed conversion of either text box ends the routine with a beep before
+    ''' anything is written.
     ''' </summary>
     Private Sub btnSubmitDen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDen.Click
         On Error Resume Next
@@ -17,10 +17,15 @@ Partial Public Class frmTalratraProfile
         Cursor = Cursors.WaitCursor
         Thread.Sleep(10)
 
-        ' Both dead zone values are placed in gUIntValStruc before the write call, which follows
-        ' straight after.
+        ' Both dead zone values are placed in gUIntValStruc before the write call.
+        Err.Clear()
         gUIntValStruc.IntVal(0) = txtTopDeadZone.Text
         gUIntValStruc.IntVal(1) = txtBottomDeadZone.Text
+        If Err.Number <> 0 Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         ' If the write fails, the routine beeps and exits here. WriteFlash is then never called,
         ' so flash is only saved after a successful register write.
