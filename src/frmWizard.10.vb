@@ -7,10 +7,10 @@ Partial Public Class frmWizard
 
     Private Sub btnDownLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownLoad.Click
 
-        ' While this is in force, a statement that raises an error is skipped and the next one
-        ' runs. A config value that fails to convert leaves its buffer slot with whatever it
-        ' held before, and the write still goes out.
-        On Error Resume Next
+        ' While this is in force, a statement that raises an error jumps to the handler at the
+        ' end of this routine. That handler reports the download as failed and does not
+        ' commit anything to flash.
+        On Error GoTo DownloadError
 
         ' Without the engineering password the handler exits before touching the form or the
         ' gauge.
@@ -280,7 +280,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int16")
-                    If MDINGN.ModbusWrite(50019, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50019, 1, 16, 2, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -1001,5 +1001,9 @@ Partial Public Class frmWizard
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
+
+DownloadError:
+        Me.Cursor = Cursors.Default
+        MsgBox("Download configuration file to Gauge is Fail!!!")
     End Sub
 End Class
