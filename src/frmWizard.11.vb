@@ -48,7 +48,7 @@ Partial Public Class frmWizard
                     If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
-                        Return Flag
+                        Return False
                     End If
                 End If
                 ' Stored even when the index matches no branch below, including -1 when nothing is
@@ -127,7 +127,7 @@ Partial Public Class frmWizard
                     If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
-                        Return Flag
+                        Return False
                     End If
                 End If
                 ' gApplication keeps the raw SelectedIndex. An index of 2 stored here also sends
@@ -181,7 +181,7 @@ Partial Public Class frmWizard
                     If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
-                        Return Flag
+                        Return False
                     End If
                 End If
                 GlobalVar.gApplication(2) = cbxApplication3.SelectedIndex
@@ -230,7 +230,7 @@ Partial Public Class frmWizard
                     If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
-                        Return Flag
+                        Return False
                     End If
                 End If
                 GlobalVar.gApplication(3) = cbxApplication4.SelectedIndex
