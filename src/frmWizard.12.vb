@@ -36,7 +36,7 @@ Partial Public Class frmWizard
         Dim i As Byte
         Dim J As Byte
 
-        ' Any run-time error here leaves the sub through InavlidData with no message and without
+        ' Any run-time error here leaves the sub through InavlidData with a message and without
         ' saving. Examples are a gauge value that is out of range for a control's SelectedIndex,
         ' or a template that cannot be copied.
         On Error GoTo InavlidData
@@ -1325,6 +1325,15 @@ Partial Public Class frmWizard
                     '----------Upload Wizard_STD.ini------------------
                 Case "Standardization"
                     '-------------------------------------------------
+                    source = New IniConfigSource(App_Path() & "Wizard_STD.ini")
+                    sourceConfig = source.Configs(mStrDet)
+                    If sourceConfig Is Nothing Then
+                        ' Take out Det1 and replace with DetX
+                        sourceConfig = source.Configs("Det1")
+                        source.Configs.Remove(sourceConfig)
+                        ' Add back with new name
+                        sourceConfig = source.AddConfig(mStrDet)
+                    End If
                     If Not mWizardOffline Then
                         Me.Cursor = Cursors.WaitCursor
                         Det_Index = 0
@@ -1353,19 +1362,8 @@ Partial Public Class frmWizard
 
                         Det_Index = 0
 
-                        ' Here the template is copied before the remaining reads. A later read
-                        ' that fails three times exits with the chosen file already replaced by
-                        ' the plain template, and Save is not reached.
-                        FileCopy(App_Path() & "Wizard_STD.ini", fdlg.FileName)
-                        source = New IniConfigSource(fdlg.FileName)
-                        sourceConfig = Source.Configs(mStrDet)
-                        If sourceConfig Is Nothing Then
-                            ' Take out Det1 and replace with DetX
-                            sourceConfig = source.Configs("Det1")
-                            source.Configs.Remove(sourceConfig)
-                            ' Add back with new name
-                            sourceConfig = source.AddConfig(mStrDet)
-                        End If
+                        ' The template was loaded before this If. The chosen file is written
+                        ' only after every read has succeeded.
                         Thread.Sleep(50)
 
                         Det_Index = 0
@@ -1481,12 +1479,12 @@ Partial Public Class frmWizard
                         Me.Cursor = Cursors.Default
 
 
-                        ' Int1 and Int2 come from the controls filled by the 2171 read at the
-                        ' start of this case.
-                        sourceConfig.Set("Int1", cboSTDType.SelectedIndex)
-                        sourceConfig.Set("Int2", txtCycleTimeSTD.Text)
-
                     End If
+                    ' Int1 and Int2 come from the controls, which online the 2171 read at the
+                    ' start of this case has filled.
+                    sourceConfig.Set("Int1", cboSTDType.SelectedIndex)
+                    sourceConfig.Set("Int2", txtCycleTimeSTD.Text)
+                    source.Save(fdlg.FileName)
 
                     '----------Upload Wizard_CAL.ini------------------
                 Case "Gauge Calibration"
@@ -1772,7 +1770,7 @@ Partial Public Class frmWizard
                     ' The application is checked again outside the online block so that, offline,
                     ' the fixed layout is still written from the controls. Online in density mode
                     ' the block loop above has already prepared the file, so this step is skipped.
-                    If gApplication(gApp - 1) <> 2 Then 'improvement 2 - density mode.
+                    If mWizardOffline OrElse gApplication(gApp - 1) <> 2 Then 'improvement 2 - density mode.
                         FileCopy(App_Path() & "Wizard_CAL.ini", fdlg.FileName)
                         source = New IniConfigSource(fdlg.FileName)
                         sourceConfig = source.Configs(mStrDet)
@@ -1828,10 +1826,10 @@ Partial Public Class frmWizard
                         sourceConfig.Set("Float36", txtCountB9.Text)
                         sourceConfig.Set("Float37", txtCountB10.Text)
                     End If
-                ' This case has no mWizardOffline check, so its reads run in offline mode as well.
-                ' A read that fails three times ends the sub there too.
+                ' Offline, the reads are skipped and the controls are saved as shown.
                 Case "Measurement Setup"
                     '----------------------------------------------------
+                    If Not mWizardOffline Then
                     Me.Cursor = Cursors.WaitCursor
                     Det_Index = 0
 
@@ -1955,6 +1953,7 @@ Partial Public Class frmWizard
                     Loop
 
                     Me.Cursor = Cursors.Default
+                    End If
                     FileCopy(App_Path() & "Wizard_MeasurementSetupNP.ini", fdlg.FileName)
                     source = New IniConfigSource(fdlg.FileName)
                     sourceConfig = source.Configs(mStrDet)
@@ -1995,8 +1994,8 @@ Partial Public Class frmWizard
                     sourceConfig.Set("Float10", txtEBCPDensity4.Text)
 
             End Select
-            ' There is a single save for every case. It writes back to fdlg.FileName, the path the
-            ' template was copied to.
+            ' Every case is saved here to fdlg.FileName, the path the template was copied to.
+            ' Standardization has already saved there from its loaded template; this repeats it.
             source.Save()
 
             ' mFileName keeps the full path. btnDownLoad and btnViewFile are enabled here only
@@ -2004,17 +2003,24 @@ Partial Public Class frmWizard
             mFileName = fdlg.FileName
             MsgBox(fdlg.FileName & " has Saved")
             Str2 = App_Path() & "CFG\"
-            ' This drops as many leading characters as the CFG folder path has. The shown name is
-            ' therefore relative only when the file was saved inside that folder, which is the
-            ' dialog's starting directory.
-            txtFileName.Text = fdlg.FileName.Remove(0, Str2.Length)
+            ' When the file was saved inside the CFG folder, which is the dialog's starting
+            ' directory, that folder's path is dropped from the shown name; otherwise the full
+            ' path is shown.
+            If fdlg.FileName.StartsWith(Str2, StringComparison.OrdinalIgnoreCase) Then
+                txtFileName.Text = fdlg.FileName.Remove(0, Str2.Length)
+            Else
+                txtFileName.Text = fdlg.FileName
+            End If
             btnDownLoad.Enabled = True
             btnViewFile.Enabled = True
         End If
         fdlg.Dispose()
         Exit Sub
 InavlidData:
-        ' The target of On Error GoTo. It ends the sub silently.
+        ' The target of On Error GoTo. It restores the cursor, reports the error and ends the sub.
+        Me.Cursor = Cursors.Default
+        MsgBox("Saving " & mStr & " failed: " & Err.Description)
+        fdlg.Dispose()
         Exit Sub
     End Sub
 
