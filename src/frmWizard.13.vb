@@ -170,14 +170,14 @@ Partial Public Class frmWizard
             End If
 
             If mResult = 1 Then
-
+                MsgBox("Firmware Version " + gIntValStruc.IntVal(0).ToString + "." + gIntValStruc.IntVal(1).ToString + " does not support the InterfacePRO Detector.")
             ElseIf mResult = 2 Then
 
             ElseIf mResult = 3 Then
                 ' Only reached for major version 3 with minor 0 to 399; for example 3.250 shows
                 ' "Firmware Version 3.250 does not support...". Versions below 3.0 were already
-                ' marked 1 and versions above 4.0 marked 2, so neither shows a message, and 3.400
-                ' through 4.0 pass silently.
+                ' marked 1 and show the same message in their own branch; versions above 4.0 were
+                ' marked 2 and pass silently, as do 3.400 through 4.0.
                 MsgBox("Firmware Version " + gIntValStruc.IntVal(0).ToString + "." + gIntValStruc.IntVal(1).ToString + " does not support the InterfacePRO Detector.")
             End If
 
