@@ -125,12 +125,15 @@ Partial Public Class frmWizard
         On Error Resume Next
 
         Dim CALDTFormat As Byte
+        Dim bReadOK As Boolean
 
         ' gTryOut is shared, so it is reset before each read loop and again on every exit path.
         gTryOut = 0
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+            Err.Clear()
+            bReadOK = MDINGN.ModbusRead(209, 1, 3, 2, 0)
+            If Err.Number = 0 AndAlso bReadOK = True Then
                 ' This format code picks the date order used in the second read.
                 CALDTFormat = gIntValStruc.IntVal(0)
                 Exit While
@@ -159,7 +162,9 @@ Partial Public Class frmWizard
             Threading.Thread.Sleep(50)
             ' The six values arrive as IntVal(0) to IntVal(5). The first three are date fields and
             ' the last three are time fields.
-            If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) = True Then
+            Err.Clear()
+            bReadOK = MDINGN.ModbusRead(DTReg, 6, 3, 2, 0)
+            If Err.Number = 0 AndAlso bReadOK = True Then
                 ' For example, with IntVal = {5, 12, 24, 14, 3, 9}, case 0 gives "12/05/24", case
                 ' 1 gives "05/12/24" and case 2 gives "24/12/05". For any other code the text is
                 ' left as it was.
