@@ -1647,12 +1647,14 @@ Partial Public Class frmWizard
                 End If
                 ShowTabPage(TabPage19)
                 TabPage19.Text = mStrAll & " - Step 3  "
-                Thread.Sleep(50)
-                If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
-                    cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
-                Else
-                    My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
-                    Cursor = Cursors.Default : Exit Sub
+                If mWizardOffline = False Then
+                    Thread.Sleep(50)
+                    If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                        cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
+                        Cursor = Cursors.Default : Exit Sub
+                    End If
                 End If
                 ' Without STD_CAL_InUSU the calibration values are labelled g/cc whatever unit is
                 ' selected. Otherwise they take the density unit, or the primary text when the
@@ -1689,7 +1691,7 @@ Partial Public Class frmWizard
                 ShowTabPage(TabPage22)
             Case 21
                 ShowTabPage(TabPage23)
-                TabPage16.Text = mStrAll & " - "
+                TabPage23.Text = mStrAll & " - "
             Case 22
                 ShowTabPage(TabPage24)
             Case 23
