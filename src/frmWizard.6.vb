@@ -153,11 +153,12 @@ Partial Public Class frmWizard
                     Exit Sub
                 End If
                 Threading.Thread.Sleep(50)
+                Err.Clear()
                 gIntValStruc.IntVal(0) = CInt(cbxCALPoint.Text)
                 InstAddress = 2206
                 ObjectID = 16
                 InstLength = 1
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -396,6 +397,9 @@ Partial Public Class frmWizard
                             chkAutoCAL.Checked = False
                             btnAbortCAL.Enabled = False
                             btnStartCAL.Enabled = True
+                            btnNext.Enabled = True
+                            btnSkip.Enabled = True
+                            btnBack.Enabled = True
                             gRefresh = False
                             Exit Sub
                         End If
@@ -502,6 +506,9 @@ Partial Public Class frmWizard
                             btnRejectCAL.Enabled = False
                             btnAbortCAL.Enabled = False
                             btnStartCAL.Enabled = True
+                            btnNext.Enabled = True
+                            btnSkip.Enabled = True
+                            btnBack.Enabled = True
                             gRefresh = False
                             Me.Cursor = Cursors.Default
                             Exit Sub
@@ -516,6 +523,7 @@ Partial Public Class frmWizard
                             gTryOut = 0
                             Exit Sub
                         End If
+                        Exit Sub
                     End If
                 Else
                     Exit Sub
