@@ -383,7 +383,7 @@ Partial Public Class frmWizard
                             section.Set("Float10", txtCALB2.Text)                    'Float10 
                             section.Set("Float11", txtCALSTDRatioB2.Text)                    'Float11 
                             section.Set("Float12", txtCALB3.Text)                    'Float12  
-                            section.Set("Float13", txtCALSTDRatioB4.Text)                    'Float13   
+                            section.Set("Float13", txtCALSTDRatioB3.Text)                    'Float13   
                             section.Set("Float14", txtCALB4.Text)                    'Float14   
                             section.Set("Float15", txtCALSTDRatioB4.Text)                    'Float15  
                             section.Set("Float16", txtCALB5.Text)                    'Float16  
@@ -551,16 +551,24 @@ Partial Public Class frmWizard
 
                 End Select
                 ' The only write to disk for every page. It runs only when no read loop or block
-                ' upload has exited early.
-                source.Save()
+                ' upload has exited early and no earlier step has raised an error.
+                If Err.Number = 0 Then source.Save()
 
-                MsgBox(myFile.FileName & " has Saved")
-                tempStr = App_Path() & "CFG\"
-                ' This shows the saved name relative to the CFG folder by removing as many leading
-                ' characters as the folder path has. For example, with a folder path of
-                ' "C:\App\CFG\" (11 characters), "C:\App\CFG\a.DEN" becomes "a.DEN". The result is
-                ' relative only when the file was saved inside that folder.
-                txtFileName.Text = myFile.FileName.Remove(0, tempStr.Length)
+                If Err.Number <> 0 Then
+                    MsgBox(myFile.FileName & " could not be saved: " & Err.Description)
+                Else
+                    MsgBox(myFile.FileName & " has Saved")
+                    tempStr = App_Path() & "CFG\"
+                    ' This shows the saved name relative to the CFG folder by removing as many leading
+                    ' characters as the folder path has. For example, with a folder path of
+                    ' "C:\App\CFG\" (11 characters), "C:\App\CFG\a.DEN" becomes "a.DEN". A file
+                    ' saved outside that folder is shown with its full path.
+                    If myFile.FileName.StartsWith(tempStr, StringComparison.OrdinalIgnoreCase) Then
+                        txtFileName.Text = myFile.FileName.Remove(0, tempStr.Length)
+                    Else
+                        txtFileName.Text = myFile.FileName
+                    End If
+                End If
 
             End If
 
