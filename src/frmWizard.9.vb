@@ -37,10 +37,10 @@ Partial Public Class frmWizard
             ' below still replaces them.
             source = New IniConfigSource(mDlg.FileName)
             mFileName = mDlg.FileName
-            ' When gApplication(gApp - 1) is 2 the section is never looked up and keys stays
-            ' Nothing.
+            ' When gApplication(gApp - 1) is 2 a missing section is not rejected here and keys
+            ' may stay Nothing.
+            keys = source.Configs(mStrDet)
             If gApplication(gApp - 1) <> 2 Then
-                keys = source.Configs(mStrDet)
                 If keys Is Nothing Then
                     MsgBox("Select wrong CFG file!!!")
                     mDlg.Dispose()
@@ -81,7 +81,7 @@ Partial Public Class frmWizard
                         mFloat(mI - 1) = keys.Get("Float" & mI)
                     Next
                 Case "Gauge Calibration"
-                    ' Reads only when the section was looked up above.
+                    ' Reads only when the section was checked above.
                     If gApplication(gApp - 1) <> 2 Then
                         For mI = 1 To 7
                             mInt(mI - 1) = keys.Get("Int" & mI)
@@ -108,9 +108,13 @@ Partial Public Class frmWizard
             End Select
 
             mPath = App_Path() & "CFG\"
-            ' Drops as many leading characters as the CFG folder path is long. If App_Path() is
-            ' "C:\App\", a pick of "C:\App\CFG\a.DEN" shows "a.DEN".
-            txtFileName.Text = mDlg.FileName.Remove(0, mPath.Length)
+            ' Drops the CFG folder path when the file lies under it, otherwise shows the file
+            ' name only. If App_Path() is "C:\App\", a pick of "C:\App\CFG\a.DEN" shows "a.DEN".
+            If mDlg.FileName.StartsWith(mPath, StringComparison.OrdinalIgnoreCase) Then
+                txtFileName.Text = mDlg.FileName.Remove(0, mPath.Length)
+            Else
+                txtFileName.Text = Path.GetFileName(mDlg.FileName)
+            End If
             ' Download and view become available only after a file has been accepted.
             btnDownLoad.Enabled = True
             btnViewFile.Enabled = True
