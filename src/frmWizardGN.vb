@@ -226,6 +226,7 @@ Re_Read:
 
     Private Sub btnAcceptCAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcceptCAL.Click
         Dim i As Integer
+        Dim mPoint As String
         ' With On Error Resume Next, a CSng failure on blank or non-numeric text skips only that
         ' assignment; the write that would send it is then not made.
         On Error Resume Next
@@ -293,11 +294,13 @@ Re_Read:
 
                 ' Rebuilds the list as 1 to gCALPoint+1, one entry more than the points already
                 ' accepted. For example, gCALPoint = 2 gives the items 1, 2 and 3.
+                mPoint = cbxCALPoint.Text
                 cbxCALPoint.Items.Clear()
                 For i = 0 To gCALPoint
                     cbxCALPoint.Items.Add(i + 1)
 
                 Next
+                cbxCALPoint.Text = mPoint
                 Thread.Sleep(10)
                 gIntValStruc.IntVal(0) = CInt(cbxCALPoint.Text)
 
@@ -360,9 +363,11 @@ Re_Read:
                 Exit Sub
             End If
 
+            mPoint = cbxCALPoint.Text
             cbxCALPoint.Items.Clear()
             cbxCALPoint.Items.Add("1")
             cbxCALPoint.Items.Add("2")
+            cbxCALPoint.Text = mPoint
 
 
 
