@@ -413,8 +413,9 @@ EndCRCCheck:
 
         gTempRxcount = 0
 
-        ' Empty boxes fall back to 8 seconds and 5 retries.
-        If txtTimeOut.Text = "" Then
+        ' Empty boxes fall back to 8 seconds and 5 retries; a time-out under 1 ms also falls back
+        ' to 8 seconds.
+        If txtTimeOut.Text = "" OrElse CDbl(txtTimeOut.Text) * 1000 < 1 Then
             txtTimeOut.Text = 8
         End If
         CommTimer.Interval = CDbl(txtTimeOut.Text) * 1000
