@@ -95,7 +95,7 @@ Partial Public Class frmSystemStatus
             ' when the box is cleared.
             MDINGN.RunTopTimer.Enabled = False
             gRefresh = True
-            If gErrDesc IsNot String.Empty Then
+            If Not String.IsNullOrEmpty(gErrDesc) Then
                 gRefresh = False
                 Timer1.Enabled = False
                 MDINGN.RunTopTimer.Enabled = True
