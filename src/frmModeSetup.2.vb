@@ -6,9 +6,9 @@ Partial Public Class frmModeSetup
     ''' WriteFlash runs, because a failed write returns early and skips the flash save.
     ''' </summary>
     Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
-        ' Any exception skips to the next statement, so one failed step does not stop the rest of
-        ' the handler, including the flash save.
-        On Error Resume Next
+        ' Any exception jumps to the handler at the end, which restores the cursor and reports the
+        ' error. The rest of the handler, including the flash save, is skipped.
+        On Error GoTo ErrHandler
 
         ' The password check comes first, so a refused password writes nothing and leaves the
         ' cursor unchanged.
@@ -236,6 +236,9 @@ Partial Public Class frmModeSetup
 
         Exit Sub
 
+ErrHandler:
+        Me.Cursor = Cursors.Default
+        MessageBox.Show(Err.Description)
 
     End Sub
 
