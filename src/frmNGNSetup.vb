@@ -81,12 +81,13 @@ Public Class frmNGNSetup
 
     Private Sub RefreshOne()
 
-        On Error Resume Next
+        ' Any runtime error ends the read the same way as a failed read: a beep, the default
+        ' cursor, and Submit left as it was.
+        On Error GoTo ReadFailed
 
 
         Dim n As Integer
         Dim astrAddr(5) As String
-        On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
 
 
@@ -94,8 +95,8 @@ Public Class frmNGNSetup
 
             ' Device values are used directly as SelectedIndex, so each combo's item order must
             ' match the device encoding. For example, data bits index 0 is "8" and baudrate index
-            ' 0 is "9600". An out-of-range value throws, and On Error Resume Next then leaves that
-            ' control unchanged.
+            ' 0 is "9600". An out-of-range value throws and ends the read before Submit is
+            ' enabled.
             cbxPortEnabled1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxCommBaudrate1.SelectedIndex = gIntValStruc.IntVal(1)
             cbxCommDataBits1.SelectedIndex = gIntValStruc.IntVal(2)
@@ -207,6 +208,11 @@ Public Class frmNGNSetup
         ' Submit is only enabled once all five reads have succeeded; any failed read exits before
         ' this line.
         btnSubmit1.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
     Private Sub btnRefreshAI1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshAI1.Click
         RefreshOne()
