@@ -470,7 +470,7 @@ Partial Public Class frmWizard
       Else
         gTryOut = 0
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 3, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 4, 0, 0) = True Then
             For index5 = 0 To RemainN - 1
               sngElevation(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next
