@@ -612,7 +612,6 @@ Partial Public Class frmWizard
                     Me.Cursor = Cursors.Default
                 Else
                     'vol
-                    On Error Resume Next
 
                     ' The password is checked again before the block-by-block download.
                     If Not MDINGN.CheckEngPassword Then Exit Sub
