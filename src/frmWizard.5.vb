@@ -374,7 +374,7 @@ Partial Public Class frmWizard
 
         ' Nothing lies before index 0.
         If gTabpage = 0 Then btnBack.Enabled = False
-        If gTabpage = mStartpage + mTabpageCount - 1 Then
+        If gTabpage < mStartpage + mTabpageCount - 1 Then
             btnSkip.Enabled = True
             btnNext.Enabled = True
         End If
