@@ -699,16 +699,14 @@ Partial Public Class frmWizard
             mStr = "General Setup"
 
 
-            ' A failed read ends Load here, so the tooltips, captions, page ranges and the second
-            ' ReadApplication below are left unset. Code that must always run belongs above this
-            ' block.
+            ' A failed read leaves cal at 0, so only calibration point 1 is offered, and Load
+            ' carries on.
             Dim cal As Integer = 0
             If MDINGN.ModbusRead(50245, 1, 3, 2, 0) Then
                 cal = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
-                Exit Sub
             End If
             If cal < 1 Then
                 cbxCALPoint.Items.Clear()
