@@ -645,6 +645,15 @@ Partial Public Class frmWizard
         MDINGN.Refresh()
     End Sub
 
+    Private Function WizardPage(ByVal index As Integer) As TabPage
+        Dim pages As TabPage() = {TabPage1, TabPage2, TabPage3, TabPage4, TabPage5, TabPage6, TabPage7, _
+            TabPage8, TabPage9, TabPage10, TabPage11, TabPage12, TabPage13, TabPage14, TabPage15, _
+            TabPage16, TabPage17, TabPage18, TabPage19, TabPage20, TabPage21, TabPage22, TabPage23, _
+            TabPage24, TabPage25, TabPage26, TabPage27, TabPage28, TabPage29, TabPage30, TabPage31, _
+            TabPage32, TabPage33, TabPage34, TabPage35}
+        Return pages(index)
+    End Function
+
     Private Sub frmWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Errors in any hide or setup step are ignored, and Load carries on.
         On Error Resume Next
@@ -744,7 +753,7 @@ Partial Public Class frmWizard
         ' so changing any count moves every wizard after it.
         mDensitySetupCount = 5
         For i As Byte = mDensitySetupFirstPage To mDensitySetupFirstPage + mDensitySetupCount - 1
-            tcWizard.TabPages.Item(i).Text = "Density Setup"
+            WizardPage(i).Text = "Density Setup"
         Next
         mStartpage = mDensitySetupFirstPage
         mTabpageCount = mDensitySetupCount
@@ -755,7 +764,7 @@ Partial Public Class frmWizard
         ' wizard caption here.
         mTemCompSetupCount = 3
         For i As Byte = mTempCompFirstPage To mTempCompFirstPage + mTemCompSetupCount - 1
-            tcWizard.TabPages.Item(i).Text = "Temp. Compensation"
+            WizardPage(i).Text = "Temp. Compensation"
         Next
 
         'mGaugeCalibrationFirstPage tab should equal to the last tabpage of mTempCompFirstPage + number of tab pages in mTemCompSetup wizard
@@ -763,7 +772,7 @@ Partial Public Class frmWizard
         ' 11 + 3 + 2 = 16, so Gauge Calibration covers indexes 16 to 20.
         mGaugeCalibrationCount = 5
         For i As Byte = mGaugeCalibrationFirstPage To mGaugeCalibrationFirstPage + mGaugeCalibrationCount - 1
-            tcWizard.TabPages.Item(i).Text = "Gauge Calibration"
+            WizardPage(i).Text = "Gauge Calibration"
         Next
 
         'mStandardizationFirstPage tab should equal to the last tabpage of mGaugeCalibrationFirstPage + number of tab pages in mGaugeCalibration wizard
@@ -771,7 +780,7 @@ Partial Public Class frmWizard
         ' 16 + 5 + 4 = 25, so Standardization covers indexes 25 and 26.
         mStandardizationCount = 2
         For i As Byte = mStandardizationFirstPage To mStandardizationFirstPage + mStandardizationCount - 1
-            tcWizard.TabPages.Item(i).Text = "Standardization"
+            WizardPage(i).Text = "Standardization"
         Next
 
         'mMeasurementSetupFirstPage should equal to the last tabpage of mStandardizationFirstPage + number of tab pages in mStandardization wizard
@@ -780,7 +789,7 @@ Partial Public Class frmWizard
         ' TabPage35.
         mMeasurementSetupCount = 5
         For i As Byte = mMeasurementSetupFirstPage To mMeasurementSetupFirstPage + mMeasurementSetupCount - 1
-            tcWizard.TabPages.Item(i).Text = "Measurement Setup"
+            WizardPage(i).Text = "Measurement Setup"
         Next
 
         CheckDet()
