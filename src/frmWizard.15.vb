@@ -166,7 +166,7 @@ Partial Public Class frmWizard
             bReadOK = MDINGN.ModbusRead(DTReg, 6, 3, 2, 0)
             If Err.Number = 0 AndAlso bReadOK = True Then
                 ' For example, with IntVal = {5, 12, 24, 14, 3, 9}, case 0 gives "12/05/24", case
-                ' 1 gives "05/12/24" and case 2 gives "24/12/05". For any other code the text is
+                ' 1 gives "05/12/24" and case 2 gives "24/05/12". For any other code the text is
                 ' left as it was.
                 Select Case CALDTFormat
                     Case 0
@@ -174,7 +174,7 @@ Partial Public Class frmWizard
                     Case 1
                         txtLastCALDT.Text = Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
                     Case 2
-                        txtLastCALDT.Text = Format(gIntValStruc.IntVal(2), "00") & "/" & Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00")
+                        txtLastCALDT.Text = Format(gIntValStruc.IntVal(2), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(1), "00")
                 End Select
 
                 ' Format "00" pads each field to two digits, so the example above appends "
