@@ -427,6 +427,24 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub WizardFileWithAValueThatFailsConversionIsNotDownloaded()
+        Dim bad As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CFG", "b" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".DEN")
+        File.WriteAllText(bad, "[Det1]" & vbLf & "Int1 = 3" & vbLf & "Int2 = x" & vbLf & "Int3 = 0" & vbLf & "Int4 = 0" & vbLf)
+        Main.tbWizard.PerformClick()
+        Dim w As frmWizard = MyProject.Forms.frmWizard
+        w.cbxApplication1.SelectedIndex = 0
+        NextPage(w)
+        NextPage(w)
+        Assert.Same(w.TabPage3, w.tcWizard.SelectedTab)
+        Choosing(bad, Sub() w.btnOpenFileDownload.PerformClick())
+        Dim before As Integer() = Ints(2032, 4)
+        Do_(Sub() w.btnDownLoad.PerformClick())
+        Assert.Equal({"Download configuration file to Gauge is Fail!!!"}, Messages)
+        Assert.Equal(before, Ints(2032, 4))
+        File.Delete(bad)
+    End Sub
+
+    <Fact>
     Public Sub ConfigurationFileMistakes()
         Dim list As String = Path.Combine(Application.StartupPath, "CFG", "FileConfig.ini")
         Dim listBefore As String = If(File.Exists(list), File.ReadAllText(list), Nothing)
