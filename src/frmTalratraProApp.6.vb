@@ -711,6 +711,10 @@ retryTotalCount:
 retryreadHistogram:
         Thread.Sleep(50)
         ReadHistogram(53315)
+        If gTryOut >= 3 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         Me.Cursor = Cursors.Default
 
