@@ -385,6 +385,7 @@ Partial Public Class frmTalratraProfile
             g.DrawLine(Q, x2, Yc + (Yc - y2), Xc + (Xc - x2), Yc + (Yc - y2))
 
         Next
+        Q.Dispose()
         g.Dispose()
 
     End Sub
@@ -414,6 +415,7 @@ Partial Public Class frmTalratraProfile
             g.DrawLine(P, x1, y1, x2, y2)
 
         Next
+        P.Dispose()
         g.Dispose()
     End Sub
     Sub DrawArcVertical(ByVal pc As PictureBox, ByVal Radius As Single, ByVal TopBotttom As Single, ByVal color As Color, ByVal WallThickness As Single)
@@ -426,6 +428,7 @@ Partial Public Class frmTalratraProfile
         g.DrawLine(P, Xc - Radius, TopBotttom, Xc - Radius, pc.Height - TopBotttom)
         g.DrawLine(P, Xc - Radius, pc.Height - TopBotttom, Xc + Radius, pc.Height - TopBotttom)
 
+        P.Dispose()
         g.Dispose()
     End Sub
 
@@ -444,6 +447,7 @@ Partial Public Class frmTalratraProfile
 
             g.DrawLine(P, Xc - Radius, pc.Height - TopBotttom - currH, Xc + Radius, pc.Height - TopBotttom - currH)
         Next
+        P.Dispose()
         g.Dispose()
     End Sub
     Sub DrawDensity(ByVal pc As PictureBox, ByVal Radius As Single, ByVal AngleEnd As Single, ByVal color As Color, ByVal Thickness As Single)
@@ -463,6 +467,7 @@ Partial Public Class frmTalratraProfile
     Private Sub pcGraphic_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles pcGraphic.DoubleClick
         Dim g As Graphics = pcGraphic.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
     End Sub
 
     Private Sub pcGraphic_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pcGraphic.MouseClick
