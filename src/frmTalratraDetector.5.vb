@@ -213,9 +213,14 @@ SubmitError:
             Exit Sub
         End If
 
-        ' The write below covers slots 0-4. Slots 2 and 3 carry over from the buffer as they
-        ' stand. The EU and raw calibration points in slots 5-10 are displayed but never written
+        ' The write below covers slots 0-4. Slots 2 and 3 keep the values just read from the
+        ' device. The EU and raw calibration points in slots 5-10 are displayed but never written
         ' by this form.
+        If Not MDINGN.ModbusRead(4033, 5, 3, 0, 0) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         gRealValStruc.RealVal(0) = CSng(txtMinVoltR.Text)
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
