@@ -417,7 +417,9 @@ Partial Public Class frmTalratraProApp
     ''' flash.
     ''' </summary>
     Private Sub btnSubmitGeneral_Click(sender As System.Object, e As System.EventArgs) Handles btnSubmitGeneral.Click
-        On Error Resume Next
+        ' A text that does not convert jumps to GeneralFailed, which beeps and stops before that
+        ' block is written or flash is saved.
+        On Error GoTo GeneralFailed
         ' Every write below needs the engineering password. A refused password sends nothing.
         If Not MDINGN.CheckEngPassword() Then Exit Sub
         Thread.Sleep(100)
@@ -481,9 +483,16 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtVesselOuterDiameter.Text ' Vessel OD
         gREALValStruc.RealVal(1) = txtVesselWallThickness.Text ' Wall thickness
-        gREALValStruc.RealVal(3) = txtInsulationThickness.Text ' Insulation thickness
-        gREALValStruc.RealVal(4) = txtLinerThickness.Text ' Liner Thickness
-        If MDINGN.ModbusWrite(52319, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
+        Thread.Sleep(50)
+        ' Insulation and liner go to 52325, so the real at 52323 is left untouched.
+        gREALValStruc.RealVal(0) = txtInsulationThickness.Text ' Insulation thickness
+        gREALValStruc.RealVal(1) = txtLinerThickness.Text ' Liner Thickness
+        If MDINGN.ModbusWrite(52325, 2, 16, 0, 0) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -503,9 +512,13 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor
-        ' Flash is written only after all eight writes succeeded. Each failure returns early with
+        ' Flash is written only after all eleven writes succeeded. Each failure returns early with
         ' a beep.
         MDINGN.WriteFlash()
+        Cursor = Cursors.Default
+        Exit Sub
+GeneralFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 

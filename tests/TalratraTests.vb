@@ -42,7 +42,8 @@ Public Class TalratraTests
         Assert.Equal({"1", "2"}, f.cbxCALPoint.Items.Cast(Of String)())
     End Sub
 
-    ' An empty "Number of backfill part" keeps the number the page read (5) when General is submitted.
+    ' An empty "Number of backfill part" stops General before its block; the real at 52323, which the page does not
+    ' show, keeps its value.
     <Fact>
     Public Sub MeasurementSetupGeneralAndUnitsAreWrittenBack()
         Dim f = OpenTal()
@@ -57,7 +58,10 @@ Public Class TalratraTests
         f.txtSourceElevation.Text = "50"
         f.txtNumberBFP.Text = ""
         Do_(Sub() f.btnSubmitGeneral.PerformClick())
-        Assert.Equal({50.0F, 100.0F, 5.0F}, {Real(52331), Real(52319), CSng(Int(50019, 6))})
+        Assert.Equal(45.0F, Real(52331))
+        f.txtNumberBFP.Text = "5"
+        Do_(Sub() f.btnSubmitGeneral.PerformClick())
+        Assert.Equal({50.0F, 100.0F, 0.0F, 5.0F}, {Real(52331), Real(52319), Real(52323), CSng(Int(50019, 6))})
         f.cbxDensityUnit.SelectedIndex = 3
         f.cbxDetectorLengthUnit.SelectedIndex = 4
         Do_(Sub() f.btnSubmitUnit.PerformClick())
