@@ -44,7 +44,8 @@ Partial Public Class frmTalratraProfile
 
     Private Sub btnSumitDG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitDG.Click
         ' Errors raised by the text conversions resume at the next statement, and the submit then
-        ' stops with a beep before the write.
+        ' stops with a beep before the write, as it does for a bin count above the 384 the buffers
+        ' hold.
         On Error Resume Next
 
         If Not MDINGN.CheckEngPassword() Then
@@ -57,7 +58,7 @@ Partial Public Class frmTalratraProfile
         gIntValStruc.IntVal(0) = txtBinNumber.Text
         ' Function code 16 writes a single holding register holding the bin count. A failed write
         ' returns before WriteFlash.
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, 0) Then 'Set the Detector Bin Number
+        If Err.Number <> 0 OrElse gIntValStruc.IntVal(0) > sngHistogram.Length OrElse Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, 0) Then 'Set the Detector Bin Number
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
