@@ -350,6 +350,7 @@ ReadAgain:
         ' erases it.
         g = pcGraphic1.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
 
     End Sub
     Private Sub pcGraphic1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pcGraphic1.MouseClick
@@ -435,7 +436,11 @@ ReadAgain:
         On Error Resume Next
         ' A zero or negative scale exits before the division. The picture has already been cleared
         ' at this point, so it stays blank.
-        If sngProfile(0) <= 0 Then Exit Sub
+        If sngProfile(0) <= 0 Then
+            myPen.Dispose()
+            g.Dispose()
+            Exit Sub
+        End If
         ' Pixels per density unit. With a full scale of 2, this gives 115 px per unit, so a
         ' density of 2 draws from x=49 to x=279.
         plotW = 230 / sngProfile(0)
@@ -460,13 +465,19 @@ ReadAgain:
                 ' The range test includes both ends. Bins inside the rag layer range are drawn
                 ' pure red; all other bins get a random colour.
                 If sngProfile(i - 1) >= txtMinRagLayerDensity.Text And sngProfile(i - 1) <= txtMaxRagLayerDensity.Text Then
-                    g.DrawLine(New Pen(Color.FromArgb(255, 0, 0)), 49.0!, 237 - (binH * (i - 1)) - j, 49.0! + (plotW * sngProfile(i - 1)), 237 - (binH * (i - 1)) - j)
+                    Dim ragPen As New Pen(Color.FromArgb(255, 0, 0))
+                    g.DrawLine(ragPen, 49.0!, 237 - (binH * (i - 1)) - j, 49.0! + (plotW * sngProfile(i - 1)), 237 - (binH * (i - 1)) - j)
+                    ragPen.Dispose()
                 Else
-                    g.DrawLine(New Pen(randomColor()), 49.0!, 237 - (binH * (i - 1)) - j, 49.0! + (plotW * sngProfile(i - 1)), 237 - (binH * (i - 1)) - j)
+                    Dim rowPen As New Pen(randomColor())
+                    g.DrawLine(rowPen, 49.0!, 237 - (binH * (i - 1)) - j, 49.0! + (plotW * sngProfile(i - 1)), 237 - (binH * (i - 1)) - j)
+                    rowPen.Dispose()
 
                 End If
             Next j
         Next i
+        myPen.Dispose()
+        g.Dispose()
 
     End Sub
     Private Function randomColor() As System.Drawing.Color
