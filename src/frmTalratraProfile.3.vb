@@ -480,10 +480,11 @@ ReadAgain:
         g.Dispose()
 
     End Sub
+    Private Shared ReadOnly colourRandom As New System.Random
     Private Function randomColor() As System.Drawing.Color
-        ' A new Random is created on each call and seeded from the system clock, so calls made
-        ' within the same clock tick return the same colour.
-        Dim r As New System.Random
+        ' One Random instance is shared by all calls, so successive calls return different
+        ' colours.
+        Dim r As System.Random = colourRandom
         Dim my(2) As Byte
 
         r.NextBytes(my)
