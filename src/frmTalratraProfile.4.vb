@@ -460,6 +460,7 @@ Exec3:
         ' handlers run, and the UI is unresponsive during each one-second sleep.
         While gRefresh = True
             Application.DoEvents()
+            If gRefresh = False Then Exit While
             ' Only the visible tab is polled.
             If TabControl1.SelectedTab Is TabPage2 Then
                 RefreshDG()
