@@ -130,7 +130,6 @@ Partial Public Class frmIP2010Det1
         ' Any runtime error in the tick moves on to the next statement, so one failed step does
         ' not stop the timer.
         On Error Resume Next
-        GlobalVar.gReadContinue = True
         '
         ' Get the data from the data sources
         '
@@ -141,6 +140,7 @@ Partial Public Class frmIP2010Det1
             dataRateTimer.Enabled = False
             Exit Sub
         End If
+        GlobalVar.gReadContinue = True
         System.Threading.Thread.Sleep(10) ' We have time so give up time-slice
 
         Dim DetectSelectIndex As Integer = 0
