@@ -147,12 +147,12 @@ Partial Public Class frmIP2010Det1
 
 
         If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then ' Total spectrometer data
-            ' On a failed read, data1 keeps the previous tick's count, and that stale value is
-            ' what gets logged and plotted.
+            ' A failed read ends the tick, so no stale count is logged or plotted.
             data1 = GlobalVar.gUnsignLongValStruc.LongVal(0)
         Else
             System.Media.SystemSounds.Beep.Play()
             Me.Cursor = Cursors.Default
+            Exit Sub
         End If
         System.Threading.Thread.Sleep(10) ' We have time so give up time-slice
         If GlobalVar.gHistLog = True Then
