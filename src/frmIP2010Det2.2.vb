@@ -136,10 +136,6 @@ Partial Public Class frmIP2010Det2
         ' data1 keeps its default of 0 and that 0 is still shifted in and plotted.
         On Error Resume Next
 
-        ' This is set before the freeze check, so a tick that finds Freeze checked still leaves
-        ' gReadContinue True.
-        gReadContinue = True
-
         ' Keeps nextDataTime from falling behind the clock. Each tick then moves it forward by the
         ' interval plus 50 ms, e.g. 250 + 50 = 300 ms.
         If nextDataTime < Date.Now Then
@@ -152,6 +148,9 @@ Partial Public Class frmIP2010Det2
             dataRateTimer.Enabled = False
             Exit Sub
         End If
+
+        ' Set only past the freeze check, so a tick that finds Freeze checked leaves it False.
+        gReadContinue = True
 
         Threading.Thread.Sleep(10)
 
