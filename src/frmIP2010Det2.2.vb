@@ -133,7 +133,7 @@ Partial Public Class frmIP2010Det2
 
     Private Sub dataRateTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataRateTimer.Tick
         ' Any runtime error in this tick resumes at the next statement. If the count read fails,
-        ' data1 keeps its default of 0 and that 0 is still shifted in and plotted.
+        ' the tick ends without adding a point.
         On Error Resume Next
 
         ' Keeps nextDataTime from falling behind the clock. Each tick then moves it forward by the
@@ -168,6 +168,7 @@ Partial Public Class frmIP2010Det2
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
+            Exit Sub
         End If
 
         Threading.Thread.Sleep(10)
@@ -185,8 +186,8 @@ Partial Public Class frmIP2010Det2
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
-                ' A failed log read ends the tick before the shift and redraw, so unlike a failed
-                ' count read, no point is added.
+                ' A failed log read ends the tick before the shift and redraw, so no point is
+                ' added.
                 Exit Sub
             End If
         End If
