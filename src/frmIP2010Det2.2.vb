@@ -364,10 +364,12 @@ Partial Public Class frmIP2010Det2
             End If
 
             ' Fill the area where the lines are above the alarm mark in semi-transparent red.
-            c.addInterLineLayer(layer1.getLine(1), mark2.getLine(), _
+            c.addInterLineLayer(layer1.getLine(0), mark2.getLine(), _
                                 &H80FF8888, -&H1000000)
-            c.addInterLineLayer(layer1.getLine(2), mark2.getLine(), _
-                                &H80FF8888, -&H1000000)
+            If gNumberofDetector >= 2 Then
+                c.addInterLineLayer(layer1.getLine(1), mark2.getLine(), _
+                                    &H80FF8888, -&H1000000)
+            End If
 
 
         End If
