@@ -312,7 +312,7 @@ Partial Public Class frmIP2010Det2
 
             'sensor4
             If gNumberofDetector >= 5 Then
-                layer1.addDataSet(dataSeries5, &HCC00, "D5: <*bgColor=66FF66*>" _
+                layer1.addDataSet(dataSeries5, &H66FF66, "D5: <*bgColor=66FF66*>" _
                                   & c.formatValue(dataSeries5(UBound(dataSeries5)), " {value|2} "))
             End If
 
