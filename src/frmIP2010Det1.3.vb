@@ -79,8 +79,8 @@ Partial Public Class frmIP2010Det1
             End If
 
             ' Set the zone color based on the mark
-            c.addInterLineLayer(layer.getLine(1), mark.getLine, &H80FF8888, &HFF000000)
-            c.addInterLineLayer(layer.getLine(2), mark.getLine, &H80FF8888, &HFF000000)
+            If gNumberofDetector >= 1 Then c.addInterLineLayer(layer.getLine(0), mark.getLine, &H80FF8888, &HFF000000)
+            If gNumberofDetector >= 2 Then c.addInterLineLayer(layer.getLine(1), mark.getLine, &H80FF8888, &HFF000000)
 
         End If
 
