@@ -992,7 +992,7 @@ Partial Public Class frmIP2010Det1
                 ' cbxCPLDStatus is rebuilt from scratch. Items appear in bit order, with the two
                 ' inverted voltage bits last.
                 cbxCPLDStatus.Items.Clear()
-                If (gIntValStruc.IntVal(3) And &H20I) <> 0 And (gIntValStruc.IntVal(3) And &H40I) <> 0 Then
+                If errcount = 0 Then
                     cbxCPLDStatus.Items.Add("None")
                     cbxCPLDStatus.Text = "None"
                 End If
