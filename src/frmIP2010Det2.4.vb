@@ -889,7 +889,7 @@ Partial Public Class frmIP2010Det2
                 If (gIntValStruc.IntVal(3) And &H40) = 0 Then i = i + 1
 
                 cbxCPLDStatus.Items.Clear()
-                If ((gIntValStruc.IntVal(3) And &H20) <> 0 And (gIntValStruc.IntVal(3) And &H40) <> 0) Then
+                If i = 0 Then
                     cbxCPLDStatus.Items.Add("None")
                     cbxCPLDStatus.Text = "None"
                 End If
