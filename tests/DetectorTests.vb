@@ -417,6 +417,21 @@ I @2100 9
         Click(f.btnCancelDet)
     End Sub
 
+    ' The IP2010 view's CPLD status lists "None" only with no flag up: switch 1 set beside both (active-low)
+    ' voltage bits shows that switch alone.
+    <Fact>
+    Public Sub CpldStatusShowsASetSwitchRatherThanNone()
+        Using own As New Gauge(Start & "I @161 1" & vbLf & "I @2082 0" & vbLf & "I @2084 0x61")
+            ConnectTcp(own)
+            Open("Detector #1")
+            Dim f As frmIP2010Det1 = DirectCast(Main.ActiveMdiChild, frmIP2010Det1)
+            f.TabControl2.SelectedTab = f.TabPage16
+            Assert.Equal({"SW1  (1 of 1)"}, f.cbxCPLDStatus.Items.Cast(Of String)())
+            Click(f.btnCancelDet)
+            Disconnect()
+        End Using
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
