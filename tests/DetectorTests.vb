@@ -432,6 +432,31 @@ I @2100 9
         End Using
     End Sub
 
+    ' A count read that fails adds no point: with the gauge gone, the IP2010 chart keeps the last count it read
+    ' rather than plotting 0.
+    <Fact>
+    Public Sub CountChartAddsNoPointForAFailedRead()
+        Using own As New Gauge(Start & "I @161 2" & vbLf & Block(2, "I @2082 0|I @4155 u32 12345"))
+            ConnectTcp(own)
+            Open("Detector #2")
+            Dim f As frmIP2010Det2 = DirectCast(Main.ActiveMdiChild, frmIP2010Det2)
+            f.TabControl2.SelectedTab = f.TabPage1
+            ' One second between ticks leaves the message loop idle time while reads fail.
+            f.samplePeriod.Value = 1000
+            Click(f.runPB)
+            Dim series As Double() = DirectCast(GetType(frmIP2010Det2).GetField("dataSeries1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Double())
+            Assert.True(Pump(Function() series(series.Length - 1) = 12345, 5000))
+            own.Dispose()
+            ' Each tick that gets past Freeze sets the flag before its read.
+            gReadContinue = False
+            Assert.True(Pump(Function() gReadContinue, 15000))
+            Click(f.freezePB)
+            Assert.Equal(12345.0, series(series.Length - 1))
+            Click(f.btnCancel)
+            Disconnect()
+        End Using
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
