@@ -512,10 +512,8 @@ InvalidInput:
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
 
-            ' Type 5 fills two speed units but leaves the box disabled, so the user cannot move it
-            ' off the ft/s default set below.
+            ' Type 5 fills two speed units, with ft/s set below as the default.
             Case 5
-                cboEUD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
