@@ -523,10 +523,8 @@ InvalidInput:
                 cboEUD.Items.Add("degree Twaddle")
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
-            ' The list is filled but the box is disabled, so the default ft/s (index 0) is the
-            ' only choice.
+            ' The list is filled and ft/s (index 0) is the default.
             Case 5
-                cboEUD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
