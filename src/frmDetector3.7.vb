@@ -567,7 +567,6 @@ InvalidInput:
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
             Case 5
-                cboEUD.Enabled = False
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
