@@ -521,9 +521,7 @@ InvalidInput:
                 cboEUD.Text = "g/cc"
                 cbxFlowTimeUnitD.Enabled = False
             Case 5 'Others
-                ' EU is disabled for Others yet still filled, so its index is still written by
-                ' btnSubmitAID.
-                cboEUD.Enabled = False
+                ' EU is filled for Others, and its index is written by btnSubmitAID.
                 cboEUD.Items.Clear()
                 cboEUD.Items.Add("ft/s")
                 cboEUD.Items.Add("m/s")
