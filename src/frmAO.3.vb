@@ -9,10 +9,10 @@ Partial Public Class frmAO
         ' Holds the hex parts of the HART ID. Only elements 0 to 2 are filled.
         Dim lstrHartIDSplit(3) As String
 
-        ' With On Error Resume Next, a runtime error such as an out-of-range SelectedIndex or
-        ' array index does not stop the routine. Execution continues at the next statement, so a
-        ' control can keep its previous value and no beep sounds.
-        On Error Resume Next
+        ' Any runtime error, such as an out-of-range SelectedIndex or array index, ends the read
+        ' the same way as a failed read: ReadFailed beeps and resets the cursor, so an error in a
+        ' tab's settings read stops before Submit is enabled.
+        On Error GoTo ReadFailed
 
         ' Every exit path resets the cursor before leaving. Any new early exit must do the same,
         ' or the wait cursor stays.
@@ -815,6 +815,11 @@ Partial Public Class frmAO
         ' Reached when a tab's path runs to its end, or when none of the three tabs is selected.
         ' In that case the button is enabled without any read.
         btnSubmitAO.Enabled = True
+        Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
 
     End Sub

@@ -281,6 +281,16 @@ Public Class SetupTests
         Poke(1008, &H12, &H34, &H56)
     End Sub
 
+    ' An output's CAL point the gauge holds outside its list ends the read: Submit stays off over the box it could not set.
+    <Fact>
+    Public Sub CurrentOutputKeepsSubmitOffWhenAValueIsOutOfItsList()
+        Poke(67, 99)
+        Dim f = DirectCast(Open("Current Output"), frmAO)
+        Assert.False(f.btnSubmitAO.Enabled)
+        f.btnCancel.PerformClick()
+        Poke(67, 0)
+    End Sub
+
     <Fact>
     Public Sub PasswordWindowSendsThePasswordAndShowsTheLevel()
         Main.tbPasswordMode.PerformClick()
