@@ -60,9 +60,6 @@ Partial Public Class frmAO
 
     Private Sub btnRefreshAO_Click(sender As System.Object, e As System.EventArgs) Handles btnRefreshAO.Click
         RefreshOne()
-        ' Submit is enabled only after RefreshOne returns; if the reload throws, the button keeps
-        ' its previous state.
-        Me.btnSubmitAO.Enabled = True
     End Sub
 
 #End Region

@@ -287,6 +287,8 @@ Public Class SetupTests
         Poke(67, 99)
         Dim f = DirectCast(Open("Current Output"), frmAO)
         Assert.False(f.btnSubmitAO.Enabled)
+        f.btnRefreshAO.PerformClick()
+        Assert.False(f.btnSubmitAO.Enabled)
         f.btnCancel.PerformClick()
         Poke(67, 0)
     End Sub
