@@ -160,12 +160,13 @@ Partial Public Class frmIP2010Det3
             If (MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True) Then
 
                 ' The count is read from the shared struct only when the read succeeds. On failure
-                ' data1 keeps its previous value, and that value is still appended below.
+                ' the handler exits before the shift, so that tick adds no sample to the chart.
                 data1 = gUnsignLongValStruc.LongVal(0)
 
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
+                Exit Sub
             End If
             Thread.Sleep(10)
 

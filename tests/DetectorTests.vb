@@ -457,6 +457,37 @@ I @2100 9
         End Using
     End Sub
 
+    ' A tick whose count read fails (here the gauge has gone) adds no sample: the count before is not charted
+    ' again with a new time.
+    <Fact>
+    Public Sub CountChartAddsNoSampleWhenTheCountReadFails()
+        Using gone As New Gauge(Values & Block(3, "I @2082 0"))
+            ConnectTcp(gone)
+            Open("Detector #3")
+            Dim f As frmIP2010Det3 = DirectCast(Main.ActiveMdiChild, frmIP2010Det3)
+            f.TabControl2.SelectedTab = f.TabPage1
+            ' A tick whose read fails takes longer than 250 ms: at that period the next tick is always due.
+            f.samplePeriod.Value = 1000
+            Click(f.runPB)
+            Dim stamps As Date() = DirectCast(GetType(frmIP2010Det3).GetField("timeStamps", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Date())
+            Assert.True(Pump(Function() stamps(stamps.Length - 1) <> Nothing, 5000))
+            Dim failed As Integer
+            Dim counting As EventHandler = Sub(s, e) If Main.txtStatus.Text.EndsWith("Unable to connect,Time out..." & vbCrLf) Then failed += 1
+            AddHandler Main.txtStatus.TextChanged, counting
+            Try
+                gone.Dispose()
+                Assert.True(Pump(Function() failed >= 1, 30000))
+                Dim last As Date = stamps(stamps.Length - 1)
+                Assert.True(Pump(Function() failed >= 3, 30000))
+                Assert.Equal(last, stamps(stamps.Length - 1))
+            Finally
+                RemoveHandler Main.txtStatus.TextChanged, counting
+                Click(f.btnCancel)
+            End Try
+            Disconnect()
+        End Using
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>Runs an action while application #1 is of type 2 (Talratra), as the wizard sets it.</summary>
