@@ -322,7 +322,7 @@ Partial Public Class frmIP2010Det3
             mark.setBackground(&HFFCCCC)
 
             ' Show an alarm text if a latest value is above threshold.
-            If (dataSeriesA(UBound(dataSeriesA)) > threshold Or dataSeriesB(UBound(dataSeriesB)) > threshold) Then
+            If (dataSeries1(UBound(dataSeries1)) > threshold) Then
 
                 c.addText(375, 62, "Alarm - Latest Value Exceeded Threshold", "Arial Bold Italic" _
                   , 10, &HFFFFFF, Chart.TopRight).setBackground(&HDD0000)
