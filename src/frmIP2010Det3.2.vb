@@ -330,8 +330,10 @@ Partial Public Class frmIP2010Det3
             End If
 
             'Add zones for the alarms
-            c.addInterLineLayer(layer0.getLine(1), mark.getLine(), &H80FF8888, &HFF000000)
-            c.addInterLineLayer(layer0.getLine(2), mark.getLine(), &H80FF8888, &HFF000000)
+            c.addInterLineLayer(layer0.getLine(0), mark.getLine(), &H80FF8888, &HFF000000)
+            If gNumberofDetector >= 2 Then
+                c.addInterLineLayer(layer0.getLine(1), mark.getLine(), &H80FF8888, &HFF000000)
+            End If
 
         End If
 
