@@ -284,7 +284,7 @@ Partial Public Class frmIP2010Det3
             End If
 
             If gNumberofDetector >= 5 Then
-                layer0.addDataSet(dataSeries5, &HCC00, _
+                layer0.addDataSet(dataSeries5, &H66FF66, _
                         "D5: <*bgColor=66FF66*>" + c.formatValue(dataSeries5(UBound(dataSeries5)), " {value|2} "))
             End If
 
