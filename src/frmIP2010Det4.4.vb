@@ -225,11 +225,12 @@ Partial Public Class frmIP2010Det4
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
+                Exit Sub
             End If
             ' A 10 ms gap separates the two consecutive reads on the device link.
             Thread.Sleep(10)
             ' This runs only when history logging is on. A failed read here returns before the
-            ' shift, so no point is charted for this tick, unlike a failed count read.
+            ' shift, so no point is charted for this tick, as with a failed count read.
             If gHistLog Then
                 If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then ' change into background read
                     ' Each log line is the count followed by four real values, comma separated,
