@@ -326,7 +326,10 @@ Partial Public Class frmIP2010Det4
         If lastTime <> Nothing Then
 
             'set the x-axis range to the time range
-            c.xAxis().setDateScale(lastTime.AddSeconds(-dataRateTimer.Interval * timeStamps.Length / 1000), lastTime)
+            Dim firstTime As Date = Array.Find(timeStamps, Function(t As Date) t <> Nothing)
+            Dim startTime As Date = lastTime.AddSeconds(-dataRateTimer.Interval * timeStamps.Length / 1000)
+            If firstTime < startTime Then startTime = firstTime
+            c.xAxis().setDateScale(startTime, lastTime)
             c.xAxis().setLabelFormat("{value|hh:nn:ss}")
             'Add a line layer for the lines
             Dim layer As LineLayer = c.addLineLayer2
