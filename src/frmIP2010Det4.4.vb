@@ -360,7 +360,7 @@ Partial Public Class frmIP2010Det4
             ' Show alarm status using a text box at the top of the plot area.
 
 
-            If dataSeriesA(UBound(dataSeriesA)) > threshold Or dataSeriesB(UBound(dataSeriesB)) > threshold Then
+            If dataSeries1(UBound(dataSeries1)) > threshold Then
                 ' Display alarm using a text box.
                 Dim t As TextBox = c.addText(375, 62, "Alarm - Latest Value Exceeded Threshold", "Arial Bold Italic", 10, &HFFFFFF, Chart.TopRight)
                 t.setBackground(&HDD0000)
