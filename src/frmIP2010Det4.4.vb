@@ -369,8 +369,8 @@ Partial Public Class frmIP2010Det4
 
             ' For the part of the lines above the threshold, overlay them with a "danger" color
             ' (red).
-            c.addInterLineLayer(layer.getLine(1), alarmLine.getLine, &H80FF8888, &HFF000000)
-            c.addInterLineLayer(layer.getLine(2), alarmLine.getLine, &H80FF8888, &HFF000000)
+            c.addInterLineLayer(layer.getLine(0), alarmLine.getLine, &H80FF8888, &HFF000000)
+            If (gNumberofDetector >= 2) Then c.addInterLineLayer(layer.getLine(1), alarmLine.getLine, &H80FF8888, &HFF000000)
         End If
 
         WinChartViewer1.Image = c.makeImage()
