@@ -344,7 +344,7 @@ Partial Public Class frmIP2010Det4
             If (gNumberofDetector >= 2) Then layer.addDataSet(dataSeries2, &HCC00, "D2: <*bgColor=CCFFCC*>" + c.formatValue(dataSeries2(UBound(dataSeries2)), " {value|2} "))
             If (gNumberofDetector >= 3) Then layer.addDataSet(dataSeries3, &HFF, "D3: <*bgColor=CCCCFF*>" + c.formatValue(dataSeries3(UBound(dataSeries3)), " {value|2} "))
             If (gNumberofDetector >= 4) Then layer.addDataSet(dataSeries4, &HCCCC66, "D4: <*bgColor=CCCC66*>" + c.formatValue(dataSeries4(UBound(dataSeries4)), " {value|2} "))
-            If (gNumberofDetector >= 5) Then layer.addDataSet(dataSeries5, &HCC00, "D5: <*bgColor=66FF66*>" + c.formatValue(dataSeries5(UBound(dataSeries5)), " {value|2} "))
+            If (gNumberofDetector >= 5) Then layer.addDataSet(dataSeries5, &H66FF66, "D5: <*bgColor=66FF66*>" + c.formatValue(dataSeries5(UBound(dataSeries5)), " {value|2} "))
             If (gNumberofDetector >= 6) Then layer.addDataSet(dataSeries6, &HFF6699, "D6: <*bgColor=FF6699*>" + c.formatValue(dataSeries6(UBound(dataSeries6)), " {value|2} "))
             If (gNumberofDetector >= 7) Then layer.addDataSet(dataSeries7, &H99FFFF, "D7: <*bgColor=99FFFF*>" + c.formatValue(dataSeries7(UBound(dataSeries7)), " {value|2} "))
             If (gNumberofDetector >= 8) Then layer.addDataSet(dataSeries8, &HCC33CC, "D8: <*bgColor=CC33CC*>" + c.formatValue(dataSeries8(UBound(dataSeries8)), " {value|2} "))
