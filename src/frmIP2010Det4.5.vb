@@ -91,7 +91,7 @@ Partial Public Class frmIP2010Det4
                  & c.formatValue(Me.dataSeries4(UBound(Me.dataSeries4)), " {value|2} "))
             End If
             If GlobalVar.gNumberofDetector >= 5 Then
-                layer.addDataSet(Me.dataSeries5, CInt(&HCC00), "D5: <*bgColor=66FF66*>" _
+                layer.addDataSet(Me.dataSeries5, CInt(&H66FF66), "D5: <*bgColor=66FF66*>" _
                  & c.formatValue(Me.dataSeries5(UBound(Me.dataSeries5)), " {value|2} "))
             End If
             If GlobalVar.gNumberofDetector >= 6 Then
