@@ -64,9 +64,13 @@ Partial Public Class frmIP2010Det4
         If Me.timeStamps(UBound(Me.timeStamps)) <> #12:00:00 AM# Then
             ' Reached only once the last timestamp is no longer #12:00:00 AM#, the default Date
             ' value, so nothing is plotted until the newest slot is filled. The window spans
-            ' Interval × slot count in ms; for example, a 1000 ms timer with 300 slots shows the
-            ' last 300 s ending at Now.
-            c.xAxis().setDateScale(Now.AddSeconds(-dataRateTimer.Interval * timeStamps.Length / 1000), Now)
+            ' Interval × slot count in ms, or reaches back to the oldest stored sample where that is
+            ' earlier; for example, a 1000 ms timer with 300 slots shows at least the last 300 s
+            ' ending at Now.
+            Dim startTime As Date = Now.AddSeconds(-dataRateTimer.Interval * timeStamps.Length / 1000)
+            Dim firstTime As Date = Array.Find(Me.timeStamps, Function(t As Date) t <> Nothing)
+            If firstTime < startTime Then startTime = firstTime
+            c.xAxis().setDateScale(startTime, Now)
             c.xAxis().setLabelFormat("{value|hh:nn:ss}")
 
             Dim layer As LineLayer = c.addLineLayer2()
