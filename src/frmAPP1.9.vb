@@ -303,7 +303,7 @@ Partial Public Class frmAPP1
 
     Private Sub RefreshAction()
 
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -342,6 +342,11 @@ Partial Public Class frmAPP1
         ' Submit is enabled only after both hold reads succeed, so it starts from values loaded
         ' from the device.
         btnSubmitAction.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 

@@ -134,6 +134,16 @@ Public Class ApplicationTests
         Assert.Equal({4, 1.75F}, {Int(2242), Real(4361)})
     End Sub
 
+    ' A hold mode the list lacks ends the action read: Submit stays off, so the box's old choice cannot be written.
+    <Fact>
+    Public Sub AnOutOfRangeHoldModeLeavesTheActionSubmitOff()
+        Poke(2352, 5)
+        Dim f = OpenApp1()
+        Do_(Sub() f.TabControl1.SelectedTab = f.tpAction)
+        Poke(2352, 1)
+        Assert.False(f.btnSubmitAction.Enabled)
+    End Sub
+
     ' The gauge's time left (input 2032) reads 0, so a run ends after the fourth poll; 2039 = 0: not aborted.
     <Fact>
     Public Sub StandardizationRunsToItsEndThenIsAcceptedOrRejected()
