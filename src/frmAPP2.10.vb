@@ -251,7 +251,7 @@ Partial Public Class frmAPP2
     End Function
 
     Private Sub RefreshAction()
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
         Me.Cursor = Cursors.WaitCursor
         'read measurement
@@ -285,6 +285,11 @@ Partial Public Class frmAPP2
         ' Submit is enabled here, after both reads at 2351 and 4501 succeed. Those are the same
         ' blocks that btnSubmitAction_Click writes back.
         btnSubmitAction.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
 
     End Sub
