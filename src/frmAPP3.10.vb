@@ -277,7 +277,7 @@ Partial Public Class frmAPP3
     ''' succeed.
     ''' </summary>
     Private Sub RefreshAction()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
 
         If MDINGN.ModbusRead(2351, 4, 3, 2, 0) Then
@@ -306,6 +306,11 @@ Partial Public Class frmAPP3
 
         Me.Cursor = Cursors.Default
         btnSubmitAction.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
     End Sub
 #End Region
 #Region " btn Submit_Click "
