@@ -233,7 +233,7 @@ Partial Public Class frmAPP4
         End Select
     End Function '2011.05.14
     Private Sub RefreshAction()
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
         Me.Cursor = Cursors.WaitCursor
         'Hold Type
@@ -265,6 +265,11 @@ Partial Public Class frmAPP4
         ' The submit button is enabled only after both hold reads succeed, so it cannot send hold
         ' fields that were never loaded from the gauge.
         btnSubmitAction.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
     Private Sub btnSubmitAction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitAction.Click
