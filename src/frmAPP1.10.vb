@@ -377,7 +377,7 @@ Partial Public Class frmAPP1
     End Sub
 
     Private Sub ReadInputConfig()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
         ' Unlike RefreshOne, this method ignores gDebug, so every read must succeed for the tab to
         ' fill.
@@ -455,6 +455,11 @@ Partial Public Class frmAPP1
         ' Reached only when every read above succeeded. Any failure exits earlier and skips this
         ' line.
         btnSubmitDet1.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
