@@ -429,7 +429,7 @@ Partial Public Class frmAPP3
 
     Private Sub ReadInputConfig()
 
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -509,6 +509,11 @@ Partial Public Class frmAPP3
         ' Reached only when all five reads succeed, because a failed read returns before this
         ' line.
         btnSubmitDet1.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
 
     End Sub
