@@ -346,7 +346,7 @@ Partial Public Class frmAPP4
     ''' cannot send a form that was never loaded from the gauge.
     ''' </summary>
     Private Sub ReadInputConfig()
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
         Me.Cursor = Cursors.WaitCursor
         If MDINGN.ModbusRead(2121, 14, 3, 2, 0) = True Then
@@ -418,6 +418,11 @@ Partial Public Class frmAPP4
 
         Me.Cursor = Cursors.Default
         btnSubmitDet1.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Me.Cursor = Cursors.Default
 
     End Sub
 
