@@ -227,7 +227,7 @@ Partial Public Class frmAPP1
     ''' succeeds.
     ''' </summary>
     Private Sub ReadGeneral()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
         If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
@@ -289,6 +289,11 @@ Partial Public Class frmAPP1
 
         btnSubmitGeneral.Enabled = True
 
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
