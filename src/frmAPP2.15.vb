@@ -239,7 +239,7 @@ Partial Public Class frmAPP2
     End Sub
 
     Private Sub ReadGeneral()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         'Read Source Type Info
         Cursor = Cursors.WaitCursor
         ' Reads run in order and the first failure beeps and returns. btnSubmitGeneral is
@@ -295,6 +295,11 @@ Partial Public Class frmAPP2
         End If
 
         btnSubmitGeneral.Enabled = True
+        Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Cursor = Cursors.Default
     End Sub
 
