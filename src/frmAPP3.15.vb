@@ -214,7 +214,7 @@ Partial Public Class frmAPP3
     End Sub
 
     Private Sub ReadGeneral()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
         ' If the source type read fails, nothing else is read. btnSubmitGeneral is enabled only
         ' after every read in this method succeeds.
@@ -270,6 +270,11 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         btnSubmitGeneral.Enabled = True
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
 
     End Sub
