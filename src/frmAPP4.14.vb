@@ -226,7 +226,7 @@ Partial Public Class frmAPP4
     End Sub
 
     Private Sub ReadGeneral()
-        On Error Resume Next
+        On Error GoTo ReadFailed
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -284,6 +284,11 @@ Partial Public Class frmAPP4
         ' Submit is enabled only after all four reads succeed, so a partial read never enables
         ' writing back.
         btnSubmitGeneral.Enabled = True
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
     End Sub
 
