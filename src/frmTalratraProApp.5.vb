@@ -260,7 +260,7 @@ Partial Public Class frmTalratraProApp
     ''' leaving later controls unchanged.
     ''' </summary>
     Public Sub RefreshGeneral()
-        On Error Resume Next
+        On Error GoTo ReadFailed
         Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         ' This uses the orientation already shown in the combo. The device value is only read near
@@ -410,6 +410,11 @@ Partial Public Class frmTalratraProApp
         ' before this line.
         Me.btnSubmitGeneral.Enabled = True
         Me.btnSubmitUnit.Enabled = True
+        Exit Sub
+
+ReadFailed:
+        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
