@@ -196,16 +196,6 @@ Public Class SetupTests
         Assert.True(f.IsDisposed)
     End Sub
 
-    ' A mode the gauge holds outside its list ends the read: Submit stays off over the box it could not set.
-    <Fact>
-    Public Sub ModeSetupKeepsSubmitOffWhenAValueIsOutOfItsList()
-        Poke(241, 99)
-        Dim f = DirectCast(Open("Mode/Fault Alarm Setup"), frmModeSetup)
-        Assert.False(f.btnSubmit.Enabled)
-        f.btnCancel.PerformClick()
-        Poke(241, 0)
-    End Sub
-
     <Fact>
     Public Sub CurrentInputShowsEachTabAndSubmitsIt()
         Dim f = DirectCast(Open("Current/Vdc Input"), frmAI)
@@ -281,16 +271,25 @@ Public Class SetupTests
         Poke(1008, &H12, &H34, &H56)
     End Sub
 
-    ' An output's CAL point the gauge holds outside its list ends the read: Submit stays off over the box it could not set.
+    ' A setting the gauge holds outside its list ends the read: Submit stays off over the box it could not set, in
+    ' Mode Setup (its mode) and in Current Output (a CAL point), there also after Refresh.
     <Fact>
-    Public Sub CurrentOutputKeepsSubmitOffWhenAValueIsOutOfItsList()
+    Public Sub AValueOutOfItsListKeepsSubmitOff()
+        Poke(241, 99)
         Poke(67, 99)
-        Dim f = DirectCast(Open("Current Output"), frmAO)
-        Assert.False(f.btnSubmitAO.Enabled)
-        f.btnRefreshAO.PerformClick()
-        Assert.False(f.btnSubmitAO.Enabled)
-        f.btnCancel.PerformClick()
-        Poke(67, 0)
+        Try
+            Dim m = DirectCast(Open("Mode/Fault Alarm Setup"), frmModeSetup)
+            Assert.False(m.btnSubmit.Enabled)
+            m.btnCancel.PerformClick()
+            Dim f = DirectCast(Open("Current Output"), frmAO)
+            Assert.False(f.btnSubmitAO.Enabled)
+            f.btnRefreshAO.PerformClick()
+            Assert.False(f.btnSubmitAO.Enabled)
+            f.btnCancel.PerformClick()
+        Finally
+            Poke(241, 0)
+            Poke(67, 0)
+        End Try
     End Sub
 
     <Fact>
