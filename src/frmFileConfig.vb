@@ -326,7 +326,6 @@ Retry_6:
             source.Save()
             mFileName = swFile.FileName
             MsgBox(swFile.FileName & " has Saved")
-            mName = App_Path() & "CFG\"
             ' Only the bare file name is kept, wherever the file was saved.
             txtFileName.Text = System.IO.Path.GetFileName(swFile.FileName)
             btnViewFile.Enabled = True
