@@ -1,4 +1,0 @@
-Partial Class MDINGN
-    Inherits System.Windows.Forms.Form
-
-End Class
