@@ -1,4 +1,0 @@
-Partial Class frmModeSetup
-    Inherits System.Windows.Forms.Form
-
-End Class

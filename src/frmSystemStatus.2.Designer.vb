@@ -1,4 +1,0 @@
-Partial Class frmSystemStatus
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmTalratraDetector
-    Inherits System.Windows.Forms.Form
-
-End Class
