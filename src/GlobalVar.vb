@@ -590,7 +590,7 @@ Module GlobalVar
 
 
 
-        If MDINGN.ModbusRead(&H2FC1, &H78, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H2FC1, &H78, 2, gInttype, gSwapByte) = True Then
 
             ' A zero register ends the label early. A label whose first register is zero becomes
             ' "User not define".
@@ -693,7 +693,7 @@ Module GlobalVar
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(&H2FFD, &H78, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H2FFD, &H78, 2, gInttype, gSwapByte) = True Then
             For j = 0 To 19 Step 1
                 If gIntValStruc.IntVal(j) = 0 Then
                     Exit For
@@ -784,7 +784,7 @@ Module GlobalVar
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(&H30B1, &H78, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H30B1, &H78, 2, gInttype, gSwapByte) = True Then
 
 
             For j = 0 To 19 Step 1
@@ -876,7 +876,7 @@ Module GlobalVar
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(&H3181, &H78, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H3181, &H78, 2, gInttype, gSwapByte) = True Then
 
             For j = 0 To 19 Step 1
                 If gIntValStruc.IntVal(j) = 0 Then
@@ -966,7 +966,7 @@ Module GlobalVar
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(&H37F1, &H78, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H37F1, &H78, 2, gInttype, gSwapByte) = True Then
             For j = 0 To 19 Step 1
                 If gIntValStruc.IntVal(j) = 0 Then
                     Exit For
@@ -1055,7 +1055,7 @@ Module GlobalVar
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(&H3451, &H28, gInttype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(&H3451, &H28, 2, gInttype, gSwapByte) = True Then
             For j = 0 To 19 Step 1
                 If gIntValStruc.IntVal(j) = 0 Then
                     Exit For
@@ -1097,7 +1097,7 @@ Module GlobalVar
     ''' result is also kept in gHVStable. A failed read counts as not stable.
     ''' </summary>
     Public Function CheckHVStable() As Boolean
-        If MDINGN.ModbusRead(4137, 1, gULongType, 4, gSwapByte) = True Then  '' PRocess Intf Stblty
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then  '' PRocess Intf Stblty
 
             If (gUnsignLongValStruc.LongVal(0) And &H400) Then  '' status bit
                 gHVStable = True
@@ -1133,7 +1133,7 @@ Module GlobalVar
         gApp = intapp
 
 
-        If MDINGN.ModbusRead(2067, 1, gLongtype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) = True Then
             ' The code 255 maps to the last entry of gLevelUnit. Any other code is used as the
             ' index, so it must lie within that array.
             If (gIntValStruc.IntVal(0) = 255) Then
@@ -1152,7 +1152,7 @@ Module GlobalVar
         Thread.Sleep(10)
 
         ' Of the five values read, only entries 0, 2 and 4 are used, for units 2, 3 and 4.
-        If MDINGN.ModbusRead(2092, 5, gLongtype, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(2092, 5, 3, gInttype, gSwapByte) = True Then
             ' The code 255 maps to the last entry of gLevelUnit.
             If (gIntValStruc.IntVal(0) = 255) Then
                 gMeasurementUnit2(gApp - 1) = gLevelUnit(UBound(gLevelUnit))
@@ -1206,7 +1206,7 @@ Module GlobalVar
     ''' previous values.
     ''' </summary>
     Public Function ReadVersion() As Boolean
-        If MDINGN.ModbusRead(157, 4, gULongType, 2, gSwapByte) = True Then
+        If MDINGN.ModbusRead(157, 4, 4, gInttype, gSwapByte) = True Then
 
             ' Formatting to "00" and storing into an Integer gives back the same number, e.g. 7 ->
             ' "07" -> 7.

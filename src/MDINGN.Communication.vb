@@ -68,7 +68,7 @@ Partial Public Class MDINGN
                 If (comBuffer(0) = gUnitAddress) And ((comBuffer(1) And &H80) <> 0) Then
                     ' Keeps 3n-1 characters of the hex text; for n = 5 that is 14 characters.
                     gRecvHexString = ByteToHex(comBuffer).Substring(0, n * 2 + n - 1)
-                    WritedDoneFlag = 1
+                    WritedDoneFlag = ReadOK
                     gTimeout = True
                     MySerialPort.DiscardInBuffer()
                     MySerialPort.DiscardOutBuffer()
@@ -81,7 +81,7 @@ Partial Public Class MDINGN
         gRecvHexString &= ByteToHex(comBuffer)
         ' Completion needs the running total to equal gRxCount exactly.
         If gRxCount = gTempRxcount Then
-            WritedDoneFlag = 1
+            WritedDoneFlag = ReadOK
             MySerialPort.DiscardInBuffer()
             MySerialPort.DiscardOutBuffer()
         End If
@@ -397,7 +397,7 @@ readstream:
                     If (gTempRxcount = 0) And (realread > 1) Then
                         If (test(1) And &H80) <> 0 Then
                             gRecvHexString = ByteToHex(test).Substring(0, realread * 2 + realread - 1)
-                            WritedDoneFlag = 1
+                            WritedDoneFlag = ReadOK
                             EthernetWrite = True
 
                             Me.Cursor = Cursors.Default
@@ -412,7 +412,7 @@ readstream:
                         ' Unlike the serial path, reaching or passing gRxCount both count as
                         ' complete.
                         If (gRxCount <= gTempRxcount) Then
-                            WritedDoneFlag = 1
+                            WritedDoneFlag = ReadOK
                             EthernetWrite = True
 
                             Me.Cursor = Cursors.Default
@@ -546,7 +546,7 @@ readstream:
         s = ""
         If Not gCommPortOpen Then Exit Sub
         If gRefresh Then Exit Sub
-        If ModbusRead(201, 1, 4, 2, 0) Then
+        If ModbusRead(201, 1, 4, gInttype, gSwapByte) Then
             ' Values outside 0 to 3 leave the level text in the label empty.
             Select Case gIntValStruc.IntVal(0)
                 Case 0
@@ -586,7 +586,7 @@ readstream:
 
 Token:
             s = ""
-            If ModbusRead(201, 1, 4, 2, 0) Then
+            If ModbusRead(201, 1, 4, gInttype, gSwapByte) Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         s = "DISPLAYLIST"
@@ -613,7 +613,7 @@ Token:
                     gTryOut = 0
 Try_enter_password:
                     ' Up to three write attempts, 100 ms apart.
-                    If Not ModbusWrite(227, 1, 16, 2, 0) Then
+                    If Not ModbusWrite(227, 1, 16, gInttype, gSwapByte) Then
                         Thread.Sleep(100)
                         gTryOut += 1
                         If gTryOut < 3 Then GoTo Try_enter_password
@@ -625,7 +625,7 @@ Try_enter_password:
                     End If
                     s = slbPasswordMode.Text
                     Thread.Sleep(50)
-                    If ModbusRead(201, 1, 4, 2, 0) Then
+                    If ModbusRead(201, 1, 4, gInttype, gSwapByte) Then
                         Select Case gIntValStruc.IntVal(0)
                             Case 0
                                 s = "DISPLAYLIST"
@@ -732,7 +732,7 @@ Try_enter_password:
 TryWrite:
         WriteMessage(CStr(Date.Now) & "->  *****Write to Flash, Please wait...*****")
         ' Three attempts, 500 ms apart; the result is only reported in the log.
-        If Not ModbusWrite(228, 1, 16, 6, 0) Then
+        If Not ModbusWrite(228, 1, 16, gUInttype, gSwapByte) Then
             Thread.Sleep(500)
             gTryOut += 1
             If gTryOut < 3 Then GoTo TryWrite
@@ -764,7 +764,7 @@ TryWrite:
 TryWrite:
         WriteMessage(CStr(Date.Now) & "->  *****Write to Flash, Please wait...*****")
         ' Three attempts with no pause between them; unlike WriteFlash1, the result is returned.
-        If Not ModbusWrite(228, 1, 16, 6, 0) Then
+        If Not ModbusWrite(228, 1, 16, gUInttype, gSwapByte) Then
             gTryOut += 1
             If gTryOut < 3 Then GoTo TryWrite
 

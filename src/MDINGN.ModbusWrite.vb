@@ -271,7 +271,7 @@ Partial Public Class MDINGN
 
         ' This loop has no time limit of its own. It ends only when WritedDoneFlag, gSendFlag or
         ' gTimeout is changed outside this method.
-        Do While WritedDoneFlag <> 1
+        Do While WritedDoneFlag <> ReadOK
 
             If gSendFlag = False Then
 
@@ -569,7 +569,7 @@ Partial Public Class MDINGN
         gTimeout = False
 
         ' gConnectType 1 sends over Ethernet; any other value uses the serial WriteData.
-        If gConnectType = 1 Then
+        If gConnectType = Ethernet Then
             If EthernetWrite(gSendHexString) = False Then
                 ModbusWrite = False
 
@@ -586,7 +586,7 @@ Partial Public Class MDINGN
         ' timeout branch below then exits in the same pass.
         Dim mStart As DateTime = Date.Now
 
-        Do While Not (WritedDoneFlag = 1 Or gTimeout)
+        Do While Not (WritedDoneFlag = ReadOK Or gTimeout)
             Dim mEnd As DateTime = Date.Now
 
             Dim mElaps As TimeSpan = mEnd.Subtract(mStart)

@@ -267,7 +267,7 @@ Partial Public Class MDINGN
 
         ' gSendFlag was cleared at the start, so waiting continues only if it is set True after
         ' the send. Otherwise the write fails at once.
-        Do While (WritedDoneFlag = 1) = False
+        Do While (WritedDoneFlag = ReadOK) = False
             If gSendFlag = False Then
                 If GlobalVar.gDebugFlag Then WriteMessage(Date.Now & " ->  Write Data(receiving): " & gRecvHexString & gErrDesc)
 

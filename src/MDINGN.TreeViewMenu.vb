@@ -66,7 +66,7 @@ Partial Public Class MDINGN
             ' A value of 255 selects the last combo entry, which the application cases treat as
             ' "Not Used", and leaves gApplication(0) unchanged. Any other value is used directly
             ' as the combo index.
-            If ModbusRead(2031, 1, 3, 2, 0) = True Then
+            If ModbusRead(2031, 1, 3, gInttype, gSwapByte) = True Then
 
                 If gIntValStruc.IntVal(0) = 255 Then
                     cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1
@@ -176,7 +176,7 @@ Partial Public Class MDINGN
             ' A type of 2 opens nothing for this node. Any other type opens frmDetector.
             Case "Detector" ' if not Talratra version
                 gApp = 1
-                If gApplication(0) = 2 Then
+                If gApplication(0) = NITUSPRO Then
                 Else
                     frmDetector.Dispose()
                     frmDetector.MdiParent = Me
@@ -199,7 +199,7 @@ Partial Public Class MDINGN
                 ' Register 161 is a presence bitmask, with bit 0 for #1 up to bit 3 for #4 (masks
                 ' 1, 2, 4, 8). For example, 5 (binary 0101) means #1 and #3 exist and #2 and #4 do
                 ' not.
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 1) Then
                         SetA1 = True
                         SetA2 = False
@@ -222,7 +222,7 @@ Partial Public Class MDINGN
                 If SetA1 = True Then
                     ' A value of 0 at register 2082 selects the IP2010 window. Any other value
                     ' selects the standard window, or the Talratra one for #1.
-                    If ModbusRead(2082, 1, 4, 2, 0) Then
+                    If ModbusRead(2082, 1, 4, gInttype, gSwapByte) Then
                         If (gIntValStruc.IntVal(0) = 0) Then
                             SetA2 = True
                         Else
@@ -246,7 +246,7 @@ Partial Public Class MDINGN
 
                     ' gApp is still 1 here, so this tests gApplication(0). Type 2 opens the Talratra
                     ' detector window instead of frmDetector1.
-                    If gApplication(gApp - 1) = 2 Then
+                    If gApplication(gApp - 1) = NITUSPRO Then
                         frmTalratraDetector.Dispose()
                         frmTalratraDetector.MdiParent = Me
                         frmTalratraDetector.Show()
@@ -268,7 +268,7 @@ Partial Public Class MDINGN
                 End If
                 gApp = 1
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 2) Then
                         SetA1 = True
                         SetA2 = False
@@ -292,7 +292,7 @@ Partial Public Class MDINGN
                 gApp = 2
 
                 If SetA1 = True Then
-                    If ModbusRead(2082, 1, 4, 2, 0) Then
+                    If ModbusRead(2082, 1, 4, gInttype, gSwapByte) Then
                         If (gIntValStruc.IntVal(0) = 0) Then
                             SetA2 = True
                         Else
@@ -329,7 +329,7 @@ Partial Public Class MDINGN
                 End If
                 gApp = 1
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 4) Then
                         SetA1 = True
                         SetA2 = False
@@ -349,7 +349,7 @@ Partial Public Class MDINGN
 
                 gApp = 3
                 If SetA1 = True Then
-                    If ModbusRead(2082, 1, 4, 2, 0) Then
+                    If ModbusRead(2082, 1, 4, gInttype, gSwapByte) Then
                         If (gIntValStruc.IntVal(0) = 0) Then
                             SetA2 = True
                         Else
@@ -381,7 +381,7 @@ Partial Public Class MDINGN
                 End If
                 gApp = 1
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 8) Then
                         SetA1 = True
                         SetA2 = False
@@ -402,7 +402,7 @@ Partial Public Class MDINGN
                 gApp = 4
 
                 If SetA1 = True Then
-                    If ModbusRead(2082, 1, 4, 2, 0) Then
+                    If ModbusRead(2082, 1, 4, gInttype, gSwapByte) Then
                         If (gIntValStruc.IntVal(0) = 0) Then
                             SetA2 = True
                         Else
@@ -447,7 +447,7 @@ Partial Public Class MDINGN
                 gApp = 1
 
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 1) Then
                         SetA1 = True
                         SetA2 = False
@@ -462,7 +462,7 @@ Partial Public Class MDINGN
 
                 ' The type is read before the presence check, so the combo and gApplication(0) are
                 ' updated even when the detector turns out to be missing.
-                If ModbusRead(2031, 1, 3, 2, 0) = True Then
+                If ModbusRead(2031, 1, 3, gInttype, gSwapByte) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
                         cbxApplication1.SelectedIndex = cbxApplication1.Items.Count - 1
@@ -491,7 +491,7 @@ Partial Public Class MDINGN
                 gApp = 1
                 ' Only application #1 switches to the Talratra window for type 2. Applications #2 to
                 ' #4 always open their own frmAPPn.
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
 
                     frmTalratraProApp.Dispose()
                     frmTalratraProApp.MdiParent = Me
@@ -514,7 +514,7 @@ Partial Public Class MDINGN
                 gApp = 1
 
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 2) Then
                         SetA1 = True
                         SetA2 = False
@@ -530,7 +530,7 @@ Partial Public Class MDINGN
                 ' Each application's type register sits 4000 above the previous one: 2031 + 4000 ×
                 ' (n − 1), giving 2031, 6031, 10031 and 14031 for #1 to #4. The value is
                 ' written to this application's own slot in gApplication.
-                If ModbusRead(6031, 1, 3, 2, 0) = True Then
+                If ModbusRead(6031, 1, 3, gInttype, gSwapByte) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
                         AppNotUsed = True
@@ -569,7 +569,7 @@ Partial Public Class MDINGN
                 gApp = 1
 
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 4) Then
                         SetA1 = True
                         SetA2 = False
@@ -581,7 +581,7 @@ Partial Public Class MDINGN
                     Cursor = Cursors.Default
                     Exit Sub
                 End If
-                If ModbusRead(10031, 1, 3, 2, 0) = True Then
+                If ModbusRead(10031, 1, 3, gInttype, gSwapByte) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
                         AppNotUsed = True
@@ -620,7 +620,7 @@ Partial Public Class MDINGN
                 gApp = 1
 
 
-                If ModbusRead(161, 1, 4, 2, 0) Then
+                If ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
                     If (gIntValStruc.IntVal(0) And 8) Then
                         SetA1 = True
                         SetA2 = False
@@ -633,7 +633,7 @@ Partial Public Class MDINGN
                     Exit Sub
                 End If
 
-                If ModbusRead(14031, 1, 3, 2, 0) = True Then
+                If ModbusRead(14031, 1, 3, gInttype, gSwapByte) = True Then
 
                     If gIntValStruc.IntVal(0) = 255 Then
                         AppNotUsed = True

@@ -17,7 +17,7 @@ Partial Public Class frmAI
             ' calibration reals, one status word, then the live readings. Results come back
             ' through the shared gIntValStruc and gRealValStruc, and each block is copied into the
             ' controls before the next ModbusRead is issued. Keep that order if fields are added.
-            If MDINGN.ModbusRead(1, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(1, 8, 3, gInttype, gSwapByte) Then
                 ' The device value is used directly as an item position, so each combo box's item
                 ' order has to match the device's numbering.
                 cboInputType1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -61,7 +61,7 @@ Partial Public Class frmAI
             ' Address 3001 is read again below for the live values with a different third
             ' argument, so a block is identified by the address and that argument together. The
             ' fifth tab does the same with 2001 and 4001.
-            If MDINGN.ModbusRead(3001, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(3001, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVolt1.Text = gRealValStruc.RealVal(0)
                 txtMaxVolt1.Text = gRealValStruc.RealVal(1)
                 txtMinValue1.Text = gRealValStruc.RealVal(2)
@@ -82,7 +82,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(1, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(1, 1, 4, gInttype, gSwapByte) Then
                 txtStatus1.Text = ""
                 ' This check must stay first among the flag checks because it assigns rather than
                 ' appends, which also replaces the empty string set above. A status word of 17 (1
@@ -110,7 +110,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3001, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3001, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValue1.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue1.Text = gRealValStruc.RealVal(1)
                 txtRawValue1.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -134,7 +134,7 @@ Partial Public Class frmAI
             ' The numbered tabs differ only in their start addresses. The settings block steps by
             ' 10 (1, 11, 21, 31), the scaling block by 32 (3001, 3033, 3065, 3097), the status
             ' word by 5 (1, 6, 11, 16) and the live block by 6 (3001, 3007, 3013, 3019).
-            If MDINGN.ModbusRead(11, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(11, 8, 3, gInttype, gSwapByte) Then
                 cboInputType2.SelectedIndex = gIntValStruc.IntVal(0)
                 txtInputOtherSource2.Text = gIntValStruc.IntVal(1)
                 cboEU2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -163,7 +163,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3033, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(3033, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVolt2.Text = gRealValStruc.RealVal(0)
                 txtMaxVolt2.Text = gRealValStruc.RealVal(1)
                 txtMinValue2.Text = gRealValStruc.RealVal(2)
@@ -186,7 +186,7 @@ Partial Public Class frmAI
 
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(6, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(6, 1, 4, gInttype, gSwapByte) Then
                 txtStatus2.Text = ""
                 If gIntValStruc.IntVal(0) And 1 Then txtStatus2.Text = "Manual" Else txtStatus2.Text = "Live"
                 If gIntValStruc.IntVal(0) And 2 Then txtStatus2.Text &= ", In Calibration"
@@ -207,7 +207,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3007, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3007, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValue2.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue2.Text = gRealValStruc.RealVal(1)
                 txtRawValue2.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -223,7 +223,7 @@ Partial Public Class frmAI
             'AI3
         ElseIf TabControl1.SelectedTab Is TabPage3 Then
 
-            If MDINGN.ModbusRead(21, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(21, 8, 3, gInttype, gSwapByte) Then
                 cboInputType3.SelectedIndex = gIntValStruc.IntVal(0)
                 txtInputOtherSource3.Text = gIntValStruc.IntVal(1)
                 cboEU3.SelectedIndex = gIntValStruc.IntVal(2)
@@ -252,7 +252,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3065, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(3065, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVolt3.Text = gRealValStruc.RealVal(0)
                 txtMaxVolt3.Text = gRealValStruc.RealVal(1)
                 txtMinValue3.Text = gRealValStruc.RealVal(2)
@@ -274,7 +274,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(11, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(11, 1, 4, gInttype, gSwapByte) Then
                 txtStatus3.Text = ""
                 If gIntValStruc.IntVal(0) And 1 Then txtStatus3.Text = "Manual" Else txtStatus3.Text = "Live"
                 If gIntValStruc.IntVal(0) And 2 Then txtStatus3.Text &= ", In Calibration"
@@ -296,7 +296,7 @@ Partial Public Class frmAI
 
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3013, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3013, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValue3.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue3.Text = gRealValStruc.RealVal(1)
                 txtRawValue3.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -311,7 +311,7 @@ Partial Public Class frmAI
             Exit Sub
             'AI4
         ElseIf TabControl1.SelectedTab Is TabPage4 Then
-            If MDINGN.ModbusRead(31, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(31, 8, 3, gInttype, gSwapByte) Then
                 cboInputType4.SelectedIndex = gIntValStruc.IntVal(0)
                 txtInputOtherSource4.Text = gIntValStruc.IntVal(1)
                 cboEU4.SelectedIndex = gIntValStruc.IntVal(2)
@@ -335,7 +335,7 @@ Partial Public Class frmAI
                 cbxFlowTimeUnit4.Text = "Not Used"
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3097, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(3097, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVolt4.Text = gRealValStruc.RealVal(0)
                 txtMaxVolt4.Text = gRealValStruc.RealVal(1)
                 txtMinValue4.Text = gRealValStruc.RealVal(2)
@@ -356,7 +356,7 @@ Partial Public Class frmAI
                 Exit Sub
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(16, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(16, 1, 4, gInttype, gSwapByte) Then
                 txtStatus4.Text = ""
                 If gIntValStruc.IntVal(0) And 1 Then txtStatus4.Text = "Manual" Else txtStatus4.Text = "Live"
                 If gIntValStruc.IntVal(0) And 2 Then txtStatus4.Text &= ", In Calibration"
@@ -377,7 +377,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(3019, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3019, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValue4.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue4.Text = gRealValStruc.RealVal(1)
                 txtRawValue4.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -395,7 +395,7 @@ Partial Public Class frmAI
         ElseIf TabControl1.SelectedTab Is TabPage5 Then
             ' The fifth tab has its own address ranges, with 2001 for settings and status and 4001
             ' for scaling and live values. Its controls end in D instead of a number.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 txtInputOtherSourceD.Text = gIntValStruc.IntVal(1)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
@@ -417,7 +417,7 @@ Partial Public Class frmAI
                 cbxFlowTimeUnitD.Text = "Not Used"
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -435,7 +435,7 @@ Partial Public Class frmAI
                 Exit Sub
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) Then
                 txtStatusD.Text = ""
                 If gIntValStruc.IntVal(0) And 1 Then txtStatusD.Text = "Manual" Else txtStatusD.Text = "Live"
                 If gIntValStruc.IntVal(0) And 2 Then txtStatusD.Text &= ", In Calibration"
@@ -456,7 +456,7 @@ Partial Public Class frmAI
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -474,7 +474,7 @@ Partial Public Class frmAI
             ' The RTD addresses sit at the same offsets from the fifth tab's as the second tab's
             ' sit from the first's. These are +10 for settings (2011), +32 for scaling (4033), +5
             ' for status (2006) and +6 for live values (4007).
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 txtInputOtherSourceR.Text = gIntValStruc.IntVal(1)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
@@ -494,7 +494,7 @@ Partial Public Class frmAI
                 cboEUR.Text = "Not Used"
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtMinValueR.Text = gRealValStruc.RealVal(2)
@@ -513,7 +513,7 @@ Partial Public Class frmAI
                 Exit Sub
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then
                 txtStatusR.Text = ""
                 If gIntValStruc.IntVal(0) And 1 Then txtStatusR.Text = "Manual" Else txtStatusR.Text = "Live"
                 If gIntValStruc.IntVal(0) And 2 Then txtStatusR.Text &= ", In Calibration"
@@ -535,7 +535,7 @@ Partial Public Class frmAI
 
             Threading.Thread.Sleep(50)
             ' The RTD live block holds two values, live and raw, and has no current value.
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else

@@ -53,7 +53,7 @@ Partial Public Class frmAI
 
         ' Block start addresses step by 10 per channel (1, 11, 21, 31; the D and R panels use 2001
         ' and 2011). The second argument equals the number of IntVal slots filled above, eight.
-        If Not MDINGN.ModbusWrite(1, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(1, 8, 16, gInttype, gSwapByte) Then
             ' Every failure path restores the default cursor before leaving. Without it the wait
             ' cursor would stay after an aborted submit.
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -73,7 +73,7 @@ Partial Public Class frmAI
         Thread.Sleep(50)
 
         '5 AI1
-        If Not MDINGN.ModbusWrite(3001, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(3001, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -124,7 +124,7 @@ SubmitFailed:
         'Flow/Time Unit
         gIntValStruc.IntVal(7) = cbxFlowTimeUnit2.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(11, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(11, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -140,7 +140,7 @@ SubmitFailed:
         Thread.Sleep(50)
 
         '5 AI2
-        If Not MDINGN.ModbusWrite(3033, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(3033, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -188,7 +188,7 @@ SubmitFailed:
         'Flow/Time Unit
         gIntValStruc.IntVal(7) = cbxFlowTimeUnit3.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(21, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(21, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -204,7 +204,7 @@ SubmitFailed:
         Thread.Sleep(50)
 
         '5 AI3
-        If Not MDINGN.ModbusWrite(3065, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(3065, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -252,7 +252,7 @@ SubmitFailed:
         'Flow/Time Unit
         gIntValStruc.IntVal(7) = cbxFlowTimeUnit4.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(31, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(31, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -268,7 +268,7 @@ SubmitFailed:
         Thread.Sleep(50)
 
         '5 AI4
-        If Not MDINGN.ModbusWrite(3097, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(3097, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -319,7 +319,7 @@ SubmitFailed:
         ' numbered channels.
         Thread.Sleep(20)
 
-        If Not MDINGN.ModbusWrite(2001, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -335,7 +335,7 @@ SubmitFailed:
         Thread.Sleep(20)
 
         '5 AID
-        If Not MDINGN.ModbusWrite(4001, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -384,7 +384,7 @@ SubmitFailed:
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
         Thread.Sleep(20)
 
-        If Not MDINGN.ModbusWrite(2011, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -400,7 +400,7 @@ SubmitFailed:
         Thread.Sleep(20)
 
         '5 AIR
-        If Not MDINGN.ModbusWrite(4033, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

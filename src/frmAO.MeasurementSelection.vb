@@ -125,7 +125,7 @@ Partial Public Class frmAO
             ' handler again, and the nested call then skips the device read. The flag stays set
             ' when the read fails, so the read is not retried.
             GotTab1 = True
-            If MDINGN.ModbusRead(&H3E, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&H3E, 2, 3, gInttype, gSwapByte) = True Then
                 ' The device value is used directly as a list index. A value outside the item
                 ' range makes the ComboBox setter throw ArgumentOutOfRangeException.
                 cbxMeasurementID1.SelectedIndex = gIntValStruc.IntVal(1)
@@ -164,7 +164,7 @@ Partial Public Class frmAO
 
         ' gApplication is indexed by source, like the unit arrays. Value 1 takes the level path;
         ' value 2 reads the measurement types and units from the device.
-        If Not (cbxSourceID1.SelectedIndex = 0) And gApplication(cbxSourceID1.SelectedIndex - 1) = 1 Then
+        If Not (cbxSourceID1.SelectedIndex = 0) And gApplication(cbxSourceID1.SelectedIndex - 1) = LEVEL Then
             ' This is called before the gMeasurementUnit lookups that follow.
             ReadLevelUnit(cbxSourceID1.SelectedIndex, Me)
             Select Case cbxMeasurementID1.SelectedIndex
@@ -184,10 +184,10 @@ Partial Public Class frmAO
                     txtEU1.Text = gMeasurementUnit4(cbxSourceID1.SelectedIndex - 1)
                     txtOutputType1.Text = "Level"
             End Select
-        ElseIf Not (cbxSourceID1.SelectedIndex = 0) And gApplication(cbxSourceID1.SelectedIndex - 1) = 2 Then
+        ElseIf Not (cbxSourceID1.SelectedIndex = 0) And gApplication(cbxSourceID1.SelectedIndex - 1) = NITUSPRO Then
             ' Keeps a 10 ms gap before each request on the serial link.
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(&HC3BC, 5, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&HC3BC, 5, 3, gInttype, gSwapByte) = True Then
                 ' A raw 255 selects the last item in the list instead of being used as an index;
                 ' any other value is taken as the index itself. Element 0 of this five-value read
                 ' is not used here.
@@ -225,7 +225,7 @@ Partial Public Class frmAO
             Thread.Sleep(10)
             ' IntVal(0) selects the density unit and IntVal(1) the detector length unit. Both are
             ' used directly as list indexes.
-            If MDINGN.ModbusRead(&HC3B8, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&HC3B8, 2, 3, gInttype, gSwapByte) = True Then
                 cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
             Else
@@ -304,7 +304,7 @@ Partial Public Class frmAO
             ' This is set before the read for the same reason as GotTab1: the SelectedIndex
             ' assignment below re-enters this handler. A failed read is not retried.
             GotTab2 = True
-            If MDINGN.ModbusRead(&H48, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&H48, 2, 3, gInttype, gSwapByte) = True Then
                 cbxMeasurementID2.SelectedIndex = gIntValStruc.IntVal(1)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -335,7 +335,7 @@ Partial Public Class frmAO
         End Select
 
         If cbxSourceID2.SelectedIndex <= 0 Then Exit Sub
-        If Not (cbxSourceID2.SelectedIndex = 0) And gApplication(cbxSourceID2.SelectedIndex - 1) = 1 Then
+        If Not (cbxSourceID2.SelectedIndex = 0) And gApplication(cbxSourceID2.SelectedIndex - 1) = LEVEL Then
             ReadLevelUnit(cbxSourceID2.SelectedIndex, Me)
 
             Select Case cbxMeasurementID2.SelectedIndex
@@ -355,11 +355,11 @@ Partial Public Class frmAO
                     txtEU2.Text = gMeasurementUnit4(cbxSourceID2.SelectedIndex - 1)
                     txtOutputType2.Text = "Level"
             End Select
-        ElseIf Not (cbxSourceID2.SelectedIndex = 0) And gApplication(cbxSourceID2.SelectedIndex - 1) = 2 Then
+        ElseIf Not (cbxSourceID2.SelectedIndex = 0) And gApplication(cbxSourceID2.SelectedIndex - 1) = NITUSPRO Then
             Thread.Sleep(10)
             ' Same read as on tab 1. It fills the shared cbxMeasurementTypeN lists and the
             ' gMeasurementUnit arrays for the source chosen on tab 2.
-            If MDINGN.ModbusRead(&HC3BC, 5, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&HC3BC, 5, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(1) = 255 Then
                     cbxMeasurementType1.SelectedIndex = cbxMeasurementType1.Items.Count - 1
                 Else
@@ -390,7 +390,7 @@ Partial Public Class frmAO
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(&HC3B8, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(&HC3B8, 2, 3, gInttype, gSwapByte) = True Then
                 cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
             Else

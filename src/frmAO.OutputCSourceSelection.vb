@@ -31,7 +31,7 @@ Partial Public Class frmAO
         ' For level applications (gApplication = 1), this replaces the values just set with units
         ' from local level data and a fixed "Level" type. The index test always passes after the
         ' early exit, and And evaluates both sides.
-        If ((cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = 1)) Then
+        If ((cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = LEVEL)) Then
             ReadLevelUnit(cbxSourceID3.SelectedIndex, Me)
             Select Case cbxMeasurementID3.SelectedIndex
                 Case 0
@@ -50,12 +50,12 @@ Partial Public Class frmAO
                     txtEU3.Text = gMeasurementUnit4(cbxSourceID3.SelectedIndex - 1)
                     txtOutputType3.Text = "Level"
             End Select
-        ElseIf ((cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = 2)) Then
+        ElseIf ((cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = NITUSPRO)) Then
             Dim Result As Boolean
             Thread.Sleep(10)
             ' A failed read beeps, restores the cursor and leaves without touching the unit
             ' arrays, so the earlier units stay in place.
-            Result = MDINGN.ModbusRead(50108, 5, 3, 2, 0)
+            Result = MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte)
             If Result = True Then
                 ' A device value of 255 selects the last list entry; any other value is used
                 ' directly as the index.
@@ -87,7 +87,7 @@ Partial Public Class frmAO
             ' This second read reuses gIntValStruc, so the type values from the first read must
             ' reach the combo boxes before it runs.
             Thread.Sleep(10)
-            Result = MDINGN.ModbusRead(50104, 2, 3, 2, 0)
+            Result = MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte)
             If Result = True Then
                 ' Raw register values become list indices; a value outside the list makes
                 ' SelectedIndex throw ArgumentOutOfRangeException.

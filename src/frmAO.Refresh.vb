@@ -20,7 +20,7 @@ Partial Public Class frmAO
 
         If TabControl1.SelectedTab Is TabPage1 Then
             'Analog 1
-            If ZENBEZO.MDINGN.ModbusRead(62, 10, 3, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(62, 10, 3, gInttype, gSwapByte) Then
 
                 ' Values 0 to 7 of this read are taken from gIntValStruc. The source index is
                 ' assigned last and drives the unit and type lookups below.
@@ -42,7 +42,7 @@ Partial Public Class frmAO
             ' Each pause blocks the UI thread. The four reads on this tab add 150 ms of waiting
             ' before the density reads start.
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(3145, 11, 3, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3145, 11, 3, gRealtype, gSwapByte) Then
 
                 ' Values 0 to 10 of this read fill the current range, value range, manual value
                 ' and the three EU and raw calibration pairs, in that order.
@@ -67,7 +67,7 @@ Partial Public Class frmAO
             End If
 
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(34, 1, 4, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(34, 1, 4, gInttype, gSwapByte) Then
 
                 txtStatus1.Text = ""
                 ' Bit 0 sets the first word: Hold when set, Live when clear. Every other listed
@@ -94,7 +94,7 @@ Partial Public Class frmAO
 
             System.Threading.Thread.Sleep(50)
 
-            If ZENBEZO.MDINGN.ModbusRead(3033, 2, 4, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3033, 2, 4, gRealtype, gSwapByte) Then
 
                 txtLiveValue1.Text = gRealValStruc.RealVal(0)
                 ' The second value of this read is the output current, shown with three decimals.
@@ -152,7 +152,7 @@ Partial Public Class frmAO
 
             ' Application 1 is shown as Level. Application 2 is shown with the type names from the
             ' shared measurement type lists.
-            If cbxSourceID1.SelectedIndex <> 0 And gApplication(cbxSourceID1.SelectedIndex - 1) = 1 Then 'Level
+            If cbxSourceID1.SelectedIndex <> 0 And gApplication(cbxSourceID1.SelectedIndex - 1) = LEVEL Then 'Level
                 ' txtEU1 is read from gMeasurementUnit1 to 4 after this call, so the call must
                 ' stay before the Select.
                 ReadLevelUnit(cbxSourceID1.SelectedIndex, Me) 'read level unit
@@ -174,12 +174,12 @@ Partial Public Class frmAO
                         txtOutputType1.Text = "Level"
                 End Select
 
-            ElseIf cbxSourceID1.SelectedIndex <> 0 And gApplication(cbxSourceID1.SelectedIndex - 1) = 2 Then 'Density or temperature
+            ElseIf cbxSourceID1.SelectedIndex <> 0 And gApplication(cbxSourceID1.SelectedIndex - 1) = NITUSPRO Then 'Density or temperature
                 ' Reads in this branch pause 10 ms instead of 50.
                 Threading.Thread.Sleep(10)
                 ' The four measurement type lists and the two unit lists are shared by all three
                 ' tabs. Whichever tab was refreshed last leaves its values in them.
-                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
                     ' A raw type of 255 selects the last item in the list. Any other value is used
                     ' as the index directly. Example: with seven items, 255 selects index 6.
                     If gIntValStruc.IntVal(1) = 255 Then
@@ -214,7 +214,7 @@ Partial Public Class frmAO
 
                 Threading.Thread.Sleep(10)
                 'reading density and temperature unit
-                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
                     ' The density unit comes from value 0 and the detector length unit from value
                     ' 1.
                     cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
@@ -301,7 +301,7 @@ Partial Public Class frmAO
 
         ElseIf TabControl1.SelectedTab Is TabPage2 Then
             'Analog 2
-            If ZENBEZO.MDINGN.ModbusRead(72, 10, 3, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(72, 10, 3, gInttype, gSwapByte) Then
 
                 cbxMeasurementID2.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxManual2.SelectedIndex = gIntValStruc.IntVal(3)
@@ -316,7 +316,7 @@ Partial Public Class frmAO
             End If
 
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(3175, 11, 3, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3175, 11, 3, gRealtype, gSwapByte) Then
 
                 txtMinCurrent2.Text = gRealValStruc.RealVal(0)
                 txtMaxCurrent2.Text = gRealValStruc.RealVal(1)
@@ -337,7 +337,7 @@ Partial Public Class frmAO
             End If
 
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(37, 1, 4, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(37, 1, 4, gInttype, gSwapByte) Then
 
                 txtStatus2.Text = ""
                 ' Same bit decoding as the first output. Example: 3 shows "Hold, In Calibration".
@@ -361,7 +361,7 @@ Partial Public Class frmAO
 
             System.Threading.Thread.Sleep(50)
 
-            If ZENBEZO.MDINGN.ModbusRead(3041, 2, 4, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3041, 2, 4, gRealtype, gSwapByte) Then
 
                 txtLiveValue2.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue2.Text = Format(gRealValStruc.RealVal(1), "0.000")
@@ -407,7 +407,7 @@ Partial Public Class frmAO
 
             If cbxSourceID2.SelectedIndex <= 0 Then Exit Sub
 
-            If cbxSourceID2.SelectedIndex <> 0 And gApplication(cbxSourceID2.SelectedIndex - 1) = 1 Then
+            If cbxSourceID2.SelectedIndex <> 0 And gApplication(cbxSourceID2.SelectedIndex - 1) = LEVEL Then
                 ' txtEU2 is read from gMeasurementUnit1 to 4 after this call, so the call must
                 ' stay before the Select.
                 ReadLevelUnit(cbxSourceID2.SelectedIndex, Me) 'read level unit
@@ -429,11 +429,11 @@ Partial Public Class frmAO
                         txtOutputType2.Text = "Level"
                 End Select
 
-            ElseIf cbxSourceID2.SelectedIndex <> 0 And gApplication(cbxSourceID2.SelectedIndex - 1) = 2 Then 'Density or Temperature
+            ElseIf cbxSourceID2.SelectedIndex <> 0 And gApplication(cbxSourceID2.SelectedIndex - 1) = NITUSPRO Then 'Density or Temperature
                 Threading.Thread.Sleep(10)
                 ' Fills the same shared type lists as the first tab, so refreshing this tab
                 ' changes what the first tab's lists show.
-                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
                     If gIntValStruc.IntVal(1) = 255 Then
                         cbxMeasurementType1.SelectedIndex = cbxMeasurementType1.Items.Count - 1
                     Else
@@ -468,7 +468,7 @@ Partial Public Class frmAO
                 Threading.Thread.Sleep(10)
                 'reading density and temperature unit
 
-                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
                     cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                     cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
                 Else
@@ -548,7 +548,7 @@ Partial Public Class frmAO
         ElseIf TabControl1.SelectedTab Is TabPage3 Then
 
             'Analog 3
-            If ZENBEZO.MDINGN.ModbusRead(82, 9, 3, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(82, 9, 3, gInttype, gSwapByte) Then
 
                 ' On the third output, value 6 is the alarm action and value 7 the mode, the
                 ' reverse of the first output's layout. This read asks for nine values instead of
@@ -568,7 +568,7 @@ Partial Public Class frmAO
             End If
 
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(3205, 11, 3, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3205, 11, 3, gRealtype, gSwapByte) Then
 
                 txtMinCurrent3.Text = gRealValStruc.RealVal(0)
                 txtMaxCurrent3.Text = gRealValStruc.RealVal(1)
@@ -590,7 +590,7 @@ Partial Public Class frmAO
 
             ' Only the third output's tab reads the HART ID. Its three words are taken from
             ' gUIntValStruc, not gIntValStruc, and no pause comes before this read.
-            If ZENBEZO.MDINGN.ModbusRead(1008, 3, 3, 6, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(1008, 3, 3, gUInttype, gSwapByte) Then
 
                 ' Hex$ gives no leading zero, so a value of 10 comes back as "A". Each part goes
                 ' to fnAppendZeroes with width 2 before the three are joined, word 0 first.
@@ -607,7 +607,7 @@ Partial Public Class frmAO
             End If
 
             System.Threading.Thread.Sleep(50)
-            If ZENBEZO.MDINGN.ModbusRead(40, 1, 4, 2, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(40, 1, 4, gInttype, gSwapByte) Then
 
                 txtStatus3.Text = ""
                 ' Same bit decoding as the first output. Example: 2052 (4 + 2048) shows "Live, I/O
@@ -632,7 +632,7 @@ Partial Public Class frmAO
 
             System.Threading.Thread.Sleep(50)
 
-            If ZENBEZO.MDINGN.ModbusRead(3049, 2, 4, 0, 0) Then
+            If ZENBEZO.MDINGN.ModbusRead(3049, 2, 4, gRealtype, gSwapByte) Then
 
                 txtLiveValue3.Text = gRealValStruc.RealVal(0)
                 txtCurrentValue3.Text = Format(gRealValStruc.RealVal(1), "0.000")
@@ -677,7 +677,7 @@ Partial Public Class frmAO
 
             If cbxSourceID3.SelectedIndex <= 0 Then Exit Sub
 
-            If cbxSourceID3.SelectedIndex <> 0 And gApplication(cbxSourceID3.SelectedIndex - 1) = 1 Then
+            If cbxSourceID3.SelectedIndex <> 0 And gApplication(cbxSourceID3.SelectedIndex - 1) = LEVEL Then
                 ' txtEU3 is read from gMeasurementUnit1 to 4 after this call, so the call must
                 ' stay before the Select.
                 ReadLevelUnit(cbxSourceID3.SelectedIndex, Me)
@@ -699,9 +699,9 @@ Partial Public Class frmAO
                         txtOutputType3.Text = "Level"
                 End Select
 
-            ElseIf cbxSourceID3.SelectedIndex <> 0 And gApplication(cbxSourceID3.SelectedIndex - 1) = 2 Then
+            ElseIf cbxSourceID3.SelectedIndex <> 0 And gApplication(cbxSourceID3.SelectedIndex - 1) = NITUSPRO Then
                 Threading.Thread.Sleep(10)
-                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
                     If gIntValStruc.IntVal(1) = 255 Then
                         cbxMeasurementType1.SelectedIndex = cbxMeasurementType1.Items.Count - 1
                     Else
@@ -736,7 +736,7 @@ Partial Public Class frmAO
                 Threading.Thread.Sleep(10)
                 'reading density and temperature unit
 
-                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+                If ZENBEZO.MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
                     cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                     cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
                 Else

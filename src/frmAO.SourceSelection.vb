@@ -20,7 +20,7 @@ Partial Public Class frmAO
 
         If (ReadTab3 = False) And (GotTab3 = False) Then
             GotTab3 = True
-            Dim ReadOK As Boolean = MDINGN.ModbusRead(82, 2, 3, 2, 0)
+            Dim ReadOK As Boolean = MDINGN.ModbusRead(82, 2, 3, gInttype, gSwapByte)
             If ReadOK = True Then
                 ' IntVal(1) becomes the list position and must lie within cbxMeasurementID3's
                 ' entries. SelectedIndex outside -1 to Count-1 throws.
@@ -72,7 +72,7 @@ Partial Public Class frmAO
 
             ' Application 1: ReadLevelUnit is called before gMeasurementUnit1 to 4 are read for
             ' display, and the output type is fixed to "Level".
-            If (cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = 1) Then
+            If (cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = LEVEL) Then
                 ReadLevelUnit(cbxSourceID3.SelectedIndex, Me)
                 Select Case (cbxMeasurementID3.SelectedIndex)
                     Case 0
@@ -91,7 +91,7 @@ Partial Public Class frmAO
                         txtEU3.Text = gMeasurementUnit4(cbxSourceID3.SelectedIndex - 1)
                         txtOutputType3.Text = "Level"
                 End Select
-            ElseIf (cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = 2) Then
+            ElseIf (cbxSourceID3.SelectedIndex <> 0) And (gApplication(cbxSourceID3.SelectedIndex - 1) = NITUSPRO) Then
                 ' Application 2: measurement types and unit choices come from the device in two
                 ' reads. Each is preceded by a 10 ms Thread.Sleep that blocks the UI thread.
                 Thread.Sleep(10)
@@ -100,7 +100,7 @@ Partial Public Class frmAO
                 ' outputs. A read for one output replaces what an earlier read for another output
                 ' put there. Only IntVal(1) to IntVal(4) are used from this read, one per
                 ' measurement.
-                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, 2, 0)
+                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte)
 
                 If (ReadOK = True) Then
                     ' 255 selects the last entry of the list instead of being used as a position.
@@ -137,7 +137,7 @@ Partial Public Class frmAO
                 Thread.Sleep(10)
                 ' This read returns its values in the same gIntValStruc, so the type values above
                 ' must be taken out before it runs.
-                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, 2, 0)
+                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte)
 
                 If (ReadOK2 = True) Then
 
@@ -286,7 +286,7 @@ Partial Public Class frmAO
 
             ' Application 1: ReadLevelUnit is called before gMeasurementUnit1 to 4 are read for
             ' display, and the output type is fixed to "Level".
-            If (cbxSourceID1.SelectedIndex <> 0) And (gApplication(cbxSourceID1.SelectedIndex - 1) = 1) Then
+            If (cbxSourceID1.SelectedIndex <> 0) And (gApplication(cbxSourceID1.SelectedIndex - 1) = LEVEL) Then
 
 
                 ReadLevelUnit(cbxSourceID1.SelectedIndex, Me)
@@ -308,12 +308,12 @@ Partial Public Class frmAO
                         txtEU1.Text = gMeasurementUnit4(cbxSourceID1.SelectedIndex - 1)
                         txtOutputType1.Text = "Level"
                 End Select
-            ElseIf (cbxSourceID1.SelectedIndex <> 0) And (gApplication(cbxSourceID1.SelectedIndex - 1) = 2) Then
+            ElseIf (cbxSourceID1.SelectedIndex <> 0) And (gApplication(cbxSourceID1.SelectedIndex - 1) = NITUSPRO) Then
 
                 ' Application 2: same two device reads as for output 3, each after a 10 ms
                 ' UI-thread pause. The results land in the shared type and unit boxes.
                 Thread.Sleep(10)
-                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, 2, 0)
+                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte)
 
                 If (ReadOK = True) Then
                     ' 255 selects the last list entry instead of being used as a position.
@@ -349,7 +349,7 @@ Partial Public Class frmAO
                 Thread.Sleep(10)
                 ' This read reuses gIntValStruc, so the type values must be taken out before it
                 ' runs.
-                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, 2, 0)
+                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte)
 
                 If (ReadOK2 = True) Then
 
@@ -452,7 +452,7 @@ Partial Public Class frmAO
                     txtOutputType2.Text = "N/A"
             End Select
 
-            If (cbxSourceID2.SelectedIndex <> 0) And (gApplication(cbxSourceID2.SelectedIndex - 1) = 1) Then
+            If (cbxSourceID2.SelectedIndex <> 0) And (gApplication(cbxSourceID2.SelectedIndex - 1) = LEVEL) Then
 
 
                 ReadLevelUnit(cbxSourceID2.SelectedIndex, Me)
@@ -474,13 +474,13 @@ Partial Public Class frmAO
                         txtEU2.Text = gMeasurementUnit4(cbxSourceID2.SelectedIndex - 1)
                         txtOutputType2.Text = "Level"
                 End Select
-            ElseIf (cbxSourceID2.SelectedIndex <> 0) And (gApplication(cbxSourceID2.SelectedIndex - 1) = 2) Then
+            ElseIf (cbxSourceID2.SelectedIndex <> 0) And (gApplication(cbxSourceID2.SelectedIndex - 1) = NITUSPRO) Then
 
 
                 ' Application 2: same two device reads as for outputs 1 and 3. They overwrite the
                 ' type and unit boxes shared with those outputs.
                 Thread.Sleep(10)
-                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, 2, 0)
+                Dim ReadOK As Boolean = MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte)
 
                 If (ReadOK = True) Then
                     ' 255 selects the last list entry instead of being used as a position.
@@ -514,7 +514,7 @@ Partial Public Class frmAO
                 Thread.Sleep(10)
                 ' This read reuses gIntValStruc, so the type values must be taken out before it
                 ' runs.
-                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, 2, 0)
+                Dim ReadOK2 As Boolean = MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte)
 
                 If (ReadOK2 = True) Then
 

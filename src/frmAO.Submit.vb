@@ -24,7 +24,7 @@ Partial Public Class frmAO
 
             ' If any write fails, the code beeps and returns before WriteFlash, so nothing is
             ' saved to flash. Writes already sent for this tab stay on the device.
-            If Not MDINGN.ModbusWrite(62, 5, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(62, 5, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -33,7 +33,7 @@ Partial Public Class frmAO
             ' Slot 0 is reused for the alarm action, so it can only be overwritten after the write
             ' at 62 has returned.
             gIntValStruc.IntVal(0) = cbxAlarmAction1.SelectedIndex
-            If Not MDINGN.ModbusWrite(69, 1, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(69, 1, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -53,7 +53,7 @@ Partial Public Class frmAO
             gRealValStruc.RealVal(9) = txtEUMaxValue1.Text
             gRealValStruc.RealVal(10) = txtRawMaxValue1.Text
             Threading.Thread.Sleep(50)
-            If Not MDINGN.ModbusWrite(3145, 5, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(3145, 5, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -66,14 +66,14 @@ Partial Public Class frmAO
             gIntValStruc.IntVal(4) = cboInCalibration2.SelectedIndex
             ' Each output's integer block starts 10 registers after the last: 62, 72 and 82. The
             ' real blocks start 30 apart: 3145, 3175 and 3205.
-            If Not MDINGN.ModbusWrite(72, 5, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(72, 5, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
             End If
             Threading.Thread.Sleep(50)
             gIntValStruc.IntVal(0) = cbxAlarmAction2.SelectedIndex
-            If Not MDINGN.ModbusWrite(79, 1, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(79, 1, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -90,7 +90,7 @@ Partial Public Class frmAO
             gRealValStruc.RealVal(9) = txtEUMaxValue2.Text
             gRealValStruc.RealVal(10) = txtRawMaxValue2.Text
             Threading.Thread.Sleep(50)
-            If Not MDINGN.ModbusWrite(3175, 5, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(3175, 5, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -130,7 +130,7 @@ Partial Public Class frmAO
 
             ' The HART ID goes out before any output 3 settings. If this write fails, none of the
             ' output 3 values are sent.
-            If Not MDINGN.ModbusWrite(1008, 3, 16, 6, 0) Then
+            If Not MDINGN.ModbusWrite(1008, 3, 16, gUInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -142,7 +142,7 @@ Partial Public Class frmAO
             gIntValStruc.IntVal(3) = cbxManual3.SelectedIndex
             gIntValStruc.IntVal(4) = cboInCalibration3.SelectedIndex
 
-            If Not MDINGN.ModbusWrite(82, 5, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(82, 5, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -152,7 +152,7 @@ Partial Public Class frmAO
             ' has returned.
             gIntValStruc.IntVal(0) = cbxAlarmAction3.SelectedIndex
             gIntValStruc.IntVal(1) = cbxMode3.SelectedIndex
-            If Not MDINGN.ModbusWrite(88, 2, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(88, 2, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return
@@ -170,7 +170,7 @@ Partial Public Class frmAO
             gRealValStruc.RealVal(9) = txtEUMaxValue3.Text
             gRealValStruc.RealVal(10) = txtRawMaxValue3.Text
             Threading.Thread.Sleep(50)
-            If Not MDINGN.ModbusWrite(3205, 5, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(3205, 5, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Return

@@ -222,7 +222,7 @@ Partial Public Class frmAPP1
         ' the indices read from 2091 land in the right list. Function code 3 is the Modbus read of
         ' holding registers. A fourth argument of 2 pairs with results in gIntValStruc, and 0
         ' pairs with gRealValStruc.
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
             cbxMaterialTypeAddition.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -238,7 +238,7 @@ Partial Public Class frmAPP1
         ' measurement, unit, measurement, unit, measurement, unit. In each list, 255 means the
         ' last entry ("Not Used" in the measurement lists). Any other value is a direct list
         ' position.
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -277,7 +277,7 @@ Partial Public Class frmAPP1
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -318,7 +318,7 @@ Partial Public Class frmAPP1
         Threading.Thread.Sleep(10)
         ' One decimal-place count for each of the four channels. Channel 1 is set here too, though
         ' its other settings are not on this screen.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
             txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
             txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -333,7 +333,7 @@ Partial Public Class frmAPP1
         Threading.Thread.Sleep(10)
         ' Six reals give the min and max span for channels 2 to 4, in that order, and are read
         ' into gRealValStruc rather than gIntValStruc.
-        If MDINGN.ModbusRead(4181, 6, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4181, 6, 3, gRealtype, gSwapByte) Then
             txtMinSpan2.Text = gRealValStruc.RealVal(0)
             txtMaxSpan2.Text = gRealValStruc.RealVal(1)
             txtMinSpan3.Text = gRealValStruc.RealVal(2)
@@ -408,7 +408,7 @@ Partial Public Class frmAPP1
 
         ' Function code 16 is the Modbus write of multiple registers. Address, count and value
         ' type match the 2091 read, so the same six slots round-trip.
-        If Not MDINGN.ModbusWrite(2091, 6, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2091, 6, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -431,7 +431,7 @@ Partial Public Class frmAPP1
         End If
         Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If Not MDINGN.ModbusWrite(2051, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -454,7 +454,7 @@ Partial Public Class frmAPP1
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4181, 6, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4181, 6, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -75,7 +75,7 @@ Partial Public Class frmAPP1
         ' The call shape is (address, count, 16, type, 0). 16 is the Modbus Write Multiple
         ' Registers function code. The fourth argument is 2 wherever gIntValStruc is filled and 0
         ' wherever gRealValStruc is filled.
-        Mres = MDINGN.ModbusWrite(2032, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte)
         ' Mres = 0 means the write failed. The handler beeps, restores the cursor and stops, so
         ' later writes are not sent and WriteFlash is never reached. Writes already accepted in
         ' this run stay on the device but are not saved to flash.
@@ -87,7 +87,7 @@ Partial Public Class frmAPP1
 
         gIntValStruc.IntVal(0) = cbxisotopeL.SelectedIndex
         Thread.Sleep(10)
-        Mres = MDINGN.ModbusWrite(2373, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -96,7 +96,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit1.SelectedIndex
-        Mres = MDINGN.ModbusWrite(2036, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -107,7 +107,7 @@ Partial Public Class frmAPP1
         ' to the Windows regional settings.
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
         Cursor = Cursors.WaitCursor
-        Mres = MDINGN.ModbusWrite(4095, 1, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte)
 
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -122,7 +122,7 @@ Partial Public Class frmAPP1
         ' The addresses for detectors 2 and 3 are detector 1's addresses plus 4000 and 8000. For
         ' example, the unit goes to 2036, 6036 and 10036, and the length goes to 4095, 8095 and
         ' 12095.
-        Mres = MDINGN.ModbusWrite(6036, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(6036, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -132,7 +132,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength2.Text)
         Cursor = Cursors.WaitCursor
-        Mres = MDINGN.ModbusWrite(8095, 1, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(8095, 1, 16, gRealtype, gSwapByte)
 
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -142,7 +142,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit3.SelectedIndex
-        Mres = MDINGN.ModbusWrite(10036, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(10036, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -152,7 +152,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtDetectorLength3.Text)
         Cursor = Cursors.WaitCursor
-        Mres = MDINGN.ModbusWrite(12095, 1, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(12095, 1, 16, gRealtype, gSwapByte)
 
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -176,7 +176,7 @@ Partial Public Class frmAPP1
         gIntValStruc.IntVal(3) = cbxCascadeLevel.SelectedIndex
         ' One write covers four consecutive integer values, IntVal(0) to IntVal(3). The count of 4
         ' must match the number of slots filled above.
-        Mres = MDINGN.ModbusWrite(2067, 4, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2067, 4, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -186,7 +186,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtMinSpan.Text)
         Cursor = Cursors.WaitCursor
-        Mres = MDINGN.ModbusWrite(4281, 1, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte)
 
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -196,7 +196,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtMaxSpan.Text)
-        Mres = MDINGN.ModbusWrite(4287, 1, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4287, 1, 16, gRealtype, gSwapByte)
 
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -236,7 +236,7 @@ Partial Public Class frmAPP1
         ' For point 1 the point number goes to 2207 before the value pair. Points 2 to 10 send the
         ' value pair first and the point number after.
         gIntValStruc.IntVal(0) = 1
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -249,7 +249,7 @@ Partial Public Class frmAPP1
         gRealValStruc.RealVal(1) = CSng(txtCountB1.Text)
         ' Every calibration point writes its level and count to the same pair at 4277, as
         ' RealVal(0) and RealVal(1). The buttons differ only in the number written to 2207.
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -290,7 +290,7 @@ Partial Public Class frmAPP1
         ' The level and count pair is written first, then the point number 10 follows at 2207.
         gRealValStruc.RealVal(0) = CSng(txtCALB10.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB10.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -302,7 +302,7 @@ Partial Public Class frmAPP1
         ' This must stay 10 to match the text boxes read above. Copying this handler for another
         ' point means changing both.
         gIntValStruc.IntVal(0) = 10
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -341,7 +341,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB9.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB9.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -351,7 +351,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 9
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -390,7 +390,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB8.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB8.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -400,7 +400,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 8
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -439,7 +439,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB7.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB7.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -449,7 +449,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 7
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -488,7 +488,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB6.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB6.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -498,7 +498,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 6
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -537,7 +537,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB5.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB5.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -547,7 +547,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 5
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -586,7 +586,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB4.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB4.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -596,7 +596,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 4
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -635,7 +635,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB3.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB3.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -645,7 +645,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 3
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -684,7 +684,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = CSng(txtCALB2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCountB2.Text)
-        Mres = MDINGN.ModbusWrite(4277, 2, 16, 0, 0)
+        Mres = MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)
         If Mres = 0 Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -694,7 +694,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 2
-        Mres = MDINGN.ModbusWrite(2207, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -730,7 +730,7 @@ Partial Public Class frmAPP1
         gIntValStruc.IntVal(0) = 10
         ' Deleting a point writes only its number to 2208. No WriteFlash follows, unlike the
         ' submit handlers.
-        Mres = MDINGN.ModbusWrite(2208, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -760,7 +760,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 9
-        Mres = MDINGN.ModbusWrite(2208, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -788,7 +788,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 8
-        Mres = MDINGN.ModbusWrite(2208, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -816,7 +816,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 7
-        Mres = MDINGN.ModbusWrite(2208, 1, 16, 2, 0)
+        Mres = MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)
         If Mres = 0 Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default

@@ -28,7 +28,7 @@ Partial Public Class frmAPP1
         ' The six handlers differ only in this value, and the ModbusWrite arguments are identical,
         ' so it has to be set before the call. The success message reads it back.
         gIntValStruc.IntVal(0) = 6
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         ' Failure shows no message, and only this branch resets the cursor.
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
@@ -55,7 +55,7 @@ Partial Public Class frmAPP1
 
         ' Point 5; set before ModbusWrite as in btnDeleteB6_Click.
         gIntValStruc.IntVal(0) = 5
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
         ''success
@@ -81,7 +81,7 @@ Partial Public Class frmAPP1
 
         ' Point 4; set before ModbusWrite as in btnDeleteB6_Click.
         gIntValStruc.IntVal(0) = 4
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
         ''success
@@ -107,7 +107,7 @@ Partial Public Class frmAPP1
 
         ' Point 3; set before ModbusWrite as in btnDeleteB6_Click.
         gIntValStruc.IntVal(0) = 3
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
         ''success
@@ -133,7 +133,7 @@ Partial Public Class frmAPP1
 
         ' Point 2; set before ModbusWrite as in btnDeleteB6_Click.
         gIntValStruc.IntVal(0) = 2
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
         ''success
@@ -159,7 +159,7 @@ Partial Public Class frmAPP1
 
         ' Point 1; set before ModbusWrite as in btnDeleteB6_Click.
         gIntValStruc.IntVal(0) = 1
-        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, 2, 0)   'deletes a point
+        Dim succ As Boolean = My.Forms.MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte)   'deletes a point
         If succ = False Then My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep) : Me.Cursor = Cursors.Default : Exit Sub
 
         ''success

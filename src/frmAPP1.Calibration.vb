@@ -32,7 +32,7 @@ Partial Public Class frmAPP1
         End If
 
         'write std vol to RAM
-        If MDINGN.ModbusWrite(4271, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4271, 1, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -54,7 +54,7 @@ Partial Public Class frmAPP1
             End If
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
             ' 4281 is also the start address of the polynomial P1 density.
-            If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -73,7 +73,7 @@ Partial Public Class frmAPP1
                 Exit Sub
             End If
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4295, 1, 16, gRealtype, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -82,7 +82,7 @@ Partial Public Class frmAPP1
             Thread.Sleep(10)
             'write std count to RAM
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
-            If MDINGN.ModbusWrite(4471, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4471, 1, 16, gRealtype, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -98,7 +98,7 @@ Partial Public Class frmAPP1
         gtempApp = gApp
         gApp = 1
         Dim tempLastSTDDDType As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
 
             tempLastSTDDDType = gIntValStruc.IntVal(0)
         Else
@@ -113,7 +113,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' 2175 takes 1 for accept and 2 for reject.
         gIntValStruc.IntVal(0) = 1 'accept then set to 1
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -130,7 +130,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(1000)
 
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
 
             ' Registers 2177 to 2179 hold the three date fields; the type read from 209 picks
             ' their order. For fields 5, 14, 23: type 0 gives "14/05/23", type 1 "05/14/23", type
@@ -172,7 +172,7 @@ Partial Public Class frmAPP1
 
         ' Flash is written only when this reject command succeeds.
         gIntValStruc.IntVal(0) = 2 'reject then set to 2
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -227,7 +227,7 @@ Partial Public Class frmAPP1
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2201, 2, 16, gInttype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -247,7 +247,7 @@ Partial Public Class frmAPP1
 TRYSTARTCAL:
         Thread.Sleep(50)
         gIntValStruc.IntVal(0) = 1  'Start CAL then set to 1 
-        If MDINGN.ModbusWrite(2203, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2203, 1, 16, gInttype, gSwapByte) = True Then
             btnStartCAL.Enabled = False
             btnAbortCAL.Enabled = True
             btnAcceptCAL.Enabled = True
@@ -278,7 +278,7 @@ TRYSTARTCAL:
         ' Flash is written and the buttons change only when this abort write succeeds; a failed
         ' write puts the polling flag back, since the calibration goes on.
         gIntValStruc.IntVal(0) = 1   'ABORT CAL then set to 1 
-        If MDINGN.ModbusWrite(2204, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2204, 1, 16, gInttype, gSwapByte) = True Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnAcceptCAL.Enabled = True
@@ -327,7 +327,7 @@ TRYSTARTCAL:
 
         Me.Cursor = Cursors.Default
         Windows.Forms.Application.DoEvents()
-        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) = True Then
 
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
 
@@ -340,7 +340,7 @@ TRYSTARTCAL:
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4071, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4071, 4, 4, gRealtype, gSwapByte) = True Then
 
             txtTemperatureCAL.Text = gRealValStruc.RealVal(0)
             txtDetAVGCountCAL.Text = gRealValStruc.RealVal(2)
@@ -361,7 +361,7 @@ TRYSTARTCAL:
             gTryOut = gTryOut + 1
             If gTryOut < 4 Then Exit Sub Else gTryOut = 0
 
-            If MDINGN.ModbusRead(2042, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) = True Then
                 ' A flag of 1 means the device aborted the calibration, so Accept and Reject are
                 ' disabled. Any other value only stops polling and leaves them enabled.
                 If gIntValStruc.IntVal(0) = 1 Then
@@ -454,7 +454,7 @@ TRYSTARTCAL:
             gRealValStruc.RealVal(5) = txtCountP2.Text
 
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4281, 6, 16, gRealtype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -482,7 +482,7 @@ TRYSTARTCAL:
                 Exit Sub
             End If
             gIntValStruc.IntVal(0) = CALPointText   'parameter for break table point index  
-            If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -492,7 +492,7 @@ TRYSTARTCAL:
             gRealValStruc.RealVal(0) = txtCALDensity.Text '   'parameter for breaktable density
             gRealValStruc.RealVal(1) = txtDetAVGCountCAL.Text '   'parameter count Det brake table 
             ' Break-table density and detector count go as two consecutive reals starting at 4277.
-            If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -505,7 +505,7 @@ TRYSTARTCAL:
         ' 2205 takes 1 for accept and 2 for reject. The point data above is written before this
         ' command.
         gIntValStruc.IntVal(0) = 1   'ACCEPT CAL then set to 1 
-        If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -534,7 +534,7 @@ TRYSTARTCAL:
         Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = 2   'REJECT CAL then set to 2 
-        If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -557,7 +557,7 @@ TRYSTARTCAL:
 
         ' Seven reals from 4281: P1 density, ratio and count, then P2 density, ratio and count,
         ' then the slope.
-        If MDINGN.ModbusRead(4281, 7, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) = True Then
 
             txtCALDensityP1.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
@@ -575,7 +575,7 @@ TRYSTARTCAL:
 
         'read avg count last STD
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) = True Then
             txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -589,7 +589,7 @@ TRYSTARTCAL:
         gtempApp = gApp
         gApp = 1
         Dim tempLastSTDDDType As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
 
             tempLastSTDDDType = gIntValStruc.IntVal(0)
         Else
@@ -603,7 +603,7 @@ TRYSTARTCAL:
         Windows.Forms.Application.DoEvents()
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
 
             Select Case tempLastSTDDDType
                 Case 0

@@ -18,7 +18,7 @@ Partial Public Class frmAPP1
         ' Function code 3 reads holding registers. Results land in the shared gIntValStruc when
         ' the fourth argument is 2 and in gRealValStruc when it is 0. Each later call overwrites
         ' them, so copy them out before the next transfer.
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then
             cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -27,7 +27,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then
             cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -36,7 +36,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
             cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -50,7 +50,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' Reads four consecutive values starting at 4141, in this order: carrier gravity, carrier
         ' MAC, solid gravity, solid MAC.
-        If MDINGN.ModbusRead(4141, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) Then
             txtCarrierGravity.Text = gRealValStruc.RealVal(0)
             txtCarrierMAC.Text = gRealValStruc.RealVal(1)
             txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -61,7 +61,7 @@ Partial Public Class frmAPP1
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
 
         Else
@@ -71,7 +71,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -81,7 +81,7 @@ Partial Public Class frmAPP1
 
         Application.DoEvents()
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2034, 1, 3, 2, 0) Then    'cbxStructureUnit
+        If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) Then    'cbxStructureUnit
             cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -90,7 +90,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2065, 1, 3, 2, 0) Then    'cbxSolType
+        If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) Then    'cbxSolType
             cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -100,7 +100,7 @@ Partial Public Class frmAPP1
 
         Application.DoEvents()
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4093, 1, 3, 0, 0) Then    'txtPipeID
+        If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) Then    'txtPipeID
             txtPipeID.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -109,7 +109,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4149, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) Then
             txtSolPolyA.Text = gRealValStruc.RealVal(0)
             txtSolPolyB.Text = gRealValStruc.RealVal(1)
             txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -123,7 +123,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' Function code 4 reads an input register. This measured value is not written back in
         ' btnSubmitD.
-        If MDINGN.ModbusRead(4021, 1, 4, 0, 0) Then    'txtMea1Value
+        If MDINGN.ModbusRead(4021, 1, 4, gRealtype, gSwapByte) Then    'txtMea1Value
             txtMea1Value.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -163,7 +163,7 @@ Partial Public Class frmAPP1
         ' This is a block of four integers: input source, polynomial for equation 1, polynomial
         ' for equation 2, and the use-compensation flag. Setting the source index also raises
         ' cbxTempInputSourceTC_SelectedIndexChanged.
-        If MDINGN.ModbusRead(2191, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2191, 4, 3, gInttype, gSwapByte) Then
             cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
             cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(1)
             cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -180,7 +180,7 @@ Partial Public Class frmAPP1
         ' cbxTempInputSourceTC_SelectedIndexChanged.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -190,7 +190,7 @@ Partial Public Class frmAPP1
 
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2003, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2003, 1, 3, gInttype, gSwapByte) Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -204,7 +204,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4231, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) Then
             txtTempHoldTC.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -214,7 +214,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         ' Reads two values: the temperature at 4 mA, then the temperature at 20 mA.
-        If MDINGN.ModbusRead(4005, 2, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) Then
             txtTemp4mA.Text = gRealValStruc.RealVal(0)
             txtTemp20mA.Text = gRealValStruc.RealVal(1)
         Else
@@ -224,7 +224,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4265, 2, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) Then
             txtReferenceTemp.Text = gRealValStruc.RealVal(0)
             txtTempCoFactor.Text = gRealValStruc.RealVal(1)
 
@@ -235,7 +235,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4233, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) Then
             txtCoefAeq1.Text = gRealValStruc.RealVal(0)
             txtCoefBeq1.Text = gRealValStruc.RealVal(1)
             txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -249,7 +249,7 @@ Partial Public Class frmAPP1
 
         Thread.Sleep(10)
         ' Equation 2 has three coefficients, while equation 1 has four.
-        If MDINGN.ModbusRead(4249, 3, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) Then
             txtCoefAeq2.Text = gRealValStruc.RealVal(0)
             txtCoefBeq2.Text = gRealValStruc.RealVal(1)
             txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -276,7 +276,7 @@ Partial Public Class frmAPP1
         ' Each write sends whatever is in the shared buffer at call time. So every buffer is
         ' filled right before its own write, and the order of these steps must stay paired.
         gIntValStruc.IntVal(0) = cbxSourceHead.SelectedIndex
-        If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then           'cbxSource
+        If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then           'cbxSource
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -284,7 +284,7 @@ Partial Public Class frmAPP1
 
         gIntValStruc.IntVal(0) = cbxisotope.SelectedIndex
         Thread.Sleep(10)
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -303,7 +303,7 @@ Partial Public Class frmAPP1
         gRealValStruc.RealVal(3) = txtSolidMAC.Text
         On Error Resume Next
         ' Uses the same four-value order as the read at 4141.
-        If MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4141, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -312,7 +312,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.WaitCursor
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxPrimary.SelectedIndex
-        If MDINGN.ModbusWrite(2063, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -323,7 +323,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxDensityUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2061, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -333,7 +333,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxStructureUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2034, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2034, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -348,7 +348,7 @@ Partial Public Class frmAPP1
         On Error GoTo SubmitFail
         gRealValStruc.RealVal(0) = txtPipeID.Text
         On Error Resume Next
-        If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -366,7 +366,7 @@ Partial Public Class frmAPP1
         On Error Resume Next
         ' A failed write stops here, before WriteFlash. Registers already written in this run are
         ' then not followed by a flash save.
-        If MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4149, 4, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -501,7 +501,7 @@ SubmitFail:
 
         TabControl1.SelectedTab = tpMeasurementData
 
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' The swap must come before TabDensitySetup is removed, because SwapTabPages needs
             ' both pages in TabControl2. It moves the level tab into the density tab's place.
             SwapTabPages(TabDensitySetup, TabLevelSetup)

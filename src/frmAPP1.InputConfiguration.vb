@@ -17,7 +17,7 @@ Partial Public Class frmAPP1
 
 
         ' gApp is 1-based, so element gApp - 1 holds this application's option code.
-        If gApplication(gApp - 1) = 1 Then '1=option code level
+        If gApplication(gApp - 1) = LEVEL Then '1=option code level
             txtSelectionM1.Text = "Level"
             txtSelectionM2.Text = "Level"
             txtSelectionM3.Text = "Level"
@@ -31,7 +31,7 @@ Partial Public Class frmAPP1
         System.Threading.Thread.Sleep(10)
         ' When gDebug is set, the controls are filled from whatever the shared buffer already
         ' holds, even if the read failed.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Or gDebug Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Or gDebug Then
             ' Fourteen registers from 2121 come back in IntVal(0..13). Indices 11 and 12 are not
             ' used here, and the velocity unit sits at 13, which is register 2134.
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
@@ -55,7 +55,7 @@ Partial Public Class frmAPP1
         ' default cursor before leaving.
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Or gDebug Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Or gDebug Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -65,7 +65,7 @@ Partial Public Class frmAPP1
         System.Threading.Thread.Sleep(10)
         ' Function code 4 reads input registers, so the four measurement values are live readings
         ' and are never written back from this form.
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Or gDebug Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Or gDebug Then
             txtMea1Value.Text = Format(gRealValStruc.RealVal(0), "0.0000")
             txtMea2Value.Text = Format(gRealValStruc.RealVal(1), "0.0000")
             txtMea3Value.Text = Format(gRealValStruc.RealVal(2), "0.0000")
@@ -77,7 +77,7 @@ Partial Public Class frmAPP1
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Or gDebug Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Or gDebug Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -86,7 +86,7 @@ Partial Public Class frmAPP1
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Or gDebug Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Or gDebug Then
             Dim HightVol As Long = gUnsignLongValStruc.LongVal(0)
             ' Bit 10 (mask 1024) of the status word is the high-voltage stable flag. For example,
             ' a status of 1536 has it set, so it reads as stable, and 512 does not.
@@ -109,7 +109,7 @@ Partial Public Class frmAPP1
 
         Me.Cursor = Cursors.Default
 
-        If gApplication(gApp - 1) = 1 Then '1=option code level
+        If gApplication(gApp - 1) = LEVEL Then '1=option code level
             ReadLevelUnit(gApp, Me)
             lblUnit1.Text = gMeasurementUnit1(0)
             lblUnit2.Text = gMeasurementUnit2(0)
@@ -315,7 +315,7 @@ Partial Public Class frmAPP1
 
         ' Function code 16 writes seven consecutive values from 4281. Flash is saved only after
         ' this write succeeds.
-        If MDINGN.ModbusWrite(4281, 7, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4281, 7, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -364,7 +364,7 @@ Partial Public Class frmAPP1
 
         ' Twenty values from 4295 make ten pairs of calibration point and standard ratio,
         ' interleaved point first.
-        If MDINGN.ModbusWrite(4295, 20, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4295, 20, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -381,7 +381,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.WaitCursor
         ' Unlike RefreshOne, this method ignores gDebug, so every read must succeed for the tab to
         ' fill.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -404,7 +404,7 @@ Partial Public Class frmAPP1
         ' Lets the form repaint between the first read and the ones that follow.
         Application.DoEvents()
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2066, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2066, 1, 3, gInttype, gSwapByte) Then
             cbxBulkSolidsFlowUnit.SelectedIndex = gIntValStruc.IntVal(0)
 
         Else
@@ -416,7 +416,7 @@ Partial Public Class frmAPP1
         System.Threading.Thread.Sleep(10)
         ' Bulk density is a holding register (function 3), and btnSubmitDet1 writes it back to the
         ' same address 4157.
-        If MDINGN.ModbusRead(4157, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4157, 1, 3, gRealtype, gSwapByte) Then
             txtBulkDensityValue.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -426,7 +426,7 @@ Partial Public Class frmAPP1
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
             txtRTDTemp.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -436,7 +436,7 @@ Partial Public Class frmAPP1
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
             ' 0 means Fahrenheit and 1 means Celsius. Any other value leaves the previous unit
             ' text in place.
             Select Case gIntValStruc.IntVal(0)
@@ -487,7 +487,7 @@ ReadFailed:
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
         ' Only 11 registers, 2121 to 2131, are written here. The velocity unit goes separately to
         ' 2134 (2121 + 13), so 2132 and 2133 are left untouched.
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -498,7 +498,7 @@ ReadFailed:
         ' The buffer is reused for each single-register write, so index 0 is refilled before each
         ' one.
         gIntValStruc.IntVal(0) = cbxVelocityUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2134, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2134, 1, 16, gInttype, gSwapByte) Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -508,7 +508,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxBulkSolidsFlowUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2066, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2066, 1, 16, gInttype, gSwapByte) Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -519,7 +519,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
         ' The text was checked to be numeric before any write, so CSng converts it here.
         gRealValStruc.RealVal(0) = CSng(txtBulkDensityValue.Text)
-        If MDINGN.ModbusWrite(4157, 1, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4157, 1, 16, gRealtype, gSwapByte) Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

@@ -115,18 +115,18 @@ Partial Public Class frmAPP1
 
         ' 2032 is read here with function 4 for the time left. ReadlevelSetup reads 2032 with
         ' function 3 for the source head, so these are two separate registers.
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4463, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetAVGCount.Text = gRealValStruc.RealVal(0)
         End If
 
         Me.Cursor = Cursors.Default
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2039, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) = True Then
             Me.Cursor = Cursors.Default
             ' A value of 1 in register 2039 means the gauge aborted the standardization. Accept,
             ' Reject and Abort are then disabled, and nothing in this handler enables them again.
@@ -156,7 +156,7 @@ Partial Public Class frmAPP1
         ' A value of 1 in 4041 means standardization starts from a digital input. The page then
         ' hands polling to Timer2 and disables both manual start and this button. A failed read
         ' only beeps.
-        If MDINGN.ModbusRead(4041, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) = True Then
             If gUnsignLongValStruc.LongVal(0) = 1 Then
                 btnStartSTD.Enabled = False
 
@@ -196,7 +196,7 @@ Partial Public Class frmAPP1
 
         gRealValStruc.RealVal(0) = CSng(txtLastSTDCountCAL.Text)
         ' Flash is written only after this register write succeeds.
-        If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4457, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -229,7 +229,7 @@ Partial Public Class frmAPP1
     Private Sub ReadGeneral()
         On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -240,7 +240,7 @@ Partial Public Class frmAPP1
 
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2036, 5, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 5, 3, gInttype, gSwapByte) = True Then
             txtSourceSerial.Text = gIntValStruc.IntVal(1)
             txtSourceTag.Text = gIntValStruc.IntVal(2)
             txtSourceAssay.Text = fnAppendZeroes(CStr(gIntValStruc.IntVal(3)), 4)
@@ -254,7 +254,7 @@ Partial Public Class frmAPP1
         System.Threading.Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(4091, 6, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4091, 6, 3, gRealtype, gSwapByte) = True Then
             txtHalfLife.Text = gRealValStruc.RealVal(0)
             txtSourceActivity.Text = gRealValStruc.RealVal(3)
             txtBKGCounts.Text = gRealValStruc.RealVal(4)
@@ -267,7 +267,7 @@ Partial Public Class frmAPP1
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4525, 2, 3, 4, 0) = True Then
+        If MDINGN.ModbusRead(4525, 2, 3, gULongType, gSwapByte) = True Then
             txtDetUnderRangeLimit.Text = gUnsignLongValStruc.LongVal(0)
             txtDetOverRangeLimit.Text = gUnsignLongValStruc.LongVal(1)
         Else
@@ -278,7 +278,7 @@ Partial Public Class frmAPP1
 
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4029, 2, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4029, 2, 4, gULongType, gSwapByte) = True Then
             txtTotalRawCount.Text = gUnsignLongValStruc.LongVal(0)
             txtTotalFileredCount.Text = gUnsignLongValStruc.LongVal(1)
         Else
@@ -319,7 +319,7 @@ ReadFailed:
 
         Me.Cursor = Cursors.WaitCursor
 
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -345,7 +345,7 @@ ReadFailed:
         gIntValStruc.IntVal(4) = cbxDetHoldMode.SelectedIndex
 
 
-        If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2036, 5, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -359,7 +359,7 @@ ReadFailed:
         gRealValStruc.RealVal(0) = CSng(txtHalfLife.Text)
 
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4091, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -373,7 +373,7 @@ ReadFailed:
         gRealValStruc.RealVal(1) = CSng(txtSourceActivity.Text)
         gRealValStruc.RealVal(2) = CSng(txtBKGCounts.Text)
         gRealValStruc.RealVal(3) = txtDetHoldValue.Text
-        If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4095, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -383,7 +383,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
         gUnsignLongValStruc.LongVal(0) = CULng(txtDetUnderRangeLimit.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtDetOverRangeLimit.Text)
-        If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4525, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -420,7 +420,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
 
         gIntValStruc.IntVal(0) = cbxMaterialType.SelectedIndex
-        If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -429,7 +429,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = cbxSolType.SelectedIndex
-        If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -465,7 +465,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceHeadL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -475,7 +475,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxisotopeL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -484,7 +484,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit1.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -493,7 +493,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength1.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -504,7 +504,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
         ' Detectors 2 and 3 use detector 1's layout shifted by 4000 per detector: unit at 2036,
         ' 6036 and 10036, length at 4095, 8095 and 12095.
-        If MDINGN.ModbusRead(6036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(6036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit2.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -513,7 +513,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(8095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(8095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength2.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -522,7 +522,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(10036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(10036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit3.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -531,7 +531,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(12095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(12095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength3.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -543,7 +543,7 @@ ReadFailed:
         ' The four words are level unit, level type, vapor compensation and cascade level. A unit
         ' of 255 selects the last entry of cbxLevelUnit and the matching gLevelUnit label. Other
         ' values are used directly as indexes into both.
-        If MDINGN.ModbusRead(2067, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2067, 4, 3, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) = 255 Then
 
                 cbxLevelUnit.SelectedIndex = cbxLevelUnit.Items.Count - 1
@@ -569,7 +569,7 @@ ReadFailed:
 
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4281, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) = True Then
             txtMinSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -578,7 +578,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4287, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) = True Then
             txtMaxSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -631,7 +631,7 @@ ReadFailed:
         ' Register 161 is a bit mask of the detectors present, with bit 0 for #1 up to bit 3 for
         ' #4. A value of 5 gives "Only Detector #1, Detector #3 available", and 0 gives "No
         ' Detectors are available".
-        If MDINGN.ModbusRead(161, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(161, 1, 4, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) = 0 Then lblDetStatus.Text = "No Detectors are"
             If (gIntValStruc.IntVal(0) And 1) Then
                 det1 = True

@@ -16,7 +16,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' Each request is preceded by a 10 ms pause. Any failed read beeps, restores the cursor
         ' and stops the refresh, so fields after that read keep their previous values.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) = True Then
 
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
@@ -38,7 +38,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then
 
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
 
@@ -54,7 +54,7 @@ Partial Public Class frmAPP1
         Dim dP1, dP2, dP3, dP4 As Integer
         Dim isVolume As Boolean
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then
             dP1 = gIntValStruc.IntVal(0)
             dP2 = gIntValStruc.IntVal(1)
             dP3 = gIntValStruc.IntVal(2)
@@ -67,7 +67,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then
 
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), dP1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), dP2)
@@ -83,7 +83,7 @@ Partial Public Class frmAPP1
 
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) = True Then
 
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
 
@@ -94,7 +94,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then
 
             ' The status word is tested on bit 10 (1024 = 2^10); any nonzero result counts as
             ' True, so a value of 1030 (1024 + 6) reads as stable and 6 reads as not stable.
@@ -119,7 +119,7 @@ Partial Public Class frmAPP1
 
         ' gApp is 1-based while gApplication is 0-based. Level sensors take their units from
         ' ReadLevelUnit and skip the name-based unit rules below.
-        If gApplication(gApp - 1) = 1 Then ' level sensor only
+        If gApplication(gApp - 1) = LEVEL Then ' level sensor only
             Call ReadLevelUnit(gApp, Me)
             lblUnit1A.Text = gMeasurementUnit1(0)
             lblUnit2A.Text = gMeasurementUnit2(0)
@@ -308,7 +308,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.WaitCursor
 
 
-        If MDINGN.ModbusRead(2351, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2351, 4, 3, gInttype, gSwapByte) = True Then
 
             cbxHoldDensity.SelectedIndex = gIntValStruc.IntVal(0)
             cbxHoldFlow.SelectedIndex = gIntValStruc.IntVal(1)
@@ -322,7 +322,7 @@ Partial Public Class frmAPP1
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4501, 4, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4501, 4, 3, gRealtype, gSwapByte) = True Then
 
             ' The hold values are shown through implicit Single to String conversion, not
             ' ShowDecimal, so they appear unrounded.
@@ -375,7 +375,7 @@ ReadFailed:
 
 
         ' The index block is written first. If it fails, the real values are never sent.
-        If MDINGN.ModbusWrite(2351, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2351, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -390,7 +390,7 @@ ReadFailed:
         gRealValStruc.RealVal(2) = txtHoldMass.Text
         gRealValStruc.RealVal(3) = txtHoldTemp.Text
 
-        If MDINGN.ModbusWrite(4501, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4501, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -480,7 +480,7 @@ ReadFailed:
         Dim dP1, dP2, dP3, dP4 As Integer
         Dim mCode As ULong
 
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True Then
 
             ' The code is copied before the next reads overwrite gUnsignLongValStruc, because the
             ' log line below still needs it.
@@ -506,7 +506,7 @@ ReadFailed:
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then
             dP1 = gIntValStruc.IntVal(0)
             dP2 = gIntValStruc.IntVal(1)
             dP3 = gIntValStruc.IntVal(2)
@@ -518,7 +518,7 @@ ReadFailed:
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then
 
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), dP1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), dP2)
@@ -543,7 +543,7 @@ ReadFailed:
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then
 
             If gUnsignLongValStruc.LongVal(0) And 1024 Then
                 gHVStable = True

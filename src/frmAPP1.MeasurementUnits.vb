@@ -9,7 +9,7 @@ Partial Public Class frmAPP1
         ' the read.
         On Error Resume Next
 
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             ' read unit input
             cbxDensityInput.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = GlobalVar.gIntValStruc.IntVal(1)

@@ -19,7 +19,7 @@ Partial Public Class frmAPP1
             ' read fails and returns, they keep the values already on screen.
             txtLastSTDDTCAL.Text = txtLastSTDDT.Text
             txtLastSTDCountCAL.Text = txtLastSTDCount.Text
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
                 txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -33,7 +33,7 @@ Partial Public Class frmAPP1
                 Return
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                 txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -47,7 +47,7 @@ Partial Public Class frmAPP1
             gtempApp = gApp
             gApp = 1
             Dim DateFormat As Byte
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
                 DateFormat = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -58,7 +58,7 @@ Partial Public Class frmAPP1
             gApp = gtempApp
             Application.DoEvents()
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
                 ' From these cases, IntVal(0) is the day, IntVal(1) the month and IntVal(2) the
                 ' year. A DateFormat other than 0 to 2 matches nothing, so txtLastSTDDT keeps its
                 ' old text and the time is still appended to it below.
@@ -95,12 +95,12 @@ Partial Public Class frmAPP1
             panB9.Enabled = False
             panB10.Enabled = False
             'enable panel S1-S10 according to point
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 ' Reached only when gApplication(gApp - 1) is 1. gApp counts from 1 here.
                 panSpan.Visible = True
                 Thread.Sleep(10)
                 ' gCALPoint is read again below, and that second value is the one the panels use.
-                If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                     gCALPoint = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -108,7 +108,7 @@ Partial Public Class frmAPP1
                     Return
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                     ' 255 selects the last unit, the one at cbxLevelUnit.Items.Count - 1. Any
                     ' other value is used directly as the index, and an index with no entry is
                     ' skipped by On Error Resume Next, leaving the labels unchanged.
@@ -129,7 +129,7 @@ Partial Public Class frmAPP1
                 Thread.Sleep(10)
                 ' In this branch 4281 supplies the minimum span, while the polynomial branch reads
                 ' it as density P1.
-                If MDINGN.ModbusRead(4281, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) Then
                     txtMinSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -137,7 +137,7 @@ Partial Public Class frmAPP1
                     Return
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(4287, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) Then
                     txtMaxSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -154,7 +154,7 @@ Partial Public Class frmAPP1
             End If
 
 
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -235,7 +235,7 @@ Partial Public Class frmAPP1
             ' Values alternate per point, calibration value then standard ratio: point k uses
             ' RealVal(2k-2) and RealVal(2k-1), so point 3 uses RealVal(4) and RealVal(5). All ten
             ' are read whatever gCALPoint is.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                 txtCALB1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
                 txtCALB2.Text = gRealValStruc.RealVal(2)
@@ -263,7 +263,7 @@ Partial Public Class frmAPP1
             End If
             Thread.Sleep(10)
             ' Count for point k is RealVal(k-1).
-            If MDINGN.ModbusRead(4471, 10, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4471, 10, 3, gRealtype, gSwapByte) Then
                 txtCountB1.Text = gRealValStruc.RealVal(0)
                 txtCountB2.Text = gRealValStruc.RealVal(1)
                 txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -300,7 +300,7 @@ Partial Public Class frmAPP1
         ' IntVal(9..12) are cbxTotal1 to 4. With one register per value, IntVal(9) sits at 2221 +
         ' 9 = 2230, where the submit writes cbxTotal1 to 4. That leaves 2229 (cbxAllTotals) read
         ' here but never written back.
-        If MDINGN.ModbusRead(2221, 13, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2221, 13, 3, gInttype, gSwapByte) Then
             ' A value outside a combo's item range raises an error that On Error Resume Next
             ' skips, so that combo keeps its previous selection.
             cbxTotalSource1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -324,7 +324,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' Function 4 reads input registers, while the settings use function 3 (holding). These
         ' totals are shown with one decimal and are never written back.
-        If MDINGN.ModbusRead(4091, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4091, 4, 4, gRealtype, gSwapByte) Then
             txtTotalValue1.Text = Format(gRealValStruc.RealVal(0), "0.0")
             txtTotalValue2.Text = Format(gRealValStruc.RealVal(1), "0.0")
             txtTotalValue3.Text = Format(gRealValStruc.RealVal(2), "0.0")
@@ -337,7 +337,7 @@ Partial Public Class frmAPP1
         Thread.Sleep(10)
         ' Four threshold limits followed by four units per pulse. The submit writes this same
         ' layout back to 4341.
-        If MDINGN.ModbusRead(4341, 8, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4341, 8, 3, gRealtype, gSwapByte) Then
             txtThresholdLimit1.Text = gRealValStruc.RealVal(0)
             txtThresholdLimit2.Text = gRealValStruc.RealVal(1)
             txtThresholdLimit3.Text = gRealValStruc.RealVal(2)
@@ -430,7 +430,7 @@ Partial Public Class frmAPP1
         ' Each batch is written only if the one before it succeeded. A failure here or later
         ' returns before WriteFlash, so batches already sent stay in the device's registers but
         ' are not saved to its memory.
-        If Not MDINGN.ModbusWrite(2221, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2221, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Return
@@ -443,7 +443,7 @@ Partial Public Class frmAPP1
         gIntValStruc.IntVal(1) = cbxTotal2.SelectedIndex
         gIntValStruc.IntVal(2) = cbxTotal3.SelectedIndex
         gIntValStruc.IntVal(3) = cbxTotal4.SelectedIndex
-        If Not MDINGN.ModbusWrite(2230, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2230, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Return
@@ -467,7 +467,7 @@ Partial Public Class frmAPP1
             Me.Cursor = Cursors.Default
             Return
         End If
-        If Not MDINGN.ModbusWrite(4341, 8, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4341, 8, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Return

@@ -24,7 +24,7 @@ Partial Public Class frmAPP1
         ' IntVal(4*(n-1)+3) in the order source, delay, action, setup. For example, alarm 5 uses
         ' 16 to 19. Source, action and setup are used directly as combo indices, so the combo item
         ' order must match the device's value order.
-        If MDINGN.ModbusRead(&H8C1US, &H40US, 3, 2, 0) Then
+        If MDINGN.ModbusRead(&H8C1US, &H40US, 3, gInttype, gSwapByte) Then
             'success
 
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -125,7 +125,7 @@ Partial Public Class frmAPP1
         ' RealVal(3*(n-1)) to RealVal(3*(n-1)+2) as set point, clear point and hold value. For
         ' example, alarm 10 uses 27, 28 and 29. CStr formats them with the current culture's
         ' decimal separator.
-        If MDINGN.ModbusRead(&H1109US, &H30US, 3, 0, 0) Then
+        If MDINGN.ModbusRead(&H1109US, &H30US, 3, gRealtype, gSwapByte) Then
             'success
 
             txtSetPoint1.Text = CStr(gRealValStruc.RealVal(0))
@@ -208,7 +208,7 @@ Partial Public Class frmAPP1
         ' Reads one 16-bit word into gUIntValStruc. Bit n-1 holds the state of alarm n, so &H1 is
         ' alarm 1 and &H8000 is alarm 16. A nonzero result of each And counts as True, which gives
         ' "Set". Zero gives "Clear".
-        If MDINGN.ModbusRead(&H803US, &H1US, 4, 6, 0) Then
+        If MDINGN.ModbusRead(&H803US, &H1US, 4, gUInttype, gSwapByte) Then
             'success
 
             If (gUIntValStruc.IntVal(0) And &H1) Then

@@ -264,7 +264,7 @@ Partial Public Class frmAPP1
 
         ' All 64 integer slots are written in one call starting at 2241. A zero result beeps and
         ' stops, so the real values and the flash save are not done.
-        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = 0) Then
+        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -328,7 +328,7 @@ Partial Public Class frmAPP1
 
         ' The 48 reals are written only after the integer block succeeded, so a failure here
         ' leaves the integers already sent but not saved to flash.
-        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = 0) Then
+        If (Err.Number <> 0 OrElse MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -400,7 +400,7 @@ Partial Public Class frmAPP1
         Cursor = Cursors.WaitCursor
         ' The slope factor command is one integer written at 301.
         gIntValStruc.IntVal(0) = 9
-        If (MDINGN.ModbusWrite(301, 1, 16, 2, 0) = 0) Then
+        If (MDINGN.ModbusWrite(301, 1, 16, gInttype, gSwapByte) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             gApp = gtempApp
@@ -437,7 +437,7 @@ Partial Public Class frmAPP1
 
         ' The selected index of cbxAllTotals is written as a single value at 2229; a zero result
         ' beeps and leaves flash untouched.
-        If (MDINGN.ModbusWrite(2229, 1, 16, 2, 0) = 0) Then
+        If (MDINGN.ModbusWrite(2229, 1, 16, gInttype, gSwapByte) = 0) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

@@ -41,7 +41,7 @@ Partial Public Class frmAPP1
         End If
 
         ' Sends the type index and cycle time as two registers starting at 2171.
-        If MDINGN.ModbusWrite(2171, 2, 16, 2, eAppNO.con_Noapp) = False Then
+        If MDINGN.ModbusWrite(2171, 2, 16, gInttype, eAppNO.con_Noapp) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -60,7 +60,7 @@ Partial Public Class frmAPP1
             ' With the 1 s wait before every attempt, this read can hold the form for about 4 s
             ' before it gives up.
             Threading.Thread.Sleep(1000) 'needs time
-            If MDINGN.ModbusRead(4457, 1, 3, eAppNO.con_Noapp, 0) = True Then
+            If MDINGN.ModbusRead(4457, 1, 3, eAppNO.con_Noapp, gSwapByte) = True Then
                 Me.txtLastSTDCount.Text = CStr(gRealValStruc.RealVal(0))
                 Exit Do
             Else
@@ -83,7 +83,7 @@ Partial Public Class frmAPP1
         Dim mTypeSTD As Byte
         Do
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, eAppNO.con_Dos, 0) = True Then
+            If MDINGN.ModbusRead(209, 1, 3, eAppNO.con_Dos, gSwapByte) = True Then
                 ' This value picks the date order below. Any value other than 0, 1 or 2 matches no
                 ' case, and the time is then appended to whatever text the box already holds.
                 mTypeSTD = gIntValStruc.IntVal(0)
@@ -111,7 +111,7 @@ Partial Public Class frmAPP1
             ' IntVal(0..2) hold the date parts and IntVal(3..5) the hours, minutes and seconds.
             ' The "00" format pads to two digits, so 7 prints as "07", while a wider number prints
             ' in full.
-            If MDINGN.ModbusRead(2177, 6, 3, eAppNO.con_Dos, 0) = True Then
+            If MDINGN.ModbusRead(2177, 6, 3, eAppNO.con_Dos, gSwapByte) = True Then
                 Select Case mTypeSTD
                     Case 0 'MM/DD/YYYY
                         Me.txtLastSTDDT.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
@@ -139,7 +139,7 @@ Partial Public Class frmAPP1
             System.Threading.Thread.Sleep(50)
             ' Writing 1 to 2173 starts the run. Abort writes 1 to 2174 instead.
             gIntValStruc.IntVal(0) = 1 'start Standard
-            If MDINGN.ModbusWrite(2173, 1, 16, 2, eAppNO.con_Noapp) = True Then
+            If MDINGN.ModbusWrite(2173, 1, 16, gInttype, eAppNO.con_Noapp) = True Then
                 Me.btnStartSTD.Enabled = False
                 Me.btnAbortSTD.Enabled = True
                 Me.btnAccept.Enabled = True
@@ -205,7 +205,7 @@ Partial Public Class frmAPP1
         Application.DoEvents()
         gTryOut = 0
         Do
-            If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
                 Me.txtTimeLeftSTD.Text = CStr(gIntValStruc.IntVal(0))
                 Exit Do
             Else
@@ -224,7 +224,7 @@ Partial Public Class frmAPP1
 
         gTryOut = 0
         Do
-            If MDINGN.ModbusRead(4463, 1, 3, eAppNO.con_Noapp, 0) = True Then
+            If MDINGN.ModbusRead(4463, 1, 3, eAppNO.con_Noapp, gSwapByte) = True Then
                 Me.txtDetAVGCount.Text = CStr(gRealValStruc.RealVal(0))
                 Exit Do
             Else
@@ -254,7 +254,7 @@ Partial Public Class frmAPP1
                 Threading.Thread.Sleep(10)
                 ' When 2039 reads 1, the device aborted the run itself. The form goes back to idle
                 ' with Accept and Reject disabled.
-                If MDINGN.ModbusRead(2039, 1, 4, eAppNO.con_Dos, 0) = True Then
+                If MDINGN.ModbusRead(2039, 1, 4, eAppNO.con_Dos, gSwapByte) = True Then
                     Me.Cursor = Cursors.Default
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortSTD.Text = "Aborted by System"
@@ -335,7 +335,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.Default
         Dim blnResult As Boolean
 
-        blnResult = MDINGN.ModbusRead(2041, 1, 4, 2, 0)
+        blnResult = MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte)
         If blnResult = True Then
             Me.txtTimeLeftCAL.Text = CStr(gIntValStruc.IntVal(0))
         Else
@@ -354,7 +354,7 @@ Partial Public Class frmAPP1
         Me.Cursor = Cursors.Default
         Dim blnResult As Boolean
 
-        blnResult = MDINGN.ModbusRead(2032, 1, 4, 2, 0)
+        blnResult = MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte)
         If blnResult = True Then
             Me.txtTimeLeftSTD.Text = CStr(gIntValStruc.IntVal(0))
         Else
@@ -426,7 +426,7 @@ Partial Public Class frmAPP1
 
             ' Sends four registers from 2191: temperature source, the two polynomial selections
             ' and the compensation switch.
-            If MDINGN.ModbusWrite(2191, 4, 16, 2, eAppNO.con_Noapp) = False Then
+            If MDINGN.ModbusWrite(2191, 4, 16, gInttype, eAppNO.con_Noapp) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -439,7 +439,7 @@ Partial Public Class frmAPP1
             'analog or digital input
             If Me.cbxTempInputSourceTC.SelectedIndex = 2 Then 'Analog
                 gIntValStruc.IntVal(0) = 1 'activate
-                If MDINGN.ModbusWrite(2011, 1, 16, 2, eAppNO.con_Noapp) = False Then
+                If MDINGN.ModbusWrite(2011, 1, 16, gInttype, eAppNO.con_Noapp) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -447,21 +447,21 @@ Partial Public Class frmAPP1
                 System.Threading.Thread.Sleep(10)
                 'Temperature unit for Analog input
                 gIntValStruc.IntVal(0) = Me.cbxTemperatureUnit.SelectedIndex
-                If MDINGN.ModbusWrite(2013, 1, 16, 2, eAppNO.con_Noapp) = False Then
+                If MDINGN.ModbusWrite(2013, 1, 16, gInttype, eAppNO.con_Noapp) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             ElseIf Me.cbxTempInputSourceTC.SelectedIndex = 3 Then 'temperature unit for Digital Input 'Digital
                 gIntValStruc.IntVal(0) = 1 'activate
-                If MDINGN.ModbusWrite(2001, 1, 16, 2, eAppNO.con_Noapp) = False Then
+                If MDINGN.ModbusWrite(2001, 1, 16, gInttype, eAppNO.con_Noapp) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 System.Threading.Thread.Sleep(10)
                 gIntValStruc.IntVal(0) = Me.cbxTemperatureUnit.SelectedIndex
-                If MDINGN.ModbusWrite(2003, 1, 16, 2, eAppNO.con_Noapp) = False Then
+                If MDINGN.ModbusWrite(2003, 1, 16, gInttype, eAppNO.con_Noapp) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -472,7 +472,7 @@ Partial Public Class frmAPP1
             System.Threading.Thread.Sleep(10)
 
             gRealValStruc.RealVal(0) = CSng(Me.txtTempHoldTC.Text)
-            If MDINGN.ModbusWrite(4231, 1, 16, 0, eAppNO.con_Noapp) = False Then
+            If MDINGN.ModbusWrite(4231, 1, 16, gRealtype, eAppNO.con_Noapp) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -483,7 +483,7 @@ Partial Public Class frmAPP1
 
             gRealValStruc.RealVal(0) = CSng(Me.txtTemp4mA.Text)
             gRealValStruc.RealVal(1) = CSng(Me.txtTemp20mA.Text)
-            If MDINGN.ModbusWrite(4005, 2, 16, 0, eAppNO.con_Noapp) = False Then
+            If MDINGN.ModbusWrite(4005, 2, 16, gRealtype, eAppNO.con_Noapp) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -494,7 +494,7 @@ Partial Public Class frmAPP1
 
             gRealValStruc.RealVal(0) = CSng(Me.txtReferenceTemp.Text)
             gRealValStruc.RealVal(1) = CSng(Me.txtTempCoFactor.Text)
-            If MDINGN.ModbusWrite(4265, 2, 16, 0, eAppNO.con_Noapp) = False Then
+            If MDINGN.ModbusWrite(4265, 2, 16, gRealtype, eAppNO.con_Noapp) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -508,7 +508,7 @@ Partial Public Class frmAPP1
             gRealValStruc.RealVal(1) = CSng(Me.txtCoefBeq1.Text)
             gRealValStruc.RealVal(2) = CSng(Me.txtCoefCeq1.Text)
             gRealValStruc.RealVal(3) = CSng(Me.txtCoefDeq1.Text)
-            If MDINGN.ModbusWrite(4233, 4, 16, 0, eAppNO.con_Noapp) = False Then
+            If MDINGN.ModbusWrite(4233, 4, 16, gRealtype, eAppNO.con_Noapp) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -521,7 +521,7 @@ Partial Public Class frmAPP1
         gRealValStruc.RealVal(0) = CSng(Me.txtCoefAeq2.Text)
         gRealValStruc.RealVal(1) = CSng(Me.txtCoefBeq2.Text)
         gRealValStruc.RealVal(2) = CSng(Me.txtCoefCeq2.Text)
-        If MDINGN.ModbusWrite(4249, 3, 16, 0, eAppNO.con_Noapp) = False Then
+        If MDINGN.ModbusWrite(4249, 3, 16, gRealtype, eAppNO.con_Noapp) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -557,7 +557,7 @@ Partial Public Class frmAPP1
 
         System.Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 1 'stop Standard
-        If MDINGN.ModbusWrite(2174, 1, 16, 2, eAppNO.con_Noapp) = True Then
+        If MDINGN.ModbusWrite(2174, 1, 16, gInttype, eAppNO.con_Noapp) = True Then
             Me.btnStartSTD.Enabled = True
             Me.btnAbortSTD.Enabled = False
             Me.btnAccept.Enabled = True

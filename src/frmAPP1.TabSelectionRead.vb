@@ -67,7 +67,7 @@ Partial Public Class frmAPP1
             ' STD Auto Begin
             System.Threading.Thread.Sleep(10)
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(4041, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) Then
                 ' A value of 1 means a standardization was started by a digital input action.
                 ' Manual start is disabled and Timer2 is started to follow it.
                 If gUnsignLongValStruc.LongVal(0) = 1 Then
@@ -92,7 +92,7 @@ Partial Public Class frmAPP1
             System.Threading.Thread.Sleep(10)
         ElseIf TabControl1.SelectedTab Is tpSetup Then
             ' gApp is used one-based here. Level applications (value 1) get the level setup page.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 ReadlevelSetup()
             Else
                 ReadOnce()
@@ -118,12 +118,12 @@ Partial Public Class frmAPP1
         Dim a As Integer
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2201, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) Then
             cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeCAL.Text = CStr(gIntValStruc.IntVal(1))
             ' A level application always shows the first calibration method, whatever the gauge
             ' reports.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 cbxCALMethod.SelectedIndex = 0
             Else
                 cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
@@ -133,10 +133,10 @@ Partial Public Class frmAPP1
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' Level Unit M1
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 ' 255 selects the last entry of the level unit list, so gLevelUnit needs at least
                 ' as many entries as cbxLevelUnit. Any other value indexes gLevelUnit directly.
                 If gIntValStruc.IntVal(0) = 255 Then
@@ -156,7 +156,7 @@ Partial Public Class frmAPP1
 
             System.Threading.Thread.Sleep(10)
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -204,7 +204,7 @@ Partial Public Class frmAPP1
         If cbxCALMethod.Text = "Polynomial" Then
             ' Polynomial reads 7 reals in this order: P1 density, ratio and count, then P2
             ' density, ratio and count, then the slope.
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                 txtCALDensityP1.Text = CStr(gRealValStruc.RealVal(0))
                 If txtCALDensityP1.Text <> 0 Then
                     gCALPoint = 2
@@ -231,7 +231,7 @@ Partial Public Class frmAPP1
         Else
             ' Other methods read 20 reals as ten pairs of point value and STD ratio, B1 to B10.
             ' B10 never adds an entry to the point list.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                 txtCALB1.Text = CStr(gRealValStruc.RealVal(0))
                 If txtCALB1.Text <> 0 Then
                     gCALPoint = 2
@@ -360,11 +360,11 @@ Partial Public Class frmAPP1
     Private Sub ReadSTD()
         On Error Resume Next
 
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' Refresh Level UNit M1
             ' Level Unit M1
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 255 Then
                     lblUnitM1.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
                     lblCALUnit.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
@@ -401,7 +401,7 @@ Partial Public Class frmAPP1
         End If
         Me.Cursor = Cursors.WaitCursor
         ' The two integers are the STD type index and the cycle time.
-        If MDINGN.ModbusRead(2171, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) Then
             cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeSTD.Text = CStr(gIntValStruc.IntVal(1))
         Else
@@ -411,7 +411,7 @@ Partial Public Class frmAPP1
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
             txtLastSTDCount.Text = CStr(gRealValStruc.RealVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -425,7 +425,7 @@ Partial Public Class frmAPP1
         ' too, or every later read would use the wrong application.
         gApp = 1
         Dim DateFormat As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             DateFormat = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -437,7 +437,7 @@ Partial Public Class frmAPP1
 
         System.Windows.Forms.Application.DoEvents()
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
             ' Each date field is padded to two digits. For example, with IntVal 5, 12, 24, 8, 3, 9
             ' and format 1, the text reads "05/12/24  08:03:09". Format 0 swaps the first two
             ' fields, and format 2 reverses all three.

@@ -203,7 +203,7 @@ Partial Public Class frmAPP2
         ' list fails on assignment and the previous selection stays.
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) = True Then
             ' The material type code is used directly as the list index, and setting it refills
             ' the three measurement lists. This read therefore has to come before the measurement
             ' indexes from register 2091 are applied.
@@ -221,7 +221,7 @@ Partial Public Class frmAPP2
         ' Register 2091 holds six values interleaved per channel: measurement then unit for
         ' channel 2, then for 3, then for 4. Any value other than 255 is taken as the list index,
         ' so the item order in each list must match the instrument's codes.
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) = True Then
             ' A stored value of 255 selects the last list item, which is "Not Used" in the
             ' measurement lists. btnSubmitAddition_Click writes 255 back for the last item, so the
             ' last entry of each list must stay the one the instrument codes as 255.
@@ -262,7 +262,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -302,7 +302,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         ' Four decimal-place values, one for each of channels 1 to 4. The measurement and unit
         ' block covers only channels 2 to 4.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then
             txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
             txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
             txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -316,7 +316,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         ' With 0 instead of 2 in the fourth argument, the values arrive in gRealValStruc. They are
         ' six reals, as min/max pairs for channels 2, 3 and 4.
-        If MDINGN.ModbusRead(4181, 6, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4181, 6, 3, gRealtype, gSwapByte) = True Then
             txtMinSpan2.Text = gRealValStruc.RealVal(0)
             txtMaxSpan2.Text = gRealValStruc.RealVal(1)
             txtMinSpan3.Text = gRealValStruc.RealVal(2)
@@ -353,7 +353,7 @@ Partial Public Class frmAPP2
         ' The blocks go out in order: measurement and unit, then decimal places, then spans. A
         ' failure stops the sequence there, leaving earlier blocks written but WriteFlash not
         ' called.
-        If MDINGN.ModbusWrite(2091, 6, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2091, 6, 16, gInttype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -376,7 +376,7 @@ Partial Public Class frmAPP2
         End If
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -398,7 +398,7 @@ Partial Public Class frmAPP2
         End If
         ' The spans are written as six reals, min then max for channels 2, 3 and 4, in the same
         ' layout as the read.
-        If MDINGN.ModbusWrite(4181, 6, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4181, 6, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -27,7 +27,7 @@ Partial Public Class frmAPP2
         ' Function code 16 is the Modbus Write Multiple Registers request, here with a count of
         ' one value. Throughout this file integer values from gIntValStruc go with 2 as the fourth
         ' argument, and real values from gRealValStruc go with 0.
-        If Not MDINGN.ModbusWrite(2032, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -36,7 +36,7 @@ Partial Public Class frmAPP2
         'IsotopeIndex
         gIntValStruc.IntVal(0) = cbxisotopeL.SelectedIndex
         Thread.Sleep(10)
-        If Not MDINGN.ModbusWrite(2373, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -48,7 +48,7 @@ Partial Public Class frmAPP2
         ' When no item is chosen SelectedIndex is -1, and that value is written as it stands, as
         ' with every combo box in this handler.
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit2.SelectedIndex
-        If Not MDINGN.ModbusWrite(2036, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor
-        If Not MDINGN.ModbusWrite(4095, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -94,7 +94,7 @@ Partial Public Class frmAPP2
 
         ' IntVal(0) to IntVal(3) go out as four consecutive values starting at 2067. The slots
         ' must keep the order unit, type, vapour compensation, cascade.
-        If Not MDINGN.ModbusWrite(2067, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2067, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -110,7 +110,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor
-        If Not MDINGN.ModbusWrite(4281, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -126,7 +126,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4287, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4287, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -171,7 +171,7 @@ Partial Public Class frmAPP2
 
         ' The value 1 is the point number for B1.
         gIntValStruc.IntVal(0) = 1
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -191,7 +191,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -240,7 +240,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -251,7 +251,7 @@ Partial Public Class frmAPP2
         Thread.Sleep(10)
         ' The number written to 2207 must match the button's point, here 10 for B10.
         gIntValStruc.IntVal(0) = 10
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -289,7 +289,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -299,7 +299,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 9
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -336,7 +336,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -346,7 +346,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 8
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -383,7 +383,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -393,7 +393,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 7
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -430,7 +430,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -440,7 +440,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 6
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -476,7 +476,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -486,7 +486,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 5
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -522,7 +522,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -531,7 +531,7 @@ Partial Public Class frmAPP2
         '--------------------------------------------
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 4
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -569,7 +569,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -580,7 +580,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 3
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -618,7 +618,7 @@ Partial Public Class frmAPP2
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4277, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -628,7 +628,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 2
-        If Not MDINGN.ModbusWrite(2207, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -657,7 +657,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 10
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -681,7 +681,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 9
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -702,7 +702,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 8
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -723,7 +723,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 7
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -744,7 +744,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 6
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -764,7 +764,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 5
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -784,7 +784,7 @@ Partial Public Class frmAPP2
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 4
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

@@ -30,7 +30,7 @@ Partial Public Class frmAPP2
         ' the write.
         gIntValStruc.IntVal(0) = 3
         ' A failed write ends with only a beep and the default cursor, with no message shown.
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -54,7 +54,7 @@ Partial Public Class frmAPP2
         Thread.Sleep(10)
         ' Same sequence as point 3, with 2 as the point number.
         gIntValStruc.IntVal(0) = 2
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -79,7 +79,7 @@ Partial Public Class frmAPP2
         ' Same sequence as point 3, with 1 as the point number.
         gIntValStruc.IntVal(0) = 1
 
-        If Not MDINGN.ModbusWrite(2208, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -40,7 +40,7 @@ Partial Public Class frmAPP2
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
 
-        If (MDINGN.ModbusWrite(4271, 1, 16, 0, 0)) = False Then
+        If (MDINGN.ModbusWrite(4271, 1, 16, gRealtype, gSwapByte)) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -62,7 +62,7 @@ Partial Public Class frmAPP2
             End If
             gRealValStruc.RealVal(0) = CType(txtDensitySTD.Text, Single)
 
-            If (MDINGN.ModbusWrite(4281, 1, 16, 0, 0)) = False Then
+            If (MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte)) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -81,7 +81,7 @@ Partial Public Class frmAPP2
             End If
             gRealValStruc.RealVal(0) = CType(txtDensitySTD.Text, Single)
 
-            If (MDINGN.ModbusWrite(4295, 1, 16, 0, 0)) = False Then
+            If (MDINGN.ModbusWrite(4295, 1, 16, gRealtype, gSwapByte)) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -92,7 +92,7 @@ Partial Public Class frmAPP2
 
             gRealValStruc.RealVal(0) = CType(txtDetAVGCount.Text, Single)
 
-            If (MDINGN.ModbusWrite(4471, 1, 16, 0, 0)) = False Then
+            If (MDINGN.ModbusWrite(4471, 1, 16, gRealtype, gSwapByte)) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -109,7 +109,7 @@ Partial Public Class frmAPP2
         gtempApp = gApp
         gApp = 1
 
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             ' CByte raises an error for values outside 0 to 255. Under On Error Resume Next, i
             ' then stays 0 and the date is shown in the case 0 order.
             i = CByte(gIntValStruc.IntVal(0))
@@ -127,7 +127,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(0) = 1
 
         ' Accept sends 1 to 2175; btnReject_Click sends 2 to the same register.
-        If (MDINGN.ModbusWrite(2175, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte)) Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -142,7 +142,7 @@ Partial Public Class frmAPP2
 
         Sleep(1000)
 
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
             ' i selects the date order. 0 puts IntVal(1) first, 1 keeps IntVal(0)/(1)/(2), and 2
             ' reverses to IntVal(2)/(1)/(0). Any other value leaves the previous date text in
             ' place, and the time is still appended. Format "00" pads to two digits, so 5 shows as
@@ -205,7 +205,7 @@ Partial Public Class frmAPP2
 
         gIntValStruc.IntVal(0) = 2
 
-        If (MDINGN.ModbusWrite(2175, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte)) Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -268,7 +268,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text
 
-        If (MDINGN.ModbusWrite(2201, 2, 16, 2, 0)) = False Then
+        If (MDINGN.ModbusWrite(2201, 2, 16, gInttype, gSwapByte)) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -295,7 +295,7 @@ Start_Calibration:
         ' Only the start command is retried; the configuration write and WriteFlash1 above run
         ' once. Four attempts are made in all: the fourth failure brings gTryOut to 4 and gives
         ' up.
-        If (MDINGN.ModbusWrite(2203, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2203, 1, 16, gInttype, gSwapByte)) Then
             btnStartCAL.Enabled = False
             btnAbortCAL.Enabled = True
             btnAcceptCAL.Enabled = True
@@ -343,7 +343,7 @@ Start_Calibration:
 
         gIntValStruc.IntVal(0) = 1
 
-        If (MDINGN.ModbusWrite(2204, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2204, 1, 16, gInttype, gSwapByte)) Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnAcceptCAL.Enabled = True
@@ -402,7 +402,7 @@ Start_Calibration:
 
         Application.DoEvents()
 
-        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -417,7 +417,7 @@ Start_Calibration:
 
         Sleep(10)
 
-        If MDINGN.ModbusRead(4071, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4071, 4, 4, gRealtype, gSwapByte) Then
 
             txtTemperatureCAL.Text = gRealValStruc.RealVal(0)
             txtDetAVGCountCAL.Text = gRealValStruc.RealVal(2)
@@ -443,7 +443,7 @@ Start_Calibration:
                 Exit Sub
             Else
                 gTryOut = 0
-                If MDINGN.ModbusRead(2042, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) Then
 
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortCAL.Text = "Aborted by System"
@@ -557,7 +557,7 @@ Start_Calibration:
 
             Me.Cursor = Cursors.WaitCursor
 
-            If (MDINGN.ModbusWrite(4281, 6, 16, 0, 0)) = False Then
+            If (MDINGN.ModbusWrite(4281, 6, 16, gRealtype, gSwapByte)) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -588,7 +588,7 @@ Start_Calibration:
             gIntValStruc.IntVal(0) = CInt(CALPointText)
 
             ' The point number goes to 2207 before its density and count are written to 4277.
-            If (MDINGN.ModbusWrite(2207, 1, 16, 2, 0)) = False Then
+            If (MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte)) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -601,7 +601,7 @@ Start_Calibration:
             gRealValStruc.RealVal(0) = CType(txtCALDensity.Text, Single)
             gRealValStruc.RealVal(1) = CType(txtDetAVGCountCAL.Text, Single)
 
-            If (MDINGN.ModbusWrite(4277, 2, 16, 0, 0)) = False Then
+            If (MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte)) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -617,7 +617,7 @@ Start_Calibration:
         gIntValStruc.IntVal(0) = 1
 
         ' Accept sends 1 to 2205; btnRejectCAL_Click sends 2 to the same register.
-        If (MDINGN.ModbusWrite(2205, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte)) Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -654,7 +654,7 @@ Start_Calibration:
 
         gIntValStruc.IntVal(0) = 2
 
-        If (MDINGN.ModbusWrite(2205, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte)) Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -679,7 +679,7 @@ Start_Calibration:
         Dim i As Byte
 
         ' The seventh value, read after the two points, fills the slope box.
-        If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
             txtCALDensityP1.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
             txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -695,7 +695,7 @@ Start_Calibration:
 
         Sleep(10)
 
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
             txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -708,7 +708,7 @@ Start_Calibration:
         gtempApp = gApp
         gApp = 1
 
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             i = CByte(gIntValStruc.IntVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -723,7 +723,7 @@ Start_Calibration:
 
         Sleep(10)
 
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
             Select Case i
                 Case Is = 0
                     txtLastSTDDT.Text = _

@@ -16,7 +16,7 @@ Partial Public Class frmAPP2
         ' Integer results come back in gIntValStruc.IntVal. The requests that fill real-valued
         ' fields pass 0 instead of 2 as the fourth argument and take their results from
         ' gRealValStruc.RealVal.
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then
             cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -26,7 +26,7 @@ Partial Public Class frmAPP2
         ' Each request is separated by a 10 ms pause on the UI thread, so the whole sequence
         ' blocks the window apart from the DoEvents calls.
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then
             cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -34,7 +34,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
             cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -47,7 +47,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         ' One request returns four consecutive reals, in the order carrier gravity, carrier MAC,
         ' solid gravity, solid MAC. The count must match the number of slots copied out.
-        If MDINGN.ModbusRead(4141, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) Then
             txtCarrierGravity.Text = gRealValStruc.RealVal(0)
             txtCarrierMAC.Text = gRealValStruc.RealVal(1)
             txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -58,7 +58,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -66,7 +66,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -75,7 +75,7 @@ Partial Public Class frmAPP2
         End If
         Application.DoEvents()
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2034, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) Then
             cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -83,7 +83,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2065, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) Then
             cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -92,7 +92,7 @@ Partial Public Class frmAPP2
         End If
         Application.DoEvents()
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4093, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) Then
             txtPipeID.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -101,7 +101,7 @@ Partial Public Class frmAPP2
         End If
         System.Threading.Thread.Sleep(10)
         ' Four polynomial coefficients A to D arrive in order in RealVal(0) to RealVal(3).
-        If MDINGN.ModbusRead(4149, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) Then
             txtSolPolyA.Text = gRealValStruc.RealVal(0)
             txtSolPolyB.Text = gRealValStruc.RealVal(1)
             txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -114,7 +114,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         ' If this measured-value read fails, the method returns before the unit label and the
         ' submit buttons are touched.
-        If MDINGN.ModbusRead(4021, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 1, 4, gRealtype, gSwapByte) Then
             txtMea1Value.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -155,7 +155,7 @@ Partial Public Class frmAPP2
         ' Four integers in one request: input source, equation 1 type, equation 2 type and the use
         ' flag. Setting SelectedIndex on the source box raises its SelectedIndexChanged handler,
         ' which enables the matching fields.
-        If MDINGN.ModbusRead(2191, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2191, 4, 3, gInttype, gSwapByte) Then
             cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
             cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(1)
             cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -170,7 +170,7 @@ Partial Public Class frmAPP2
         ' source skips the unit read and disables the unit box.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -179,7 +179,7 @@ Partial Public Class frmAPP2
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2003, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2003, 1, 3, gInttype, gSwapByte) Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -191,7 +191,7 @@ Partial Public Class frmAPP2
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4231, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) Then
             txtTempHoldTC.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -202,7 +202,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         ' The 4 mA and 20 mA values are read for every source, including sources where their
         ' fields end up disabled.
-        If MDINGN.ModbusRead(4005, 2, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) Then
             txtTemp4mA.Text = gRealValStruc.RealVal(0)
             txtTemp20mA.Text = gRealValStruc.RealVal(1)
         Else
@@ -212,7 +212,7 @@ Partial Public Class frmAPP2
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4265, 2, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) Then
             txtReferenceTemp.Text = gRealValStruc.RealVal(0)
             txtTempCoFactor.Text = gRealValStruc.RealVal(1)
         Else
@@ -222,7 +222,7 @@ Partial Public Class frmAPP2
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4233, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) Then
             txtCoefAeq1.Text = gRealValStruc.RealVal(0)
             txtCoefBeq1.Text = gRealValStruc.RealVal(1)
             txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -235,7 +235,7 @@ Partial Public Class frmAPP2
 
         System.Threading.Thread.Sleep(10)
         ' Equation 2 reads three coefficients, while equation 1 reads four.
-        If MDINGN.ModbusRead(4249, 3, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) Then
             txtCoefAeq2.Text = gRealValStruc.RealVal(0)
             txtCoefBeq2.Text = gRealValStruc.RealVal(1)
             txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -268,14 +268,14 @@ Partial Public Class frmAPP2
         ' The shared buffer is loaded immediately before each write. Whatever IntVal(0) holds at
         ' the call is what gets sent.
         gIntValStruc.IntVal(0) = cbxSourceHead.SelectedIndex
-        If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = cbxisotope.SelectedIndex
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -289,7 +289,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(1) = txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = txtSolidGravity.Text
         gRealValStruc.RealVal(3) = txtSolidMAC.Text
-        If MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4141, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -297,7 +297,7 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxPrimary.SelectedIndex
-        If MDINGN.ModbusWrite(2063, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -307,7 +307,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxDensityUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2061, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -316,7 +316,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxStructureUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2034, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2034, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -328,7 +328,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = txtPipeID.Text
-        If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -341,7 +341,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(1) = txtSolPolyB.Text
         gRealValStruc.RealVal(2) = txtSolPolyC.Text
         gRealValStruc.RealVal(3) = txtSolPolyD.Text
-        If MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4149, 4, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -461,7 +461,7 @@ Partial Public Class frmAPP2
         TabControl1.SelectedTab = tpMeasurementData
         ' gApp is used 1-based here: gApp = 2 reads gApplication(1). A value of 1 selects the
         ' level layout.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' The swap must come before TabDensitySetup is hidden. SwapTabPages throws unless both
             ' pages are still in TabControl2, and On Error Resume Next would silently skip it.
             SwapTabPages(TabDensitySetup, TabLevelSetup)

@@ -18,7 +18,7 @@ Partial Public Class frmAPP2
 
         ' gApp is one-based and gApplication is zero-based. Application 1 shows all four
         ' measurements as Level and takes their units from ReadLevelUnit.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             txtSelectionM1.Text = "Level"
             txtSelectionM2.Text = "Level"
             txtSelectionM3.Text = "Level"
@@ -33,7 +33,7 @@ Partial Public Class frmAPP2
         ' Reads 14 registers from 2121 but uses only indices 0 to 10 and 13. Index 13 is register
         ' 2134 (2121 + 13), which btnSubmitDet1 writes on its own. Any register value outside a
         ' combo's item range makes SelectedIndex throw.
-        If (MDINGN.ModbusRead(2121, 14, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte)) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -55,7 +55,7 @@ Partial Public Class frmAPP2
         Threading.Thread.Sleep(10)
         ' The primary measurement index is read here. The unit text built below depends on
         ' cbxPrimary.Text, so this read must run first.
-        If (MDINGN.ModbusRead(2063, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte)) Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -63,7 +63,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If (MDINGN.ModbusRead(4021, 4, 4, 0, 0)) Then
+        If (MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte)) Then
             txtMea1Value.Text = Format(gRealValStruc.RealVal(0), "0.0000")
             txtMea2Value.Text = Format(gRealValStruc.RealVal(1), "0.0000")
             txtMea3Value.Text = Format(gRealValStruc.RealVal(2), "0.0000")
@@ -74,7 +74,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If (MDINGN.ModbusRead(2061, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte)) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -84,7 +84,7 @@ Partial Public Class frmAPP2
         Threading.Thread.Sleep(10)
         ' The fourth argument picks the buffer that is filled: 2 fills gIntValStruc, 0 fills
         ' gRealValStruc and 4 fills gUnsignLongValStruc.
-        If (MDINGN.ModbusRead(4137, 1, 4, 4, 0)) Then
+        If (MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte)) Then
             ' Only bit 10 (1024 = 2^10) of the status word is tested. Any other set bits do not
             ' change the stable flag.
             If (CLng(gUnsignLongValStruc.LongVal(0)) And 1024L) <> 0L Then
@@ -102,7 +102,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Me.Cursor = Cursors.Default
-        If (gApplication(gApp - 1) = 1) Then
+        If (gApplication(gApp - 1) = LEVEL) Then
             ReadLevelUnit(CByte(gApp), Me)
             lblUnit1.Text = gMeasurementUnit1(1)
             lblUnit2.Text = gMeasurementUnit2(1)
@@ -304,7 +304,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(6) = CType(txtDensitySlope.Text, Single)
         ' Function code 16 writes multiple registers. Flash is saved only after this write
         ' succeeds; a failed write beeps and leaves flash untouched.
-        If (MDINGN.ModbusWrite(4281, 7, 16, 0, 0)) Then
+        If (MDINGN.ModbusWrite(4281, 7, 16, gRealtype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -344,7 +344,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(17) = CType(txtCALSTDRatioB9.Text, Single)
         gRealValStruc.RealVal(18) = CType(txtCALB10.Text, Single)
         gRealValStruc.RealVal(19) = CType(txtCALSTDRatioB10.Text, Single)
-        If (MDINGN.ModbusWrite(4295, 20, 16, 0, 0)) Then
+        If (MDINGN.ModbusWrite(4295, 20, 16, gRealtype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -363,7 +363,7 @@ Partial Public Class frmAPP2
         'On Error Resume Next
 
         Me.Cursor = Cursors.WaitCursor
-        If (MDINGN.ModbusRead(2121, 14, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte)) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -384,7 +384,7 @@ Partial Public Class frmAPP2
         ' Lets the form repaint between the blocking reads.
         Application.DoEvents()
         Threading.Thread.Sleep(10)
-        If (MDINGN.ModbusRead(2066, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2066, 1, 3, gInttype, gSwapByte)) Then
             cbxBulkSolidsFlowUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -396,7 +396,7 @@ Partial Public Class frmAPP2
         ' The bulk density is read as a holding register (function 3), the same register 4157 that
         ' btnSubmitDet1 writes back. The RTD temperature below is an input register (function 4)
         ' and is read only.
-        If (MDINGN.ModbusRead(4157, 1, 3, 0, 0)) Then
+        If (MDINGN.ModbusRead(4157, 1, 3, gRealtype, gSwapByte)) Then
             txtBulkDensityValue.Text = CStr(gRealValStruc.RealVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -404,7 +404,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If (MDINGN.ModbusRead(4007, 1, 4, 0, 0)) Then
+        If (MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte)) Then
             txtRTDTemp.Text = CStr(gRealValStruc.RealVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -413,7 +413,7 @@ Partial Public Class frmAPP2
         End If
 
         Threading.Thread.Sleep(10)
-        If (MDINGN.ModbusRead(2013, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte)) Then
             ' 0 means °F and 1 means °C. Any other value leaves the label as it was.
             Select Case gIntValStruc.IntVal(0)
                 Case 0
@@ -457,7 +457,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
         ' Eleven registers, 2121 to 2131, cover indices 0 to 10. Registers 2132 and 2133 are not
         ' written. Velocity goes separately to 2134.
-        If (MDINGN.ModbusWrite(2121, 11, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -465,7 +465,7 @@ Partial Public Class frmAPP2
         End If
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxVelocityUnit.SelectedIndex
-        If (MDINGN.ModbusWrite(2134, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2134, 1, 16, gInttype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -475,7 +475,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(0) = cbxBulkSolidsFlowUnit.SelectedIndex
         ' The bulk solids flow unit lives at 2066, outside the 2121 block, so it needs its own
         ' write.
-        If (MDINGN.ModbusWrite(2066, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2066, 1, 16, gInttype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -485,7 +485,7 @@ Partial Public Class frmAPP2
         ' The bulk density text was converted before the first write, so a non-number stops the
         ' submit before any register is written.
         gRealValStruc.RealVal(0) = BulkDensity
-        If (MDINGN.ModbusWrite(4157, 1, 16, 0, 0)) Then
+        If (MDINGN.ModbusWrite(4157, 1, 16, gRealtype, gSwapByte)) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default

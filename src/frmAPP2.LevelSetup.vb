@@ -130,18 +130,18 @@ Partial Public Class frmAPP2
         ' The arguments follow the pattern used throughout: address, count, Modbus function code
         ' (3 holding read, 4 input read, 16 write multiple), then a value type. The value type
         ' selects the buffer: 2 is gIntValStruc, 0 is gRealValStruc and 4 is gUnsignLongValStruc.
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4463, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetAVGCount.Text = gRealValStruc.RealVal(0)
         End If
         Cursor = Cursors.Default
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2039, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) Then
             Cursor = Cursors.Default
             ' An auto-abort value of 1 disables the accept, reject and abort buttons. The Else
             ' branch only clears the label and does not enable them again.
@@ -168,7 +168,7 @@ Partial Public Class frmAPP2
         RefreshSTD1()
         System.Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(4041, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) Then
             ' A value of 1 means standardization was started from the digital input. The form then
             ' hands polling to Timer2 through gRefresh and gSTDAutoStart, and locks out manual
             ' start and further one-shot reads.
@@ -205,7 +205,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
 
-        If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4457, 1, 16, gRealtype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -244,7 +244,7 @@ Partial Public Class frmAPP2
         Cursor = Cursors.WaitCursor
         ' Reads run in order and the first failure beeps and returns. btnSubmitGeneral is
         ' therefore enabled only after all four reads have filled the form.
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -254,7 +254,7 @@ Partial Public Class frmAPP2
 
         System.Threading.Thread.Sleep(10)
         'Read Source Serial Number & Source Tag & Assay Date
-        If MDINGN.ModbusRead(2036, 5, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2036, 5, 3, gInttype, gSwapByte) Then
             txtSourceSerial.Text = gIntValStruc.IntVal(1)
             txtSourceTag.Text = gIntValStruc.IntVal(2)
             ' The integer register drops leading zeros, for example 312 for 03/12. fnAppendZeroes
@@ -271,7 +271,7 @@ Partial Public Class frmAPP2
 
 
         'Read Source Half Life & Source Activity & BKG
-        If MDINGN.ModbusRead(4091, 6, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4091, 6, 3, gRealtype, gSwapByte) = True Then
             txtHalfLife.Text = gRealValStruc.RealVal(0)
             txtSourceActivity.Text = gRealValStruc.RealVal(3)
             txtBKGCounts.Text = gRealValStruc.RealVal(4)
@@ -285,7 +285,7 @@ Partial Public Class frmAPP2
 
 
         'Read Detector Underrange limit & Detector Overrange limit 
-        If MDINGN.ModbusRead(4525, 2, 3, 4, 0) = True Then
+        If MDINGN.ModbusRead(4525, 2, 3, gULongType, gSwapByte) = True Then
             txtDetUnderRangeLimit.Text = gUnsignLongValStruc.LongVal(0)
             txtDetOverRangeLimit.Text = gUnsignLongValStruc.LongVal(1)
         Else
@@ -312,7 +312,7 @@ ReadFailed:
         Cursor = Cursors.WaitCursor
         ' Writes go out in order and stop at the first failure. Registers already written stay
         ' written, but WriteFlash is reached only when every write succeeded.
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -347,7 +347,7 @@ ReadFailed:
             Exit Sub
         End If
 
-        If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2036, 5, 16, gInttype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -365,7 +365,7 @@ ReadFailed:
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4091, 1, 16, gRealtype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -384,7 +384,7 @@ ReadFailed:
             Exit Sub
         End If
 
-        If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4095, 4, 16, gRealtype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -403,7 +403,7 @@ ReadFailed:
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4525, 2, 16, gULongType, gSwapByte) = False Then
 
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -441,7 +441,7 @@ ReadFailed:
         Cursor = Cursors.WaitCursor
 
         gIntValStruc.IntVal(0) = cbxMaterialType.SelectedIndex
-        If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -450,7 +450,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = cbxSolType.SelectedIndex
-        If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -492,7 +492,7 @@ ReadFailed:
         Cursor = Cursors.WaitCursor
         ' Function 3 reads holding register 2032. RefreshSTD1 reads 2032 with function 4, which is
         ' an input register, so the two are separate values.
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceHeadL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -501,7 +501,7 @@ ReadFailed:
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxisotopeL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -511,7 +511,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit2.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -521,7 +521,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength2.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -532,7 +532,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         'Read Level Unit Level Type Vapor Comp And Level Cascade
-        If MDINGN.ModbusRead(2067, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2067, 4, 3, gInttype, gSwapByte) = True Then
             ' A value of 255 selects the last entry of cbxLevelUnit, and gLevelUnit is indexed the
             ' same way. With 6 entries, 255 maps to index 5. Any other value is used directly as
             ' the index.
@@ -560,7 +560,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         'Read Min Span
-        If MDINGN.ModbusRead(4281, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) = True Then
             txtMinSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -570,7 +570,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
 
         'Read Max Span
-        If MDINGN.ModbusRead(4287, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) = True Then
             txtMaxSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -598,7 +598,7 @@ ReadFailed:
         ' Bits 0 to 3 flag detectors 1 to 4. A value of 5 gives "Only Detector #1, Detector #3
         ' available" and 0 gives "No Detectors are available". A nonzero value with none of the
         ' low four bits set, such as 16, leaves the label empty.
-        If MDINGN.ModbusRead(161, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(161, 1, 4, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) = 0 Then lblDetStatus.Text = "No Detectors are"
             If (gIntValStruc.IntVal(0) And &H1) <> 0 Then
                 DetNum1 = True

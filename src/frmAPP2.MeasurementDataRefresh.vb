@@ -16,7 +16,7 @@ Partial Public Class frmAPP2
         Threading.Thread.Sleep(10)
 
         'read measurement
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -38,7 +38,7 @@ Partial Public Class frmAPP2
             Return
         End If
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -49,7 +49,7 @@ Partial Public Class frmAPP2
         Threading.Thread.Sleep(10)
         ' Decimal places must be read before the values at 4021, because ShowDecimal needs them to
         ' format each value.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             Mea1Dec = gIntValStruc.IntVal(0)
             Mea2Dec = gIntValStruc.IntVal(1)
             Mea3Dec = gIntValStruc.IntVal(2)
@@ -60,7 +60,7 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then ' read runtime parameters
 
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), Mea1Dec)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), Mea2Dec)
@@ -74,7 +74,7 @@ Partial Public Class frmAPP2
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -83,7 +83,7 @@ Partial Public Class frmAPP2
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then ' read status
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then ' read status
             ' Only bit 10 (&H400) of the status word decides stability. The other bits are
             ' ignored. gHVStable is set for use elsewhere.
             If (gUnsignLongValStruc.LongVal(0) And &H400) <> 0 Then
@@ -104,7 +104,7 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.Default
 
         ' gApplication is indexed with gApp - 1, so gApp is taken as 1-based.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ReadLevelUnit(gApp, Me)
             lblUnit1A.Text = gMeasurementUnit1(1)
             lblUnit2A.Text = gMeasurementUnit2(1)
@@ -255,7 +255,7 @@ Partial Public Class frmAPP2
 
         Me.Cursor = Cursors.WaitCursor
         'read measurement
-        If MDINGN.ModbusRead(2351, 4, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2351, 4, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             cbxHoldDensity.SelectedIndex = gIntValStruc.IntVal(0)
             cbxHoldFlow.SelectedIndex = gIntValStruc.IntVal(1)
             cbxHoldMass.SelectedIndex = gIntValStruc.IntVal(2)
@@ -268,7 +268,7 @@ Partial Public Class frmAPP2
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4501, 4, 3, 0, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(4501, 4, 3, gRealtype, gSwapByte) = True Then ' read runtime parameters
             ' The Single goes into Text by implicit conversion, without ShowDecimal, so all digits
             ' are shown in the current culture's format.
             txtHoldDensity.Text = gRealValStruc.RealVal(0)
@@ -324,7 +324,7 @@ ReadFailed:
         ' Hold selections are written first and hold values second. If the second write fails, the
         ' selections are already on the device but WriteFlash is not called. It only runs after
         ' both writes succeed.
-        If MDINGN.ModbusWrite(2351, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2351, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -338,7 +338,7 @@ ReadFailed:
         gRealValStruc.RealVal(2) = txtHoldMass.Text
         gRealValStruc.RealVal(3) = txtHoldTemp.Text
 
-        If MDINGN.ModbusWrite(4501, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4501, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -425,7 +425,7 @@ ReadFailed:
 
 
         'read measurement
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True Then ' read master status
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True Then ' read master status
             ' The status is kept only to be the first field of the log line.
             mStatus = gUnsignLongValStruc.LongVal(0)
 
@@ -448,7 +448,7 @@ ReadFailed:
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then ' read runtime parameters
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then ' read runtime parameters
             Mea1Dec = gIntValStruc.IntVal(0)
             Mea2Dec = gIntValStruc.IntVal(1)
             Mea3Dec = gIntValStruc.IntVal(2)
@@ -460,7 +460,7 @@ ReadFailed:
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then ' read 4 measurements
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then ' read 4 measurements
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), Mea1Dec)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), Mea2Dec)
             txtMea3ValueA.Text = ShowDecimal(gRealValStruc.RealVal(2), Mea3Dec)
@@ -485,7 +485,7 @@ ReadFailed:
         Threading.Thread.Sleep(10)
         ' This is the same stability test as in RefreshOneA. It keeps the label and gHVStable
         ' current on every tick.
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then ' read Hardware Variable Status
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then ' read Hardware Variable Status
             If (gUnsignLongValStruc.LongVal(0) And &H400) <> 0 Then
                 gHVStable = True
                 lblHVControl.ForeColor = System.Drawing.Color.DarkGreen

@@ -10,7 +10,7 @@ Partial Public Class frmAPP2
         ' A SelectedIndex outside a list's range throws. With this, only that one assignment is
         ' skipped, the selector keeps its old value and the rest still runs.
         On Error Resume Next
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)

@@ -18,7 +18,7 @@ Partial Public Class frmAPP2
             txtLastSTDCountCAL.Text = txtLastSTDCount.Text
             ' The fourth argument is 0 for float reads into gRealValStruc.RealVal and 2 for
             ' integer reads into gIntValStruc.IntVal, as the inline comments mark.
-            If MDINGN.ModbusRead(&H10B9, 7, &H3, 0, 0) Then   'Read floating data
+            If MDINGN.ModbusRead(&H10B9, 7, &H3, gRealtype, gSwapByte) Then   'Read floating data
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
                 txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -33,7 +33,7 @@ Partial Public Class frmAPP2
             End If
             ' Each Modbus transaction is followed by a 10 ms pause before the next one.
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(&H1169, 1, &H3, 0, 0) Then   'Read floating data
+            If MDINGN.ModbusRead(&H1169, 1, &H3, gRealtype, gSwapByte) Then   'Read floating data
                 txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -49,7 +49,7 @@ Partial Public Class frmAPP2
             ' The format code is copied into a local because the read at &H881 refills the shared
             ' gIntValStruc.IntVal buffer before the date is built.
             Dim calStdTimeFormat As Byte
-            If MDINGN.ModbusRead(209, 1, &H3, 2, 0) Then   'Read Integer data
+            If MDINGN.ModbusRead(209, 1, &H3, gInttype, gSwapByte) Then   'Read Integer data
                 calStdTimeFormat = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -60,7 +60,7 @@ Partial Public Class frmAPP2
             gApp = gtempApp
             Application.DoEvents()
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(&H881, 6, &H3, 2, 0) Then   'Read Integer data
+            If MDINGN.ModbusRead(&H881, 6, &H3, gInttype, gSwapByte) Then   'Read Integer data
                 ' Code 0 shows IntVal(1)/IntVal(0)/IntVal(2), code 1 keeps register order and code
                 ' 2 reverses it. With IntVal = 5, 12, 24, code 0 gives "12/05/24" and code 2 gives
                 ' "24/12/05". Other codes leave txtLastSTDDT as it was.
@@ -97,10 +97,10 @@ Partial Public Class frmAPP2
             panB10.Enabled = False
 
             ' gApp is 1-based, hence the -1 into gApplication.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 panSpan.Visible = True
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(&H8A1, &H1, &H3, 2, 0) Then
+                If MDINGN.ModbusRead(&H8A1, &H1, &H3, gInttype, gSwapByte) Then
                     gCALPoint = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -108,7 +108,7 @@ Partial Public Class frmAPP2
                     Exit Sub
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(&H813, &H1, &H3, 2, 0) Then
+                If MDINGN.ModbusRead(&H813, &H1, &H3, gInttype, gSwapByte) Then
                     ' Unit code &HFF selects the entry of gLevelUnit at the position of the last
                     ' item of cbxLevelUnit. Any other code indexes gLevelUnit directly.
                     If gIntValStruc.IntVal(0) = &HFF Then
@@ -129,7 +129,7 @@ Partial Public Class frmAPP2
                 Thread.Sleep(10)
                 ' The address read as the first polynomial density in the other branch is shown
                 ' here as the minimum span.
-                If MDINGN.ModbusRead(&H10B9, 1, &H3, 0, 0) Then
+                If MDINGN.ModbusRead(&H10B9, 1, &H3, gRealtype, gSwapByte) Then
                     txtMinSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -137,7 +137,7 @@ Partial Public Class frmAPP2
                     Exit Sub
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(&H10BF, 1, &H3, 0, 0) Then
+                If MDINGN.ModbusRead(&H10BF, 1, &H3, gRealtype, gSwapByte) Then
                     txtMaxSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -151,7 +151,7 @@ Partial Public Class frmAPP2
 
             ' This read runs whatever the application type, so gCALPoint is also set when the span
             ' panel is hidden.
-            If MDINGN.ModbusRead(&H8A1, &H1, &H3, 2, 0) Then
+            If MDINGN.ModbusRead(&H8A1, &H1, &H3, gInttype, gSwapByte) Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -231,7 +231,7 @@ Partial Public Class frmAPP2
             ' The 20 values alternate between calibration value (even index) and standard ratio
             ' (odd index). Point n uses RealVal(2n-2) and RealVal(2n-1), so point 4 is RealVal(6)
             ' and RealVal(7).
-            If MDINGN.ModbusRead(&H10C7, 20, &H3, 0, 0) Then   'Read floating data
+            If MDINGN.ModbusRead(&H10C7, 20, &H3, gRealtype, gSwapByte) Then   'Read floating data
                 txtCALB1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
                 txtCALB2.Text = gRealValStruc.RealVal(2)
@@ -259,7 +259,7 @@ Partial Public Class frmAPP2
             End If
             Thread.Sleep(10)
             ' One count per point, so point n is RealVal(n-1).
-            If MDINGN.ModbusRead(&H1177, 10, &H3, 0, 0) Then
+            If MDINGN.ModbusRead(&H1177, 10, &H3, gRealtype, gSwapByte) Then
                 txtCountB1.Text = gRealValStruc.RealVal(0)
                 txtCountB2.Text = gRealValStruc.RealVal(1)
                 txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -296,7 +296,7 @@ Partial Public Class frmAPP2
         ' IntVal(7), the all-totals setting at IntVal(8), and one setting per total at IntVal(9)
         ' to IntVal(12). A value outside a combo's range raises an error that is skipped, leaving
         ' that combo's previous selection.
-        If MDINGN.ModbusRead(&H8AD, &HD, &H3, 2, 0) Then   'Read Integer data
+        If MDINGN.ModbusRead(&H8AD, &HD, &H3, gInttype, gSwapByte) Then   'Read Integer data
             cbxTotalSource1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTotalOutput1.SelectedIndex = gIntValStruc.IntVal(1)
             cbxTotalSource2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -319,7 +319,7 @@ Partial Public Class frmAPP2
         ' Function code &H4 reads input registers rather than the holding registers (&H3) used
         ' elsewhere. These totals are only displayed and are not among the writes below. Format
         ' "0.0" rounds to one decimal, so 1234.56 shows as "1234.6".
-        If MDINGN.ModbusRead(&HFFB, &H4, &H4, 0, 0) Then
+        If MDINGN.ModbusRead(&HFFB, &H4, &H4, gRealtype, gSwapByte) Then
             txtTotalValue1.Text = Format(gRealValStruc.RealVal(0), "0.0")
             txtTotalValue2.Text = Format(gRealValStruc.RealVal(1), "0.0")
             txtTotalValue3.Text = Format(gRealValStruc.RealVal(2), "0.0")
@@ -332,7 +332,7 @@ Partial Public Class frmAPP2
         Thread.Sleep(10)
         ' The same eight-value block, four thresholds then four units per pulse, is written back
         ' from these fields by btnSubmitTotal_Click.
-        If MDINGN.ModbusRead(&H10F5, &H8, &H3, 0, 0) Then
+        If MDINGN.ModbusRead(&H10F5, &H8, &H3, gRealtype, gSwapByte) Then
             txtThresholdLimit1.Text = gRealValStruc.RealVal(0)
             txtThresholdLimit2.Text = gRealValStruc.RealVal(1)
             txtThresholdLimit3.Text = gRealValStruc.RealVal(2)
@@ -422,7 +422,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(7) = cbxTotalOutput4.SelectedIndex
         ' Function code &H10 writes multiple registers. This write sends the four source/output
         ' pairs to the addresses the refresh read as IntVal(0) to IntVal(7).
-        If Not MDINGN.ModbusWrite(&H8AD, &H8, &H10, 2, 0) Then
+        If Not MDINGN.ModbusWrite(&H8AD, &H8, &H10, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -434,7 +434,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(3) = cbxTotal4.SelectedIndex
         ' &H8B6 is &H8AD + 9, the address of IntVal(9) in the refresh read. The all-totals value
         ' at &H8B5 is in neither write.
-        If Not MDINGN.ModbusWrite(&H8B6, &H4, &H10, 2, 0) Then
+        If Not MDINGN.ModbusWrite(&H8B6, &H4, &H10, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -457,7 +457,7 @@ Partial Public Class frmAPP2
         End If
 
         ' Writes back the block read from &H10F5 in RefreshTotal, in the same order.
-        If Not MDINGN.ModbusWrite(&H10F5, &H8, &H10, 0, 0) Then
+        If Not MDINGN.ModbusWrite(&H10F5, &H8, &H10, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

@@ -21,7 +21,7 @@ Partial Public Class frmAPP2
         ' Four integers per alarm, in the order source, action delay, action, setup. Alarm n uses
         ' IntVal(4*(n-1)) to IntVal(4*(n-1)+3). For example, alarm 5 uses 16 to 19 and alarm 16
         ' uses 60 to 63, which is 64 values in all.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) = True Then
             ' Setting SelectedIndex to a new value raises cbxSourceID1_SelectedIndexChanged, so
             ' the unit label can already change during this load.
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -103,7 +103,7 @@ Partial Public Class frmAPP2
         ' Three reals per alarm, in the order set point, clear point, hold value. Alarm n starts
         ' at RealVal(3*(n-1)). For example, alarm 16 uses 45, 46 and 47, which is 48 values in
         ' all.
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) = True Then
             ' The real is converted implicitly to text using the current culture's number format.
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
             txtClearPoint1.Text = gRealValStruc.RealVal(1)
@@ -180,7 +180,7 @@ Partial Public Class frmAPP2
 
         ' A single word holds every alarm's status. Bit n-1 is alarm n: 1 means Set and 0 means
         ' Clear.
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) = True Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) = True Then
 
             ' For example, a status word of &H8005 shows alarms 1, 3 and 16 as Set and all others
             ' as Clear.

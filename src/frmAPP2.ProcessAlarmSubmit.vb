@@ -242,7 +242,7 @@ Me.Cursor = Cursors.WaitCursor
 
     ' The 64 here equals the slots filled above (16 alarms times 4). Changing the fields per alarm
     ' means changing both.
-    If MDINGN.ModbusWrite(2241, 64, 16, 2,0) = False Then
+    If MDINGN.ModbusWrite(2241, 64, 16, gInttype,gSwapByte) = False Then
         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -307,7 +307,7 @@ Me.Cursor = Cursors.WaitCursor
     System.Threading.Thread.Sleep(10)
 
     ' The 48 here equals 16 alarms times the 3 reals filled above.
-    If MDINGN.ModbusWrite(4361, 48, 16, 0,0) = False Then
+    If MDINGN.ModbusWrite(4361, 48, 16, gRealtype,gSwapByte) = False Then
         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
         Exit Sub
@@ -393,7 +393,7 @@ Me.Cursor = Cursors.WaitCursor
     ' The combo position itself is written, so the item order in cbxAllTotals must match what the
     ' device expects. An empty selection writes -1.
     gIntValStruc.IntVal(0) = cbxAllTotals.SelectedIndex
-    If MDINGN.ModbusWrite(2229, 1, 16, 2, 0) = False Then
+    If MDINGN.ModbusWrite(2229, 1, 16, gInttype, gSwapByte) = False Then
         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         Me.Cursor = Cursors.Default
         Exit Sub

@@ -38,7 +38,7 @@ Partial Public Class frmAPP2
         ' The text is converted implicitly. A non-numeric value has already ended the start above,
         ' before anything was written.
         gIntValStruc.IntVal(1) = txtCycleTimeSTD.Text
-        If Not MDINGN.ModbusWrite(2171, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2171, 2, 16, gInttype, gSwapByte) Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -52,7 +52,7 @@ Partial Public Class frmAPP2
             System.Threading.Thread.Sleep(1000)
             ' A one-second wait precedes every attempt. Each failure beeps, and the fourth ends
             ' the start with gRefresh cleared.
-            If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                 txtLastSTDCount.Text = gRealValStruc.RealVal(0)
                 Exit While
             Else
@@ -75,7 +75,7 @@ Partial Public Class frmAPP2
         Dim iTemp1 As Byte
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
                 iTemp1 = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -98,7 +98,7 @@ Partial Public Class frmAPP2
 
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
                 'copy values from gIntValStruc to screen
                 'depending on app type, may want mm/dd/yy for other language   
                 Select Case iTemp1
@@ -132,7 +132,7 @@ Partial Public Class frmAPP2
             gIntValStruc.IntVal(0) = 1
             ' Writing 1 to 2173 starts the run. A failed write loops back and repeats the date
             ' read before trying again.
-            If MDINGN.ModbusWrite(2173, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2173, 1, 16, gInttype, gSwapByte) Then
                 btnStartSTD.Enabled = False
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
@@ -195,7 +195,7 @@ Partial Public Class frmAPP2
         Application.DoEvents()
         gTryOut = 0
         While 1
-            If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) Then
                 txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -215,7 +215,7 @@ Partial Public Class frmAPP2
 
         gTryOut = 0
         While 1
-            If MDINGN.ModbusRead(4463, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) Then
                 txtDetAVGCount.Text = gRealValStruc.RealVal(0)
                 Exit While
             Else
@@ -246,7 +246,7 @@ Partial Public Class frmAPP2
                 gRefresh = False
                 gTryOut1 = 0
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(2039, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.Default
                     'test for automatic abortment
                     If gIntValStruc.IntVal(0) = 1 Then
@@ -328,7 +328,7 @@ Partial Public Class frmAPP2
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFreshCal.Click
 
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -345,7 +345,7 @@ Partial Public Class frmAPP2
 
     Private Sub btnRefreshSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshSTD.Click
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -407,7 +407,7 @@ Partial Public Class frmAPP2
         gIntValStruc.IntVal(1) = cboPolyeq1.SelectedIndex 'Poly Eq 1
         gIntValStruc.IntVal(2) = cboPolyeq2.SelectedIndex 'Poly Eq 2
         gIntValStruc.IntVal(3) = cbxUseTempComp.SelectedIndex 'use tc
-        If Not MDINGN.ModbusWrite(2191, 4, 16, 2, 0) Then ' write 4 consecutive TC 7679 - 7682
+        If Not MDINGN.ModbusWrite(2191, 4, 16, gInttype, gSwapByte) Then ' write 4 consecutive TC 7679 - 7682
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -419,7 +419,7 @@ Partial Public Class frmAPP2
         ' straight to the real-value writes.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             gIntValStruc.IntVal(0) = 1 'Temp Input Source mA
-            If Not MDINGN.ModbusWrite(2011, 1, 16, 2, 0) Then 'write8027
+            If Not MDINGN.ModbusWrite(2011, 1, 16, gInttype, gSwapByte) Then 'write8027
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -427,14 +427,14 @@ Partial Public Class frmAPP2
 
             System.Threading.Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex 'Temp Unit
-            If Not MDINGN.ModbusWrite(2013, 1, 16, 2, 0) Then ' write 8028
+            If Not MDINGN.ModbusWrite(2013, 1, 16, gInttype, gSwapByte) Then ' write 8028
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             gIntValStruc.IntVal(0) = 1 'Temp Input Source Modbus
-            If Not MDINGN.ModbusWrite(2001, 1, 16, 2, 0) Then 'write 8001
+            If Not MDINGN.ModbusWrite(2001, 1, 16, gInttype, gSwapByte) Then 'write 8001
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -442,7 +442,7 @@ Partial Public Class frmAPP2
 
             System.Threading.Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex 'Temp Unit
-            If Not MDINGN.ModbusWrite(2003, 1, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(2003, 1, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -454,7 +454,7 @@ Partial Public Class frmAPP2
         ' Non-numeric text in any of these fields is refused before anything is written, so each
         ' CSng below converts a checked value.
         gRealValStruc.RealVal(0) = CSng(txtTempHoldTC.Text)
-        If Not MDINGN.ModbusWrite(4231, 1, 16, 0, 0) Then 'write4231
+        If Not MDINGN.ModbusWrite(4231, 1, 16, gRealtype, gSwapByte) Then 'write4231
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -464,7 +464,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtTemp4mA.Text)
         gRealValStruc.RealVal(1) = CSng(txtTemp20mA.Text)
-        If Not MDINGN.ModbusWrite(4005, 2, 16, 0, 0) Then 'write4005
+        If Not MDINGN.ModbusWrite(4005, 2, 16, gRealtype, gSwapByte) Then 'write4005
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -474,7 +474,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtReferenceTemp.Text)
         gRealValStruc.RealVal(1) = CSng(txtTempCoFactor.Text)
-        If Not MDINGN.ModbusWrite(4265, 2, 16, 0, 0) Then 'write4265
+        If Not MDINGN.ModbusWrite(4265, 2, 16, gRealtype, gSwapByte) Then 'write4265
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -486,7 +486,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(1) = CSng(txtCoefBeq1.Text)
         gRealValStruc.RealVal(2) = CSng(txtCoefCeq1.Text)
         gRealValStruc.RealVal(3) = CSng(txtCoefDeq1.Text)
-        If Not MDINGN.ModbusWrite(4233, 4, 16, 0, 0) Then 'write4233
+        If Not MDINGN.ModbusWrite(4233, 4, 16, gRealtype, gSwapByte) Then 'write4233
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -498,7 +498,7 @@ Partial Public Class frmAPP2
         gRealValStruc.RealVal(0) = CSng(txtCoefAeq2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCoefBeq2.Text)
         gRealValStruc.RealVal(2) = CSng(txtCoefCeq2.Text)
-        If Not MDINGN.ModbusWrite(4249, 3, 16, 0, 0) Then 'write4249
+        If Not MDINGN.ModbusWrite(4249, 3, 16, gRealtype, gSwapByte) Then 'write4249
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -537,7 +537,7 @@ Partial Public Class frmAPP2
 
         ' gSTDRunning is cleared only when the abort write succeeds.
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2174, 1, 16, gInttype, gSwapByte) Then
             btnStartSTD.Enabled = True
             btnAbortSTD.Enabled = False
             btnAccept.Enabled = True

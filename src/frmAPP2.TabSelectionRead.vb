@@ -79,7 +79,7 @@ Partial Public Class frmAPP2
             Me.Cursor = Cursors.WaitCursor
             ' A value of 1 means standardization was started by a digital input. Start stays
             ' disabled and Timer2 keeps polling. On a failed read the handler beeps and stops.
-            If MDINGN.ModbusRead(4041, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) Then
                 If gUnsignLongValStruc.LongVal(0) = 1 Then
                     btnStartSTD.Enabled = False
                     lblAutoAbortSTD.Text = "Start STD by Digital Input Action"
@@ -104,7 +104,7 @@ Partial Public Class frmAPP2
 
             ' gApp is 1-based, hence the - 1. Code 1 takes the level setup path, which also uses
             ' level units in ReadCAL and ReadSTD.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 ReadlevelSetup()
             Else
                 ReadOnce()
@@ -140,13 +140,13 @@ Partial Public Class frmAPP2
 
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2201, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) Then
             cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeCAL.Text = gIntValStruc.IntVal(1)
 
             ' Overrides the index set just above, so the level branch always shows method 0
             ' whatever the gauge holds.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 cbxCALMethod.SelectedIndex = 0
             Else
                 cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
@@ -157,11 +157,11 @@ Partial Public Class frmAPP2
             Exit Sub
         End If
 
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             System.Threading.Thread.Sleep(10)
 
             'Level unit position
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 ' 255 selects the last unit in the combo's list; any other value is used directly
                 ' as an index into gLevelUnit. gLevelUnit must have at least as many entries as
                 ' cbxLevelUnit has items.
@@ -183,7 +183,7 @@ Partial Public Class frmAPP2
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -241,7 +241,7 @@ Partial Public Class frmAPP2
 
             ' Seven reals: point 1 value, ratio and count, point 2 value, ratio and count, then
             ' the slope.
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                 If CDbl(txtCALDensityP1.Text) <> 0 Then
                     gCALPoint = 2
@@ -266,7 +266,7 @@ Partial Public Class frmAPP2
         Else
             ' Twenty reals read as ten pairs, each a point value followed by its standardization
             ' ratio.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                 txtCALB1.Text = gRealValStruc.RealVal(0)
                 ' Each nonzero point Bn raises gCALPoint to n+1. It adds that number to
                 ' cbxCALPoint only when the list already holds exactly n items, so repeated reads
@@ -392,11 +392,11 @@ Partial Public Class frmAPP2
     Private Sub ReadSTD()
 
         On Error Resume Next
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             System.Threading.Thread.Sleep(10)
 
             'Level unit position
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 255 Then
                     lblUnitM1.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
                     lblCALUnit.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
@@ -438,7 +438,7 @@ Partial Public Class frmAPP2
         Me.Cursor = Cursors.WaitCursor
 
         ' Two integers: the standardization type index and the cycle time.
-        If MDINGN.ModbusRead(2171, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) Then
             cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeSTD.Text = gIntValStruc.IntVal(1)
         Else
@@ -448,7 +448,7 @@ Partial Public Class frmAPP2
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
             txtLastSTDCount.Text = gRealValStruc.RealVal(0)
         Else
             Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -463,7 +463,7 @@ Partial Public Class frmAPP2
         ' failure path. Any new exit added between here and the restore must also restore gApp, or
         ' later reads and gApplication(gApp - 1) lookups use the wrong index.
         gApp = 1
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             ' STDdate is a Byte. A register value above 255 fails the assignment, and under Resume
             ' Next STDdate keeps 0, so the first layout is used.
             STDdate = gIntValStruc.IntVal(0)
@@ -478,7 +478,7 @@ Partial Public Class frmAPP2
         System.Threading.Thread.Sleep(10)
 
         ' Six integers: three date fields followed by hours, minutes and seconds.
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
             ' STDdate picks the field order of the first three registers; each field is padded to
             ' two digits, so 5 becomes 05.
             Select Case STDdate

@@ -221,7 +221,7 @@ Partial Public Class frmAPP3
         ' lists and the codes read next are indexes into those lists. Function code 3 is the
         ' Modbus Read Holding Registers request. With 2 as the fourth argument, the values are
         ' taken from gIntValStruc.
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
             cbxMaterialTypeAddition.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -236,7 +236,7 @@ Partial Public Class frmAPP3
         ' Six codes, interleaved per channel: measurement 2, unit 2, measurement 3, unit 3,
         ' measurement 4, unit 4. A value of 255 selects the last item of the list. For example,
         ' Not Used is index 19 in the Slurry list and index 4 in the Single Phase list.
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -279,7 +279,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -325,7 +325,7 @@ Partial Public Class frmAPP3
 
             ' Four decimal-place values, including channel 1. Channel 1's value is written back on
             ' submit exactly as shown here.
-            If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
                 txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
                 txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
                 txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -342,7 +342,7 @@ Partial Public Class frmAPP3
 
         ' Six span limits as reals, min then max for channels 2, 3 and 4. With 0 as the fourth
         ' argument, they are taken from gRealValStruc.
-        If MDINGN.ModbusRead(4181, 6, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4181, 6, 3, gRealtype, gSwapByte) Then
             txtMinSpan2.Text = gRealValStruc.RealVal(0)
             txtMaxSpan2.Text = gRealValStruc.RealVal(1)
             txtMinSpan3.Text = gRealValStruc.RealVal(2)
@@ -420,7 +420,7 @@ Partial Public Class frmAPP3
         ' Function code 16 is the Modbus Write Multiple Registers request. gIntValStruc is one
         ' shared buffer, so this write must finish before the decimal places overwrite slots 0 to
         ' 3.
-        If Not MDINGN.ModbusWrite(2091, 6, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2091, 6, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -433,7 +433,7 @@ Partial Public Class frmAPP3
 
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If Not MDINGN.ModbusWrite(2051, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -450,7 +450,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(4) = CSng(txtMinSpan4.Text)
         gRealValStruc.RealVal(5) = CSng(txtMaxSpan4.Text)
 
-        If Not MDINGN.ModbusWrite(4181, 6, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4181, 6, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

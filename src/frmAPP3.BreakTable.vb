@@ -39,7 +39,7 @@ Partial Public Class frmAPP3
         ' first. Function code 16 is the Modbus Write Multiple Registers code. On this form the
         ' fourth argument is 2 with gIntValStruc and 0 with gRealValStruc.
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -48,7 +48,7 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         ' The point number 1 has already been written to 2207 above. If this write fails, the
         ' handler exits with that number sent, no values sent and no flash save.
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -98,7 +98,7 @@ Partial Public Class frmAPP3
         End If
         ' If this write fails, nothing for point 10 has reached the instrument yet. The handler
         ' stops before the point number write and the flash save.
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -109,7 +109,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(0) = 10
         ' The value pair has already gone to 4277 above. If this write fails, the handler exits
         ' before the point number is set and before WriteFlash runs.
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -151,7 +151,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -160,7 +160,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 9
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -207,7 +207,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 8
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -245,7 +245,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -254,7 +254,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 7
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -291,7 +291,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -300,7 +300,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 6
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -338,7 +338,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -347,7 +347,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 5
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -384,7 +384,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -393,7 +393,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 4
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -430,7 +430,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -439,7 +439,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 3
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -476,7 +476,7 @@ Partial Public Class frmAPP3
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -485,7 +485,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -521,7 +521,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 10
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -545,7 +545,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 9
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -567,7 +567,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 8
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -589,7 +589,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 7
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -611,7 +611,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 6
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -633,7 +633,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 5
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -655,7 +655,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 4
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -677,7 +677,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 3
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -699,7 +699,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -725,7 +725,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

@@ -31,7 +31,7 @@ Partial Public Class frmAPP3
         ' type-specific writes follow. A failure at any step, or a count or density that doesn't
         ' convert, exits before the accept flag at 2175 is written, so Accept and Reject stay
         ' enabled, but the earlier writes have already been sent.
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4271, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4271, 1, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -45,7 +45,7 @@ Partial Public Class frmAPP3
             ' 4281 is the same register the polynomial accept uses for the point 1 density.
             Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -60,7 +60,7 @@ Partial Public Class frmAPP3
 
             Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4295, 1, 16, gRealtype, gSwapByte) = False Then
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -69,7 +69,7 @@ Partial Public Class frmAPP3
             End If
             System.Threading.Thread.Sleep(10)
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
-            If MDINGN.ModbusWrite(4471, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4471, 1, 16, gRealtype, gSwapByte) = False Then
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -88,7 +88,7 @@ Partial Public Class frmAPP3
         gtempApp = gApp
         gApp = 1
         Dim StartupType As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             StartupType = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -103,7 +103,7 @@ Partial Public Class frmAPP3
         ' Writing 1 here accepts the standardization; the reject handler writes 2 to the same
         ' register. The buttons change only after the device takes the write.
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -117,7 +117,7 @@ Partial Public Class frmAPP3
 
         System.Threading.Thread.Sleep(1000)
 
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
 
             ' Registers 2177-2182 hold day, month, year, hour, minute and second. StartupType only
             ' changes the order the date parts are shown in. For example, 7, 3, 24, 9, 5, 0 with
@@ -166,7 +166,7 @@ Partial Public Class frmAPP3
         gSTDRunning = False
 
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -223,7 +223,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex    'STD Cal Type
         Err.Clear()
         gIntValStruc.IntVal(1) = txtCycleTimeCAL.Text  'STD Cycle Time
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, gInttype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -247,7 +247,7 @@ Partial Public Class frmAPP3
             System.Threading.Thread.Sleep(50)
 
             gIntValStruc.IntVal(0) = 1
-            If (MDINGN.ModbusWrite(2203, 1, 16, 2, 0) = True) Then
+            If (MDINGN.ModbusWrite(2203, 1, 16, gInttype, gSwapByte) = True) Then
                 btnStartCAL.Enabled = False
                 btnAbortCAL.Enabled = True
                 btnAcceptCAL.Enabled = True
@@ -286,7 +286,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2204, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2204, 1, 16, gInttype, gSwapByte) = True Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnAcceptCAL.Enabled = True
@@ -339,7 +339,7 @@ Partial Public Class frmAPP3
 
         'read time remaining
 
-        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) = True Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -353,7 +353,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
 
         ' Reads four reals from 4071; the second one is not displayed.
-        If MDINGN.ModbusRead(4071, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4071, 4, 4, gRealtype, gSwapByte) = True Then
             txtTemperatureCAL.Text = gRealValStruc.RealVal(0)
             txtDetAVGCountCAL.Text = gRealValStruc.RealVal(2)
             txtCALSTDRatioLatest.Text = gRealValStruc.RealVal(3)
@@ -376,7 +376,7 @@ Partial Public Class frmAPP3
                 gTryOut = 0
                 ' Register 2042 reads 1 when the device aborted the run itself. Any other value
                 ' falls through and stops polling as a normal finish.
-                If MDINGN.ModbusRead(2042, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) Then
                     If gIntValStruc.IntVal(0) = 1 Then 'aborted
                         lblAutoAbortCAL.Text = "Aborted by System"
                         btnAcceptCAL.Enabled = False
@@ -472,7 +472,7 @@ Partial Public Class frmAPP3
             Me.Cursor = Cursors.WaitCursor
             ' Six reals starting at 4281: density, ratio and count for point 1, then the same for
             ' point 2. The refresh button reads a seventh value, the slope.
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, gRealtype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -497,7 +497,7 @@ Partial Public Class frmAPP3
             ' density and count are written to 4277-4278.
             Err.Clear()
             gIntValStruc.IntVal(0) = CInt(CALPointText)
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -510,7 +510,7 @@ Partial Public Class frmAPP3
             Err.Clear()
             gRealValStruc.RealVal(0) = txtCALDensity.Text
             gRealValStruc.RealVal(1) = txtDetAVGCountCAL.Text
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -524,7 +524,7 @@ Partial Public Class frmAPP3
 
         gIntValStruc.IntVal(0) = 1
         ' Same convention as 2175: 1 accepts the calibration and 2 rejects it.
-        If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -555,7 +555,7 @@ Partial Public Class frmAPP3
 
 
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -576,7 +576,7 @@ Partial Public Class frmAPP3
     Private Sub btnRefreshPOL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshPOL.Click
         On Error Resume Next
 
-        If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
 
             txtCALDensityP1.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
@@ -593,7 +593,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
 
         'Detector AVG count STD
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) = True Then
             txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
 
         Else
@@ -608,7 +608,7 @@ Partial Public Class frmAPP3
         gtempApp = gApp
         gApp = 1
         Dim StartupType As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             StartupType = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -619,7 +619,7 @@ Partial Public Class frmAPP3
         gApp = gtempApp
         Application.DoEvents()
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
             ' Same layout as on accept. The date alone goes to txtLastSTDDT, and only
             ' txtLastSTDDTCAL gets the date plus the time.
             Select Case StartupType

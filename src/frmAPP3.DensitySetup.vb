@@ -17,7 +17,7 @@ Partial Public Class frmAPP3
         ' When the fourth argument is 2 the values land in gIntValStruc, and when it is 0 they
         ' land in gRealValStruc. The third argument is the Modbus function code: 3 reads holding
         ' registers, and 16 on the writes writes multiple registers.
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then         'MODBUS register 2032
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2032
             cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -25,7 +25,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then         'MODBUS register 2373
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2373
             cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -33,7 +33,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then         'MODBUS register 2035
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2035
             cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -47,7 +47,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
         ' One read returns four consecutive values. Their order must match the write to 4141 in
         ' btnSubmitD_Click.
-        If MDINGN.ModbusRead(4141, 4, 3, 0, 0) Then         'MODBUS register 4141
+        If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) Then         'MODBUS register 4141
             txtCarrierGravity.Text = gRealValStruc.RealVal(0)
             txtCarrierMAC.Text = gRealValStruc.RealVal(1)
             txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -59,7 +59,7 @@ Partial Public Class frmAPP3
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then         'MODBUS register 2063
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2063
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -67,7 +67,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then         'MODBUS register 2061
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2061
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -77,7 +77,7 @@ Partial Public Class frmAPP3
         Application.DoEvents()
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2034, 1, 3, 2, 0) Then         'MODBUS register 2034
+        If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2034
             cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -86,7 +86,7 @@ Partial Public Class frmAPP3
         End If
         System.Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2065, 1, 3, 2, 0) Then         'MODBUS register 2065
+        If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2065
             cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -96,7 +96,7 @@ Partial Public Class frmAPP3
         Application.DoEvents()
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4093, 1, 3, 0, 0) Then         'MODBUS register 4093
+        If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) Then         'MODBUS register 4093
             txtPipeID.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -104,7 +104,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4149, 4, 3, 0, 0) Then         'MODBUS register 4149
+        If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) Then         'MODBUS register 4149
             txtSolPolyA.Text = gRealValStruc.RealVal(0)
             txtSolPolyB.Text = gRealValStruc.RealVal(1)
             txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -117,7 +117,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
         ' Function code 4 reads an input register. This is the live measured value, not a setting,
         ' and it is never written back.
-        If MDINGN.ModbusRead(4021, 1, 4, 0, 0) Then         'MODBUS register 4021
+        If MDINGN.ModbusRead(4021, 1, 4, gRealtype, gSwapByte) Then         'MODBUS register 4021
             txtMea1Value.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -149,7 +149,7 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         ' Four integers from 2191 arrive in this order: input source, equation 1 type, equation 2
         ' type, use-temperature-compensation choice.
-        If MDINGN.ModbusRead(2191, 4, 3, 2, 0) Then         'MODBUS register 2191
+        If MDINGN.ModbusRead(2191, 4, 3, gInttype, gSwapByte) Then         'MODBUS register 2191
             cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
             cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(1)
             cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -164,7 +164,7 @@ Partial Public Class frmAPP3
         cbxTemperatureUnit.Enabled = True
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then         'MODBUS register 2013
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2013
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -173,7 +173,7 @@ Partial Public Class frmAPP3
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2003, 1, 3, 2, 0) Then         'MODBUS register 2003
+            If MDINGN.ModbusRead(2003, 1, 3, gInttype, gSwapByte) Then         'MODBUS register 2003
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -184,7 +184,7 @@ Partial Public Class frmAPP3
             cbxTemperatureUnit.Enabled = False
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4231, 1, 3, 0, 0) Then         'MODBUS register 4231
+        If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) Then         'MODBUS register 4231
             txtTempHoldTC.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -192,7 +192,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4005, 2, 3, 0, 0) Then         'MODBUS register 4005
+        If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) Then         'MODBUS register 4005
             txtTemp4mA.Text = gRealValStruc.RealVal(0)
             txtTemp20mA.Text = gRealValStruc.RealVal(1)
         Else
@@ -201,7 +201,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4265, 2, 3, 0, 0) Then         'MODBUS register 4265
+        If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) Then         'MODBUS register 4265
             txtReferenceTemp.Text = gRealValStruc.RealVal(0)
             txtTempCoFactor.Text = gRealValStruc.RealVal(1)
         Else
@@ -210,7 +210,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4233, 4, 3, 0, 0) Then         'MODBUS register 4233
+        If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) Then         'MODBUS register 4233
             txtCoefAeq1.Text = gRealValStruc.RealVal(0)
             txtCoefBeq1.Text = gRealValStruc.RealVal(1)
             txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -222,7 +222,7 @@ Partial Public Class frmAPP3
         End If
         System.Threading.Thread.Sleep(10)
         ' Equation 2 has three coefficients, A to C, against four for equation 1.
-        If MDINGN.ModbusRead(4249, 3, 3, 0, 0) Then         'MODBUS register 4249
+        If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) Then         'MODBUS register 4249
             txtCoefAeq2.Text = gRealValStruc.RealVal(0)
             txtCoefBeq2.Text = gRealValStruc.RealVal(1)
             txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -246,14 +246,14 @@ Partial Public Class frmAPP3
         ' Writes go one register block at a time and stop at the first failure. Blocks already
         ' written stay in effect on the device, but WriteFlash at the end is never reached, so
         ' they are not saved to flash.
-        If Not MDINGN.ModbusWrite(2032, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = cbxisotope.SelectedIndex
         System.Threading.Thread.Sleep(10)
-        If Not MDINGN.ModbusWrite(2373, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -269,7 +269,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(1) = Me.txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = Me.txtSolidGravity.Text
         gRealValStruc.RealVal(3) = Me.txtSolidMAC.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4141, 4, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4141, 4, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -279,7 +279,7 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxPrimary.SelectedIndex
-        If Not MDINGN.ModbusWrite(2063, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -290,7 +290,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxDensityUnit.SelectedIndex
-        If Not MDINGN.ModbusWrite(2061, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -300,7 +300,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxStructureUnit.SelectedIndex
-        If Not MDINGN.ModbusWrite(2034, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2034, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -314,7 +314,7 @@ Partial Public Class frmAPP3
         Cursor = Cursors.WaitCursor
         Err.Clear()
         gRealValStruc.RealVal(0) = txtPipeID.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4093, 1, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -329,7 +329,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(1) = txtSolPolyB.Text
         gRealValStruc.RealVal(2) = txtSolPolyC.Text
         gRealValStruc.RealVal(3) = txtSolPolyD.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4149, 4, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4149, 4, 16, gRealtype, gSwapByte) Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -443,7 +443,7 @@ Partial Public Class frmAPP3
 
         ' gApp counts from 1, hence the -1. A value of 1 selects the level layout, and anything
         ' else the density layout.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' Swapping before hiding leaves the level tab in the position the density tab held.
             ' Both pages must still be in TabControl2 or SwapTabPages throws, and On Error Resume
             ' Next in Load then skips only that call.

@@ -17,7 +17,7 @@ Partial Public Class frmAPP3
 
         ' When gApplication(gApp - 1) is 1, all four measurements are labelled Level and the unit
         ' derivation further down is not used.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             txtSelectionM1.Text = "Level"
             txtSelectionM2.Text = "Level"
             txtSelectionM3.Text = "Level"
@@ -34,7 +34,7 @@ Partial Public Class frmAPP3
 
         ' Reads 14 registers from 2121 but uses only indices 0 to 10 and 13. Indices 11 and 12 are
         ' ignored here and in ReadInputConfig.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -61,7 +61,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -77,7 +77,7 @@ Partial Public Class frmAPP3
         ' gIntValStruc, 0 with gRealValStruc and 4 with gUnsignLongValStruc. The third argument
         ' follows Modbus function codes: 3 reads holding registers, 4 reads input registers, 16
         ' writes multiple registers.
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1Value.Text = Format(gRealValStruc.RealVal(0), "0.0000")
             txtMea2Value.Text = Format(gRealValStruc.RealVal(1), "0.0000")
             txtMea3Value.Text = Format(gRealValStruc.RealVal(2), "0.0000")
@@ -91,7 +91,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
 
         Else
@@ -102,7 +102,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
             ' Only bit &H400 of the status word decides gHVStable and the label. All other bits
             ' are ignored.
             If gUnsignLongValStruc.LongVal(0) And &H400 Then
@@ -126,7 +126,7 @@ Partial Public Class frmAPP3
 
         ' Returns before the per-measurement blocks, so gM1type1 through gM4Unit1 are not updated
         ' in this case.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             GlobalVar.ReadLevelUnit(gApp, Me)
             lblUnit1.Text = gMeasurementUnit1(2)
             lblUnit2.Text = gMeasurementUnit2(2)
@@ -357,7 +357,7 @@ Partial Public Class frmAPP3
 
         ' A failed write returns before WriteFlash, so the calibration stored in flash is left as
         ' it was.
-        If Not MDINGN.ModbusWrite(4281, 7, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4281, 7, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -412,7 +412,7 @@ Partial Public Class frmAPP3
             Exit Sub
         End If
 
-        If Not MDINGN.ModbusWrite(4295, 20, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4295, 20, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -435,7 +435,7 @@ Partial Public Class frmAPP3
         Me.Cursor = Cursors.WaitCursor
 
 
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -459,7 +459,7 @@ Partial Public Class frmAPP3
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2066, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2066, 1, 3, gInttype, gSwapByte) Then
             cbxBulkSolidsFlowUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -470,7 +470,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(4157, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4157, 1, 3, gRealtype, gSwapByte) Then
             txtBulkDensityValue.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -481,7 +481,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
             txtRTDTemp.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -491,7 +491,7 @@ Partial Public Class frmAPP3
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
             ' 0 shows °F and 1 shows °C. Any other value leaves the label as it was.
             Select Case gIntValStruc.IntVal(0)
                 Case 0
@@ -541,7 +541,7 @@ ReadFailed:
         ' Writes indices 0 to 10 as 11 registers, 2121 to 2131. The velocity unit comes back as
         ' index 13, so it sits at 2134 (2121 + 13) and is written on its own below. Registers 2132
         ' and 2133 are never written.
-        If Not MDINGN.ModbusWrite(2121, 11, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -551,7 +551,7 @@ ReadFailed:
         Threading.Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = cbxVelocityUnit.SelectedIndex
-        If Not MDINGN.ModbusWrite(2134, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2134, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -562,7 +562,7 @@ ReadFailed:
         ' Reuses index 0 of the shared buffer, so each single-register write must be loaded just
         ' before its own call.
         gIntValStruc.IntVal(0) = cbxBulkSolidsFlowUnit.SelectedIndex
-        If Not MDINGN.ModbusWrite(2066, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2066, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -578,7 +578,7 @@ ReadFailed:
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4157, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4157, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

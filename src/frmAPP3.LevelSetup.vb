@@ -116,18 +116,18 @@ Partial Public Class frmAPP3
         ' Function code 4 reads an input register. So 2032 here is a different value from holding
         ' register 2032, which ReadlevelSetup reads with function 3 and btnSubmitLevel writes with
         ' function 16.
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4463, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetAVGCount.Text = gRealValStruc.RealVal(0)
         End If
         Me.Cursor = Cursors.Default
         Thread.Sleep(10)
         ' A value of 1 means the device aborted standardization itself. Accept, reject and abort
         ' are then disabled.
-        If MDINGN.ModbusRead(2039, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) = True Then
             Me.Cursor = Cursors.Default
             If gIntValStruc.IntVal(0) = 1 Then
                 lblAutoAbortSTD.Text = "Aborted by System"
@@ -151,7 +151,7 @@ Partial Public Class frmAPP3
         Me.Cursor = Cursors.WaitCursor
         ' A value of 1 means standardization was started by the digital input. The form then
         ' switches to the Timer2 refresh and blocks the manual start and further one-shot reads.
-        If MDINGN.ModbusRead(4041, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) = True Then
             If gUnsignLongValStruc.LongVal(0) = &H1 Then
                 btnStartSTD.Enabled = False
                 lblAutoAbortSTD.Text = "Start STD by Digital Input Action"
@@ -185,7 +185,7 @@ Partial Public Class frmAPP3
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4457, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -218,7 +218,7 @@ Partial Public Class frmAPP3
         Me.Cursor = Cursors.WaitCursor
         ' If the source type read fails, nothing else is read. btnSubmitGeneral is enabled only
         ' after every read in this method succeeds.
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -230,7 +230,7 @@ Partial Public Class frmAPP3
         ' Integer values take one address each, so this block covers 2036 to 2040. IntVal(0) at
         ' 2036 is the detector length unit; this panel does not show it, but the submit rewrites
         ' it.
-        If MDINGN.ModbusRead(2036, 5, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 5, 3, gInttype, gSwapByte) = True Then
             txtSourceSerial.Text = gIntValStruc.IntVal(1)
             txtSourceTag.Text = gIntValStruc.IntVal(2)
             txtSourceAssay.Text = fnAppendZeroes(gIntValStruc.IntVal(3), 4)
@@ -246,7 +246,7 @@ Partial Public Class frmAPP3
         ' 4093, 4095, 4097, 4099 and 4101, so RealVal(3) is 4097. Address 4095 is the detector
         ' length, which ReadlevelSetup reads on its own; RealVal(1) and RealVal(2) are not used on
         ' this panel.
-        If MDINGN.ModbusRead(4091, 6, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4091, 6, 3, gRealtype, gSwapByte) = True Then
             txtHalfLife.Text = gRealValStruc.RealVal(0)
             txtSourceActivity.Text = gRealValStruc.RealVal(3)
             txtBKGCounts.Text = gRealValStruc.RealVal(4)
@@ -260,7 +260,7 @@ Partial Public Class frmAPP3
 
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4525, 2, 3, 4, 0) = True Then
+        If MDINGN.ModbusRead(4525, 2, 3, gULongType, gSwapByte) = True Then
             txtDetUnderRangeLimit.Text = gUnsignLongValStruc.LongVal(0)
             txtDetOverRangeLimit.Text = gUnsignLongValStruc.LongVal(1)
         Else
@@ -291,7 +291,7 @@ ReadFailed:
 
         gIntValStruc.IntVal(0) = cbxSourceType.SelectedIndex
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -310,7 +310,7 @@ ReadFailed:
         gIntValStruc.IntVal(2) = txtSourceTag.Text
         gIntValStruc.IntVal(3) = txtAssayT.Text
         gIntValStruc.IntVal(4) = cbxDetHoldMode.SelectedIndex
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2036, 5, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -320,7 +320,7 @@ ReadFailed:
         Err.Clear()
         gRealValStruc.RealVal(0) = txtHalfLife.Text
         Me.Cursor = Cursors.WaitCursor
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4091, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -335,7 +335,7 @@ ReadFailed:
         ' This write starts at 4095, two addresses past the half-life. RealVal(0) lands on the
         ' detector length, and RealVal(1) to RealVal(3) land on the activity, background and hold
         ' value that the read at 4091 returns as RealVal(3) to RealVal(5).
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -346,7 +346,7 @@ ReadFailed:
         Err.Clear()
         gUnsignLongValStruc.LongVal(0) = txtDetUnderRangeLimit.Text
         gUnsignLongValStruc.LongVal(1) = txtDetOverRangeLimit.Text
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4525, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -380,7 +380,7 @@ ReadFailed:
         '==Material Type==
 
         gIntValStruc.IntVal(0) = cbxMaterialType.SelectedIndex
-        If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -388,7 +388,7 @@ ReadFailed:
         End If
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxSolType.SelectedIndex
-        If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -418,7 +418,7 @@ ReadFailed:
         '==Head==
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceHeadL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -428,7 +428,7 @@ ReadFailed:
         End If
         '==Isotope==
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxisotopeL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -440,7 +440,7 @@ ReadFailed:
         Thread.Sleep(10)
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit3.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -449,7 +449,7 @@ ReadFailed:
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength3.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -459,7 +459,7 @@ ReadFailed:
         End If
         '==Level Mode or Unit==
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(2067, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2067, 4, 3, gInttype, gSwapByte) = True Then
             ' The value 255 stands for the last entry of both cbxLevelUnit and gLevelUnit.
             ' btnSubmitLevel writes 255 for that entry, so both lists must keep it last.
             If gIntValStruc.IntVal(0) = 255 Then
@@ -485,7 +485,7 @@ ReadFailed:
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4281, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) = True Then
             txtMinSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -494,7 +494,7 @@ ReadFailed:
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4287, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) = True Then
             txtMaxSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -521,7 +521,7 @@ ReadFailed:
         lblDetStatus.Text = String.Empty
         ' Bits 0 to 3 flag detectors 1 to 4. For example, 5 (bits 0 and 2) gives "Only Detector
         ' #1, Detector #3 available", and 0 gives "No Detectors are available".
-        If MDINGN.ModbusRead(161, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(161, 1, 4, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) = 0 Then
                 lblDetStatus.Text = "No Detectors are"
             End If
@@ -627,7 +627,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
         '==Head==
         gIntValStruc.IntVal(0) = cbxSourceHeadL.SelectedIndex
-        If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -639,7 +639,7 @@ ReadFailed:
 
         gIntValStruc.IntVal(0) = cbxisotopeL.SelectedIndex
         Thread.Sleep(10)
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -648,7 +648,7 @@ ReadFailed:
         '==Detector Length==
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit3.SelectedIndex
-        If MDINGN.ModbusWrite(2036, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -658,7 +658,7 @@ ReadFailed:
         Err.Clear()
         gRealValStruc.RealVal(0) = txtDetectorLength3.Text
         Me.Cursor = Cursors.WaitCursor
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -677,7 +677,7 @@ ReadFailed:
         gIntValStruc.IntVal(1) = cbxLevelType.SelectedIndex
         gIntValStruc.IntVal(2) = cbxVaporComp.SelectedIndex
         gIntValStruc.IntVal(3) = cbxCascadeLevel.SelectedIndex
-        If MDINGN.ModbusWrite(2067, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2067, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -687,7 +687,7 @@ ReadFailed:
         Err.Clear()
         gRealValStruc.RealVal(0) = txtMinSpan.Text
         Me.Cursor = Cursors.WaitCursor
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Me.Cursor = Cursors.Default
@@ -697,7 +697,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
         Err.Clear()
         gRealValStruc.RealVal(0) = txtMaxSpan.Text
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, gRealtype, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 

@@ -21,7 +21,7 @@ Partial Public Class frmAPP3
 
         ' Function code 3 reads holding registers; the fourth argument 2 puts the results in
         ' gIntValStruc. Item 13 fills the velocity unit.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -41,7 +41,7 @@ Partial Public Class frmAPP3
         End If
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -54,7 +54,7 @@ Partial Public Class frmAPP3
 
         ' Decimal places must be read before the measurement values at 4021, because ShowDecimal
         ' formats each value with them.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             pDPT1 = gIntValStruc.IntVal(0)
             pDPT2 = gIntValStruc.IntVal(1)
             pDPT3 = gIntValStruc.IntVal(2)
@@ -68,7 +68,7 @@ Partial Public Class frmAPP3
 
         ' Function code 4 reads input registers; with fourth argument 0 the four floats land in
         ' gRealValStruc.RealVal.
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), pDPT1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), pDPT2)
             txtMea3ValueA.Text = ShowDecimal(gRealValStruc.RealVal(2), pDPT3)
@@ -80,7 +80,7 @@ Partial Public Class frmAPP3
         End If
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -89,7 +89,7 @@ Partial Public Class frmAPP3
         End If
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
             ' Bit 10 (value 1024) of the status word signals stable high voltage. For example,
             ' 0x0400 shows stable and 0x03FF shows not stable. gHVStable is updated to match.
             If gUnsignLongValStruc.LongVal(0) And 2 ^ 10 Then
@@ -111,7 +111,7 @@ Partial Public Class frmAPP3
 
         ' gApp is 1-based here. For this application type, ReadLevelUnit supplies all four unit
         ' labels, and the derivation below is skipped.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ReadLevelUnit(gApp, Me)
             lblUnit1A.Text = gMeasurementUnit1(2)
             lblUnit2A.Text = gMeasurementUnit2(2)
@@ -280,7 +280,7 @@ Partial Public Class frmAPP3
         On Error GoTo ReadFailed
         Me.Cursor = Cursors.WaitCursor
 
-        If MDINGN.ModbusRead(2351, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2351, 4, 3, gInttype, gSwapByte) Then
             cbxHoldDensity.SelectedIndex = gIntValStruc.IntVal(0)
             cbxHoldFlow.SelectedIndex = gIntValStruc.IntVal(1)
             cbxHoldMass.SelectedIndex = gIntValStruc.IntVal(2)
@@ -293,7 +293,7 @@ Partial Public Class frmAPP3
         Threading.Thread.Sleep(10)
 
         ' The hold values are shown unformatted, converted implicitly from Single to text.
-        If MDINGN.ModbusRead(4501, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4501, 4, 3, gRealtype, gSwapByte) Then
             txtHoldDensity.Text = gRealValStruc.RealVal(0)
             txtHoldFlow.Text = gRealValStruc.RealVal(1)
             txtHoldMass.Text = gRealValStruc.RealVal(2)
@@ -334,7 +334,7 @@ ReadFailed:
 
         ' Function code 16 writes multiple registers. If this write fails, the hold values are not
         ' written and flash is not updated.
-        If Not MDINGN.ModbusWrite(2351, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2351, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -351,7 +351,7 @@ ReadFailed:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4501, 4, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4501, 4, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -437,7 +437,7 @@ ReadFailed:
 
         Dim mTimer As ULong
         ' The device timer is read first so each log line carries it as the first field.
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then
             mTimer = gUnsignLongValStruc.LongVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -458,7 +458,7 @@ ReadFailed:
 
         Dim pDPT1, pDPT2, pDPT3, pDPT4 As Integer
 
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             pDPT1 = gIntValStruc.IntVal(0)
             pDPT2 = gIntValStruc.IntVal(1)
             pDPT3 = gIntValStruc.IntVal(2)
@@ -470,7 +470,7 @@ ReadFailed:
         End If
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), pDPT1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), pDPT2)
             txtMea3ValueA.Text = ShowDecimal(gRealValStruc.RealVal(2), pDPT3)
@@ -493,7 +493,7 @@ ReadFailed:
         End If
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
             If gUnsignLongValStruc.LongVal(0) And 2 ^ 10 Then
                 gHVStable = True
                 lblHVControl.ForeColor = Color.DarkGreen

@@ -10,7 +10,7 @@ Partial Public Class frmAPP3
         On Error Resume Next
         ' If the read fails, this beeps, resets the cursor and returns before any control or
         ' global unit is touched. The UI keeps its earlier values.
-        If Not MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

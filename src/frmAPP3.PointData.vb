@@ -50,7 +50,7 @@ Partial Public Class frmAPP3
             'read TimeFormat
             gtempApp = gApp
             gApp = 1
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
                 Decimalpoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -62,7 +62,7 @@ Partial Public Class frmAPP3
             ' This lets the form repaint while the remaining reads run on the UI thread.
             Application.DoEvents()
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
                 ' The value read from 209 is a date-format selector, not a decimal point. With
                 ' registers 12, 5, 24: case 0 gives "05/12/24", case 1 gives "12/05/24", case 2
                 ' gives "24/05/12". Any other value leaves the date box unchanged, but the time is
@@ -110,10 +110,10 @@ Partial Public Class frmAPP3
 
             ' gApp is 1-based, hence the "- 1" into gApplication. Only an application type of 1
             ' shows the span panel and reads the level unit.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 panSpan.Visible = True
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(2209, 1, 3, 2, 0) = True Then
+                If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) = True Then
                     gCALPoint = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -122,7 +122,7 @@ Partial Public Class frmAPP3
                 End If
 
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(2067, 1, 3, 2, 0) = True Then
+                If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) = True Then
                     ' A unit code of 255 maps to the last entry of the level-unit list, using the
                     ' combo box's item count as the list length.
                     If gIntValStruc.IntVal(0) = 255 Then
@@ -162,7 +162,7 @@ Partial Public Class frmAPP3
             End If
 
             'Read Calibration Point
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) = True Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -306,7 +306,7 @@ Partial Public Class frmAPP3
         On Error Resume Next
         Cursor = Cursors.WaitCursor
         'Total Source
-        If MDINGN.ModbusRead(2221, 13, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2221, 13, 3, gInttype, gSwapByte) = True Then
 
             cbxTotalSource1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTotalOutput1.SelectedIndex = gIntValStruc.IntVal(1)
@@ -334,7 +334,7 @@ Partial Public Class frmAPP3
         System.Threading.Thread.Sleep(10)
         ' This read passes 4 where the others pass 3. The four running totals are shown to one
         ' decimal place.
-        If MDINGN.ModbusRead(4091, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4091, 4, 4, gRealtype, gSwapByte) Then
             txtTotalValue1.Text = Format(gRealValStruc.RealVal(0), "0.0")
             txtTotalValue2.Text = Format(gRealValStruc.RealVal(1), "0.0")
             txtTotalValue3.Text = Format(gRealValStruc.RealVal(2), "0.0")
@@ -346,7 +346,7 @@ Partial Public Class frmAPP3
         End If
         System.Threading.Thread.Sleep(10)
         'Total Threshold Limit and unit per pulse
-        If MDINGN.ModbusRead(4341, 8, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4341, 8, 3, gRealtype, gSwapByte) Then
             txtThresholdLimit1.Text = gRealValStruc.RealVal(0)
             txtThresholdLimit2.Text = gRealValStruc.RealVal(1)
             txtThresholdLimit3.Text = gRealValStruc.RealVal(2)
@@ -444,7 +444,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(7) = cbxTotalOutput4.SelectedIndex
         ' A failed write stops before the later blocks and before WriteFlash. Blocks already
         ' written stay changed on the device but are not stored to flash.
-        If MDINGN.ModbusWrite(2221, 8, 16, 2) = False Then
+        If MDINGN.ModbusWrite(2221, 8, 16, gInttype) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -456,7 +456,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(3) = cbxTotal4.SelectedIndex
 
         'Total Power UP Value
-        If MDINGN.ModbusWrite(2230, 4, 16, 2) = False Then
+        If MDINGN.ModbusWrite(2230, 4, 16, gInttype) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

@@ -18,7 +18,7 @@ Partial Public Class frmAPP3
         ' Reads 64 integers, four per alarm in the order source, action delay, action, setup.
         ' Alarm n uses IntVal(4*(n-1)) to IntVal(4*(n-1)+3); alarm 5, for example, uses 16 to 19.
         ' The results are taken from gIntValStruc after the call returns.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             ' Changing SelectedIndex raises SelectedIndexChanged, which refreshes this alarm's
             ' unit label during the load. If the index did not change, the event does not fire, so
             ' the unit labels are refreshed again at the end.
@@ -115,7 +115,7 @@ Partial Public Class frmAPP3
         ' Reads 48 reals, three per alarm in the order set point, clear point, hold value. Alarm n
         ' uses RealVal(3*(n-1)) to RealVal(3*(n-1)+2); alarm 10, for example, uses 27 to 29. This
         ' read runs only if the integer block succeeded.
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             ' CStr formats with the current culture, so the decimal separator shown follows the
             ' Windows regional settings.
             txtSetPoint1.Text = CStr(gRealValStruc.RealVal(0))
@@ -190,7 +190,7 @@ Partial Public Class frmAPP3
         ' Reads one word whose bits hold the set or clear state of the sixteen alarms. Bit n-1
         ' belongs to alarm n. A value of 5 (binary 101) shows alarms 1 and 3 as Set and all others
         ' as Clear.
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             If (gUIntValStruc.IntVal(0) And 1) <> 0 Then
                 txtAlarmStatus1.Text = "Set"
             Else

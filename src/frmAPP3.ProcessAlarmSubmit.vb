@@ -276,7 +276,7 @@ Partial Public Class frmAPP3
         ' All 64 slots, 0 to 63, go out in one block starting at 2241, so the count must stay
         ' equal to the number of slots filled above. A False return beeps and leaves before the
         ' real values are built or flash is written.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then ' Write integer data
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then ' Write integer data
             Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -345,7 +345,7 @@ Partial Public Class frmAPP3
 
         ' The 48 reals go out from 4361. If this returns False, the integers already sent stay on
         ' the device but this handler does not store them to flash.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then '   Write Real Data
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then '   Write Real Data
             Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -425,7 +425,7 @@ Partial Public Class frmAPP3
         ' buffer is left as it was and is not written.
         gIntValStruc.IntVal(0) = 17
 
-        If MDINGN.ModbusWrite(300 + 1, 1, 16, 2, 0) = False Then ' Write integer data
+        If MDINGN.ModbusWrite(300 + 1, 1, 16, gInttype, gSwapByte) = False Then ' Write integer data
             Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             gApp = gtempApp
@@ -465,7 +465,7 @@ Partial Public Class frmAPP3
         ' Only slot 0 is sent. With no item selected, -1 goes to the device.
         gIntValStruc.IntVal(0) = cbxAllTotals.SelectedIndex
 
-        If MDINGN.ModbusWrite(2228 + 1, 1, 16, 2, 0) = False Then ' Write integer data
+        If MDINGN.ModbusWrite(2228 + 1, 1, 16, gInttype, gSwapByte) = False Then ' Write integer data
             Call My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

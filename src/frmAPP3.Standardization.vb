@@ -35,7 +35,7 @@ Partial Public Class frmAPP3
         ' The third argument is the Modbus function code: 3 reads holding registers, 4 reads input
         ' registers, 16 writes multiple registers. These calls pass 2 with gIntValStruc and 0 with
         ' gRealValStruc; keep that pairing.
-        If MDINGN.ModbusWrite(2171, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2171, 2, 16, gInttype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -48,7 +48,7 @@ Partial Public Class frmAPP3
             ' Each attempt waits a second first. Four failed reads, each with a beep, abandon the
             ' start with gRefresh False.
             Thread.Sleep(1000)
-            If MDINGN.ModbusRead(4457, 1, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) = True Then
                 txtLastSTDCount.Text = gRealValStruc.RealVal(0)
                 Exit Do
             Else
@@ -72,7 +72,7 @@ Partial Public Class frmAPP3
             Thread.Sleep(50)
             ' The value of register 209 selects the order of the date fields shown below: 0
             ' month/day/year, 1 day/month/year, 2 year/month/day.
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
                 STDWorkMode = gIntValStruc.IntVal(0)
                 Exit Do
             Else
@@ -95,7 +95,7 @@ Partial Public Class frmAPP3
             Thread.Sleep(50)
             ' The six values read from 2177 are used as IntVal(0) day, 1 month, 2 year, 3 hours, 4
             ' minutes and 5 seconds. Each is padded to two digits with "00".
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
                 Select Case STDWorkMode
                     Case 0  'mm/dd/yy
                         txtLastSTDDT.Text = Format(gIntValStruc.IntVal(1), "00") + "/" + Format(gIntValStruc.IntVal(0), "00") + "/" + Format(gIntValStruc.IntVal(2), "00")
@@ -121,7 +121,7 @@ Partial Public Class frmAPP3
             gIntValStruc.IntVal(0) = 1
             ' Writing 1 to 2173 starts the run. A failed write loops back to the top, so the date
             ' and time are read again before the next attempt.
-            If MDINGN.ModbusWrite(2173, 1, 16, 2, 0) = True Then
+            If MDINGN.ModbusWrite(2173, 1, 16, gInttype, gSwapByte) = True Then
                 btnStartSTD.Enabled = False
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
@@ -185,7 +185,7 @@ Partial Public Class frmAPP3
         Do
             ' Time left comes from input register 2032 and the average detector count from 4463 as
             ' a real value. Either read gives up after four failures and stops polling.
-            If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
                 txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
                 Exit Do
             Else
@@ -204,7 +204,7 @@ Partial Public Class frmAPP3
         Thread.Sleep(10)
         gTryOut = 0
         Do
-            If MDINGN.ModbusRead(4463, 1, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) = True Then
                 txtDetAVGCount.Text = gRealValStruc.RealVal(0)
                 Exit Do
             Else
@@ -234,7 +234,7 @@ Partial Public Class frmAPP3
                 Thread.Sleep(10)
                 ' A flag value of 1 means the instrument ended the run itself. The UI goes back to
                 ' idle with Accept and Reject disabled.
-                If MDINGN.ModbusRead(2039, 1, 4, 2, 0) = True Then '//Abort STD By System Flag 
+                If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) = True Then '//Abort STD By System Flag 
                     Me.Cursor = Cursors.Default
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortSTD.Text = "Aborted by System"
@@ -313,7 +313,7 @@ Partial Public Class frmAPP3
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFreshCal.Click
         Dim result As Boolean
         Me.Cursor = Cursors.Default
-        result = MDINGN.ModbusRead(2041, 1, 4, 2, 0)
+        result = MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte)
         If result = True Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
@@ -331,7 +331,7 @@ Partial Public Class frmAPP3
     Private Sub btnRefreshSTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshSTD.Click
         Dim result As Boolean
         Me.Cursor = Cursors.Default
-        result = MDINGN.ModbusRead(2032, 1, 4, 2, 0)
+        result = MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte)
         If result = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
@@ -398,7 +398,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(3) = cbxUseTempComp.SelectedIndex
         ' The four selector indexes go to consecutive registers from 2191 in this order: input
         ' source, polynomial 1, polynomial 2, use compensation.
-        If MDINGN.ModbusWrite(2191, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2191, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -409,28 +409,28 @@ Partial Public Class frmAPP3
         ' uses 2011 and 2013, 3 uses 2001 and 2003. Other sources skip this step.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(2011, 1, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2011, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-            If MDINGN.ModbusWrite(2013, 1, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2013, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(2001, 1, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2001, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-            If MDINGN.ModbusWrite(2003, 1, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2003, 1, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -441,7 +441,7 @@ Partial Public Class frmAPP3
         ' Every failed write from here on beeps and returns before WriteFlash, leaving the earlier
         ' writes already sent.
         gRealValStruc.RealVal(0) = CSng(txtTempHoldTC.Text)
-        If MDINGN.ModbusWrite(4231, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4231, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -452,7 +452,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(0) = CSng(txtTemp4mA.Text)
         gRealValStruc.RealVal(1) = CSng(txtTemp20mA.Text)
 
-        If MDINGN.ModbusWrite(4005, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4005, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -461,7 +461,7 @@ Partial Public Class frmAPP3
         Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtReferenceTemp.Text)
         gRealValStruc.RealVal(1) = CSng(txtTempCoFactor.Text)
-        If MDINGN.ModbusWrite(4265, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4265, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -475,7 +475,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(3) = CSng(txtCoefDeq1.Text)
         ' Equation 1 sends four coefficients A to D in one write. Equation 2 below has only A to
         ' C, so its count is 3.
-        If MDINGN.ModbusWrite(4233, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4233, 4, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -486,7 +486,7 @@ Partial Public Class frmAPP3
         gRealValStruc.RealVal(0) = CSng(txtCoefAeq2.Text)
         gRealValStruc.RealVal(1) = CSng(txtCoefBeq2.Text)
         gRealValStruc.RealVal(2) = CSng(txtCoefCeq2.Text)
-        If MDINGN.ModbusWrite(4249, 3, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4249, 3, 16, gRealtype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -522,7 +522,7 @@ Partial Public Class frmAPP3
         gIntValStruc.IntVal(0) = 1
         ' Writing 1 to 2174 aborts the run. The buttons return to idle and WriteFlash runs only
         ' when the write succeeds.
-        If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(2174, 1, 16, gInttype, gSwapByte) = True Then
             btnStartSTD.Enabled = True
             btnAbortSTD.Enabled = False
             btnAccept.Enabled = True

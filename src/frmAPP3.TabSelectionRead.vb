@@ -64,7 +64,7 @@ Partial Class frmAPP3
             Thread.Sleep(10)
             ' ReadSTD returns with the cursor set to Default, so it is set again for this read.
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            If MDINGN.ModbusRead(4041, 1, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) = True Then
                 ' The result is taken from gUnsignLongValStruc, not from gIntValStruc as in the
                 ' other reads.
                 If gUnsignLongValStruc.LongVal(0) = 1 Then              'DI=high if LK* is digital input
@@ -88,7 +88,7 @@ Partial Class frmAPP3
             RefreshAction()
             Thread.Sleep(10)
         ElseIf TabControl1.SelectedTab Is tpSetup Then              'Setup tab
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 ReadlevelSetup()
             Else
                 ReadOnce()
@@ -112,11 +112,11 @@ Partial Class frmAPP3
         On Error Resume Next
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Two integers: the method index and the cycle time.
-        If MDINGN.ModbusRead(2201, 2, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) = True Then
             cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeCAL.Text = gIntValStruc.IntVal(1)
             ' For the level application the method index is always 0, whatever the gauge reports.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 cbxCALMethod.SelectedIndex = 0
             Else
                 cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
@@ -127,9 +127,9 @@ Partial Class frmAPP3
             Exit Sub
         End If
 
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) = True Then
                 ' A unit code of 255 maps to the last level unit, at index Items.Count - 1 of
                 ' cbxLevelUnit, so gLevelUnit needs at least as many entries as that list. For
                 ' example, 6 items use gLevelUnit(5). Any other code indexes gLevelUnit directly.
@@ -152,7 +152,7 @@ Partial Class frmAPP3
             'Read total point number
             Thread.Sleep(10)
             ' Total point count, read only for the level application.
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) = True Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -196,7 +196,7 @@ Partial Class frmAPP3
         If cbxCALMethod.Text = "Polynomial" Then
             ' Seven reals, in this order: point 1 density, ratio and count, then point 2 density,
             ' ratio and count, then the slope.
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) = True Then
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                 ' A non-zero first-point density means two points are in use. gCALPoint becomes 2,
                 ' and "2" is appended only while the list holds a single item, so rereading adds
@@ -225,7 +225,7 @@ Partial Class frmAPP3
         Else
             ' Twenty reals hold ten breakpoints as value and ratio pairs: RealVal(2k) is
             ' breakpoint k+1 and RealVal(2k+1) is its ratio.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) = True Then
                 txtCALB1.Text = gRealValStruc.RealVal(0)
 
                 ' A non-zero breakpoint sets gCALPoint to its index plus one. That number is
@@ -363,9 +363,9 @@ Partial Class frmAPP3
     'Standardization tab
     Private Sub ReadSTD()
         On Error Resume Next
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) = True Then
                 ' Same unit handling as in ReadCAL; the two must stay in step.
                 If gIntValStruc.IntVal(0) = 255 Then
                     lblUnitM1.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
@@ -403,7 +403,7 @@ Partial Class frmAPP3
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Two integers: the STD type index and the cycle time.
-        If MDINGN.ModbusRead(2171, 2, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) = True Then
             cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeSTD.Text = gIntValStruc.IntVal(1)
         Else
@@ -412,7 +412,7 @@ Partial Class frmAPP3
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) = True Then
             txtLastSTDCount.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -425,7 +425,7 @@ Partial Class frmAPP3
         gtempApp = gApp
         gApp = 1
         Dim dateFormat As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
             dateFormat = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -438,7 +438,7 @@ Partial Class frmAPP3
         Thread.Sleep(10)
         ' Six integers: day, month and year in IntVal(0) to IntVal(2), then hour, minute and
         ' second. With format 0, the values 15, 3, 24, 9, 5, 7 give "03/15/24  09:05:07".
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) = True Then
             'Day/Min/Year
             Select Case dateFormat
                 Case 0      'M.D.Y

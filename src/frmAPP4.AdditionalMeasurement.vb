@@ -225,7 +225,7 @@ Partial Public Class frmAPP4
 
 
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
             ' Material type is read and applied first. Setting this index fires
             ' cbxMaterialTypeAddition_SelectedIndexChanged, which rebuilds the three measurement
             ' lists. The measurement indexes read next only mean something against the list for
@@ -245,7 +245,7 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
         ' The six words come in pairs, measurement then level unit, for M2, M3 and M4 in turn.
         ' btnSubmitAddition_Click writes the same layout back.
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 ' The device stores 255 here rather than an index, and 255 maps to the last item
                 ' of the box. The last entry of each list must therefore stay last. For Single
@@ -287,7 +287,7 @@ Partial Public Class frmAPP4
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurement2.SelectedIndex = cbxMeasurement2.Items.Count - 1
             Else
@@ -326,7 +326,7 @@ Partial Public Class frmAPP4
         End If
         'end parit 2
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
             txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
             txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -340,7 +340,7 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
 
         'additional meas span
-        If MDINGN.ModbusRead(4181, 6, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4181, 6, 3, gRealtype, gSwapByte) Then
             txtMinSpan2.Text = gRealValStruc.RealVal(0)
             txtMaxSpan2.Text = gRealValStruc.RealVal(1)
             txtMinSpan3.Text = gRealValStruc.RealVal(2)
@@ -402,7 +402,7 @@ Partial Public Class frmAPP4
 
         ' gIntValStruc is one shared buffer, so it must be filled just before each write. This
         ' write has to go out before slots 0 to 3 are overwritten with decimal places below.
-        If Not MDINGN.ModbusWrite(2091, 6, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2091, 6, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -427,7 +427,7 @@ Partial Public Class frmAPP4
         End If
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If Not MDINGN.ModbusWrite(2051, 4, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -452,7 +452,7 @@ Partial Public Class frmAPP4
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If Not MDINGN.ModbusWrite(4181, 6, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4181, 6, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -29,7 +29,7 @@ Partial Public Class frmAPP4
         ' -1, and that is what gets staged.
         gIntValStruc.IntVal(0) = Me.cbxSourceHeadL.SelectedIndex
         ' Only IntVal(0) is staged, matching the count of 1.
-        If MDINGN.ModbusWrite(2032, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2032, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -39,7 +39,7 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(0) = Me.cbxisotopeL.SelectedIndex
         ' Each write is spaced from the previous one by a 10 ms sleep on the UI thread.
         Thread.Sleep(10)
-        If MDINGN.ModbusWrite(2373, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -48,7 +48,7 @@ Partial Public Class frmAPP4
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = Me.cbxDetectorLengthUnit4.SelectedIndex
-        If MDINGN.ModbusWrite(2036, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2036, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -60,7 +60,7 @@ Partial Public Class frmAPP4
         ' above before any write.
         gRealValStruc.RealVal(0) = Me.txtDetectorLength4.Text
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
-        If MDINGN.ModbusWrite(4095, 1, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4095, 1, 16, Form_DataFormat._float, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -80,7 +80,7 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(1) = Me.cbxLevelType.SelectedIndex
         gIntValStruc.IntVal(2) = Me.cbxVaporComp.SelectedIndex
         gIntValStruc.IntVal(3) = Me.cbxCascadeLevel.SelectedIndex
-        If MDINGN.ModbusWrite(2067, 4, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2067, 4, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -92,7 +92,7 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(0) = Me.txtMinSpan.Text
 
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
-        If MDINGN.ModbusWrite(4281, 1, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4281, 1, 16, Form_DataFormat._float, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -103,7 +103,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
 
         gRealValStruc.RealVal(0) = Me.txtMaxSpan.Text
-        If MDINGN.ModbusWrite(4287, 1, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4287, 1, 16, Form_DataFormat._float, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -148,7 +148,7 @@ Partial Public Class frmAPP4
         'First Program Calibration Point
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -162,7 +162,7 @@ Partial Public Class frmAPP4
         ' before any write.
         gRealValStruc.RealVal(0) = Me.txtCALB1.Text
         gRealValStruc.RealVal(1) = Me.txtCountB1.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -209,7 +209,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB10.Text
         gRealValStruc.RealVal(1) = Me.txtCountB10.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -221,7 +221,7 @@ Partial Public Class frmAPP4
         ' This number is the only thing that tells points apart, since every point writes its
         ' value and count to the same address 4277. It must match the button's point.
         gIntValStruc.IntVal(0) = 10
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -256,7 +256,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB9.Text
         gRealValStruc.RealVal(1) = Me.txtCountB9.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -266,7 +266,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 9
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -301,7 +301,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB8.Text
         gRealValStruc.RealVal(1) = Me.txtCountB8.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -311,7 +311,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 8
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -347,7 +347,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB7.Text
         gRealValStruc.RealVal(1) = Me.txtCountB7.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -357,7 +357,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 7
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -392,7 +392,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB6.Text
         gRealValStruc.RealVal(1) = Me.txtCountB6.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -402,7 +402,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 6
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -437,7 +437,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB5.Text
         gRealValStruc.RealVal(1) = Me.txtCountB5.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -447,7 +447,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 5
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -482,7 +482,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB4.Text
         gRealValStruc.RealVal(1) = Me.txtCountB4.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -492,7 +492,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 4
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -527,7 +527,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB3.Text
         gRealValStruc.RealVal(1) = Me.txtCountB3.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -537,7 +537,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 3
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -571,7 +571,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
         gRealValStruc.RealVal(0) = Me.txtCALB2.Text
         gRealValStruc.RealVal(1) = Me.txtCountB2.Text
-        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, 0) = False Then
+        If MDINGN.ModbusWrite(4277, 2, 16, Form_DataFormat._float, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor  'Show User we are busy writing data to device
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -581,7 +581,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2207, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -616,7 +616,7 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(0) = 10
         ' 2208 takes the number of the point to delete, while 2207 on the submit side takes the
         ' number of the point being stored.
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -639,7 +639,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 9
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -660,7 +660,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 8
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -681,7 +681,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 7
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -702,7 +702,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 6
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -723,7 +723,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 5
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -744,7 +744,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
 
         gIntValStruc.IntVal(0) = 4
-        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, Form_DataFormat._2Byte_unsigned_int, gSwapByte) = False Then
 
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default

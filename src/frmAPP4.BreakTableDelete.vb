@@ -34,7 +34,7 @@ Partial Public Class frmAPP4
         ' The point number must be set before ModbusWrite is called; the confirmation message
         ' reads it back from the same field.
         gIntValStruc.IntVal(0) = 3
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -63,7 +63,7 @@ Partial Public Class frmAPP4
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -90,7 +90,7 @@ Partial Public Class frmAPP4
 
         Thread.Sleep(10)
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2208, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2208, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

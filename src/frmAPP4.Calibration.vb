@@ -39,7 +39,7 @@ Partial Public Class frmAPP4
         End If
 
         ' update count reading from PIC to EGU
-        If MDINGN.ModbusWrite(&H10AF&, 1, &H10&, &H0, 0) = False Then
+        If MDINGN.ModbusWrite(&H10AF&, 1, &H10&, &H0, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -52,7 +52,7 @@ Partial Public Class frmAPP4
         If cboSTDType.Text = "Pipe Full" Then
             Threading.Thread.Sleep(10)
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If MDINGN.ModbusWrite(&H10B9&, 1, &H10&, &H0, 0) = False Then
+            If MDINGN.ModbusWrite(&H10B9&, 1, &H10&, &H0, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -63,7 +63,7 @@ Partial Public Class frmAPP4
         If cboSTDType.Text = "Not Empty" Then
             Threading.Thread.Sleep(10)
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If MDINGN.ModbusWrite(&H10C7&, 1, &H10&, &H0, 0) = False Then
+            If MDINGN.ModbusWrite(&H10C7&, 1, &H10&, &H0, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -72,7 +72,7 @@ Partial Public Class frmAPP4
             Threading.Thread.Sleep(10)
             ' RealVal(0) is reloaded because it still holds the density sent just above.
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text
-            If MDINGN.ModbusWrite(&H1177&, 1, &H10&, &H0, 0) = False Then
+            If MDINGN.ModbusWrite(&H1177&, 1, &H10&, &H0, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -88,7 +88,7 @@ Partial Public Class frmAPP4
         gtempApp = gApp
         gApp = &H1
         ' now set user data format in CMD
-        If MDINGN.ModbusRead(&HD1&, 1, &H3&, 2, 0) = True Then
+        If MDINGN.ModbusRead(&HD1&, 1, &H3&, gInttype, gSwapByte) = True Then
             ' BindingType picks the field order of the date shown below.
             BindingType = gIntValStruc.IntVal(0)
         Else
@@ -103,7 +103,7 @@ Partial Public Class frmAPP4
         'accept the Standard
         gIntValStruc.IntVal(0) = &H1
         ' Writing 1 to &H87F accepts the standard. btnReject_Click writes 2 to the same register.
-        If MDINGN.ModbusWrite(&H87F&, 1, &H10&, &H2, 0) = True Then
+        If MDINGN.ModbusWrite(&H87F&, 1, &H10&, &H2, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -117,7 +117,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(1000)
 
         ' read last standard updated on
-        If MDINGN.ModbusRead(&H881&, 6, &H3&, &H2, 0) = True Then
+        If MDINGN.ModbusRead(&H881&, 6, &H3&, &H2, gSwapByte) = True Then
 
             ' Read normal response
             Select Case BindingType
@@ -159,7 +159,7 @@ Partial Public Class frmAPP4
 
         ' reject Standard
         gIntValStruc.IntVal(0) = &H2
-        If MDINGN.ModbusWrite(&H87F&, 1, &H10&, &H2, 0) = True Then
+        If MDINGN.ModbusWrite(&H87F&, 1, &H10&, &H2, gSwapByte) = True Then
             btnAccept.Enabled = False
             btnReject.Enabled = False
             btnStartSTD.Enabled = True
@@ -214,7 +214,7 @@ Partial Public Class frmAPP4
             MsgBox(" Cycle time is not a valid number!!!")
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(&H899&, 2, &H10&, 2, 0) = False Then
+        If MDINGN.ModbusWrite(&H899&, 2, &H10&, gInttype, gSwapByte) = False Then
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -235,7 +235,7 @@ Partial Public Class frmAPP4
             Threading.Thread.Sleep(50)
             ' start autocalibration
             gIntValStruc.IntVal(0) = &H1
-            If MDINGN.ModbusWrite(&H89B&, 1, &H10&, 2, 0) = True Then
+            If MDINGN.ModbusWrite(&H89B&, 1, &H10&, gInttype, gSwapByte) = True Then
                 btnStartCAL.Enabled = False
                 btnAbortCAL.Enabled = True
                 btnAcceptCAL.Enabled = True
@@ -275,7 +275,7 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(0) = &H1
         ' Writing 1 to &H89C aborts. Flash is written below only after this write succeeded; a
         ' failed write puts the polling flag back as it was.
-        If MDINGN.ModbusWrite(&H89C&, 1, &H10&, 2, 0) = True Then
+        If MDINGN.ModbusWrite(&H89C&, 1, &H10&, gInttype, gSwapByte) = True Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnAcceptCAL.Enabled = True
@@ -326,7 +326,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.Default
         Application.DoEvents()
         ' Read time Left in Calibration in seconds
-        If MDINGN.ModbusRead(&H7F9&, 1, &H4&, &H2, 0) = True Then
+        If MDINGN.ModbusRead(&H7F9&, 1, &H4&, &H2, gSwapByte) = True Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -340,7 +340,7 @@ Partial Public Class frmAPP4
         End If
         Threading.Thread.Sleep(10)
         ' read real value of temperature in celcius
-        If MDINGN.ModbusRead(&HFC7&, 4, &H4&, &H0, 0) = True Then
+        If MDINGN.ModbusRead(&HFC7&, 4, &H4&, &H0, gSwapByte) = True Then
             ' Four reals are read from &HFC7. Index 1 is not shown on this screen.
             txtTemperatureCAL.Text = gRealValStruc.RealVal(0)
             txtDetAVGCountCAL.Text = gRealValStruc.RealVal(2)
@@ -364,7 +364,7 @@ Partial Public Class frmAPP4
                 gTryOut = 0
                 ' A 1 at &H7FA marks a system abort. Any other value, or a failed read, falls
                 ' through to the lines below, which still stop polling.
-                If MDINGN.ModbusRead(&H7FA&, 1, &H4&, &H2, 0) = True Then
+                If MDINGN.ModbusRead(&H7FA&, 1, &H4&, &H2, gSwapByte) = True Then
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortCAL.Text = ("Aborted by System")
                         btnAcceptCAL.Enabled = False
@@ -457,7 +457,7 @@ Partial Public Class frmAPP4
 
             Me.Cursor = Cursors.WaitCursor
             ' update count reading from PIC to EGU
-            If MDINGN.ModbusWrite(&H10B9, 6, &H10, &H0, 0) = False Then
+            If MDINGN.ModbusWrite(&H10B9, 6, &H10, &H0, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -484,7 +484,7 @@ Partial Public Class frmAPP4
             ' The point number is taken from the combo text saved before the list was rebuilt and
             ' written to &H8AF before its density and count are sent.
             gIntValStruc.IntVal(0) = CALPointText
-            If MDINGN.ModbusWrite(&H8AF, 1, &H10, &H2, 0) = False Then
+            If MDINGN.ModbusWrite(&H8AF, 1, &H10, &H2, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -497,7 +497,7 @@ Partial Public Class frmAPP4
             gRealValStruc.RealVal(1) = txtDetAVGCountCAL.Text
 
             ' update count reading from PIC to EGU
-            If MDINGN.ModbusWrite(&H10B5, 2, &H10&, &H0, 0) = False Then
+            If MDINGN.ModbusWrite(&H10B5, 2, &H10&, &H0, gSwapByte) = False Then
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -509,7 +509,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = &H1
         ' Writing 1 to &H89D accepts the calibration. btnRejectCAL_Click writes 2.
-        If MDINGN.ModbusWrite(&H89D&, 1, &H10&, &H2, 0) = True Then
+        If MDINGN.ModbusWrite(&H89D&, 1, &H10&, &H2, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -535,7 +535,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(100)
 
         gIntValStruc.IntVal(0) = &H2
-        If MDINGN.ModbusWrite(&H89D&, 1, &H10&, &H2, 0) = True Then
+        If MDINGN.ModbusWrite(&H89D&, 1, &H10&, &H2, gSwapByte) = True Then
             btnAcceptCAL.Enabled = False
             btnRejectCAL.Enabled = False
             btnStartCAL.Enabled = True
@@ -556,7 +556,7 @@ Partial Public Class frmAPP4
         On Error Resume Next
 
         ' Seven reals are read: the six polynomial point values plus the slope at index 6.
-        If MDINGN.ModbusRead(&H10B9&, 7, &H3&, &H0, 0) = True Then
+        If MDINGN.ModbusRead(&H10B9&, 7, &H3&, &H0, gSwapByte) = True Then
             txtCALDensityP1.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
             txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -574,7 +574,7 @@ Partial Public Class frmAPP4
 
         Threading.Thread.Sleep(10)
         ' read latest standard counts
-        If MDINGN.ModbusRead(&H1169&, 1, &H3&, &H0, 0) = True Then
+        If MDINGN.ModbusRead(&H1169&, 1, &H3&, &H0, gSwapByte) = True Then
             txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -588,7 +588,7 @@ Partial Public Class frmAPP4
         gtempApp = gApp
         gApp = &H1
         ' now set user data format in CMD
-        If MDINGN.ModbusRead(&HD1&, 1, &H3&, 2, 0) = True Then
+        If MDINGN.ModbusRead(&HD1&, 1, &H3&, gInttype, gSwapByte) = True Then
             BindingType = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -601,7 +601,7 @@ Partial Public Class frmAPP4
         Application.DoEvents()
         Threading.Thread.Sleep(10)
         ' read last standard updated on
-        If MDINGN.ModbusRead(&H881&, 6, &H3&, &H2, 0) = True Then
+        If MDINGN.ModbusRead(&H881&, 6, &H3&, &H2, gSwapByte) = True Then
 
             ' Read normal response
             Select Case BindingType

@@ -17,7 +17,7 @@ Partial Public Class frmAPP4
         ' Each read overwrites the shared gIntValStruc or gRealValStruc buffer, so its values are
         ' copied into the controls before the next request. A fourth argument of 2 always goes
         ' with IntVal and 0 with RealVal.
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -27,7 +27,7 @@ Partial Public Class frmAPP4
 
         ' Keeps at least 10 ms between successive requests on the serial link.
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -36,7 +36,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2035, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) = True Then
             cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -49,7 +49,7 @@ Partial Public Class frmAPP4
         Application.DoEvents()
         Threading.Thread.Sleep(10)
         ' One request returns four values, and they go to the four text boxes in this order.
-        If MDINGN.ModbusRead(4141, 4, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) = True Then
             txtCarrierGravity.Text = gRealValStruc.RealVal(0)
             txtCarrierMAC.Text = gRealValStruc.RealVal(1)
             txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -61,7 +61,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -71,7 +71,7 @@ Partial Public Class frmAPP4
 
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) = True Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -81,7 +81,7 @@ Partial Public Class frmAPP4
 
         Application.DoEvents()
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2034, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) = True Then
             cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -90,7 +90,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2065, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) = True Then
             cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -100,7 +100,7 @@ Partial Public Class frmAPP4
 
         Application.DoEvents()
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4093, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) = True Then
             txtPipeID.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -109,7 +109,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4149, 4, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) = True Then
             txtSolPolyA.Text = gRealValStruc.RealVal(0)
             txtSolPolyB.Text = gRealValStruc.RealVal(1)
             txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -123,7 +123,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         ' Uses Modbus function code 4 (read input registers), unlike the function code 3 (read
         ' holding registers) reads above.
-        If MDINGN.ModbusRead(4021, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4021, 1, 4, gRealtype, gSwapByte) = True Then
             txtMea1Value.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -170,7 +170,7 @@ Partial Public Class frmAPP4
         Cursor = Cursors.WaitCursor
         ' Setting cbxTempInputSourceTC.SelectedIndex raises its SelectedIndexChanged handler,
         ' which enables or disables the hold and 4-20 mA fields before the reads below.
-        If MDINGN.ModbusRead(2191, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2191, 4, 3, gInttype, gSwapByte) = True Then
             cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
             cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(1)
             cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -188,7 +188,7 @@ Partial Public Class frmAPP4
         ' other source reads no unit and disables the combo.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -197,7 +197,7 @@ Partial Public Class frmAPP4
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2003, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2003, 1, 3, gInttype, gSwapByte) = True Then
                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -209,7 +209,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4231, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) = True Then
             txtTempHoldTC.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -218,7 +218,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4005, 2, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) = True Then
             txtTemp4mA.Text = gRealValStruc.RealVal(0)
             txtTemp20mA.Text = gRealValStruc.RealVal(1)
         Else
@@ -229,7 +229,7 @@ Partial Public Class frmAPP4
 
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4265, 2, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) = True Then
             txtReferenceTemp.Text = gRealValStruc.RealVal(0)
             txtTempCoFactor.Text = gRealValStruc.RealVal(1)
         Else
@@ -239,7 +239,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4233, 4, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) = True Then
             txtCoefAeq1.Text = gRealValStruc.RealVal(0)
             txtCoefBeq1.Text = gRealValStruc.RealVal(1)
             txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -252,7 +252,7 @@ Partial Public Class frmAPP4
 
         Threading.Thread.Sleep(10)
         ' Equation 2 has three coefficients, against four for equation 1.
-        If MDINGN.ModbusRead(4249, 3, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) = True Then
             txtCoefAeq2.Text = gRealValStruc.RealVal(0)
             txtCoefBeq2.Text = gRealValStruc.RealVal(1)
             txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -287,7 +287,7 @@ Partial Public Class frmAPP4
         gIntValStruc.IntVal(0) = cbxSourceHead.SelectedIndex
         ' A failed write stops the sequence. Registers already written stay written, and
         ' WriteFlash is not reached.
-        If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -296,7 +296,7 @@ Partial Public Class frmAPP4
         '2373
         gIntValStruc.IntVal(0) = cbxisotope.SelectedIndex
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -319,7 +319,7 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(1) = txtCarrierMAC.Text
         gRealValStruc.RealVal(2) = txtSolidGravity.Text
         gRealValStruc.RealVal(3) = txtSolidMAC.Text
-        If MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4141, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -329,7 +329,7 @@ Partial Public Class frmAPP4
         Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxPrimary.SelectedIndex
-        If MDINGN.ModbusWrite(2063, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -342,7 +342,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxDensityUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2061, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -353,7 +353,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxStructureUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2034, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2034, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -368,7 +368,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         Cursor = Cursors.WaitCursor
         gRealValStruc.RealVal(0) = txtPipeID.Text
-        If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -386,7 +386,7 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(2) = txtSolPolyC.Text
         gRealValStruc.RealVal(3) = txtSolPolyD.Text
 
-        If MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4149, 4, 16, gRealtype, gSwapByte) = False Then
             Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -520,7 +520,7 @@ Partial Public Class frmAPP4
 
         ' gApp is 1-based here, so gApp = 1 reads gApplication(0). A value of 1 selects the level
         ' layout.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ' The swap runs before the hide, so the level page takes the density page's position
             ' in the tab order.
             SwapTabPages(TabDensitySetup, TabLevelSetup)

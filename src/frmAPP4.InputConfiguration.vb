@@ -24,7 +24,7 @@ Partial Public Class frmAPP4
 
         ' Application code 1 is level mode: all four slots show "Level", and their units come from
         ' ReadLevelUnit instead of the combo boxes.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             txtSelectionM1.Text = "Level"
             txtSelectionM2.Text = "Level"
             txtSelectionM3.Text = "Level"
@@ -39,7 +39,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         ' The block starts at 2121 and holds 14 values. IntVal(13) is register 2121 + 13 = 2134,
         ' the velocity unit.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) = True Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -60,7 +60,7 @@ Partial Public Class frmAPP4
 
         Me.Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -69,7 +69,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then
             txtMea1Value.Text = Format(gRealValStruc.RealVal(0), "0.0000")
             txtMea2Value.Text = Format(gRealValStruc.RealVal(1), "0.0000")
             txtMea3Value.Text = Format(gRealValStruc.RealVal(2), "0.0000")
@@ -81,7 +81,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) = True Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -90,7 +90,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then
             ' Bit 10 (value 1024) of the status word is the stability flag, and all other bits are
             ' ignored. For example, 1028 (1024 + 4) reads as stable and 4 reads as not stable.
             ' gHVStable is kept in step with the label.
@@ -112,7 +112,7 @@ Partial Public Class frmAPP4
 
         Me.Cursor = Cursors.Default
 
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ReadLevelUnit(gApp, Me)
             lblUnit1.Text = gMeasurementUnit1(3)
             lblUnit2.Text = gMeasurementUnit2(3)
@@ -279,7 +279,7 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(4) = CSng(txtCALSTDRatioP2.Text)
         gRealValStruc.RealVal(5) = CSng(txtCountP2.Text)
         gRealValStruc.RealVal(6) = CSng(txtDensitySlope.Text)
-        If MDINGN.ModbusWrite(4281, 7, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4281, 7, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -330,7 +330,7 @@ Partial Public Class frmAPP4
         gRealValStruc.RealVal(18) = CSng(txtCALB10.Text)
         gRealValStruc.RealVal(19) = CSng(txtCALSTDRatioB10.Text)
 
-        If MDINGN.ModbusWrite(4295, 20, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4295, 20, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -349,7 +349,7 @@ Partial Public Class frmAPP4
         On Error GoTo ReadFailed
 
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) = True Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -371,7 +371,7 @@ Partial Public Class frmAPP4
         ' Lets the form repaint and handle input between serial reads.
         Application.DoEvents()
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2066, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2066, 1, 3, gInttype, gSwapByte) = True Then
             cbxBulkSolidsFlowUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -382,7 +382,7 @@ Partial Public Class frmAPP4
         Threading.Thread.Sleep(10)
         ' Reads pass 3 or 4 and writes pass 16, matching the Modbus read-holding-registers,
         ' read-input-registers and write-multiple-registers function codes.
-        If MDINGN.ModbusRead(4157, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4157, 1, 3, gRealtype, gSwapByte) = True Then
             ' The value is assigned without a format, so the text uses the default Single
             ' formatting of the current culture, unlike the "0.0000" values in RefreshOne.
             txtBulkDensityValue.Text = gRealValStruc.RealVal(0)
@@ -393,7 +393,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
             txtRTDTemp.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -402,7 +402,7 @@ Partial Public Class frmAPP4
         End If
 
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
             ' 0 means °F and 1 means °C; any other value leaves the label as it was.
             Select Case gIntValStruc.IntVal(0)
                 Case 0
@@ -453,7 +453,7 @@ ReadFailed:
 
         ' Only the first 11 values of the 14-value block are written here. Velocity goes alone to
         ' 2134 next, which leaves 2132 and 2133 untouched.
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -463,7 +463,7 @@ ReadFailed:
         ' not saved to its memory, because WriteFlash is never reached.
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxVelocityUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2134, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2134, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -471,7 +471,7 @@ ReadFailed:
 
         Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxBulkSolidsFlowUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2066, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2066, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -479,7 +479,7 @@ ReadFailed:
 
         Threading.Thread.Sleep(10)
         gRealValStruc.RealVal(0) = CSng(txtBulkDensityValue.Text)
-        If MDINGN.ModbusWrite(4157, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4157, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -126,16 +126,16 @@ Partial Public Class frmAPP4
         ' The fourth argument selects the buffer that receives the result: 2 for gIntValStruc, 0
         ' for gRealValStruc and 4 for gUnsignLongValStruc. 2032 is read here with function 4, but
         ' with function 3 in ReadlevelSetup, where it holds a different value.
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) = True Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         End If     'TimeLeft
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4463, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetAVGCount.Text = gRealValStruc.RealVal(0)
         End If     'Average counts
         Me.Cursor = Cursors.Default
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2039, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) = True Then
             Me.Cursor = Cursors.Default
             ' A flag of 1 disables accept, reject and abort. A later zero only clears the label
             ' and leaves those buttons disabled.
@@ -161,7 +161,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' A value of 1 means standardization is started by a digital input. In that case this
         ' button and Start are locked out, and Timer2 takes over.
-        If MDINGN.ModbusRead(4041, 1, 4, 4, 0) = True Then
+        If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) = True Then
             If gUnsignLongValStruc.LongVal(0) = 1 Then 'Auto Start STD
                 btnStartSTD.Enabled = False
                 lblAutoAbortSTD.Text = "Start STD by Digital Input Action"
@@ -194,7 +194,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
         ' Function 16 writes; 3 and 4 read, which matches the standard Modbus function codes.
-        If MDINGN.ModbusWrite(4457, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4457, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class frmAPP4
 
 
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -242,7 +242,7 @@ Partial Public Class frmAPP4
         ' Register 2036 (IntVal(0)) is skipped here. ReadlevelSetup reads the same register into
         ' cbxDetectorLengthUnit4, and submit writes it from cbxDetectorLengthUnit1. The existing
         ' comment does not match what this block reads.
-        If MDINGN.ModbusRead(2036, 5, 3, 2, 0) = True Then 'Start reading material type and sol type
+        If MDINGN.ModbusRead(2036, 5, 3, gInttype, gSwapByte) = True Then 'Start reading material type and sol type
             txtSourceSerial.Text = gIntValStruc.IntVal(1)
             txtSourceTag.Text = gIntValStruc.IntVal(2)
             ' Formatted to four places for the masked assay box. Submit reverses this by stripping
@@ -258,7 +258,7 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
         ' Six reals starting at 4091 cover 4091, 4093, 4095, 4097, 4099 and 4101. RealVal(1)
         ' (4093) and RealVal(2) (4095, the detector length) are read but not displayed here.
-        If MDINGN.ModbusRead(4091, 6, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4091, 6, 3, gRealtype, gSwapByte) = True Then
             txtHalfLife.Text = gRealValStruc.RealVal(0)
             txtSourceActivity.Text = gRealValStruc.RealVal(3)
             txtBKGCounts.Text = gRealValStruc.RealVal(4)
@@ -270,7 +270,7 @@ Partial Public Class frmAPP4
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4525, 2, 3, 4, 0) = True Then
+        If MDINGN.ModbusRead(4525, 2, 3, gULongType, gSwapByte) = True Then
             ' Both limits come from one two-value unsigned read at 4525, and they are written back
             ' the same way.
             txtDetUnderRangeLimit.Text = gUnsignLongValStruc.LongVal(0)
@@ -306,7 +306,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
         ' The same register is read back in ReadGeneral and ReadlevelSetup as the source type and
         ' isotope index.
-        If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -331,7 +331,7 @@ ReadFailed:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(2036, 5, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2036, 5, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -348,7 +348,7 @@ ReadFailed:
         Me.Cursor = Cursors.WaitCursor
         ' Only the half-life is written at 4091, and the next write starts at 4095. The register
         ' pair at 4093 is skipped, so it is never overwritten from this screen.
-        If MDINGN.ModbusWrite(4091, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4091, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -365,7 +365,7 @@ ReadFailed:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4095, 4, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4095, 4, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -381,7 +381,7 @@ ReadFailed:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4525, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4525, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -421,7 +421,7 @@ ReadFailed:
         gIntValStruc.IntVal(0) = cbxMaterialType.SelectedIndex
         ' Material type and sol type sit at separate registers (2035 and 2065), so each needs its
         ' own write.
-        If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -429,7 +429,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
         gIntValStruc.IntVal(0) = cbxSolType.SelectedIndex
-        If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -463,7 +463,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2032, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) = True Then
             cbxSourceHeadL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -472,7 +472,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2373, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) = True Then
             cbxisotopeL.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -484,7 +484,7 @@ ReadFailed:
 
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2036, 1, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) = True Then
             cbxDetectorLengthUnit4.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -492,7 +492,7 @@ ReadFailed:
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4095, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) = True Then
             txtDetectorLength4.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -501,7 +501,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2067, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2067, 4, 3, gInttype, gSwapByte) = True Then
             ' A device value of 255 is shown as the last combo entry, and the unit text comes from
             ' the same index in gLevelUnit. Any other value is used directly as an index into
             ' both, so the combo and gLevelUnit must stay in the same order.
@@ -528,7 +528,7 @@ ReadFailed:
 
         System.Threading.Thread.Sleep(10)
         ' Minimum and maximum span are separate single reals at 4281 and 4287.
-        If MDINGN.ModbusRead(4281, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) = True Then
             txtMinSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -537,7 +537,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4287, 1, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) = True Then
             txtMaxSpan.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -564,7 +564,7 @@ ReadFailed:
         lblDetStatus.Text = String.Empty
         ' Bits 0 to 3 flag detectors 1 to 4. For example, 5 shows "Only Detector #1, Detector #3
         ' available", and 0 shows "No Detectors are available".
-        If MDINGN.ModbusRead(161, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(161, 1, 4, gInttype, gSwapByte) = True Then
 
             If gIntValStruc.IntVal(0) = 0 Then lblDetStatus.Text = "No Detectors are"
 

@@ -14,7 +14,7 @@ Partial Public Class frmAPP4
         Me.Cursor = Cursors.WaitCursor
         ' The 10 ms sleeps put a short gap between consecutive requests on the serial link.
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then    '005/359 First Cmd for Application
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then    '005/359 First Cmd for Application
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -35,7 +35,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then    '015/370 First Cmd, Configuration
+        If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then    '015/370 First Cmd, Configuration
             cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
 
         Else
@@ -51,7 +51,7 @@ Partial Public Class frmAPP4
         Dim uiD4 As Integer
         ' Decimal places have to be read before the live values below. They are copied into locals
         ' because every ModbusRead refills the shared gIntValStruc buffer.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then '012-013/369 Fifth Cmd for Measurements(first application read 1-4,M1-4; second read 8-11,M1-4;third write 1-4,default M1-M4)
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then '012-013/369 Fifth Cmd for Measurements(first application read 1-4,M1-4; second read 8-11,M1-4;third write 1-4,default M1-M4)
             uiD1 = gIntValStruc.IntVal(0)
             uiD2 = gIntValStruc.IntVal(1)
             uiD3 = gIntValStruc.IntVal(2)
@@ -62,7 +62,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then    '006/349 Second Cmd for Measurements(first application read 1-4,M1-4; second read 5-8,M2-M8;third write 1-4,default M1-M4
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then    '006/349 Second Cmd for Measurements(first application read 1-4,M1-4; second read 5-8,M2-M8;third write 1-4,default M1-M4
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), uiD1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), uiD2)
             txtMea3ValueA.Text = ShowDecimal(gRealValStruc.RealVal(2), uiD3)
@@ -76,7 +76,7 @@ Partial Public Class frmAPP4
         System.Threading.Thread.Sleep(10)
         ' cbxDensityUnit is read after cbxPrimary, and its Enabled state decides how the unit
         ' labels below are built.
-        If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then    '014/370 First Cmd, Configuration
+        If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then    '014/370 First Cmd, Configuration
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -84,7 +84,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then    '004/027
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then    '004/027
             ' When bit &H400 of the status word is set, the supply counts as stable. gHVStable is
             ' global, so code outside this form reads the same result.
             If (gUnsignLongValStruc.LongVal(0) And &H400) Then
@@ -107,7 +107,7 @@ Partial Public Class frmAPP4
 
         ' With application type 1, the unit labels come from ReadLevelUnit. Otherwise each label
         ' is built from the combos below and stored in slot 3 of the global unit arrays.
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             ReadLevelUnit(gApp, Me)
             lblUnit1A.Text = gMeasurementUnit1(3)
             lblUnit2A.Text = gMeasurementUnit2(3)
@@ -237,7 +237,7 @@ Partial Public Class frmAPP4
 
         Me.Cursor = Cursors.WaitCursor
         'Hold Type
-        If MDINGN.ModbusRead(2351, 4, 3, 2, 0) Then    '005/348 Third Cmd for Application
+        If MDINGN.ModbusRead(2351, 4, 3, gInttype, gSwapByte) Then    '005/348 Third Cmd for Application
             cbxHoldDensity.SelectedIndex = gIntValStruc.IntVal(0)
             cbxHoldFlow.SelectedIndex = gIntValStruc.IntVal(1)
             cbxHoldMass.SelectedIndex = gIntValStruc.IntVal(2)
@@ -248,7 +248,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4501, 4, 3, 0, 0) Then    '009/348
+        If MDINGN.ModbusRead(4501, 4, 3, gRealtype, gSwapByte) Then    '009/348
             'Hold Value
             txtHoldDensity.Text = gRealValStruc.RealVal(0)
             txtHoldFlow.Text = gRealValStruc.RealVal(1)
@@ -290,7 +290,7 @@ ReadFailed:
 
         ' gIntValStruc is shared with every read, so it must be filled right before this write. A
         ' combo with nothing selected sends -1.
-        If MDINGN.ModbusWrite(2351, 4, 16, 2, 0) Then    'Preset Multiple Registers(0x10) at address 2351
+        If MDINGN.ModbusWrite(2351, 4, 16, gInttype, gSwapByte) Then    'Preset Multiple Registers(0x10) at address 2351
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -304,7 +304,7 @@ ReadFailed:
         gRealValStruc.RealVal(2) = CType(txtHoldMass.Text, Single)
         gRealValStruc.RealVal(3) = CType(txtHoldTemp.Text, Single)
 
-        If MDINGN.ModbusWrite(4501, 4, 16, 0, 0) Then    'Preset Multiple Registers(0x10) at address 4501
+        If MDINGN.ModbusWrite(4501, 4, 16, gRealtype, gSwapByte) Then    'Preset Multiple Registers(0x10) at address 4501
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -376,7 +376,7 @@ ReadFailed:
         Dim uiD3 As Integer
         Dim uiD4 As Integer
         Dim ulRead As ULong
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then   '004/349
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then   '004/349
             ' This value is copied out now because the status read further down refills
             ' gUnsignLongValStruc and would overwrite it before it is logged.
             ulRead = gUnsignLongValStruc.LongVal(0)
@@ -396,7 +396,7 @@ ReadFailed:
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then '012-013/369 Fifth Cmd for Measurements(first application read 1-4,M1-4; second read 8-11,M1-4;third write 1-4,default M1-M4)
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then '012-013/369 Fifth Cmd for Measurements(first application read 1-4,M1-4; second read 8-11,M1-4;third write 1-4,default M1-M4)
             uiD1 = gIntValStruc.IntVal(0)
             uiD2 = gIntValStruc.IntVal(1)
             uiD3 = gIntValStruc.IntVal(2)
@@ -409,7 +409,7 @@ ReadFailed:
         System.Threading.Thread.Sleep(10)
         ' The decimal places just read decide the formatting, so this read must stay after the
         ' 2051 read.
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then    '006/349
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then    '006/349
             txtMea1ValueA.Text = ShowDecimal(gRealValStruc.RealVal(0), uiD1)
             txtMea2ValueA.Text = ShowDecimal(gRealValStruc.RealVal(1), uiD2)
             txtMea3ValueA.Text = ShowDecimal(gRealValStruc.RealVal(2), uiD3)
@@ -430,7 +430,7 @@ ReadFailed:
             Exit Sub
         End If
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then    '004/027
+        If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then    '004/027
             If (gUnsignLongValStruc.LongVal(0) And &H400) Then
                 gHVStable = True
                 lblHVControl.ForeColor = Color.DarkGreen

@@ -14,7 +14,7 @@ Partial Public Class frmAPP4
 
         ' Each IntVal slot feeds one selector, and every label built below reads those selectors.
         ' So this fill must come before the enabling and label steps.
-        If MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
             cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)

@@ -22,7 +22,7 @@ Partial Public Class frmAPP4
             ' Seven reals from 4281, in order: density, STD ratio and count for point 1, the same
             ' three for point 2, then the slope. Function code 3 reads holding registers, and a
             ' fourth argument of 0 returns reals in gRealValStruc.
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
                 txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -38,7 +38,7 @@ Partial Public Class frmAPP4
                 Exit Sub
             End If
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                 txtLastSTDCountCAL.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -50,7 +50,7 @@ Partial Public Class frmAPP4
             ' restore it, and any new exit before the restore must do the same.
             gtempApp = gApp
             gApp = 1
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
                 tempi = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -67,7 +67,7 @@ Partial Public Class frmAPP4
             ' Six ints, where the cases below treat 0, 1 and 2 as day, month and year, and 3 to 5
             ' as hour, minute and second. For example, {15, 3, 24, 9, 5, 7} with format 1 shows
             ' "15/03/24  09:05:07".
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
                 ' For any other format value no case matches and the old date text stays, but the
                 ' time is still appended to it below.
                 Select Case tempi
@@ -100,10 +100,10 @@ Partial Public Class frmAPP4
             panB10.Enabled = False
 
             ' gApp is 1-based here, since it indexes gApplication at gApp - 1.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 panSpan.Visible = True
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                     gCALPoint = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -112,7 +112,7 @@ Partial Public Class frmAPP4
                 End If
 
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                     ' The value &HFF selects the last gLevelUnit entry, found through the item
                     ' count of cbxLevelUnit, so the two lists must stay the same length.
                     If gIntValStruc.IntVal(0) = &HFF Then
@@ -134,7 +134,7 @@ Partial Public Class frmAPP4
                 System.Threading.Thread.Sleep(10)
                 ' In this mode 4281 is read as the minimum span; in Polynomial mode the same
                 ' address starts the seven-value point block.
-                If MDINGN.ModbusRead(4281, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) Then
                     txtMinSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -142,7 +142,7 @@ Partial Public Class frmAPP4
                     Exit Sub
                 End If
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(4287, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) Then
                     txtMaxSpanB.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -158,7 +158,7 @@ Partial Public Class frmAPP4
 
             ' This read runs on both paths, so gCALPoint is always fresh before the panels are
             ' enabled.
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -238,7 +238,7 @@ Partial Public Class frmAPP4
             System.Threading.Thread.Sleep(10)
             ' Twenty reals as pairs of point value and STD ratio: point k uses entries 2k-2 and
             ' 2k-1. All ten are read whatever the point count.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                 txtCALB1.Text = gRealValStruc.RealVal(0)
                 txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
 
@@ -275,7 +275,7 @@ Partial Public Class frmAPP4
             End If
             System.Threading.Thread.Sleep(10)
             ' One count per point, from 4471 onward, for points 1 to 10.
-            If MDINGN.ModbusRead(4471, 10, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4471, 10, 3, gRealtype, gSwapByte) Then
                 txtCountB1.Text = gRealValStruc.RealVal(0)
                 txtCountB2.Text = gRealValStruc.RealVal(1)
                 txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -312,7 +312,7 @@ Partial Public Class frmAPP4
         ' Thirteen ints from 2221: source and output for totals 1 to 4 in turn, then the
         ' all-totals setting at 2229 and the four total settings at 2230 to 2233. An index outside
         ' a combo's range raises an error that is skipped, so that combo keeps its old selection.
-        If MDINGN.ModbusRead(2221, 13, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2221, 13, 3, gInttype, gSwapByte) Then
             cbxTotalSource1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxTotalOutput1.SelectedIndex = gIntValStruc.IntVal(1)
             cbxTotalSource2.SelectedIndex = gIntValStruc.IntVal(2)
@@ -336,7 +336,7 @@ Partial Public Class frmAPP4
 
         ' Function code 4 reads the totals from input registers. They are shown to one decimal,
         ' e.g. 1234.56 becomes "1234.6", and submitting never writes them back.
-        If MDINGN.ModbusRead(4091, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4091, 4, 4, gRealtype, gSwapByte) Then
             txtTotalValue1.Text = Format(gRealValStruc.RealVal(0), "0.0")
             txtTotalValue2.Text = Format(gRealValStruc.RealVal(1), "0.0")
             txtTotalValue3.Text = Format(gRealValStruc.RealVal(2), "0.0")
@@ -348,7 +348,7 @@ Partial Public Class frmAPP4
         End If
 
         System.Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(4341, 8, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4341, 8, 3, gRealtype, gSwapByte) Then
             txtThresholdLimit1.Text = gRealValStruc.RealVal(0)
             txtThresholdLimit2.Text = gRealValStruc.RealVal(1)
             txtThresholdLimit3.Text = gRealValStruc.RealVal(2)
@@ -440,7 +440,7 @@ Partial Public Class frmAPP4
 
         ' Eight ints to 2221 through 2228. The all-totals value at 2229 is read by the refresh but
         ' never written here.
-        If MDINGN.ModbusWrite(2221, 8, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2221, 8, 16, gInttype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -454,7 +454,7 @@ Partial Public Class frmAPP4
 
         ' Four ints to 2230 through 2233, one per total, matching entries 9 to 12 of the refresh
         ' read.
-        If MDINGN.ModbusWrite(2230, 4, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2230, 4, 16, gInttype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -480,7 +480,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
 
-        If MDINGN.ModbusWrite(4341, 8, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4341, 8, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default

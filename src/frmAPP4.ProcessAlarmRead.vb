@@ -20,7 +20,7 @@ Partial Public Class frmAPP4
         ' The 64 integers come as four per alarm, in the order source, action delay, action,
         ' setup. Alarm n starts at index 4*(n-1); for example, alarm 3 uses indices 8 to 11. Each
         ' SelectedIndex assumes the device value matches the item order of that combo box.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) = True Then
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
             txtActionDelay1.Text = gIntValStruc.IntVal(1)
             cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
@@ -97,7 +97,7 @@ Partial Public Class frmAPP4
         Thread.Sleep(10)
         ' The 48 reals come as three per alarm, in the order set point, clear point, hold value.
         ' Alarm n starts at index 3*(n-1); for example, alarm 16 uses indices 45 to 47.
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) = True Then
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
             txtClearPoint1.Text = gRealValStruc.RealVal(1)
             txtHoldValue1.Text = gRealValStruc.RealVal(2)
@@ -155,7 +155,7 @@ Partial Public Class frmAPP4
         ' One value holds a status bit for each alarm: bit n-1 is alarm n, and a set bit shows
         ' "Set". For example, a value of 5 (bits 0 and 2) marks alarms 1 and 3 as Set and the
         ' other fourteen as Clear.
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) = True Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) = True Then
             If (gUIntValStruc.IntVal(0) And 1) <> 0 Then
                 txtAlarmStatus1.Text = "Set"
             Else

@@ -324,7 +324,7 @@ Partial Public Class frmAPP4
         ' The count of 64 must match the slots filled above (16 alarms x 4). If this write fails,
         ' the real values are not sent and nothing is saved to flash.
         On Error Resume Next
-        If Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -405,7 +405,7 @@ Partial Public Class frmAPP4
         ' integer block has already reached the device, so a failure here leaves it sent but not
         ' saved to flash.
         On Error Resume Next
-        If Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -503,7 +503,7 @@ BadInput:
         ' The command is the fixed value 21 in one integer slot. That is why the count passed to
         ' ModbusWrite is 1.
         gIntValStruc.IntVal(0) = 21
-        If Not MDINGN.ModbusWrite(301, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(301, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             ' gApp is restored here before the early exit, because the restore further down is
@@ -541,7 +541,7 @@ BadInput:
         ' The selected index itself is what gets sent. The list order in cbxAllTotals must
         ' therefore match the values the device expects.
         gIntValStruc.IntVal(0) = Me.cbxAllTotals.SelectedIndex
-        If Not MDINGN.ModbusWrite(2229, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2229, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -42,7 +42,7 @@ Partial Public Class frmAPP4
             Exit Sub
         End If
 
-        If MDINGN.ModbusWrite(2171, 2, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2171, 2, 16, gInttype, gSwapByte) Then
         Else
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -57,7 +57,7 @@ Partial Public Class frmAPP4
         'Next, populate display
         While True
             Threading.Thread.Sleep(1000)
-            If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                 txtLastSTDCount.Text = gRealValStruc.RealVal(0)
                 Exit While
             Else
@@ -82,7 +82,7 @@ Partial Public Class frmAPP4
         Dim tempValue As Byte
         While True
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
                 tempValue = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -105,7 +105,7 @@ Partial Public Class frmAPP4
         While True
             'After successful upload, update last STD date and time
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
                 ' tempValue picks the order of the three date fields read from 2177. A tempValue
                 ' of 0 shows IntVal(1)/IntVal(0)/IntVal(2), 1 shows 0/1/2, and 2 shows 2/1/0.
                 Select Case tempValue
@@ -147,7 +147,7 @@ Partial Public Class frmAPP4
             gIntValStruc.IntVal(0) = 1
             ' Writing 1 to 2173 is the start command. It is sent only after the type, cycle time
             ' and flash write have succeeded.
-            If MDINGN.ModbusWrite(2173, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2173, 1, 16, gInttype, gSwapByte) Then
                 btnStartSTD.Enabled = False
                 btnAbortSTD.Enabled = True
                 btnAccept.Enabled = True
@@ -213,7 +213,7 @@ Contin:
         While True
             ' Time left is read with function 4, the input registers. The average count at 4463 is
             ' read as a real value.
-            If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) Then
                 txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -231,7 +231,7 @@ Contin:
         Threading.Thread.Sleep(10)
         gTryOut = 0
         While True
-            If MDINGN.ModbusRead(4463, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) Then
                 txtDetAVGCount.Text = gRealValStruc.RealVal(0)
                 Exit While
             Else
@@ -261,7 +261,7 @@ Contin:
                 Threading.Thread.Sleep(10)
                 ' Register 2039 tells whether the run ended on its own. A value of 1 means the
                 ' system aborted it.
-                If MDINGN.ModbusRead(2039, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.Default
                     If gIntValStruc.IntVal(0) = 1 Then 'STD aborted by the system
                         lblAutoAbortSTD.Text = "Aborted by System"
@@ -336,7 +336,7 @@ Contin:
 
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFreshCal.Click
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(2041, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -354,7 +354,7 @@ Contin:
 
     Private Sub btnRefreshSTD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefreshSTD.Click
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -429,7 +429,7 @@ Contin:
 
         ' The fourth argument is 2 whenever gIntValStruc carries the values and 0 whenever
         ' gRealValStruc does.
-        If MDINGN.ModbusWrite(2191, 4, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2191, 4, 16, gInttype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -442,7 +442,7 @@ Contin:
         ' sources skip both blocks.
         If cbxTempInputSourceTC.SelectedIndex = 2 Then 'Analog Input
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(2011, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2011, 1, 16, gInttype, gSwapByte) Then
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -450,7 +450,7 @@ Contin:
             End If
             Threading.Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-            If MDINGN.ModbusWrite(2013, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2013, 1, 16, gInttype, gSwapByte) Then
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -458,7 +458,7 @@ Contin:
             End If
         ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then 'Frequency Input
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(2001, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2001, 1, 16, gInttype, gSwapByte) Then
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -466,7 +466,7 @@ Contin:
             End If
             Threading.Thread.Sleep(10)
             gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-            If MDINGN.ModbusWrite(2003, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2003, 1, 16, gInttype, gSwapByte) Then
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -477,7 +477,7 @@ Contin:
         Me.Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(10)
         gRealValStruc.RealVal(0) = txtTempHoldTC.Text
-        If MDINGN.ModbusWrite(4231, 1, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4231, 1, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -488,7 +488,7 @@ Contin:
         Threading.Thread.Sleep(10)
         gRealValStruc.RealVal(0) = txtTemp4mA.Text
         gRealValStruc.RealVal(1) = txtTemp20mA.Text
-        If MDINGN.ModbusWrite(4005, 2, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4005, 2, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -500,7 +500,7 @@ Contin:
 
         gRealValStruc.RealVal(0) = txtReferenceTemp.Text
         gRealValStruc.RealVal(1) = txtTempCoFactor.Text
-        If MDINGN.ModbusWrite(4265, 2, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4265, 2, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -515,7 +515,7 @@ Contin:
         gRealValStruc.RealVal(3) = txtCoefDeq1.Text
         ' Equation 1 sends four coefficients A–D from 4233. Equation 2 below sends three, A–C,
         ' from 4249.
-        If MDINGN.ModbusWrite(4233, 4, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4233, 4, 16, gRealtype, gSwapByte) Then
         Else
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -529,7 +529,7 @@ Contin:
         gRealValStruc.RealVal(1) = txtCoefBeq2.Text
         gRealValStruc.RealVal(2) = txtCoefCeq2.Text
 
-        If MDINGN.ModbusWrite(4249, 3, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4249, 3, 16, gRealtype, gSwapByte) Then
         Else
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -566,7 +566,7 @@ Contin:
 
         Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 1
-        If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2174, 1, 16, gInttype, gSwapByte) Then
             btnStartSTD.Enabled = True
             btnAbortSTD.Enabled = False
             btnAccept.Enabled = True

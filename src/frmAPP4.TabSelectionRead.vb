@@ -66,7 +66,7 @@ Partial Public Class frmAPP4
             Sleep(10)
             Cursor = Cursors.WaitCursor
             'Read STD Type Auto Input Start
-            If MDINGN.ModbusRead(4041, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) Then
                 If gUnsignLongValStruc.LongVal(0) = 1 Then
                     btnStartSTD.Enabled = False
                     lblAutoAbortSTD.Text = "Start STD by Digital Input Action"
@@ -89,7 +89,7 @@ Partial Public Class frmAPP4
         ElseIf TabControl1.SelectedTab Is tpSetup Then
             ' gApp is a 1-based index into gApplication. An entry of 1 takes the level path here
             ' and in ReadCAL and ReadSTD.
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 ReadlevelSetup()
             Else
                 ReadOnce()
@@ -118,12 +118,12 @@ Partial Public Class frmAPP4
         Cursor = Cursors.WaitCursor
 
         'Read CAL Method and Cycle Time
-        If MDINGN.ModbusRead(2201, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) Then
             cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeCAL.Text = CStr(gIntValStruc.IntVal(1))
             ' Level applications always show method index 0, whatever the instrument returned in
             ' IntVal(0).
-            If gApplication(gApp - 1) = 1 Then
+            If gApplication(gApp - 1) = LEVEL Then
                 cbxCALMethod.SelectedIndex = 0
             Else
                 cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
@@ -135,9 +135,9 @@ Partial Public Class frmAPP4
         End If
 
         'Read CAL Unit Level
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 ' A unit code of 255 selects the gLevelUnit entry at the last cbxLevelUnit index;
                 ' with 6 items it shows gLevelUnit(5). Any other code indexes gLevelUnit directly.
                 If gIntValStruc.IntVal(0) = 255 Then
@@ -158,7 +158,7 @@ Partial Public Class frmAPP4
             Sleep(10)
             Sleep(10)
             ' Read Calibration Points
-            If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                 ' CByte raises an overflow for values outside 0 to 255. Under Resume Next the
                 ' assignment is then skipped and gCALPoint keeps its previous value.
                 gCALPoint = CByte(gIntValStruc.IntVal(0))
@@ -202,7 +202,7 @@ Partial Public Class frmAPP4
         If cbxCALMethod.Text = "Polynomial" Then
             ' Seven reals from 4281: density, STD ratio and count for point 1, the same for point
             ' 2, then the density slope.
-            If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                 txtCALDensityP1.Text = CStr(gRealValStruc.RealVal(0))
                 If CDbl(txtCALDensityP1.Text) <> 0 Then
                     gCALPoint = 2
@@ -229,7 +229,7 @@ Partial Public Class frmAPP4
             End If
         Else
             ' Twenty reals from 4295, as value and STD ratio pairs for B1 to B10.
-            If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                 txtCALB1.Text = CStr(gRealValStruc.RealVal(0))
                 ' Each non-zero Bn sets gCALPoint to n + 1, but appends n + 1 only if the list
                 ' holds exactly n items. Example: starting from one item with B1 to B3 non-zero
@@ -365,9 +365,9 @@ Partial Public Class frmAPP4
     Private Sub ReadSTD()
         On Error Resume Next
         ' Read STD Density current Unit
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             Sleep(10)
-            If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 255 Then
                     lblUnitM1.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
                     lblCALUnit.Text = gLevelUnit(cbxLevelUnit.Items.Count - 1)
@@ -407,7 +407,7 @@ Partial Public Class frmAPP4
         Cursor = Cursors.WaitCursor
 
         ' Read STD master & Start up Type
-        If MDINGN.ModbusRead(2171, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) Then
             cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
             txtCycleTimeSTD.Text = CStr(gIntValStruc.IntVal(1))
         Else
@@ -417,7 +417,7 @@ Partial Public Class frmAPP4
         End If
         Sleep(10)
         'Last STD Count
-        If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
             txtLastSTDCount.Text = CStr(gRealValStruc.RealVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -432,7 +432,7 @@ Partial Public Class frmAPP4
         gtempApp = gApp
         gApp = 1
         Dim DateFormat As Byte
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             DateFormat = CByte(gIntValStruc.IntVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -446,7 +446,7 @@ Partial Public Class frmAPP4
         Sleep(10)
         ' Six words from 2177. IntVal(0) to IntVal(2) are the date parts and IntVal(3) to
         ' IntVal(5) the time parts.
-        If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
             ' DateFormat only reorders the three date parts. With IntVal = 3, 14, 25, 8, 5, 9,
             ' format 0 gives "14/03/25  08:05:09", format 1 gives "03/14/25  08:05:09" and format
             ' 2 gives "25/14/03  08:05:09". Other values write no date part.

@@ -100,7 +100,7 @@ Partial Public Class frmAlarmSetup
 
         ' A False return beeps, restores the cursor and exits. At that point the real slots have
         ' not been filled and flash has not been written.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -167,7 +167,7 @@ Partial Public Class frmAlarmSetup
 
         ' Same exit path as the first write. A False here leaves the device holding the integer
         ' block from the first write, and flash is not written.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

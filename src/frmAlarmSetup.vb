@@ -66,7 +66,7 @@ Partial Public Class frmAlarmSetup
         Me.Cursor = Cursors.WaitCursor
         ' 64 values means 16 channels with 4 values each: source, delay, action and message.
         ' Channel n uses indices 4(n-1) to 4(n-1)+3, so channel 5 reads 16 to 19.
-        If Not MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             ' A failed read skips the later reads. Fields from earlier successful reads keep their
@@ -163,7 +163,7 @@ Partial Public Class frmAlarmSetup
         Threading.Thread.Sleep(50)
         ' 48 values means 16 channels with 3 values each: set point, clear point and hold value.
         ' Channel n starts at index 3(n-1), so channel 10 reads 27 to 29.
-        If Not MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -238,7 +238,7 @@ Partial Public Class frmAlarmSetup
         Threading.Thread.Sleep(50)
         ' A single value holds all sixteen statuses. Bit n-1 belongs to channel n, so channel 11
         ' tests &H400.
-        If Not MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If Not MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -65,7 +65,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
                     If result Then
                         ' Three decimals are shown, so a reading of 12.3456 appears as "12.346".
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
@@ -83,7 +83,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -97,7 +97,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -111,7 +111,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -127,7 +127,7 @@ Partial Public Class frmCalibrate
                 ' variables and Channel1.
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -141,7 +141,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -155,7 +155,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -169,7 +169,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -183,7 +183,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.DORSD1
                     'EZ4147 DONOR
                     'Read the RSD Drive
-                    result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -197,7 +197,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte)
                     If result Then
                         ' The stepper reading shows one decimal, so 1234.56 appears as "1234.6",
                         ' unlike the three decimals of the other types.
@@ -239,7 +239,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -253,7 +253,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -267,7 +267,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -281,7 +281,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -295,7 +295,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -309,7 +309,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -323,7 +323,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -337,7 +337,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -352,7 +352,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.DORSD1
                     'EZ4147 DOnor Unlocked Mod
                     'Read the RSD Drive
-                    result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -367,7 +367,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(1), "0.0")
                     Else
@@ -404,7 +404,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -418,7 +418,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -432,7 +432,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -446,7 +446,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, 0)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -460,7 +460,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -474,7 +474,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -488,7 +488,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -502,7 +502,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -517,7 +517,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.DORSD1
                     'EZ4147 Donor Unlocked MOD
                     'Read the RSD Drive
-                    result = MDINGN.ModbusRead(4005, 1, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4005, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -532,7 +532,7 @@ Partial Public Class frmCalibrate
                 Case enmCalibrateType.STEPPER
                     'EZ4147 DOSEUI SSI READ
                     'Read the STPR Drive
-                    result = MDINGN.ModbusRead(4007, 2, 4, 0, 0)
+                    result = MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(1), "0.0")
                     Else

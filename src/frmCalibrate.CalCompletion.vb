@@ -18,7 +18,7 @@ Partial Public Class frmCalibrate
                 ' The control register is 10 * mCalibrateType + 6, so type 6 gives 66, 7 gives 76
                 ' and 8 gives 86. This zero write comes before the restore, and the restore only
                 ' runs if it succeeds.
-                If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     ' On failure, Next stays as it was and the old values are not restored.
@@ -38,7 +38,7 @@ Partial Public Class frmCalibrate
 
                 ' The restore block for each detector starts 30 registers after the previous one:
                 ' 3155, 3185, 3215. The count of 6 matches the six values copied from sngOld.
-                If Not MDINGN.ModbusWrite(3155, 6, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3155, 6, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -46,7 +46,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 7     ' Det #2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -58,7 +58,7 @@ Partial Public Class frmCalibrate
                 Next i
 
 
-                If Not MDINGN.ModbusWrite(3185, 6, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3185, 6, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -66,7 +66,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 8     ' Det #3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -78,7 +78,7 @@ Partial Public Class frmCalibrate
                 Next i
 
 
-                If Not MDINGN.ModbusWrite(3215, 6, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3215, 6, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -100,7 +100,7 @@ Partial Public Class frmCalibrate
 
             Case Is = 6     ' Det #1.
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     ' A failed write returns before WriteFlash, so nothing is saved to flash.
@@ -109,7 +109,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 7     ' Det #2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -117,7 +117,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 8     ' Det #3.
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -148,7 +148,7 @@ Partial Public Class frmCalibrate
             ' *****************************************************
             Case Is = 0     ' Local Analog 5v
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(6, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(6, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -156,7 +156,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 1     ' Analog Input 1
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(16, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(16, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -164,7 +164,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 2     ' Analog Input 2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(26, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(26, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -172,7 +172,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 3     ' Analog Input 3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(36, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(36, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -180,7 +180,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 4     ' Det #1 mA
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2006, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2006, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -188,7 +188,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 5     ' Det #1 Power Supply
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2016, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2016, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -214,7 +214,7 @@ Partial Public Class frmCalibrate
             ' *****************************************************
             Case Is = 0     ' Local Analog 5v
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(6, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(6, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -222,7 +222,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 1     ' Analog Input 1
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(16, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(16, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 2     ' Analog Input 2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(26, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(26, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -238,7 +238,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 3     ' Analog Input 3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(36, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(36, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -246,7 +246,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 4     ' Det #1 mA
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2006, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2006, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -254,7 +254,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 5     ' Det #1 Power Supply
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2016, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2016, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -262,7 +262,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 6     ' Det #1
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -270,7 +270,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 7     ' Det #2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -278,7 +278,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 8     ' Det #3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -321,7 +321,7 @@ Partial Public Class frmCalibrate
             ' *****************************************************
             Case Is = 0     ' Local Analog 5v
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(6, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(6, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     ' A failed write leaves the page, buttons and gApp unchanged, and flash is not
@@ -331,7 +331,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 1     ' Analog Input 1
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(16, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(16, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -339,7 +339,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 2     ' Analog Input 2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(26, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(26, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -347,7 +347,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 3     ' Analog Input 3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(36, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(36, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -355,7 +355,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 4     ' Det #1 mA
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2006, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2006, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -363,7 +363,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 5     ' Det #1 Power Supply
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(2016, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2016, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -371,7 +371,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 6     ' Det #1
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -379,7 +379,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 7     ' Det #2
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -387,7 +387,7 @@ Partial Public Class frmCalibrate
                 Cursor = Cursors.Default
             Case Is = 8     ' Det #3
                 gIntValStruc.IntVal(0) = 0
-                If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default
                     Exit Sub
@@ -433,7 +433,7 @@ Partial Public Class frmCalibrate
 
         ' gApp is set to 1 before the read, whatever the result.
         gApp = 1
-        If MDINGN.ModbusRead(161, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(161, 1, 4, gInttype, gSwapByte) Then
             ' Option Strict Off lets the masked integer act as the condition; any nonzero result
             ' counts as True.
             If (gIntValStruc.IntVal(0) And 1) Then

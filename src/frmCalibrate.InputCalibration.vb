@@ -30,7 +30,7 @@ Partial Public Class frmCalibrate
                 ' On a failed write, Submit is re-enabled and Start CAL disabled, so a retry is
                 ' the only option. Exit Sub also skips WriteFlash, so nothing is saved to flash
                 ' for this point.
-                If Not MDINGN.ModbusWrite(3011, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3011, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -41,7 +41,7 @@ Partial Public Class frmCalibrate
             Case 1
                 gRealValStruc.RealVal(0) = txtEUMinValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMinValue1.Text
-                If Not MDINGN.ModbusWrite(3043, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3043, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -52,7 +52,7 @@ Partial Public Class frmCalibrate
             Case 2
                 gRealValStruc.RealVal(0) = txtEUMinValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMinValue1.Text
-                If Not MDINGN.ModbusWrite(3075, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3075, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -63,7 +63,7 @@ Partial Public Class frmCalibrate
             Case 3
                 gRealValStruc.RealVal(0) = txtEUMinValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMinValue1.Text
-                If Not MDINGN.ModbusWrite(3107, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3107, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -74,7 +74,7 @@ Partial Public Class frmCalibrate
             Case 4
                 gRealValStruc.RealVal(0) = txtEUMinValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMinValue1.Text
-                If Not MDINGN.ModbusWrite(4011, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4011, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -85,7 +85,7 @@ Partial Public Class frmCalibrate
             Case 5
                 gRealValStruc.RealVal(0) = txtEUMinValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMinValue1.Text
-                If Not MDINGN.ModbusWrite(4043, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4043, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit1.Enabled = True
@@ -151,55 +151,55 @@ Partial Public Class frmCalibrate
         ' The first failed write beeps and returns, so the remaining registers keep their values
         ' and the final refresh is skipped.
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(6, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(6, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(16, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(16, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(26, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(26, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(36, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(36, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(2006, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2006, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(2016, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2016, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         gIntValStruc.IntVal(0) = 0
-        If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -256,7 +256,7 @@ Partial Public Class frmCalibrate
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
                 ' The mid-point register is the min-point register plus 4, e.g. type 0 writes 3015
                 ' against 3011.
-                If Not MDINGN.ModbusWrite(3015, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3015, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -267,7 +267,7 @@ Partial Public Class frmCalibrate
             Case 1
                 gRealValStruc.RealVal(0) = txtEUMidValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
-                If Not MDINGN.ModbusWrite(3047, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3047, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -278,7 +278,7 @@ Partial Public Class frmCalibrate
             Case 2
                 gRealValStruc.RealVal(0) = txtEUMidValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
-                If Not MDINGN.ModbusWrite(3079, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3079, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -289,7 +289,7 @@ Partial Public Class frmCalibrate
             Case 3
                 gRealValStruc.RealVal(0) = txtEUMidValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
-                If Not MDINGN.ModbusWrite(3111, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3111, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -300,7 +300,7 @@ Partial Public Class frmCalibrate
             Case 4
                 gRealValStruc.RealVal(0) = txtEUMidValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
-                If Not MDINGN.ModbusWrite(4015, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4015, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -311,7 +311,7 @@ Partial Public Class frmCalibrate
             Case 5
                 gRealValStruc.RealVal(0) = txtEUMidValue1.Text
                 gRealValStruc.RealVal(1) = txtRawMidValue1.Text
-                If Not MDINGN.ModbusWrite(4047, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4047, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit2.Enabled = True
@@ -348,7 +348,7 @@ Partial Public Class frmCalibrate
 
         Select Case mCalibrateType
             Case 0
-                If Not MDINGN.ModbusWrite(3019, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3019, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True
@@ -357,7 +357,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 1
-                If Not MDINGN.ModbusWrite(3051, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3051, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True
@@ -366,7 +366,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 2
-                If Not MDINGN.ModbusWrite(3083, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3083, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True
@@ -375,7 +375,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 3
-                If Not MDINGN.ModbusWrite(3115, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3115, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True
@@ -384,7 +384,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 4
-                If Not MDINGN.ModbusWrite(4019, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4019, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True
@@ -393,7 +393,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 5
-                If Not MDINGN.ModbusWrite(4051, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4051, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnSubmit3.Enabled = True

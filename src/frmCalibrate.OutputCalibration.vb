@@ -25,7 +25,7 @@ Partial Public Class frmCalibrate
                 ' register just below only after a 50 ms pause. Keep this order so the point is
                 ' already in place when the 1 is written. The same pairing holds for every case
                 ' below (17/16, 27/26, 2007/2006 and so on).
-                If Not MDINGN.ModbusWrite(7, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(7, 1, 16, gInttype, gSwapByte) Then
                     ' A system beep is the only failure signal. The cursor is reset before every
                     ' Return so it does not stay on WaitCursor.
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -37,7 +37,7 @@ Partial Public Class frmCalibrate
                 ' pauses.
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(6, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(6, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
 
@@ -50,14 +50,14 @@ Partial Public Class frmCalibrate
 
             Case 1  'Set Output B (V) offset
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(17, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(17, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(16, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(16, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
 
@@ -69,14 +69,14 @@ Partial Public Class frmCalibrate
 
             Case 2   'Set Output C (V) offset
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(27, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(27, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(26, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(26, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
 
@@ -90,14 +90,14 @@ Partial Public Class frmCalibrate
 
             Case 3   'Set Output V1 (V) offset
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(37, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(37, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(36, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(36, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
 
@@ -110,7 +110,7 @@ Partial Public Class frmCalibrate
 
             Case 4   'Set Output A (mA) offset
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(2007, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2007, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
@@ -118,7 +118,7 @@ Partial Public Class frmCalibrate
 
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(2006, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2006, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
@@ -129,14 +129,14 @@ Partial Public Class frmCalibrate
 
             Case 5  'Set Output B (mA) offset
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(2017, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2017, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(2016, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(2016, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
@@ -147,14 +147,14 @@ Partial Public Class frmCalibrate
 
             Case 6
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(67, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(67, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(66, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(66, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
@@ -162,7 +162,7 @@ Partial Public Class frmCalibrate
                 Threading.Thread.Sleep(50)
 
                 'read across the min mid and max value for confirmation
-                If MDINGN.ModbusRead(3155, 6, 3, 0, 0) = True Then
+                If MDINGN.ModbusRead(3155, 6, 3, gRealtype, gSwapByte) = True Then
                     ' Submit points sit four registers apart and each writes a pair, so each value
                     ' takes two registers. The six values read from 3155 are therefore the min,
                     ' mid and max pairs: sngOld(0) and (1) from 3155, (2) and (3) from 3159, (4)
@@ -184,14 +184,14 @@ Partial Public Class frmCalibrate
 
             Case 7
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(77, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(77, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(76, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(76, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
@@ -199,7 +199,7 @@ Partial Public Class frmCalibrate
                 Threading.Thread.Sleep(50)
 
                 'read across the min mid and max value for confirmation
-                If MDINGN.ModbusRead(3185, 6, 3, 0, 0) = True Then
+                If MDINGN.ModbusRead(3185, 6, 3, gRealtype, gSwapByte) = True Then
                     For i = 0 To 5
                         sngOld(i) = gRealValStruc.RealVal(i)
                     Next
@@ -215,14 +215,14 @@ Partial Public Class frmCalibrate
 
             Case 8
                 gIntValStruc.IntVal(0) = mCALPoint      'enter calibration point to register
-                If Not MDINGN.ModbusWrite(87, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(87, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Return
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = 1
-                If Not MDINGN.ModbusWrite(86, 1, 16, 2, 0) Then
+                If Not MDINGN.ModbusWrite(86, 1, 16, gInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
 
@@ -231,7 +231,7 @@ Partial Public Class frmCalibrate
                 Threading.Thread.Sleep(50)
 
                 'read across the min mid and max value for confirmation
-                If MDINGN.ModbusRead(3215, 6, 3, 0, 0) = True Then
+                If MDINGN.ModbusRead(3215, 6, 3, gRealtype, gSwapByte) = True Then
                     For i = 0 To 5
                         sngOld(i) = gRealValStruc.RealVal(i)
                     Next
@@ -397,7 +397,7 @@ Partial Public Class frmCalibrate
             Case 6
                 ' 3167, 3197 and 3227 are the start registers of outputs A, B and C, one per
                 ' output and shared by the min, mid and max points.
-                If Not MDINGN.ModbusWrite(3167, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3167, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL4.Enabled = True
@@ -405,7 +405,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 7
-                If Not MDINGN.ModbusWrite(3197, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3197, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL4.Enabled = True
@@ -413,7 +413,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 8
-                If Not MDINGN.ModbusWrite(3227, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3227, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL4.Enabled = True
@@ -441,7 +441,7 @@ Partial Public Class frmCalibrate
 
         Select Case mCalibrateType
             Case 6
-                If Not MDINGN.ModbusWrite(3167, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3167, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL5.Enabled = True
@@ -449,7 +449,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 7
-                If Not MDINGN.ModbusWrite(3197, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3197, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL5.Enabled = True
@@ -457,7 +457,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 8
-                If Not MDINGN.ModbusWrite(3227, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3227, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL5.Enabled = True
@@ -484,7 +484,7 @@ Partial Public Class frmCalibrate
 
         Select Case mCalibrateType
             Case 6
-                If Not MDINGN.ModbusWrite(3167, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3167, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL6.Enabled = True
@@ -492,7 +492,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 7
-                If Not MDINGN.ModbusWrite(3197, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3197, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL6.Enabled = True
@@ -500,7 +500,7 @@ Partial Public Class frmCalibrate
                 End If
                 Me.Cursor = Cursors.Default
             Case 8
-                If Not MDINGN.ModbusWrite(3227, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3227, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     btnStartCAL6.Enabled = True
@@ -541,21 +541,21 @@ Partial Public Class frmCalibrate
                 ' start, four registers apart. Outputs B and C repeat this layout 30 and 60
                 ' higher, e.g. B min is 3155 + 30 = 3185 and C min is 3215. An address changed
                 ' here must also change in the start handlers and in Next1's readback.
-                If Not MDINGN.ModbusWrite(3155, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3155, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Me.Cursor = Cursors.Default
             Case 7      'calibrate current output B submit min button
-                If Not MDINGN.ModbusWrite(3185, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3185, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Me.Cursor = Cursors.Default
             Case 8      'calibrate current output C submit min button
-                If Not MDINGN.ModbusWrite(3215, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3215, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -588,7 +588,7 @@ Partial Public Class frmCalibrate
 
         Select Case mCalibrateType
             Case 6    'calibrate current output A submit mid button
-                If Not MDINGN.ModbusWrite(3159, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3159, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -596,14 +596,14 @@ Partial Public Class frmCalibrate
                 Me.Cursor = Cursors.Default
 
             Case 7      'calibrate current  output B submit mid button
-                If Not MDINGN.ModbusWrite(3189, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3189, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Me.Cursor = Cursors.Default
             Case 8  'calibrate current  output C submit mid button
-                If Not MDINGN.ModbusWrite(3219, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3219, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -660,7 +660,7 @@ Partial Public Class frmCalibrate
 
         Select Case mCalibrateType
             Case 6    'calibrate current output A submit max button
-                If Not MDINGN.ModbusWrite(3163, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3163, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -668,14 +668,14 @@ Partial Public Class frmCalibrate
                 Me.Cursor = Cursors.Default
 
             Case 7      'calibrate current output B submit max button
-                If Not MDINGN.ModbusWrite(3193, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3193, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Me.Cursor = Cursors.Default
             Case 8      'calibrate current output C submit max button
-                If Not MDINGN.ModbusWrite(3223, 2, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(3223, 2, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub

@@ -19,7 +19,7 @@ Partial Public Class frmCheckPWD
         ' gApp is switched to 1 only for this exchange. Every exit after this line must restore
         ' lApp.
         gApp = 1
-        If MDINGN.ModbusWrite(&HE3, 1, &H10, 2, 0) = False Then
+        If MDINGN.ModbusWrite(&HE3, 1, &H10, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             MsgBox("Enter Password Communication Fail!!!")
             Me.Cursor = Cursors.Default
@@ -28,7 +28,7 @@ Partial Public Class frmCheckPWD
         End If
         lPassword = MDINGN.slbPasswordMode.Text.Replace(" Password Mode : ", "")
         System.Threading.Thread.Sleep(50)
-        If MDINGN.ModbusRead(&HC9, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(&HC9, 1, 4, gInttype, gSwapByte) = True Then
             ' Codes outside 0 to 3 leave lPassword as the mode shown before the read.
             Select Case gIntValStruc.IntVal(0)
                 Case 0

@@ -122,7 +122,7 @@ Public Class frmDebug
             Log3(gDebugTitle)
         Else
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(50020, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(50020, 1, 4, gInttype, gSwapByte) = True Then
                 ' Recording the current counter here makes the first tick log the present profile
                 ' only if the counter changed since the last run.
                 If mOldProfileCount <> GlobalVar.gIntValStruc.IntVal(0) Then
@@ -140,7 +140,7 @@ Public Class frmDebug
 
             ' intBinNumber sets how many bins every block reader fetches and every histogram row
             ' prints.
-            If MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
                 intBinNumber = GlobalVar.gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -234,7 +234,7 @@ Public Class frmDebug
             If Me.cbxSelect.SelectedIndex = 4 Then
                 ' Only a failure of the first read in a tick closes and reopens the serial port.
                 ' Later failures just drop this tick's row, and the next tick retries.
-                If MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True Then
+                If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True Then
                     mCount2 = gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -247,7 +247,7 @@ Public Class frmDebug
                 System.Threading.Thread.Sleep(50)
 
                 ' Detector counts sit 4000 apart: 4155, 8155, 12155, 16155 for detectors 1 to 4.
-                If MDINGN.ModbusRead(8155, 1, 4, 4, 0) = True Then
+                If MDINGN.ModbusRead(8155, 1, 4, gULongType, gSwapByte) = True Then
                     mCount2 = mCount2 & ", " & gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -255,7 +255,7 @@ Public Class frmDebug
                     Exit Sub
                 End If
                 System.Threading.Thread.Sleep(50)
-                If MDINGN.ModbusRead(12155, 1, 4, 4, 0) = True Then
+                If MDINGN.ModbusRead(12155, 1, 4, gULongType, gSwapByte) = True Then
                     mCount2 = mCount2 & ", " & gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -263,7 +263,7 @@ Public Class frmDebug
                     Exit Sub
                 End If
                 System.Threading.Thread.Sleep(50)
-                If MDINGN.ModbusRead(16155, 1, 4, 4, 0) = True Then
+                If MDINGN.ModbusRead(16155, 1, 4, gULongType, gSwapByte) = True Then
                     mCount2 = mCount2 & ", " & gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -272,7 +272,7 @@ Public Class frmDebug
                 End If
             Else
 
-                If MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True Then
+                If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True Then
                     mCount2 = gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -284,7 +284,7 @@ Public Class frmDebug
                 End If
             End If
             System.Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 ' Format followed by assignment to Single rounds via a string, e.g. 12.345678
                 ' becomes "12.35" and then 12.35.
                 oneDecimal = Format(gRealValStruc.RealVal(0), "0.00")
@@ -294,7 +294,7 @@ Public Class frmDebug
                 Exit Sub
             End If
 
-            If MDINGN.ModbusRead(4191, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4191, 1, 4, gRealtype, gSwapByte) = True Then
                 sngCurrent2 = Format(gRealValStruc.RealVal(0), "0.000")
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -308,7 +308,7 @@ Public Class frmDebug
             System.Threading.Thread.Sleep(10)
             Dim AnalogInput As Single
             If chkCurrentInput1.Checked Then
-                If MDINGN.ModbusRead(3003, 1, 4, 0, 0) = True Then
+                If MDINGN.ModbusRead(3003, 1, 4, gRealtype, gSwapByte) = True Then
                     AnalogInput = Format(gRealValStruc.RealVal(0), "0.0000")
                     str = str & ", " & AnalogInput
                 Else
@@ -320,7 +320,7 @@ Public Class frmDebug
             End If
             System.Threading.Thread.Sleep(10)
             If chkVdc1.Checked Then
-                If MDINGN.ModbusRead(3015, 1, 4, 0, 0) = True Then
+                If MDINGN.ModbusRead(3015, 1, 4, gRealtype, gSwapByte) = True Then
                     AnalogInput = Format(gRealValStruc.RealVal(0), "0.0000")
                     str = str & ", " & AnalogInput
                 Else
@@ -333,7 +333,7 @@ Public Class frmDebug
             Dim mCount1, mCount1_2, mCount1_3, mCount1_4 As Single
 
             If chkMeasurement1.Checked Then
-                If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then
+                If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then
                     mCount1 = Format(gRealValStruc.RealVal(0), "0.0000")
                     mCount1_2 = Format(gRealValStruc.RealVal(1), "0.0000")
                     mCount1_3 = Format(gRealValStruc.RealVal(2), "0.0000")
@@ -364,7 +364,7 @@ Public Class frmDebug
                 End Select
                 ' Row order must match the IP2010 title from btnStart_Click: filtered count,
                 ' count, two high voltages, RTD, then four accumulated counts.
-                If MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True Then        'Get filtered Detector Count
+                If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True Then        'Get filtered Detector Count
                     mCount2 = gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -380,7 +380,7 @@ Public Class frmDebug
 
                 Me.Cursor = Cursors.Default
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(4143, 1, 4, 4, 0) = True Then       'Get original Detector Count
+                If MDINGN.ModbusRead(4143, 1, 4, gULongType, gSwapByte) = True Then       'Get original Detector Count
                     str = str & ", " & gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -391,7 +391,7 @@ Public Class frmDebug
                 Me.Cursor = Cursors.Default
                 System.Threading.Thread.Sleep(50)
                 ' One request returns both high-voltage values as RealVal(0) and RealVal(1).
-                If MDINGN.ModbusRead(4191, 2, 4, 0, 0) = True Then       'Get High Voltage
+                If MDINGN.ModbusRead(4191, 2, 4, gRealtype, gSwapByte) = True Then       'Get High Voltage
                     str = str & ", " & Format(gRealValStruc.RealVal(0), "0.0000")
                     str = str & ", " & Format(gRealValStruc.RealVal(1), "0.0000")
                 Else
@@ -402,7 +402,7 @@ Public Class frmDebug
 
                 Me.Cursor = Cursors.Default
                 System.Threading.Thread.Sleep(10)
-                If MDINGN.ModbusRead(4171, 1, 4, 0, 0) = True Then       'Get RTD 
+                If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) = True Then       'Get RTD 
                     str = str & ", " & Format(gRealValStruc.RealVal(0), "0.00000")
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -412,7 +412,7 @@ Public Class frmDebug
                 Me.Cursor = Cursors.Default
                 System.Threading.Thread.Sleep(10)
 
-                If MDINGN.ModbusRead(4161, 4, 4, 4, 0) = True Then    'Get 4 Meas Counts
+                If MDINGN.ModbusRead(4161, 4, 4, gULongType, gSwapByte) = True Then    'Get 4 Meas Counts
                     str = str & ", " & gUnsignLongValStruc.LongVal(0)
                     str = str & ", " & gUnsignLongValStruc.LongVal(1)
                     str = str & ", " & gUnsignLongValStruc.LongVal(2)
@@ -426,7 +426,7 @@ Public Class frmDebug
             Else
                 ' A profile is logged once per change of this counter, however short the timer
                 ' interval is.
-                If MDINGN.ModbusRead(50020, 1, 4, 2, 0) = True Then
+                If MDINGN.ModbusRead(50020, 1, 4, gInttype, gSwapByte) = True Then
                     If mOldProfileCount <> GlobalVar.gIntValStruc.IntVal(0) Then
                         mOldProfileCount = GlobalVar.gIntValStruc.IntVal(0)
                         mLogdata = True
@@ -446,7 +446,7 @@ Public Class frmDebug
                     ReadElevation(52833)
                     ' A value of 0 selects the density block at 52001; any other value selects
                     ' 54001.
-                    If MDINGN.ModbusRead(50106, 1, 3, 2, 0) = True Then
+                    If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) = True Then
                         If GlobalVar.gIntValStruc.IntVal(0) = 0 Then
                             ReadProfileDensity(52001)
                         Else
@@ -527,7 +527,7 @@ Public Class frmDebug
             ' indexes 100 to 119. With exactly 100 bins, the second pass reads 50 and stops.
             remainNum = intBinNumber - 50 * intValue
             If remainNum > 50 Then
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To 49
                         sngHistogram(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
@@ -539,7 +539,7 @@ Public Class frmDebug
                 End If
             Else
 
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To remainNum - 1
                         sngHistogram(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
@@ -631,7 +631,7 @@ Public Class frmDebug
             System.Threading.Thread.Sleep(100)
             remainNum = intBinNumber - 50 * intValue
             If remainNum > 50 Then
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To 49
                         sngProfile(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
@@ -643,7 +643,7 @@ Public Class frmDebug
                 End If
             Else
 
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To remainNum - 1
                         sngProfile(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
@@ -676,7 +676,7 @@ Public Class frmDebug
             System.Threading.Thread.Sleep(100)
             remainNum = intBinNumber - 50 * intValue
             If remainNum > 50 Then
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To 49
                         sngElevation(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
@@ -688,7 +688,7 @@ Public Class frmDebug
                 End If
             Else
 
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 4, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To remainNum - 1
                         sngElevation(j + 50 * intValue) = Format(gRealValStruc.RealVal(j), "0.000")
                     Next j
@@ -720,7 +720,7 @@ Public Class frmDebug
             remainNum = intBinNumber - 50 * intValue
             System.Threading.Thread.Sleep(100)
             If remainNum > 50 Then
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 3, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, 50, 3, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To 49
                         sngCAL1(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j
@@ -732,7 +732,7 @@ Public Class frmDebug
                 End If
             Else
                 System.Threading.Thread.Sleep(100)
-                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 3, 0, 0)) Then 'Get Avg Count Rate
+                If (MDINGN.ModbusRead(mStart + 100 * intValue, remainNum, 3, gRealtype, gSwapByte)) Then 'Get Avg Count Rate
                     For j = 0 To remainNum - 1
                         sngCAL1(j + 50 * intValue) = gRealValStruc.RealVal(j)
                     Next j

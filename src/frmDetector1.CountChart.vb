@@ -152,7 +152,7 @@ Partial Public Class frmDetector1
         ' therefore takes at least 20 ms plus the read time.
         System.Threading.Thread.Sleep(10)
         Dim i As Integer = 0
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then
             ' When the read fails, data1 keeps its previous value, so the chart repeats the last
             ' good count rather than plotting zero.
             data1 = gUnsignLongValStruc.LongVal(0)
@@ -166,7 +166,7 @@ Partial Public Class frmDetector1
         System.Threading.Thread.Sleep(10)
         If gHistLog = True Then
 
-            If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
                 ' Each log line holds the count followed by the four real values, separated by ",
                 ' ".
                 Log2(CStr(data1) & ", " & CStr(gRealValStruc.RealVal(0)) & ", " & CStr(gRealValStruc.RealVal(1)) & ", " & CStr(gRealValStruc.RealVal(2)) & ", " & CStr(gRealValStruc.RealVal(3)))

@@ -185,7 +185,7 @@ Partial Public Class frmDetector1
         ' Three reads run in turn: the setup integers, then the set, clear and hold reals, then
         ' the status word. Each result is taken from gIntValStruc, gRealValStruc or gUIntValStruc
         ' right after its read reports success.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             ' The 64 integers come as four per alarm: source, delay, action, message. Alarm n
             ' starts at index 4*(n-1), so alarm 5 uses 16 to 19 and alarm 16 uses 60 to 63.
             ' Changing the count or the order here shifts every later alarm.
@@ -279,7 +279,7 @@ Partial Public Class frmDetector1
         ' full refresh holds the form for at least 100 ms plus the time of the three reads.
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             ' The 48 reals come as three per alarm: set point, clear point, hold value. Alarm n
             ' starts at index 3*(n-1), so alarm 6 reads 15 to 17 and alarm 16 reads 45 to 47.
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
@@ -355,7 +355,7 @@ Partial Public Class frmDetector1
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             ' Bit n-1 of the status word holds alarm n. Mask 1 is alarm 1 and mask 32768 (bit 15)
             ' is alarm 16. A nonzero masked result counts as True, so any set bit shows "Set".
             If (gUIntValStruc.IntVal(0) And 1) Then

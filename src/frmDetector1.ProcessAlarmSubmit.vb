@@ -80,7 +80,7 @@ Partial Public Class frmDetector1
         gIntValStruc.IntVal(63) = cbxMSG16.SelectedIndex
 
         ' Integers go first. A failure here stops before the reals are sent and before WriteFlash.
-        If Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -141,7 +141,7 @@ Partial Public Class frmDetector1
         Threading.Thread.Sleep(50)
         ' If this write fails, the integer block above has already gone out but WriteFlash is
         ' skipped, so those values are not saved to flash.
-        If Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -186,7 +186,7 @@ SubmitArmError:
         gIntValStruc.IntVal(6) = cbxCALPointD.SelectedIndex
         gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2001, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -199,7 +199,7 @@ SubmitArmError:
         gRealValStruc.RealVal(4) = txtManualValueD.Text
 
         Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4001, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -232,7 +232,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2011, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -245,7 +245,7 @@ InvalidInput:
         gRealValStruc.RealVal(4) = txtManualValueR.Text
 
         Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4033, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -294,7 +294,7 @@ InvalidInput:
 
         ' The fourth argument pairs with the buffer filled just before it: 0 with gRealValStruc, 2
         ' with gIntValStruc and 4 with gUnsignLongValStruc, in every call in this form.
-        If Not MDINGN.ModbusWrite(4545, 3, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -304,7 +304,7 @@ InvalidInput:
         gIntValStruc.IntVal(0) = txtLastTC.Text
 
         ' txtLastTC goes out as a single integer register, separate from the three reals above.
-        If Not MDINGN.ModbusWrite(2376, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -317,7 +317,7 @@ InvalidInput:
         gUnsignLongValStruc.LongVal(1) = txtMinWCount1.Text
 
 
-        If Not MDINGN.ModbusWrite(4521, 2, 16, 4, 0) Then
+        If Not MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -38,7 +38,7 @@ Partial Public Class frmDetector1
         ' The count of 11 matches IntVal slots 0 to 10 filled above, so a new unit combo needs
         ' both a new slot and a larger count. If this write fails, the manual values and the flash
         ' save are skipped and the cursor is reset before leaving.
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class frmDetector1
 
         ' The count of 5 matches RealVal slots 0 to 4 filled above, in the order density,
         ' temperature, pressure, flow, mass.
-        If MDINGN.ModbusWrite(4201, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -148,7 +148,7 @@ Partial Public Class frmDetector1
 
             ' After this read, IntVal(0) holds the unit flag: 0 selects °F and any other value °C.
             ' This is the same slot that the submit handler fills with the density input index.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 0 Then
                     mRTdUnit = "°F"
                 Else
@@ -160,7 +160,7 @@ Partial Public Class frmDetector1
                 Exit Sub
             End If
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
                 RTD = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -385,7 +385,7 @@ Partial Public Class frmDetector1
         v = v1
 
         'Detector RTD
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
             v = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)

@@ -22,7 +22,7 @@ Partial Public Class frmDetector1
             ' gIntValStruc.IntVal, 0 fills gRealValStruc.RealVal and 4 fills
             ' gUnsignLongValStruc.LongVal, each indexed from 0 in address order. The lines that
             ' use a result must read the buffer that matches this argument.
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) Then
                 ' A device value of -1 clears the selection. Any other value outside 0 to
                 ' Items.Count - 1 raises an error that is passed over, leaving the previous
                 ' selection.
@@ -40,7 +40,7 @@ Partial Public Class frmDetector1
             System.Threading.Thread.Sleep(10)
 
             ' Addresses 2143 and 2144, between the two blocks, are not read.
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) Then
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -51,7 +51,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) Then
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -65,7 +65,7 @@ Partial Public Class frmDetector1
 
             ' One real value spans two addresses, so the value at 4213, between this read and the
             ' one at 4215, is not read.
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) Then
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -75,7 +75,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) Then
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -87,7 +87,7 @@ Partial Public Class frmDetector1
 
             ' Seven values, one address each, from 2371 to 2377. IntVal(2), at 2373, is read but
             ' not shown. IntVal(5), at 2376, is the field TabPage17 reads alone.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) Then
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxRTDWireType.SelectedIndex = gIntValStruc.IntVal(3)
@@ -102,7 +102,7 @@ Partial Public Class frmDetector1
             System.Threading.Thread.Sleep(10)
 
             ' Five real values at two addresses each cover 4541 to 4550.
-            If MDINGN.ModbusRead(4541, 5, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4541, 5, 3, gRealtype, gSwapByte) Then
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHVControl1.Text = gRealValStruc.RealVal(2)
@@ -118,7 +118,7 @@ Partial Public Class frmDetector1
 
             ' 4523 and 4521 are each read alone here. TabPage17 gets both in one request at 4521,
             ' where this value is LongVal(1).
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) Then
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -128,7 +128,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) Then
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -138,7 +138,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(2036, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) Then
                 cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -148,7 +148,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4095, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) Then
                 txtDetectorlength.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -166,7 +166,7 @@ Partial Public Class frmDetector1
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
 
             ' Eleven integer settings from 2121 to 2131, one per combo box in address order.
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) Then
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -188,7 +188,7 @@ Partial Public Class frmDetector1
 
             ' Five manual values at two addresses each cover 4201 to 4210, in the order of the
             ' text boxes.
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) Then
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
                 txtManualPressure.Text = gRealValStruc.RealVal(2)
@@ -204,7 +204,7 @@ Partial Public Class frmDetector1
 
             ' 4007 is 4001 + 3 × 2. TabPage15 reads the same address with the same third argument
             ' as its live value, so both text boxes show one reading.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -216,7 +216,7 @@ Partial Public Class frmDetector1
 
             ' 2013 is 2011 + 2, the field that TabPage15 shows as cboEUR's index. Only 0 and 1
             ' change the label; any other value leaves the unit shown before.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         lblRTDUnit.Text = "°F"
@@ -247,7 +247,7 @@ Partial Public Class frmDetector1
             ' input type, 2 the unit, 4 manual, 5 in calibration and 6 the cal point. IntVal(1)
             ' and IntVal(3) are read but not shown, and only index 7 differs between the two
             ' pages.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)
@@ -275,7 +275,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -300,7 +300,7 @@ Partial Public Class frmDetector1
             ' The same address 2001 was read above with third argument 3 and gave eight settings.
             ' With 4 it gives this status word instead, so the third argument selects which table
             ' the address refers to.
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) Then
                 txtStatusD.Text = ""
                 ' Bit &H1 picks the first word, Manual or Live. Every other listed bit then adds
                 ' ", name" in the order tested here, not in bit order: &H800 is tested after
@@ -356,7 +356,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) Then             'read back 3 values Live, Current and Raw Density
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) Then             'read back 3 values Live, Current and Raw Density
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -369,7 +369,7 @@ Partial Public Class frmDetector1
             Me.Cursor = Cursors.Default
 
         ElseIf TabControl2.SelectedTab Is TabPage15 Then
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)
@@ -394,7 +394,7 @@ Partial Public Class frmDetector1
             ' 4033 is 4001 + 2 × 16, and the fields follow the same order as the 4001 block on
             ' TabPage14. RealVal(2) and RealVal(3), the minimum and maximum value there, are read
             ' but not shown on this page.
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtManualValueR.Text = gRealValStruc.RealVal(4)
@@ -413,7 +413,7 @@ Partial Public Class frmDetector1
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then
                 txtStatusR.Text = ""
                 ' Same decoding as the density status word at 2001; 2006 is 2001 + 5 in the same
                 ' table. A bit added to one list must be added to the other.
@@ -464,7 +464,7 @@ Partial Public Class frmDetector1
             End If
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then 'read back Live and Raw values
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then 'read back Live and Raw values
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -479,7 +479,7 @@ Partial Public Class frmDetector1
 
             ' When the value at 2040 is 1, both count labels carry an asterisk. TabPage17 applies
             ' the same rule to the same labels.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -501,7 +501,7 @@ Partial Public Class frmDetector1
             Me.Cursor = Cursors.WaitCursor
             ' Indexes 4, 7, 8, 11 and 12 of the 14 values are read but not shown. RealVal(k) comes
             ' from address 4171 + 2 × k, so RealVal(13) is at 4197.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -526,7 +526,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) Then
                 ' Example: IntVal(0) = 2 and IntVal(1) = 5 give "02.005". That is followed by the
                 ' two characters whose codes are in IntVal(2) and IntVal(3).
                 txtIBPVersion.Text = Format(gIntValStruc.IntVal(0), "00") & "." & _
@@ -542,7 +542,7 @@ Partial Public Class frmDetector1
             ' 2905 follows the four version values read just above. Each of the next 20 values
             ' holds one character code, and all 20 are appended. A zero code still adds a
             ' character to the text.
-            If MDINGN.ModbusRead(2901 + 4, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2901 + 4, 20, 4, gInttype, gSwapByte) Then
                 txtCompileDTIBP.Text = ""
                 For i = 0 To 20 - 1
                     txtCompileDTIBP.Text = txtCompileDTIBP.Text & Chr(gIntValStruc.IntVal(i))
@@ -559,7 +559,7 @@ Partial Public Class frmDetector1
             System.Threading.Thread.Sleep(10)
 
             ' 4137 is 4131 + 2 × 3, so this word is also LongVal(3) of the 4131 block read below.
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
                 ' The flags are decoded in two passes over the same bits. This pass counts the set
                 ' flags in i. The next pass numbers each entry with j so that it reads "j of i".
@@ -735,7 +735,7 @@ Partial Public Class frmDetector1
 
             ' Of the 20 values only indexes 0, 1, 3, 4 and 19 are used. IntVal(3) holds the CPLD
             ' flag bits.
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) Then ' read the power type and PREAMP type
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) Then ' read the power type and PREAMP type
                 ' Values other than 0, 1, 2 and 255 leave the text from the last read, and the
                 ' same holds for the preamp type below.
                 Select Case gIntValStruc.IntVal(0)
@@ -853,7 +853,7 @@ Partial Public Class frmDetector1
             ' LongVal(k) comes from 4131 + 2 × k, and indexes 8 to 10 are read but not shown. The
             ' three error words go into text boxes first because the decoding below reads them
             ' back from there.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1583,7 +1583,7 @@ Partial Public Class frmDetector1
             Me.Cursor = Cursors.WaitCursor
 
             ' data count rate
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1601,7 +1601,7 @@ Partial Public Class frmDetector1
 
             ' This single-value read of 4171 is the one whose failure resets the port. The full
             ' 14-value block at 4171 further down reads RealVal(0) again.
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1616,7 +1616,7 @@ Partial Public Class frmDetector1
 
             ' 2100 is 2081 + 19. It is the IntVal(19) field that TabPage16 writes into this same
             ' text box.
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) Then
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
 
             Else
@@ -1629,7 +1629,7 @@ Partial Public Class frmDetector1
 
             ' A long value spans two addresses. So LongVal(1) comes from 4523, and this one
             ' request covers both counts that TabPage2 reads separately.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) Then
 
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
@@ -1642,7 +1642,7 @@ Partial Public Class frmDetector1
             System.Threading.Thread.Sleep(10)
 
             ' Integer values take one address each, so 2376 is 2371 + 5.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) Then
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1654,7 +1654,7 @@ Partial Public Class frmDetector1
 
             ' 4195 is 4171 + 2 × 12. It is the RealVal(12) slot that the 4171 block on TabPage16
             ' reads but does not show.
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) Then
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1667,7 +1667,7 @@ Partial Public Class frmDetector1
             ' 4545 is 4541 + 2 × 2, so it starts at RealVal(2) of the 4541 block read on TabPage2;
             ' each real value spans two addresses. The three fields here match RealVal(2) to
             ' RealVal(4) there.
-            If MDINGN.ModbusRead(4545, 3, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4545, 3, 3, gRealtype, gSwapByte) Then
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHVStep1D.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1679,7 +1679,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1698,7 +1698,7 @@ Partial Public Class frmDetector1
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) Then
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1710,7 +1710,7 @@ Partial Public Class frmDetector1
 
             ' Same 14-value block as TabPage16. Its error words are shown only as numbers; this
             ' page decodes the separate words at 3109 instead.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1750,7 +1750,7 @@ Partial Public Class frmDetector1
 
             ' 2371 is the address whose first value TabPage2 shows as cbxHV0. A value of 1 marks
             ' both HV 1 labels with an asterisk.
-            If MDINGN.ModbusRead(2371, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -1769,7 +1769,7 @@ Partial Public Class frmDetector1
             ' Three long values at 3109, 3111 and 3113, each decoded into its own list with the
             ' same count-then-number pattern as TabPage16. This i and j are local to this block
             ' and separate from the pair declared on TabPage16.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) Then
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) Then
                 Dim i, j As Int32
                 i = 0
                 j = 0

@@ -28,7 +28,7 @@ Partial Public Class frmDetector1
         gIntValStruc.IntVal(0) = cbxDynamicTracking.SelectedIndex
         gIntValStruc.IntVal(1) = txtDynamicTC.Text
         ' Integer blocks pass 2 as the fourth argument and real blocks pass 0.
-        If Not MDINGN.ModbusWrite(2141, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -46,7 +46,7 @@ Partial Public Class frmDetector1
         gIntValStruc.IntVal(6) = txtCALSTDTime.Text
 
         ' The count of 7 covers slots 0 to 6 filled above.
-        If Not MDINGN.ModbusWrite(2371, 7, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -56,7 +56,7 @@ Partial Public Class frmDetector1
 
         gRealValStruc.RealVal(0) = Me.txtHVValue0.Text '---HV0 最大高压值
         gRealValStruc.RealVal(1) = Me.txtHVValue1.Text '---HV1 最大高压值
-        If Not MDINGN.ModbusWrite(4541, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -66,7 +66,7 @@ Partial Public Class frmDetector1
         '-----------------------setting Density TC and  Flow TC
         gIntValStruc.IntVal(0) = Me.txtDensityTC.Text '---密度滤波参数
         gIntValStruc.IntVal(1) = Me.txtFlowTC.Text    '---流量滤波参数
-        If Not MDINGN.ModbusWrite(2145, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -79,7 +79,7 @@ Partial Public Class frmDetector1
         gIntValStruc.IntVal(1) = txtMaxThresholdHold.Text '---X光最大脉冲数
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex '---1：动态阈值设置 0：X光阈值设置
 
-        If Not MDINGN.ModbusWrite(2151, 3, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -88,7 +88,7 @@ Partial Public Class frmDetector1
         System.Threading.Thread.Sleep(50)
 
         gRealValStruc.RealVal(0) = Me.txtDynamicThreshold.Text '---动态阈值设置值
-        If Not MDINGN.ModbusWrite(4211, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -97,7 +97,7 @@ Partial Public Class frmDetector1
         System.Threading.Thread.Sleep(50)
 
         gRealValStruc.RealVal(0) = Me.txtSafeguardThreshold.Text '---安全阈值设置值
-        If Not MDINGN.ModbusWrite(4215, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -107,7 +107,7 @@ Partial Public Class frmDetector1
 
         '------------------设置探测器长度
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit.SelectedIndex '---探测器长度单位
-        If Not MDINGN.ModbusWrite(2036, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -115,7 +115,7 @@ Partial Public Class frmDetector1
         System.Threading.Thread.Sleep(10)
 
         gRealValStruc.RealVal(0) = txtDetectorLength.Text '---探测器长度
-        If Not MDINGN.ModbusWrite(4095, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -121,7 +121,7 @@ Partial Public Class frmDetector2
         Dim sts As Integer
         ' On failure the count is not updated, so data1 keeps its previous value and the chart
         ' repeats the last count.
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then
 
             data1 = gUnsignLongValStruc.LongVal(0)
         Else
@@ -134,7 +134,7 @@ Partial Public Class frmDetector2
         ' Calibration values are read and logged only while history logging is on. The log line is
         ' the count followed by four comma-separated values.
         If gHistLog Or gHistLog = True Then
-            If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
                 Log2(CStr(data1) & ", " & CStr(gRealValStruc.RealVal(0)) & ", " & CStr(gRealValStruc.RealVal(1)) & ", " & CStr(gRealValStruc.RealVal(2)) & ", " & CStr(gRealValStruc.RealVal(3)))
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)

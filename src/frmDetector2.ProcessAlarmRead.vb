@@ -194,7 +194,7 @@ Partial Public Class frmDetector2
         Cursor = Cursors.WaitCursor
         ' Sixty-four values come back, 4 per alarm for 16 alarms: source ID, action delay, action
         ' and message. Alarm n starts at index 4*(n-1), so alarm 3 uses indexes 8 to 11.
-        If MDINGN.ModbusRead(&H8C1, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(&H8C1, 64, 3, gInttype, gSwapByte) Then
             ' Device codes go straight into SelectedIndex, so each combo box must list its items
             ' in the same order as the device's codes.
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -273,7 +273,7 @@ Partial Public Class frmDetector2
 
         ' Forty-eight values come back, 3 per alarm: set point, clear point and hold value. Alarm
         ' n starts at index 3*(n-1), so alarm 10 uses indexes 27 to 29.
-        If MDINGN.ModbusRead(&H1109, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(&H1109, 48, 3, gRealtype, gSwapByte) Then
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
             txtClearPoint1.Text = gRealValStruc.RealVal(1)
             txtHoldValue1.Text = gRealValStruc.RealVal(2)
@@ -334,7 +334,7 @@ Partial Public Class frmDetector2
         ' One status word holds alarm k in bit k-1, so the masks run from 1 to 32768 for the 16
         ' alarms. A word of 5 (bits 0 and 2) shows alarms 1 and 3 as Set and the other 14 as
         ' Clear.
-        If MDINGN.ModbusRead(&H803, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(&H803, 1, 4, gUInttype, gSwapByte) Then
             ' Alarm Status 1-16
             If (gUIntValStruc.IntVal(0) And 1UL) <> 0 Then
                 txtAlarmStatus1.Text = "Set"

@@ -100,7 +100,7 @@ Partial Public Class frmDetector2
         ' The 64 here matches the 64 slots filled above (0 to 63). If it fails, the method returns
         ' before the setpoints are written or WriteFlash runs, so nothing from this submit reaches
         ' flash.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -176,7 +176,7 @@ Partial Public Class frmDetector2
         System.Threading.Thread.Sleep(50)  'add this due to Modbus cannot response quick enough
         ' The 48 here matches the 48 real slots filled above (0 to 47). Like the integer block, a
         ' failure returns before WriteFlash.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -220,7 +220,7 @@ SubmitArmError:
 
         ' The fourth argument follows the buffer that was filled: 0 with gRealValStruc, 2 with
         ' gIntValStruc, 4 with gUnsignLongValStruc. Keep them paired when adding writes.
-        If MDINGN.ModbusWrite(2001, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -232,7 +232,7 @@ SubmitArmError:
         gRealValStruc.RealVal(3) = txtMaxValueD.Text
         gRealValStruc.RealVal(4) = txtManualValueD.Text
         System.Threading.Thread.Sleep(50)  'add this due to Modbus cannot response quick enough
-        If MDINGN.ModbusWrite(4001, 5, 16, 0, 0) = False Then  'Analog_Input(1).Input_Voltage_MinValue
+        If MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) = False Then  'Analog_Input(1).Input_Voltage_MinValue
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -259,7 +259,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex 'CALBRATION Point
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex 'RTD wire type
 
-        If MDINGN.ModbusWrite(2011, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -268,7 +268,7 @@ InvalidInput:
         gRealValStruc.RealVal(1) = txtMaxVoltR.Text
         gRealValStruc.RealVal(4) = txtManualValueR.Text
         System.Threading.Thread.Sleep(50)  'add this due to Modbus cannot response quick enough
-        If MDINGN.ModbusWrite(4033, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -316,7 +316,7 @@ InvalidInput:
         gRealValStruc.RealVal(2) = txtLastTemp.Text
         ' The three writes run in a fixed order: real, integer, then unsigned long. A failure at
         ' any step returns before WriteFlash, but the earlier writes have already been sent.
-        If MDINGN.ModbusWrite(4545, 3, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -325,7 +325,7 @@ InvalidInput:
         ' The text is converted implicitly to an integer. A failed conversion ends the submit
         ' before this write.
         gIntValStruc.IntVal(0) = txtLastTC.Text
-        If MDINGN.ModbusWrite(2376, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -336,7 +336,7 @@ InvalidInput:
         ' write.
         gUnsignLongValStruc.LongVal(0) = txtWCount1.Text
         gUnsignLongValStruc.LongVal(1) = txtMinWCount1.Text
-        If MDINGN.ModbusWrite(4521, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -30,7 +30,7 @@ Partial Public Class frmDetector2
         gIntValStruc.IntVal(9) = cbxDensityUnit.SelectedIndex
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
 
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep) 'io error
             Cursor = Cursors.Default
             Exit Sub
@@ -47,7 +47,7 @@ Partial Public Class frmDetector2
 
         ' If this write fails, the selections from the first write have already reached the device
         ' but are not saved to flash.
-        If MDINGN.ModbusWrite(4201, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep) 'io error
             Cursor = Cursors.Default
             Exit Sub
@@ -122,7 +122,7 @@ Partial Public Class frmDetector2
 
             ' The unit code arrives in IntVal(0): 0 means °F and any other value means °C. If this
             ' read fails, the temperature is not requested and the previous chart stays.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 0 Then
                     mRTdUnit = "°F"
                 Else
@@ -135,7 +135,7 @@ Partial Public Class frmDetector2
             End If
             System.Threading.Thread.Sleep(50)
 
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 rtdval = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep) 'io error
@@ -339,7 +339,7 @@ Partial Public Class frmDetector2
         Dim chart1Val As Double = 75.35
         chart1Val = v1
 
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
             chart1Val = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep) 'io error

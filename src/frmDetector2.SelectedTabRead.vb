@@ -33,7 +33,7 @@ Partial Public Class frmDetector2
             ' gUnsignLongValStruc.LongVal; keep that pairing in new reads. The second argument is
             ' the number of values used afterwards. The shared buffer is copied into controls
             ' right after each read, before the next call.
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) = True Then ' Dynamic Tracking / Dynamic TC
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) = True Then ' Dynamic Tracking / Dynamic TC
                 ' SelectedIndex takes the device value as a list position, so each combo box's
                 ' item order must follow the device's numbering.
                 cbxDynamicTracking.SelectedIndex = gIntValStruc.IntVal(0)
@@ -46,7 +46,7 @@ Partial Public Class frmDetector2
             ' Pauses 10 ms between consecutive requests. The calling thread is blocked for the
             ' whole routine, sleeps included.
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) = True Then ' Density / Flow TC
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) = True Then ' Density / Flow TC
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -56,7 +56,7 @@ Partial Public Class frmDetector2
             End If
             Thread.Sleep(10)
             ' Three values: the minimum, the maximum, then the X-ray threshold selection.
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) = True Then ' X-ray threshold 
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) = True Then ' X-ray threshold 
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -66,7 +66,7 @@ Partial Public Class frmDetector2
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) = True Then ' Dynamic Threshold
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) = True Then ' Dynamic Threshold
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -74,7 +74,7 @@ Partial Public Class frmDetector2
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) = True Then ' Safeguard Threshold
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) = True Then ' Safeguard Threshold
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -85,7 +85,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Seven integers from 2371, one address per value. The wire type is at index 3 (2374)
             ' and the last TC at index 5 (2371 + 5 = 2376), which TabPage17 also reads alone.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) = True Then
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0) 'HV0
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1) 'HV1
                 ' cbxRTDWireType is also set on TabPage15, from index 7 of the 2011 block (2018).
@@ -103,7 +103,7 @@ Partial Public Class frmDetector2
             ' Five reals from 4541, at two addresses per real value. Index 2 therefore sits at
             ' 4541 + 2 × 2 = 4545, where the three-value read on TabPage17 starts to fill the
             ' matching D fields.
-            If MDINGN.ModbusRead(4541, 5, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4541, 5, 3, gRealtype, gSwapByte) = True Then
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHVControl1.Text = gRealValStruc.RealVal(2)
@@ -117,7 +117,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' 4523 is the second unsigned long after 4521 (4521 + 1 × 2). TabPage17 gets both
             ' values with one two-value read from 4521.
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) = True Then
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) = True Then
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -125,7 +125,7 @@ Partial Public Class frmDetector2
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) = True Then
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) = True Then
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -143,7 +143,7 @@ Partial Public Class frmDetector2
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
 
             ' Eleven integer selections from 2121, one per combo box in the order shown.
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) = True Then
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -161,7 +161,7 @@ Partial Public Class frmDetector2
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) = True Then
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
                 txtManualPressure.Text = gRealValStruc.RealVal(2)
@@ -175,7 +175,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' 4007 is index 3 of the 4001 input block read on TabPage14 (4001 + 3 × 2). It is also
             ' the first value of the two-value read on TabPage15.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -185,7 +185,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' 2013 is index 2 of the 2011 block that fills cboEUR on TabPage15. A value of 0 shows
             ' °F and 1 shows °C; any other value leaves the label as it was.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         lblRTDUnit.Text = "°F"
@@ -213,7 +213,7 @@ Partial Public Class frmDetector2
         ElseIf TabControl2.SelectedTab Is TabPage14 Then
             ' Eight integers from 2001. Index 0 is the input type and 2 the engineering unit.
             ' Indices 4–7 are manual, in calibration, CAL point and flow time unit.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = True Then
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)
@@ -238,7 +238,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Eleven reals from 4001 in the order shown. The raw calibration points get three
             ' decimals here and one decimal on TabPage15.
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) = True Then
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -260,7 +260,7 @@ Partial Public Class frmDetector2
             ' each further set bit appends ", text". Example: 18 (2 + 16) gives "Live, In
             ' Calibration, Low Alarm". Bit 2048 is tested last, so its text follows "Out of Range"
             ' when both bits are set. Bits not tested here add nothing.
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) = True Then
                 txtStatusD.Text = ""
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
                     txtStatusD.Text = "Manual"
@@ -286,7 +286,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Live, current and raw values: three reals from 4001 in the input block, with the raw
             ' value to three decimals.
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) = True Then
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -302,7 +302,7 @@ Partial Public Class frmDetector2
         ElseIf TabControl2.SelectedTab Is TabPage15 Then
             ' Same layout as the 2001 block on TabPage14, ten addresses higher. Index 7 here is
             ' the RTD wire type, where TabPage14 has a flow time unit.
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = True Then
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)
@@ -321,7 +321,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Same eleven-real layout as the 4001 block, sixteen values further on (4001 + 16 × 2
             ' = 4033).
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) = True Then
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtManualValueR.Text = gRealValStruc.RealVal(4)
@@ -339,7 +339,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Decoded exactly like the status at 2001 on TabPage14: same bits, same texts, same
             ' order.
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) = True Then
                 txtStatusR.Text = ""
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
                     txtStatusR.Text = "Manual"
@@ -364,7 +364,7 @@ Partial Public Class frmDetector2
             End If
             Thread.Sleep(10)
             ' Live and raw values. 4007 is also the single RTD temperature read on TabPage3.
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) = True Then
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -379,7 +379,7 @@ Partial Public Class frmDetector2
         ElseIf TabControl2.SelectedTab Is TabPage16 Then ' 5. Diagnostic (old diagnostic)
             ' A value of 1 in 2040 marks the Data Count and CAL/STD labels with an asterisk, and
             ' any other value clears the mark. TabPage17 does the same read.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then 'ONE
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -403,7 +403,7 @@ Partial Public Class frmDetector2
             Me.Cursor = Cursors.WaitCursor
             ' Fourteen reals from 4171. Index 12 is the value TabPage17 reads alone from 4195
             ' (4171 + 12 × 2).
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -425,7 +425,7 @@ Partial Public Class frmDetector2
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) = True Then
                 ' The version text is the first value to two digits, a dot, the second value to
                 ' three digits, then the third and fourth values as characters. Example: 3, 12,
                 ' 65, 66 gives "03.012AB".
@@ -439,7 +439,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Twenty integers, each turned into one character with Chr. Zero values are appended
             ' as characters too.
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) = True Then
                 txtCompileDTIBP.Text = ""
                 For cc = 0 To 19 Step 1
                     txtCompileDTIBP.Text = txtCompileDTIBP.Text + Chr(gIntValStruc.IntVal(cc))
@@ -457,7 +457,7 @@ Partial Public Class frmDetector2
             ' can show "(n of total)". The second pass adds the entries in ascending bit order.
             ' Example: 1040 (1024 + 16) lists "Power Supply board error  (1 of 2)" and then "HV
             ' ctl stable  (2 of 2)". "None" is added only when the whole value is 0.
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
                 If (gUnsignLongValStruc.LongVal(0) And CLng(1)) <> 0 Then cc = cc + 1
                 If (gUnsignLongValStruc.LongVal(0) And CLng(2)) <> 0 Then cc = cc + 1
@@ -587,7 +587,7 @@ Partial Public Class frmDetector2
             ' status and 4 the CPLD version. Index 19 is the HV control TC, the register 2100 that
             ' TabPage17 reads alone (2081 + 19). A type value without a listed case leaves its
             ' text as it was.
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) = True Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         txtPowerType.Text = "Remote Transmitter"
@@ -677,7 +677,7 @@ Partial Public Class frmDetector2
             ' Fourteen unsigned longs from 4131, two addresses each. Index 3 is 4131 + 3 × 2 =
             ' 4137, so txtSystemStatusSummary is rewritten here with a new reading of the register
             ' decoded above.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) = True Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1167,7 +1167,7 @@ Partial Public Class frmDetector2
             ' and the 3109 error fields.
             Me.Cursor = Cursors.WaitCursor
 
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then 'ONE
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1184,7 +1184,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' A single-value read of 4171 comes first, and only its failure cycles the port. The
             ' fourteen-value read further down rewrites txtRTDTempD.
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1196,7 +1196,7 @@ Partial Public Class frmDetector2
             End If
             Thread.Sleep(10)
             ' 2100 is index 19 of the 2081 block on TabPage16.
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) = True Then
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1206,7 +1206,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Two unsigned longs: 4521 is the current count and 4523 the minimum, matching the two
             ' separate reads on TabPage2.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) = True Then
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) = True Then
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
             Else
@@ -1217,7 +1217,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' 2376 is index 5 of the 2371 block (2371 + 5), the same source as txtLastTC on
             ' TabPage2.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) = True Then
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1226,7 +1226,7 @@ Partial Public Class frmDetector2
             End If
             Thread.Sleep(10)
             ' 4195 is index 12 of the 4171 block (4171 + 12 × 2).
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) = True Then
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1236,7 +1236,7 @@ Partial Public Class frmDetector2
 
             Thread.Sleep(10)
             ' Indices 2–4 of the five-real 4541 block on TabPage2 (4541 + 2 × 2 = 4545).
-            If MDINGN.ModbusRead(4545, 3, 3, 0, 0) = True Then
+            If MDINGN.ModbusRead(4545, 3, 3, gRealtype, gSwapByte) = True Then
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHVStep1D.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1248,7 +1248,7 @@ Partial Public Class frmDetector2
 
             Thread.Sleep(10)
             ' Same fourteen-real read as on TabPage16, but here a failure does not cycle the port.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1268,7 +1268,7 @@ Partial Public Class frmDetector2
             ' gApp is 1 only while the 3081 read runs, and again from the 3109 read to the end of
             ' this branch. Every exit inside those spans sets it back to 2 first.
             gApp = 1
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) = True Then
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1280,7 +1280,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' Same fourteen-long read as on TabPage16. On this tab the fields go only into their
             ' text boxes.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) = True Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1314,7 +1314,7 @@ Partial Public Class frmDetector2
             Thread.Sleep(10)
             ' 2371 is the register behind cbxHV0 on TabPage2. A value of 1 marks the HV 1 labels
             ' with an asterisk, and any other value clears the mark.
-            If MDINGN.ModbusRead(2371, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2371, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then 'ONE
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -1333,7 +1333,7 @@ Partial Public Class frmDetector2
             ' runtime error bits 0–5. Each is listed with "(n of total)" numbering, and "None"
             ' when it is zero. "SYS INIT" appears in both of the first two lists, for different
             ' bits.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) = True Then
                 ' This cc and ii belong to this block; the pair declared on TabPage16 is not in
                 ' scope here.
                 Dim ii, cc As Integer

@@ -23,7 +23,7 @@ Partial Public Class frmDetector2
 
         ' The second argument matches the number of buffer slots filled just above (2 here).
         ' Change both together when adding a field.
-        If MDINGN.ModbusWrite(2141, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -42,7 +42,7 @@ Partial Public Class frmDetector2
         GlobalVar.gIntValStruc.IntVal(6) = txtCALSTDTime.Text                     'Cal/STD time
 
         ' Writes the seven values in IntVal(0..6) starting at 2371.
-        If MDINGN.ModbusWrite(2371, 7, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class frmDetector2
 
         ' Real-valued blocks use gRealValStruc with data type 0 (f32), while integer blocks use
         ' gIntValStruc with 2 (i16).
-        If MDINGN.ModbusWrite(4541, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmDetector2
         GlobalVar.gIntValStruc.IntVal(0) = txtDensityTC.Text                      'Density Time const
         GlobalVar.gIntValStruc.IntVal(1) = txtFlowTC.Text                         'Flow Time const
 
-        If MDINGN.ModbusWrite(2145, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -76,7 +76,7 @@ Partial Public Class frmDetector2
         GlobalVar.gIntValStruc.IntVal(1) = txtMaxThresholdHold.Text               'max threshold
         GlobalVar.gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex         'Xray Threshold
 
-        If MDINGN.ModbusWrite(2151, 3, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -87,7 +87,7 @@ Partial Public Class frmDetector2
         ' Only RealVal(0) is set, which matches the count of 1 in the write below.
         GlobalVar.gRealValStruc.RealVal(0) = txtDynamicThreshold.Text             'dymaic threshold
 
-        If MDINGN.ModbusWrite(4211, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -97,7 +97,7 @@ Partial Public Class frmDetector2
         Thread.Sleep(50)   'avoid conflict per RS485 protocol, data unrefreshed indicates communication time out sign
         GlobalVar.gRealValStruc.RealVal(0) = txtSafeguardThreshold.Text           'safeguard threshold
 
-        If MDINGN.ModbusWrite(4215, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

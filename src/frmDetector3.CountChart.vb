@@ -128,7 +128,7 @@ Partial Public Class frmDetector3
         System.Threading.Thread.Sleep(10) 'Fix 4 Times display delay
         ' On a failed read, data1 keeps its previous value. The tick still goes on to plot it, so
         ' the chart repeats the last count.
-        If (MDINGN.ModbusRead(4155, 1, 4, 4, 0)) Then '0X103B
+        If (MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte)) Then '0X103B
             'Count of Detector 1
             data1 = gUnsignLongValStruc.LongVal(0)   'Detector Count
         Else
@@ -141,7 +141,7 @@ Partial Public Class frmDetector3
 
             ' If this logging read fails, the tick ends before the shift, so no chart point is
             ' added. This differs from a failed count read, which still plots.
-            If (MDINGN.ModbusRead(4021, 4, 4, 0, 0)) Then
+            If (MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte)) Then
                 'Count of Detector 1
                 Call Log2(CStr(data1) & ", " & gRealValStruc.RealVal(0) & ", " & gRealValStruc.RealVal(1) & ", " & gRealValStruc.RealVal(2) & ", " & gRealValStruc.RealVal(3))
             Else

@@ -233,7 +233,7 @@ Partial Public Class frmDetector3
         ' Reads 64 integers, four per channel for 16 channels, in the order source ID, action
         ' delay, action, message. Channel n uses indices 4(n-1) to 4(n-1)+3, so channel 5 uses 16
         ' to 19.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
 
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
             txtActionDelay1.Text = gIntValStruc.IntVal(1)
@@ -312,7 +312,7 @@ Partial Public Class frmDetector3
 
         ' Reads 48 real values, three per channel, in the order set point, clear point, hold
         ' value. Channel n uses indices 3(n-1) to 3(n-1)+2, so channel 16 uses 45 to 47.
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
             txtClearPoint1.Text = gRealValStruc.RealVal(1)
             txtHoldValue1.Text = gRealValStruc.RealVal(2)
@@ -371,7 +371,7 @@ Partial Public Class frmDetector3
 
         ' One input register holds all 16 alarm states, one bit per channel: bit n-1 is channel n.
         ' A value of &H0005 shows channels 1 and 3 as Set and the rest as Clear.
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
 
             ' A nonzero And result converts to True, so only the tested bit decides the text.
             If gUIntValStruc.IntVal(0) And &H1 Then

@@ -104,7 +104,7 @@ Partial Public Class frmDetector3
         ' The integer block is sent first, and if it fails nothing else is written. If the real
         ' write below fails instead, these 64 integers are already on the instrument, but this
         ' handler never reaches WriteFlash for them.
-        If MDINGN.ModbusWrite(IntCount, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 64, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -183,7 +183,7 @@ Partial Public Class frmDetector3
         IntCount = 4361                    '4361-4408
         ' The fourth argument matches the buffer filled for the call. In every call on this form,
         ' 0 goes with gRealValStruc, 2 with gIntValStruc and 4 with gUnsignLongValStruc.
-        If MDINGN.ModbusWrite(IntCount, 48, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 48, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -232,7 +232,7 @@ SubmitArmError:
         gIntValStruc.IntVal(6) = cbxCALPointD.SelectedIndex
         gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
         IntCount = 2001                    '2001-2008
-        If MDINGN.ModbusWrite(IntCount, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -247,7 +247,7 @@ SubmitArmError:
         System.Threading.Thread.Sleep(50)
 
         IntCount = 4001                    '4001-4010
-        If MDINGN.ModbusWrite(IntCount, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -280,7 +280,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
         IntCount = 2011                    '2011-2018
-        If MDINGN.ModbusWrite(IntCount, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -293,7 +293,7 @@ InvalidInput:
         System.Threading.Thread.Sleep(50)
 
         IntCount = 4033                    '4033-4042
-        If MDINGN.ModbusWrite(IntCount, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -355,7 +355,7 @@ InvalidInput:
         gRealValStruc.RealVal(2) = txtLastTemp.Text
 
         IntCount = 4545                    '4545-4547
-        If MDINGN.ModbusWrite(IntCount, 3, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 3, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -366,7 +366,7 @@ InvalidInput:
         ' If this write or the next one fails, the three real values above are already on the
         ' instrument and WriteFlash is not reached.
         IntCount = 2376                     '2376
-        If MDINGN.ModbusWrite(IntCount, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -379,7 +379,7 @@ InvalidInput:
         gUnsignLongValStruc.LongVal(1) = txtMinWCount1.Text
 
         IntCount = 4521                    '4521-4522
-        If MDINGN.ModbusWrite(IntCount, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(IntCount, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

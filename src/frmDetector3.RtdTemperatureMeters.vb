@@ -36,7 +36,7 @@ Partial Public Class frmDetector3
         gIntValStruc.IntVal(9) = cbxDensityUnit.SelectedIndex
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2121, 11, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -51,7 +51,7 @@ Partial Public Class frmDetector3
         gRealValStruc.RealVal(3) = CSng(txtManualFlow.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualMass.Text)
 
-        If Not MDINGN.ModbusWrite(4201, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -140,7 +140,7 @@ Partial Public Class frmDetector3
             RTD = New ChartDirector.LinearMeter(60, 265, ChartDirector.Chart.silverColor(), 0, -2)
 
             '****** TEMPERATURE UNITS ************************************
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 ' The read fills IntVal(0): 0 gives Fahrenheit, any other value Celsius. mRTdUnit
                 ' keeps this label, and t1 reuses it, so t1 shows the unit from the last visit to
                 ' this tab.
@@ -157,7 +157,7 @@ Partial Public Class frmDetector3
             System.Threading.Thread.Sleep(50)
 
             '******* TEMPERATURE VALUE *************************************
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 temp = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -366,7 +366,7 @@ Partial Public Class frmDetector3
         ' The pointer shows the value read from 4007 whenever the read succeeds. A failed read
         ' beeps and returns without changing WinChartViewer11, the same viewer the TabPage4 gauge
         ' draws into.
-        Dim getTemp As Boolean = MDINGN.ModbusRead(4007, 1, 4, 0, 0)
+        Dim getTemp As Boolean = MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte)
         If getTemp = True Then
             temp = gRealValStruc.RealVal(0)
         Else

@@ -24,7 +24,7 @@ Partial Public Class frmDetector3
             ' In every read in this method the fourth argument matches the buffer used afterwards.
             ' 2 fills gIntValStruc.IntVal, 0 fills gRealValStruc.RealVal and 4 fills
             ' gUnsignLongValStruc.LongVal. Changing one without the other reads the wrong buffer.
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) Then
                 ' Register values are used directly as list positions, so each combo's item order
                 ' must follow the gauge's numbering. An out-of-range value throws, is skipped, and
                 ' the box keeps its old selection.
@@ -41,7 +41,7 @@ Partial Public Class frmDetector3
             ' Thread.Sleep blocks the calling thread for 10 ms between requests. Each Sleep in
             ' this method adds to the time the form stays unresponsive.
             Sleep(10)
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) Then
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -50,7 +50,7 @@ Partial Public Class frmDetector3
                 Exit Sub
             End If
             Sleep(10)
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) Then
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -60,7 +60,7 @@ Partial Public Class frmDetector3
                 Exit Sub
             End If
             Sleep(10)
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) Then
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -68,7 +68,7 @@ Partial Public Class frmDetector3
                 Exit Sub
             End If
             Sleep(10)
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) Then
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -76,7 +76,7 @@ Partial Public Class frmDetector3
                 Exit Sub
             End If
             Sleep(10)
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) Then
                 ' IntVal(2) is read but not mapped, so the wire type comes from IntVal(3).
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
@@ -92,7 +92,7 @@ Partial Public Class frmDetector3
             Sleep(10)
             ' Five reals at two addresses each: HVValue0 at 4541, HVValue1 at 4543, then 4545,
             ' 4547 and 4549.
-            If MDINGN.ModbusRead(4541, 5, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4541, 5, 3, gRealtype, gSwapByte) Then
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHVControl1.Text = gRealValStruc.RealVal(2)
@@ -106,7 +106,7 @@ Partial Public Class frmDetector3
             Sleep(10)
             ' 4523 = 4521 + 2. The two counters read separately here come as one pair from 4521 on
             ' TabPage17.
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) Then
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -115,7 +115,7 @@ Partial Public Class frmDetector3
             End If
             Sleep(10)
 
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) Then
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -130,7 +130,7 @@ Partial Public Class frmDetector3
 
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
 
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) Then
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -149,7 +149,7 @@ Partial Public Class frmDetector3
             End If
             Sleep(10)
 
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) Then
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
                 txtManualPressure.Text = gRealValStruc.RealVal(2)
@@ -163,7 +163,7 @@ Partial Public Class frmDetector3
             Sleep(10)
             ' Same address and third argument as the live value on TabPage15, so both tabs show
             ' the same reading.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -172,7 +172,7 @@ Partial Public Class frmDetector3
             End If
 
             Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 ' Only 0 and 1 are mapped. Other values leave the previous unit text.
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
@@ -199,7 +199,7 @@ Partial Public Class frmDetector3
             '' read data from raw val
         ElseIf TabControl2.SelectedTab Is TabPage14 Then
 
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then
 
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
@@ -229,7 +229,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) Then
 
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
@@ -258,7 +258,7 @@ Partial Public Class frmDetector3
             ' Address 2001 with third argument 4 returns this status word, not the configuration
             ' block read from 2001 with 3 above. The address and that argument together identify a
             ' value; the same holds for 4001.
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) Then
 
                 txtStatusD.Text = ""
 
@@ -314,7 +314,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) Then
 
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
@@ -332,7 +332,7 @@ Partial Public Class frmDetector3
         ElseIf TabControl2.SelectedTab Is TabPage15 Then
 
 
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then
 
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
@@ -357,7 +357,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
 
@@ -379,7 +379,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then
 
                 txtStatusR.Text = ""
 
@@ -433,7 +433,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -449,7 +449,7 @@ Partial Public Class frmDetector3
 
             ' A value of 1 in register 2040 adds an asterisk to both count labels. Any other value
             ' removes it, so a successful read never leaves a stale asterisk.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -471,7 +471,7 @@ Partial Public Class frmDetector3
 
             Me.Cursor = Cursors.WaitCursor
 
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
 
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
@@ -496,7 +496,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) Then
                 ' Two numbers padded to two and three digits, then two character codes. Example:
                 ' 3, 7, 66, 32 gives "03.007B ".
                 txtIBPVersion.Text = (Format(gIntValStruc.IntVal(0), "00") & "." & Format(gIntValStruc.IntVal(1), "000") & Chr(gIntValStruc.IntVal(2)) & Chr(gIntValStruc.IntVal(3)))
@@ -508,7 +508,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) Then
                 txtCompileDTIBP.Text = ""
                 ' Twenty registers, one character code each, appended in order. A zero code is
                 ' appended as a NUL character rather than ending the text.
@@ -530,7 +530,7 @@ Partial Public Class frmDetector3
 
             ' 4137 = 4131 + 3 × 2, the same summary that the 4131 block below returns as
             ' LongVal(3).
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
 
                 ''------cbxSystemStatusSummary
@@ -670,7 +670,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) Then
 
                 ' Codes not listed here, such as 3 to 254, leave the previous text in place; there
                 ' is no Case Else.
@@ -772,7 +772,7 @@ Partial Public Class frmDetector3
             ' LongVal(0) to (2) are the three error words decoded below from their text boxes, and
             ' LongVal(3) is the status summary again. Each long spans two addresses, so 4131 + 3 ×
             ' 2 = 4137.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1288,7 +1288,7 @@ Partial Public Class frmDetector3
             Me.Cursor = Cursors.WaitCursor
 
             ' Same labelling as on TabPage16; both tabs share Label248 and Label231.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1303,7 +1303,7 @@ Partial Public Class frmDetector3
             End If
             Sleep(10)
 
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) Then
 
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
@@ -1319,7 +1319,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) Then
 
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
             Else
@@ -1332,7 +1332,7 @@ Partial Public Class frmDetector3
 
             ' Two longs from 4521. LongVal(1) is 4521 + 2 = 4523, the minimum count TabPage2 reads
             ' on its own.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) Then
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
             Else
@@ -1345,7 +1345,7 @@ Partial Public Class frmDetector3
 
             ' 2376 = 2371 + 5, IntVal(5) of the TabPage2 block, so integer values sit one address
             ' apart.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) Then
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1355,7 +1355,7 @@ Partial Public Class frmDetector3
 
             Sleep(10)
 
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) Then
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1367,7 +1367,7 @@ Partial Public Class frmDetector3
 
             ' 4545 = 4541 + 2 × 2, so these three are RealVal(2) to (4) of the TabPage2 block at
             ' 4541.
-            If MDINGN.ModbusRead(4545, 3, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4545, 3, 3, gRealtype, gSwapByte) Then
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHVStep1D.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1380,7 +1380,7 @@ Partial Public Class frmDetector3
             Sleep(10)
 
             ' This also rewrites txtRTDTempD from 4171, which was already read on its own above.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
 
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
@@ -1401,7 +1401,7 @@ Partial Public Class frmDetector3
             ' exit between these lines must restore 3 as well.
             gApp = 1
 
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) Then
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
 
             Else
@@ -1415,7 +1415,7 @@ Partial Public Class frmDetector3
 
             ' Same block and controls as on TabPage16. Here the three error words only fill their
             ' text boxes and are not decoded into lists.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1452,7 +1452,7 @@ Partial Public Class frmDetector3
 
             ' Register 2371 is IntVal(0) of the TabPage2 block that sets cbxHV0. A value of 1
             ' stars both HV labels; any other value removes the star.
-            If MDINGN.ModbusRead(2371, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -1473,7 +1473,7 @@ Partial Public Class frmDetector3
 
             ' Three longs: LongVal(0) feeds cbxSysErrStatus, (1) cbxSysInitErrStatus and (2)
             ' cbxRunTimeErrStatus. Each is decoded count-first, then labelled.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) Then
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) Then
 
                 ' Declared inside this If block, so it does not clash with the pair declared in
                 ' the TabPage16 branch.

@@ -18,7 +18,7 @@ Partial Public Class frmDetector3
         gIntValStruc.IntVal(0) = cbxDynamicTracking.SelectedIndex
         gIntValStruc.IntVal(1) = CInt(txtDynamicTC.Text)
 
-        If Not (MDINGN.ModbusWrite(&H85D, 2, 16, 2, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H85D, 2, 16, gInttype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -34,7 +34,7 @@ Partial Public Class frmDetector3
         gIntValStruc.IntVal(4) = cbxCALSTDControl.SelectedIndex
         gIntValStruc.IntVal(5) = CInt(txtLastTC.Text)
         gIntValStruc.IntVal(6) = CInt(txtCALSTDTime.Text)
-        If Not (MDINGN.ModbusWrite(&H943, 7, 16, 2, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H943, 7, 16, gInttype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -46,7 +46,7 @@ Partial Public Class frmDetector3
         ' blocks pass 2. Keep each call paired with the array it fills.
         gRealValStruc.RealVal(0) = CSng(txtHVValue0.Text)
         gRealValStruc.RealVal(1) = CSng(txtHVValue1.Text)
-        If Not (MDINGN.ModbusWrite(&H11BD, 2, 16, 0, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H11BD, 2, 16, gRealtype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class frmDetector3
 
         gIntValStruc.IntVal(0) = CInt(txtDensityTC.Text)
         gIntValStruc.IntVal(1) = CInt(txtFlowTC.Text)
-        If Not (MDINGN.ModbusWrite(&H861, 2, 16, 2, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H861, 2, 16, gInttype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmDetector3
         gIntValStruc.IntVal(0) = CInt(txtMinThresholdHold.Text)
         gIntValStruc.IntVal(1) = CInt(txtMaxThresholdHold.Text)
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
-        If Not (MDINGN.ModbusWrite(&H867, 3, 16, 2, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H867, 3, 16, gInttype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -74,7 +74,7 @@ Partial Public Class frmDetector3
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(50)
         gRealValStruc.RealVal(0) = CSng(txtDynamicThreshold.Text)
-        If Not (MDINGN.ModbusWrite(&H1073, 1, 16, 0, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H1073, 1, 16, gRealtype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -82,7 +82,7 @@ Partial Public Class frmDetector3
         Me.Cursor = Cursors.WaitCursor
         System.Threading.Thread.Sleep(50)
         gRealValStruc.RealVal(0) = CSng(txtSafeguardThreshold.Text)
-        If Not (MDINGN.ModbusWrite(&H1077, 1, 16, 0, 0)) Then
+        If Not (MDINGN.ModbusWrite(&H1077, 1, 16, gRealtype, gSwapByte)) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

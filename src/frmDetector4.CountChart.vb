@@ -156,7 +156,7 @@ Partial Public Class frmDetector4
 
             ' On success the count is taken from gUnsignLongValStruc. On failure data1 keeps its
             ' previous value, so the old count is shifted in again below.
-            If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then
                 data1 = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -168,7 +168,7 @@ Partial Public Class frmDetector4
 
                 ' The log line is the count followed by four real values, separated by commas. A
                 ' failed read exits before the shift, so that tick adds no point to the chart.
-                If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+                If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
                     Log2(data1 & ", " & gRealValStruc.RealVal(0) & ", " & gRealValStruc.RealVal(1) & ", " & gRealValStruc.RealVal(2) & ", " & gRealValStruc.RealVal(3))
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

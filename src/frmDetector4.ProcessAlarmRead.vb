@@ -202,7 +202,7 @@ Partial Public Class frmDetector4
         ' Reads 64 integers into gIntValStruc.IntVal(0..63), four per alarm for 16 alarms in the
         ' order source, action delay, action, message. If it fails, nothing on the page is
         ' touched.
-        If Not MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             ' The cursor has to be put back on each early exit, because the reset at the end of
@@ -286,7 +286,7 @@ Partial Public Class frmDetector4
         ' order set point, clear point, hold value. If this fails, the alarm setup fields above
         ' are already filled from the first read, but these text boxes keep their previous
         ' contents.
-        If Not MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -346,7 +346,7 @@ Partial Public Class frmDetector4
 
         ' Reads one status word into gUIntValStruc.IntVal(0), with one bit per alarm. On failure,
         ' both setup blocks are fresh but the status boxes are stale.
-        If Not MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If Not MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -89,7 +89,7 @@ Partial Public Class frmDetector4
         ' &H40 = 64 registers = 16 alarms x 4 slots, sent with function code 16 (Write Multiple
         ' Registers). In every write on this form the fourth argument matches the buffer just
         ' filled: 2 for gIntValStruc, 0 for gRealValStruc, 4 for gUnsignLongValStruc.
-        If Not MDINGN.ModbusWrite(2241, &H40, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2241, &H40, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -151,7 +151,7 @@ Partial Public Class frmDetector4
         System.Threading.Thread.Sleep(50)
         ' &H30 = 48 = 16 alarms x 3 reals. If this write fails, the int block above has already
         ' reached the device but is not saved to flash.
-        If Not MDINGN.ModbusWrite(4361, &H30, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4361, &H30, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -192,7 +192,7 @@ InvalidInput:
         gIntValStruc.IntVal(5) = cboInCalibrationD.SelectedIndex
         gIntValStruc.IntVal(6) = cbxCALPointD.SelectedIndex
         gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
-        If Not MDINGN.ModbusWrite(2001, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -205,7 +205,7 @@ InvalidInput:
         gRealValStruc.RealVal(4) = CSng(txtManualValueD.Text)
         System.Threading.Thread.Sleep(50)
         ' Five reals from 4001, slots 0 to 4.
-        If Not MDINGN.ModbusWrite(4001, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -233,7 +233,7 @@ InvalidInput:
         gIntValStruc.IntVal(5) = cboInCalibrationR.SelectedIndex
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
-        If Not MDINGN.ModbusWrite(2011, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -245,7 +245,7 @@ InvalidInput:
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
         System.Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4033, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -304,7 +304,7 @@ InvalidInput:
         gRealValStruc.RealVal(0) = CSng(txtLasHVControl1.Text)
         gRealValStruc.RealVal(1) = CSng(txtLastHVStep1.Text)
         gRealValStruc.RealVal(2) = CSng(txtLastTemp.Text)
-        If Not MDINGN.ModbusWrite(4545, 3, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -312,7 +312,7 @@ InvalidInput:
         System.Threading.Thread.Sleep(50)
 
         gIntValStruc.IntVal(0) = CInt(txtLastTC.Text)
-        If Not MDINGN.ModbusWrite(2376, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -324,7 +324,7 @@ InvalidInput:
         gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
         ' Two unsigned longs from 4521, using buffer selector 4.
-        If Not MDINGN.ModbusWrite(4521, &H2, 16, 4, 0) Then
+        If Not MDINGN.ModbusWrite(4521, &H2, 16, gULongType, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub

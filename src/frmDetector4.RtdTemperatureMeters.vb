@@ -33,7 +33,7 @@ Partial Public Class frmDetector4
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
         ' The second argument, 11, equals the number of IntVal slots filled above (0 through 10).
         ' Keep the two in step when a field is added or removed.
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -52,7 +52,7 @@ Partial Public Class frmDetector4
 
         ' The count 5 covers RealVal(0) to RealVal(4) as filled above. If this write fails, the
         ' selections from the first write are already on the device, but WriteFlash is not called.
-        If MDINGN.ModbusWrite(4201, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -127,7 +127,7 @@ Partial Public Class frmDetector4
             ' This local shadows the field v1. The field, which t1 falls back on, is not changed
             ' here.
             Dim v1 As Double
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
                 ' A register value of 0 means °F; any other value means °C.
                 If gIntValStruc.IntVal(0) = 0 Then
                     mRTdUnit = "°F"
@@ -140,7 +140,7 @@ Partial Public Class frmDetector4
                 Exit Sub
             End If
             Thread.Sleep(50)
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 v1 = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -337,7 +337,7 @@ Partial Public Class frmDetector4
     Private Sub t1()
         Dim v1 As Double = 75.35
         v1 = Me.v1
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
             v1 = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

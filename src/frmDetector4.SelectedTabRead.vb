@@ -16,7 +16,7 @@ Partial Public Class frmDetector4
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         If TabControl2.SelectedTab Is TabPage2 Then
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) = True Then
                 ' Register values are used directly as item indexes. The combo's item order has to
                 ' match the device's numbering, and a value past the last item is skipped by On
                 ' Error Resume Next.
@@ -34,7 +34,7 @@ Partial Public Class frmDetector4
             ' Keeps a 10 ms gap between consecutive requests on the serial link. It runs on the UI
             ' thread, so the form does not respond until the whole tab has been read.
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) = True Then
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -45,7 +45,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Three int32 values at 2151, 2152 and 2153. The third one is an item index for the
             ' X-ray threshold combo.
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) = True Then
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -59,7 +59,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Only 4211 and 4215 are read, as separate single-float requests. The address between
             ' them is not requested.
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 ' The implicit float-to-string conversion uses the current culture, so the decimal
                 ' separator follows the PC's regional settings.
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
@@ -70,7 +70,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -82,7 +82,7 @@ Partial Public Class frmDetector4
             ' Seven int32 values at 2371 through 2377. IntVal(5) is 2376, which the other
             ' diagnostics tab reads alone for its last-TC field. IntVal(0) at 2371 also sets the
             ' asterisk on the HV monitor labels there.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) = True Then  'R/W, int32
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) = True Then  'R/W, int32
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
                 ' cbxRTDWireType is also set from IntVal(7) of the RTD input block at 2011.
@@ -99,7 +99,7 @@ Partial Public Class frmDetector4
 
             System.Threading.Thread.Sleep(10)
             ' Five floats at 4541, 4543, 4545, 4547 and 4549.
-            If MDINGN.ModbusRead(4541, 5, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4541, 5, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHVControl1.Text = gRealValStruc.RealVal(2)
@@ -112,7 +112,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) = True Then 'R/W, long
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) = True Then 'R/W, long
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -124,7 +124,7 @@ Partial Public Class frmDetector4
             ' Each unsigned long takes two register addresses. The other diagnostics tab reads
             ' these two values with one call at 4521 with count 2: LongVal(0) is 4521 and
             ' LongVal(1) is 4523. Here they are read one at a time, 4523 first.
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) = True Then 'R/W, long
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) = True Then 'R/W, long
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -140,7 +140,7 @@ Partial Public Class frmDetector4
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
             ' Eleven int32 values from 2121 to 2131, mapped in order to the input-source and unit
             ' combos.
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) = True Then
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -161,7 +161,7 @@ Partial Public Class frmDetector4
 
             ' Five floats from 4201 to 4209, the manual values in the same order as the combos
             ' above.
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
                 txtManualPressure.Text = gRealValStruc.RealVal(2)
@@ -174,7 +174,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -183,7 +183,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then 'R/W, int32
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then 'R/W, int32
                 ' 0 shows °F and 1 shows °C. Any other value leaves the unit label unchanged.
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
@@ -207,7 +207,7 @@ Partial Public Class frmDetector4
             btnSubmitDet1.Enabled = True
         ElseIf TabControl2.SelectedTab Is TabPage14 Then 'Input Density
             ' Eight int32 values from 2001 to 2008. Indexes 1 and 3 are not displayed.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) = True Then  'int32, R/W
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = True Then  'int32, R/W
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)
@@ -230,7 +230,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Eleven floats from 4001 to 4021: the voltage and value limits, the manual value, and
             ' three EU/raw calibration pairs.
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -253,7 +253,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Same number as the configuration block at 2001 but read with 4. This is the
             ' read-only status word of the density input.
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) = True Then  'int32, Read Only
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) = True Then  'int32, Read Only
                 txtStatusD.Text = ""
                 ' Bit 0 picks "Manual" or "Live", so the status always starts with one of them.
                 ' The other set bits are appended with ", " in the order tested here, with &H800
@@ -281,7 +281,7 @@ Partial Public Class frmDetector4
             ' Same starting number as the block above, but read with 4 instead of 3. In this
             ' file's own comments 3 goes with "R/W" and 4 with "Read Only", the Modbus holding-
             ' and input-register functions, so these are different registers.
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -297,7 +297,7 @@ Partial Public Class frmDetector4
         ElseIf TabControl2.SelectedTab Is TabPage15 Then 'Input RTD
             ' Eight int32 values from 2011 to 2018, in the same layout as the density block at
             ' 2001.
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) = True Then  'int32, R/W
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = True Then  'int32, R/W
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)
@@ -315,7 +315,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Same eleven-float layout as the density block, starting at 4033. Indexes 2 and 3 are
             ' not displayed for the RTD.
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtManualValueR.Text = gRealValStruc.RealVal(4)
@@ -333,7 +333,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) = True Then  'int32, Read Only
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) = True Then  'int32, Read Only
                 txtStatusR.Text = ""
                 ' Same bit layout and order as the density status at 2001.
                 If gIntValStruc.IntVal(0) And &H1 Then txtStatusR.Text = "Manual" Else txtStatusR.Text = "Live"
@@ -357,7 +357,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Two floats at 4007 and 4009. The input tab reads only the first one, for its RTD
             ' temperature.
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
 
@@ -371,7 +371,7 @@ Partial Public Class frmDetector4
             Me.Cursor = Cursors.Default
 
         ElseIf TabControl2.SelectedTab Is TabPage16 Then
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
                 ' A value of 1 at 2040 adds "*" to the Data Count and CAL/STD labels. Any other
                 ' value shows them plain.
                 If gIntValStruc.IntVal(0) = 1 Then
@@ -393,7 +393,7 @@ Partial Public Class frmDetector4
             Me.Cursor = Cursors.WaitCursor
             ' Floats at 4171 + 2×index. Indexes 4, 7, 8, 11 and 12 are not displayed here; index
             ' 12 (4195) is read alone on the other diagnostics tab.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then  'Read Only, Float
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then  'Read Only, Float
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -415,7 +415,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) = True Then 'int32, Read Only
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) = True Then 'int32, Read Only
                 ' The version text is two zero-padded numbers plus two character codes. Example:
                 ' 2, 15, 65, 66 becomes "02.015AB". A code of 0 adds a NUL character rather than
                 ' nothing.
@@ -432,7 +432,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Twenty int32 values, one character code each, are joined into one string in register
             ' order. Zero codes are kept as NUL characters in the text.
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) = True Then 'int32, Read Only
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) = True Then 'int32, Read Only
                 txtCompileDTIBP.Text = ""
                 For cnt1 = 0 To 19
                     txtCompileDTIBP.Text = txtCompileDTIBP.Text & Chr(gIntValStruc.IntVal(cnt1))
@@ -453,7 +453,7 @@ Partial Public Class frmDetector4
             ' order. Both passes have to test the same bits, or the totals will not match.
             ' Example: &H1401 gives "hardware init error (1 of 3)", "HV ctl stable (2 of 3)" and
             ' "X-ray active (3 of 3)".
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then 'Read Only, unsigned long
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then 'Read Only, unsigned long
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
                 ' VB's And is bitwise on integers, and a nonzero result counts as True, so each
                 ' test means "this bit is set". Only the low 16 bits are decoded.
@@ -591,7 +591,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) = True Then  'int32, Read Only
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) = True Then  'int32, Read Only
                 ' Only 0, 1, 2 and 255 are mapped. Any other value leaves the text from the
                 ' previous refresh.
                 Select Case gIntValStruc.IntVal(0)
@@ -697,7 +697,7 @@ Partial Public Class frmDetector4
             ' Fourteen unsigned longs from 4131 to 4157. LongVal(3) is 4137, the same status word
             ' read above, so txtSystemStatusSummary is filled again with a possibly newer value.
             ' Indexes 8 to 10 are not displayed.
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) = True Then 'Read Only, unsigned long
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) = True Then 'Read Only, unsigned long
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1188,7 +1188,7 @@ Partial Public Class frmDetector4
             Me.Cursor = Cursors.Default
         ElseIf TabControl2.SelectedTab Is TabPage17 Then
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1203,7 +1203,7 @@ Partial Public Class frmDetector4
             End If
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1220,7 +1220,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' 2100 is IntVal(19) of the 20-value block at 2081 (2081 + 19) on the other
             ' diagnostics tab. It is read here on its own for the same HV control text box.
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) = True Then 'int32, Read Only
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) = True Then 'int32, Read Only
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1231,7 +1231,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Two unsigned longs at 4521 and 4523, two addresses each. These are the same values
             ' the high-voltage tab reads one by one.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) = True Then 'R/W, long
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) = True Then 'R/W, long
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
             Else
@@ -1243,7 +1243,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Int32 values take one address each. 2376 is IntVal(5) of the seven-value block at
             ' 2371 (2371 + 5), read here on its own.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) = True Then 'int32, R/W
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) = True Then 'int32, R/W
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1254,7 +1254,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' 4195 is float index 12 of the block at 4171 (4171 + 12×2). The 14-float read below
             ' covers this address but does not display it, so it is read here separately.
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) = True Then 'read only, Float
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) = True Then 'read only, Float
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1265,7 +1265,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' Floats take two addresses each. 4545 is RealVal(2) of the five-float block at 4541
             ' (4541 + 2×2), so these three fields repeat the last three values of that block.
-            If MDINGN.ModbusRead(4545, 3, 3, 0, 0) = True Then 'R/W, Float
+            If MDINGN.ModbusRead(4545, 3, 3, gRealtype, gSwapByte) = True Then 'R/W, Float
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHVStep1D.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1278,7 +1278,7 @@ Partial Public Class frmDetector4
             System.Threading.Thread.Sleep(10)
             ' The 14-float block at 4171 through 4197 is read again after the single-value read of
             ' 4171. txtRTDTempD is written a second time with the newer value.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1297,7 +1297,7 @@ Partial Public Class frmDetector4
             ' gApp is set to 1 only around the reads at 3081 and at 3109. It goes back to 4 on
             ' both the success and the failure path, so every exit from this tab leaves it at 4.
             gApp = 1
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) = True Then 'Read Only, Float
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) = True Then 'Read Only, Float
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1308,7 +1308,7 @@ Partial Public Class frmDetector4
             End If
             gApp = 4
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4131, 14, 4, 4, 0) = True Then 'Read Only, unsigned long
+            If MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte) = True Then 'Read Only, unsigned long
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1341,7 +1341,7 @@ Partial Public Class frmDetector4
             End If
 
             System.Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2371, 1, 3, 2, 0) = True Then  'int32, R/W
+            If MDINGN.ModbusRead(2371, 1, 3, gInttype, gSwapByte) = True Then  'int32, R/W
                 ' A value of 1 at 2371, the first HV selection, adds "*" to the HV 1 monitor
                 ' labels.
                 If gIntValStruc.IntVal(0) = 1 Then
@@ -1364,7 +1364,7 @@ Partial Public Class frmDetector4
             ' Three unsigned longs at 3109, 3111 and 3113. LongVal(0) is the overall error
             ' summary, LongVal(1) the init errors and LongVal(2) the runtime errors. Each word
             ' gets its own combo with its own "k of n" numbering.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) = True Then 'Read Only, unsigned long
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) = True Then 'Read Only, unsigned long
                 Dim cnt11 As Integer = 0
                 Dim cnt12 As Integer = 0
                 If gUnsignLongValStruc.LongVal(0) And &H1 Then cnt11 = cnt11 + 1 'SYS INIT

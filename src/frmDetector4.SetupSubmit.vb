@@ -24,7 +24,7 @@ Partial Public Class frmDetector4
         ' run before the next block overwrites the slots.
         gIntValStruc.IntVal(0) = cbxDynamicTracking.SelectedIndex
         gIntValStruc.IntVal(1) = CInt(txtDynamicTC.Text)
-        If MDINGN.ModbusWrite(2141, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -39,7 +39,7 @@ Partial Public Class frmDetector4
         gIntValStruc.IntVal(4) = cbxCALSTDControl.SelectedIndex
         gIntValStruc.IntVal(5) = CInt(txtLastTC.Text)
         gIntValStruc.IntVal(6) = CInt(txtCALSTDTime.Text)
-        If MDINGN.ModbusWrite(2371, 7, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -50,7 +50,7 @@ Partial Public Class frmDetector4
 
         gRealValStruc.RealVal(0) = CSng(txtHVValue0.Text)
         gRealValStruc.RealVal(1) = CSng(txtHVValue1.Text)
-        If MDINGN.ModbusWrite(4541, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -60,7 +60,7 @@ Partial Public Class frmDetector4
 
         gIntValStruc.IntVal(0) = CInt(txtDensityTC.Text)
         gIntValStruc.IntVal(1) = CInt(txtFlowTC.Text)
-        If MDINGN.ModbusWrite(2145, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -71,7 +71,7 @@ Partial Public Class frmDetector4
         gIntValStruc.IntVal(0) = CInt(txtMinThresholdHold.Text)
         gIntValStruc.IntVal(1) = CInt(txtMaxThresholdHold.Text)
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
-        If MDINGN.ModbusWrite(2151, 3, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -81,7 +81,7 @@ Partial Public Class frmDetector4
         End If
 
         gRealValStruc.RealVal(0) = CSng(txtDynamicThreshold.Text)
-        If MDINGN.ModbusWrite(4211, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -91,7 +91,7 @@ Partial Public Class frmDetector4
         End If
 
         gRealValStruc.RealVal(0) = CSng(txtSafeguardThreshold.Text)
-        If MDINGN.ModbusWrite(4215, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

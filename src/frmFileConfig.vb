@@ -214,7 +214,7 @@ Public Class frmFileConfig
                     ' a message.
                     gTryOut = 0
 Retry_2:
-                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, 6, 0) = True Then
+                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, gUInttype, gSwapByte) = True Then
                         For k As Byte = 1 To mQuantity
                             mConfig.Set("Int" & k, gUIntValStruc.IntVal(k - 1))
                         Next
@@ -253,7 +253,7 @@ Retry_2:
                     mQuantity = CType(mStr(1), Integer)
                     gTryOut = 0
 Retry_4:
-                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, 4, 0) = True Then
+                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, gULongType, gSwapByte) = True Then
                         For k As Byte = 1 To mQuantity
                             mConfig.Set("ULong" & k, gUnsignLongValStruc.LongVal(k - 1))
                         Next
@@ -290,7 +290,7 @@ Retry_4:
                     gTryOut = 0
 
 Retry_6:
-                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, 0, 0) = True Then
+                    If MDINGN.ModbusRead(mAddress, mQuantity, 3, gRealtype, gSwapByte) = True Then
                         For k As Byte = 1 To mQuantity
                             mConfig.Set("Float" & k, gRealValStruc.RealVal(k - 1))
                         Next
@@ -403,7 +403,7 @@ Retry_6:
 Retry_2:
         ' The write is tried up to 3 times. The wait between tries is 100 ms here, 2000 ms for
         ' later Int and ULong blocks, and 1000 ms for Float blocks.
-        If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, 6, 0) Then
+        If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             mCount += 1
             If mCount = 3 Then
@@ -441,7 +441,7 @@ Retry_2:
                 System.Threading.Thread.Sleep(50)
                 If mAddress = 2221 Or mAddress = 2241 Then System.Threading.Thread.Sleep(500)
 Retry_6:
-                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, 6, 0) Then
+                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, gUInttype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     mCount += 1
                     If mCount = 3 Then
@@ -485,7 +485,7 @@ Retry_6:
                 mCount = 0
                 System.Threading.Thread.Sleep(50)
 Retry_4:
-                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, 4, 0) Then
+                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, gULongType, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     mCount += 1
                     If mCount = 3 Then
@@ -526,7 +526,7 @@ Retry_4:
                 System.Threading.Thread.Sleep(50)
 
 Retry_5:
-                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(mAddress, mQuantity, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     mCount += 1
                     If mCount = 3 Then
@@ -665,7 +665,7 @@ Retry_5:
 
         On Error Resume Next
         gApp = 1
-        If MDINGN.ModbusRead(157, 4, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(157, 4, 4, gInttype, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) < 3 Then intErrFlag = 1
             If gIntValStruc.IntVal(0) = 3 Then
                 If gIntValStruc.IntVal(1) <= 0 Then intErrFlag = 1

@@ -124,7 +124,7 @@ Public Class frmFlash
         gTimeout = False
         WritedDoneFlag = 0
 
-        If gConnectType = 1 Then
+        If gConnectType = Ethernet Then
             MDINGN.EthernetWrite(gSendHexString)
         Else
             MDINGN.WriteData(gSendHexString)
@@ -134,7 +134,7 @@ Public Class frmFlash
         ' This busy-waits on the UI thread until WritedDoneFlag becomes 1 or CommTimer sets
         ' gTimeout. Application.DoEvents lets the timer tick and button clicks run; without it
         ' gTimeout could never become True.
-        While ((WritedDoneFlag <> 1) And Not gTimeout)
+        While ((WritedDoneFlag <> ReadOK) And Not gTimeout)
             ' If gSendFlag is still False after the write, the send counts as failed and the reply
             ' text and gErrDesc are logged. Callers reset it to False before each retry.
             If gSendFlag = False Then

@@ -146,7 +146,7 @@ Partial Public Class frmIP2010Det1
         Dim DetectSelectIndex As Integer = 0
 
 
-        If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then ' Total spectrometer data
+        If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then ' Total spectrometer data
             ' A failed read ends the tick, so no stale count is logged or plotted.
             data1 = GlobalVar.gUnsignLongValStruc.LongVal(0)
         Else
@@ -156,7 +156,7 @@ Partial Public Class frmIP2010Det1
         End If
         System.Threading.Thread.Sleep(10) ' We have time so give up time-slice
         If GlobalVar.gHistLog = True Then
-            If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
 
 
                 ' Each log line has five comma-separated fields: the total count, then the four

@@ -200,7 +200,7 @@ Partial Public Class frmIP2010Det1
         ' 64 values are four fields for each of the 16 alarms: source, delay, action and message.
         ' Alarm k uses IntVal(4*(k-1)) to IntVal(4*(k-1)+3). Changing the count means changing
         ' this index layout too.
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             ' Example: alarm 5 takes its source from IntVal(16), delay from 17, action from 18 and
             ' message from 19.
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
@@ -295,7 +295,7 @@ Partial Public Class frmIP2010Det1
 
         ' 48 values are three for each of the 16 alarms: set point, clear point and hold value.
         ' Alarm k uses RealVal(3*(k-1)) to RealVal(3*(k-1)+2).
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             ' Example: alarm 16 reads RealVal(45), RealVal(46) and RealVal(47).
             txtSetPoint1.Text = gRealValStruc.RealVal(0)
             txtClearPoint1.Text = gRealValStruc.RealVal(1)
@@ -371,7 +371,7 @@ Partial Public Class frmIP2010Det1
 
         Thread.Sleep(50)
         ' One value holds a status bit for each of the sixteen alarms.
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             ' Bit k-1 belongs to alarm k. A set bit shows "Set" and a clear bit shows "Clear".
             ' Example: a word of &H0005 shows alarms 1 and 3 as Set and the other fourteen as
             ' Clear.

@@ -95,7 +95,7 @@ Partial Public Class frmIP2010Det1
         ' 64 registers is 16 alarms times 4 values. Function code 16 is Modbus Write Multiple
         ' Registers. Throughout this form, the fourth argument 2 goes with gIntValStruc, 0 with
         ' gRealValStruc and 4 with gUnsignLongValStruc.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -156,7 +156,7 @@ Partial Public Class frmIP2010Det1
 
         ' If this write fails, the integer block is already on the device, but nothing is saved to
         ' flash.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -212,7 +212,7 @@ SubmitArmError:
         gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
 
         ' Count 8 covers integer slots 0 to 7.
-        If MDINGN.ModbusWrite(2001, 8, 16, 2, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -227,7 +227,7 @@ SubmitArmError:
         Thread.Sleep(50)
 
         ' Count 5 covers real slots 0 to 4.
-        If MDINGN.ModbusWrite(4001, 5, 16, 0, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -263,7 +263,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
-        If MDINGN.ModbusWrite(2011, 8, 16, 2, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -275,7 +275,7 @@ InvalidInput:
 
         Thread.Sleep(50)
 
-        If MDINGN.ModbusWrite(4033, 5, 16, 0, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -330,7 +330,7 @@ InvalidInput:
         gRealValStruc.RealVal(1) = CSng(txtLastHV0Step.Text)
         gRealValStruc.RealVal(2) = CSng(txtLastTemp.Text)
 
-        If MDINGN.ModbusWrite(4545, 3, 16, 0, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -340,7 +340,7 @@ InvalidInput:
         gIntValStruc.IntVal(0) = CInt(txtLastTC.Text)
 
 
-        If MDINGN.ModbusWrite(2376, 1, 16, 2, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -351,7 +351,7 @@ InvalidInput:
         gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
 
-        If MDINGN.ModbusWrite(4521, 2, 16, 4, 0) = False Then 'output Error
+        If MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) = False Then 'output Error
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -371,7 +371,7 @@ InvalidInput:
 
             ' Five unsigned long values from slot 0: window and tail counts for channels 0 and 1,
             ' then the stab count.
-            If MDINGN.ModbusWrite(4529, 5, 16, 4, 0) = False Then 'output Error
+            If MDINGN.ModbusWrite(4529, 5, 16, gULongType, gSwapByte) = False Then 'output Error
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -381,7 +381,7 @@ InvalidInput:
 
             gRealValStruc.RealVal(0) = CSng(txtLasHV1Ctrl.Text)
             ' Only real slot 0 goes out here, as one register at 4551.
-            If MDINGN.ModbusWrite(4551, 1, 16, 0, 0) = False Then 'output Error
+            If MDINGN.ModbusWrite(4551, 1, 16, gRealtype, gSwapByte) = False Then 'output Error
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

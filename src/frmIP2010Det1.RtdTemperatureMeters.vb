@@ -32,7 +32,7 @@ Partial Public Class frmIP2010Det1
         gIntValStruc.IntVal(8) = cbxTempUnit.SelectedIndex
         gIntValStruc.IntVal(9) = cbxDensityUnit.SelectedIndex
         gIntValStruc.IntVal(10) = cbxPressUnit.SelectedIndex
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -49,7 +49,7 @@ Partial Public Class frmIP2010Det1
         gRealValStruc.RealVal(4) = CSng(txtManualMass.Text)
         ' WriteFlash below is reached only if both this write and the integer write returned True.
         ' A failed write beeps, restores the cursor and returns, so nothing is flashed.
-        If MDINGN.ModbusWrite(4201, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -136,7 +136,7 @@ Partial Public Class frmIP2010Det1
 
             ' A value of 0 means Fahrenheit and any other value means Celsius. On a failed read
             ' the unit text keeps its previous value and no meter is drawn.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 0 Then
                     mRTdUnit = "°F"
                 Else
@@ -154,7 +154,7 @@ Partial Public Class frmIP2010Det1
 
             ' The reading arrives in RealVal(0) of the shared real buffer. Any later read that
             ' fills that buffer replaces it.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 rtdData = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -401,7 +401,7 @@ Partial Public Class frmIP2010Det1
 
         ' This runs on every tick. A failed read beeps and returns, leaving the previous image in
         ' WinChartViewer11.
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
             rtdData = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

@@ -52,7 +52,7 @@ Partial Public Class frmIP2010Det1
             ' floats in gRealValStruc.RealVal, and 4 puts unsigned longs in
             ' gUnsignLongValStruc.LongVal. The count is in values, not registers, and for types 0
             ' and 4 each value spans two addresses.
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) = True Then  '2141=DynamicTracking  2 registers start address=2141 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) = True Then  '2141=DynamicTracking  2 registers start address=2141 3=holding registers  2=word, 0=device 3 ID
                 cbxDynamicTracking.SelectedIndex = gIntValStruc.IntVal(0)
                 txtDynamicTC.Text = gIntValStruc.IntVal(1)
 
@@ -65,7 +65,7 @@ Partial Public Class frmIP2010Det1
             ' Reads on every page are separated by this 10 ms pause before the next request goes
             ' out on the serial link.
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) = True Then  '2145=DensityTC  2 registers start address=2145 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) = True Then  '2145=DensityTC  2 registers start address=2145 3=holding registers  2=word, 0=device 3 ID
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -77,7 +77,7 @@ Partial Public Class frmIP2010Det1
 
             ' Three words at 2151 to 2153. The third is a combo box index, not a number to
             ' display.
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) = True Then  '2151=threshold hold  3 registers start address=2151 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) = True Then  '2151=threshold hold  3 registers start address=2151 3=holding registers  2=word, 0=device 3 ID
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -88,7 +88,7 @@ Partial Public Class frmIP2010Det1
             End If
             Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) = True Then  '4211=Dynamic threshold 1 register start address=4211 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) = True Then  '4211=Dynamic threshold 1 register start address=4211 3=holding registers  2=word, 0=device 3 ID
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -96,7 +96,7 @@ Partial Public Class frmIP2010Det1
                 Exit Sub
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) = True Then  '4215=Safeguard Area threshold register 1 register start address=4215 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) = True Then  '4215=Safeguard Area threshold register 1 register start address=4215 3=holding registers  2=word, 0=device 3 ID
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -108,7 +108,7 @@ Partial Public Class frmIP2010Det1
             ' address 2376, which TabPage17 reads on its own as the last time constant. IntVal(0)
             ' and IntVal(1) are the same two words TabPage17 uses to mark the HV labels with an
             ' asterisk.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) = True Then ' 2371=hv control start address 7 registers start address=2371 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) = True Then ' 2371=hv control start address 7 registers start address=2371 3=holding registers  2=word, 0=device 3 ID
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
                 ' cbxRTDWireType is also filled on TabPage15, from word 7 of the block at 2011.
@@ -131,7 +131,7 @@ Partial Public Class frmIP2010Det1
             ' at 4547 and (4) at 4549. TabPage17 reads from 4545 with count 4. Its RealVal(0) to
             ' (2) are this read's RealVal(2) to (4), and its RealVal(3) is 4551, the value read
             ' below into txtLasHV1Ctrl.
-            If MDINGN.ModbusRead(4541, 5, 3, 0, 0) = True Then  '4541=hv voltage CONTROL register start address 5 registers start address=4541 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(4541, 5, 3, gRealtype, gSwapByte) = True Then  '4541=hv voltage CONTROL register start address 5 registers start address=4541 3=holding registers  2=word, 0=device 3 ID
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHV0Ctrl.Text = gRealValStruc.RealVal(2)
@@ -149,7 +149,7 @@ Partial Public Class frmIP2010Det1
 
             ' 4523 is the second long of the pair starting at 4521. TabPage17 gets both with one
             ' read at 4521, count 2, where LongVal(1) is this minimum window count.
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) = True Then  '4523=min window count  1 register start address=4523 3=holding registers
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) = True Then  '4523=min window count  1 register start address=4523 3=holding registers
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
 
 
@@ -162,7 +162,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) = True Then  '4521=window count  1 register start address=4521 3=holding registers
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) = True Then  '4521=window count  1 register start address=4521 3=holding registers
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
 
 
@@ -176,7 +176,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
             ' The unit index at holding word 2036 is read before the length float at 4095.
-            If MDINGN.ModbusRead(2036, 1, 3, 2, 0) = True Then  ' 2036=detector length unit 1 registers
+            If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) = True Then  ' 2036=detector length unit 1 registers
                 cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
 
             Else
@@ -186,7 +186,7 @@ Partial Public Class frmIP2010Det1
             End If
             Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4095, 1, 3, 0, 0) = True Then  ' 4095=detector Length register start address=4095 3=holding registers  2=word, 0=device 3 ID 
+            If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) = True Then  ' 4095=detector Length register start address=4095 3=holding registers  2=word, 0=device 3 ID 
                 txtDetectorLength.Text = gRealValStruc.RealVal(0)
 
 
@@ -204,7 +204,7 @@ Partial Public Class frmIP2010Det1
 
                 ' Five longs at 4529 to 4537: window and tail counts for each channel, then the
                 ' stable count.
-                If MDINGN.ModbusRead(4529, 5, 3, 4, 0) = True Then  '4529=last agc
+                If MDINGN.ModbusRead(4529, 5, 3, gULongType, gSwapByte) = True Then  '4529=last agc
                     txtLastAWinCnt0.Text = gUnsignLongValStruc.LongVal(0)
                     txtLastATailCnt0.Text = gUnsignLongValStruc.LongVal(1)
                     txtLastAWinCnt1.Text = gUnsignLongValStruc.LongVal(2)
@@ -221,7 +221,7 @@ Partial Public Class frmIP2010Det1
 
                 Thread.Sleep(10)
 
-                If MDINGN.ModbusRead(4561, 4, 3, 4, 0) = True Then  '4561=AGC
+                If MDINGN.ModbusRead(4561, 4, 3, gULongType, gSwapByte) = True Then  '4561=AGC
                     txtAGCFastHVThres.Text = gUnsignLongValStruc.LongVal(0)
                     txtAGCLowEvtLimit.Text = gUnsignLongValStruc.LongVal(1)
                     txtAGCTime.Text = gUnsignLongValStruc.LongVal(2)
@@ -238,7 +238,7 @@ Partial Public Class frmIP2010Det1
                 Thread.Sleep(10)
 
                 ' Floats at 4551 and 4553. 4551 is also RealVal(3) of the 4545 read on TabPage17.
-                If MDINGN.ModbusRead(4551, 2, 3, 0, 0) = True Then  '4551=last HV 2 control and AGC HV stable threshold  2 registers start address=4551 3=holding registers
+                If MDINGN.ModbusRead(4551, 2, 3, gRealtype, gSwapByte) = True Then  '4551=last HV 2 control and AGC HV stable threshold  2 registers start address=4551 3=holding registers
                     txtLasHV1Ctrl.Text = gRealValStruc.RealVal(0)
                     txtAGCHVStabThres.Text = gRealValStruc.RealVal(1)
 
@@ -277,7 +277,7 @@ Partial Public Class frmIP2010Det1
         'read det1 Analog data   
         If TabControl2.SelectedTab Is TabPage3 Then
 
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) = True Then  '2121=analog input unit  11 registers start address=2121 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) = True Then  '2121=analog input unit  11 registers start address=2121 3=holding registers  2=word, 0=device 3 ID
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -296,7 +296,7 @@ Partial Public Class frmIP2010Det1
 
             End If
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) = True Then  '4201=manual analog input data 5 registers start address=4201 3=holding registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) = True Then  '4201=manual analog input data 5 registers start address=4201 3=holding registers  2=word, 0=device 3 ID
                 'density, temperature, pressure, flow and mass data float pt 4 bytes read values
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
@@ -312,7 +312,7 @@ Partial Public Class frmIP2010Det1
 
             ' Input register 4007 holds the RTD live value. TabPage15 reads the same address with
             ' count 2 and gets the raw value as RealVal(1), at 4009.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then  '4007=RTD temperature 1 register 4=input registers
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then  '4007=RTD temperature 1 register 4=input registers
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
 
             Else
@@ -324,7 +324,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
             ' 0 shows °F and 1 shows °C. Any other value leaves the previous unit text in place.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then  ' 2013=RTD unit
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then  ' 2013=RTD unit
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         lblRTDUnit.Text = "°F"
@@ -362,7 +362,7 @@ Partial Public Class frmIP2010Det1
 
 
             ' Holding words 2001 to 2008. IntVal(1) and IntVal(3) are not shown.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) = True Then '2001=analog input setup  8 registers start address=2001
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = True Then '2001=analog input setup  8 registers start address=2001
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)  'input type
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)  'EU
                 cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)  'manual Status
@@ -390,7 +390,7 @@ Partial Public Class frmIP2010Det1
             ' Eleven floats at 4001 to 4021. The raw calibration points at RealVal(6), (8) and
             ' (10) are shown with three decimals, so 1.23456 becomes "1.235". The other values use
             ' the default conversion.
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) = True Then  '4001=analog input setup and calibration values  11 registers
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) = True Then  '4001=analog input setup and calibration values  11 registers
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -416,7 +416,7 @@ Partial Public Class frmIP2010Det1
             ' checks, not bit order, since 0x2000 and 0x4000 come before 0x800. Bits 0x200, 0x400,
             ' 0x1000 and 0x8000 are not decoded and add nothing. Example: 0x0013 gives "Manual, In
             ' Calibration, Low Alarm".
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) = True Then  '2001=analog input status word   1 register 4=input registers
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) = True Then  '2001=analog input status word   1 register 4=input registers
                 txtStatusD.Text = ""
                 If (gIntValStruc.IntVal(0) And &H1I) <> 0 Then
                     txtStatusD.Text = "Manual"
@@ -479,7 +479,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
             ' Input floats at 4001, 4003 and 4005: live, current and raw. The next float, at 4007,
             ' is the RTD value, which is read separately.
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) = True Then  '4001=analog input density value   read  3 registers start address 4001  4=input register   2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) = True Then  '4001=analog input density value   read  3 registers start address 4001  4=input register   2=word, 0=device 3 ID
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -499,7 +499,7 @@ Partial Public Class frmIP2010Det1
             ' Words 2011 to 2018 use the same layout as 2001: 0 is type, 2 is EU, 4 is manual, 5
             ' is in calibration and 6 is calibration point. Here word 7 is RTD wire type instead
             ' of flow time unit.
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) = True Then '2011=analog input unit  8 registers start address=2011
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = True Then '2011=analog input unit  8 registers start address=2011
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)  'input type
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)  'EU
                 cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)  'manual Status
@@ -521,7 +521,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
             ' Same layout as the block at 4001, with RealVal(2) and (3) not shown. Raw calibration
             ' points use one decimal here, so 108.46 becomes "108.5".
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) = True Then  '4033=RTD analog input setup and calibration values  11 registers
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) = True Then  '4033=RTD analog input setup and calibration values  11 registers
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtManualValueR.Text = gRealValStruc.RealVal(4)
@@ -543,7 +543,7 @@ Partial Public Class frmIP2010Det1
 
             ' Input word 2006 uses the same bit layout and the same decode as the status word at
             ' 2001.
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) = True Then  '2006=RTD input status word   1 register 4=input registers
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) = True Then  '2006=RTD input status word   1 register 4=input registers
                 txtStatusR.Text = ""
                 If (gIntValStruc.IntVal(0) And &H1I) <> 0 Then
                     txtStatusR.Text = "Manual"
@@ -606,7 +606,7 @@ Partial Public Class frmIP2010Det1
 
             Thread.Sleep(10)
             ' Floats at 4007 and 4009: live and raw.
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) = True Then  '4007=RTD live and raw value  read  2 registers  4=input register
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) = True Then  '4007=RTD live and raw value  read  2 registers  4=input register
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -625,7 +625,7 @@ Partial Public Class frmIP2010Det1
 
             ' A value of 1 marks the data count and CAL/STD count labels with a trailing asterisk,
             ' and any other value removes it. TabPage17 applies the same rule.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then  '2040  1 register start address=2040
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then  '2040  1 register start address=2040
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -649,7 +649,7 @@ Partial Public Class frmIP2010Det1
             ' Fourteen floats from 4171 at two addresses each. Indices 4, 7, 8, 11 and 12 are not
             ' shown on this page. Indices 4 and 11 are the second HV channel, shown on TabPage17.
             ' Index 12 is address 4195, the stable HV step TabPage17 reads separately.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then  ' 4171=detector diagnostic values  14 registers
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then  ' 4171=detector diagnostic values  14 registers
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -675,7 +675,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) = True Then
                 ' The major word is padded to two digits and the minor to three, then two words
                 ' are taken as character codes. Example: 3, 7, 65, 66 gives "03.007AB".
                 txtIBPVersion.Text = Format(gIntValStruc.IntVal(0), "00") & "." & Format(gIntValStruc.IntVal(1), "000") & Chr(gIntValStruc.IntVal(2)) & Chr(gIntValStruc.IntVal(3))
@@ -689,7 +689,7 @@ Partial Public Class frmIP2010Det1
 
             ' Each of the 20 words supplies one character through Chr, so the string built has
             ' exactly 20 characters. Any zero word becomes a null character.
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) = True Then  '2905=ibp compile date  20 registers start address=2905 4=input registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) = True Then  '2905=ibp compile date  20 registers start address=2905 4=input registers  2=word, 0=device 3 ID
                 txtCompileDTIBP.Text = ""
                 For i = 0 To 19
                     txtCompileDTIBP.Text = txtCompileDTIBP.Text & Chr(gIntValStruc.IntVal(i))
@@ -711,7 +711,7 @@ Partial Public Class frmIP2010Det1
             ' Long at 4137, the same address as LongVal(3) of the 19-long block at 4131 read
             ' below. errcount is filled first by counting the set flags in bits 0 to 20. The
             ' second pass can then label each item with its position out of that total.
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then  '4137=system status summary
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then  '4137=system status summary
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
 
                 If (CLng(gUnsignLongValStruc.LongVal(0)) And &H1I) <> 0 Then
@@ -938,7 +938,7 @@ Partial Public Class frmIP2010Det1
             ' type, with 255 meaning error in both. A value not listed leaves the previous text in
             ' place. IntVal(4) is the CPLD version. IntVal(19), at address 2100, is the HV control
             ' time constant that TabPage17 reads on its own.
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) = True Then
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) = True Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         txtPowerType.Text = "Remote Transmitter"
@@ -1054,7 +1054,7 @@ Partial Public Class frmIP2010Det1
             ' 9, 10 and 14 are not shown. Writing LongVal(3) here puts a later sample of the
             ' summary in the text box, after the HV status labels above were already set from the
             ' 4137 read.
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) = True Then  '4131=system errors, status and counts  19 registers
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) = True Then  '4131=system errors, status and counts  19 registers
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1779,7 +1779,7 @@ Partial Public Class frmIP2010Det1
         If TabControl2.SelectedTab Is TabPage17 Then
             Me.Cursor = Cursors.WaitCursor
 
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then  '2040  1 register start address=2040
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then  '2040  1 register start address=2040
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1795,7 +1795,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) = True Then  '4171=RTD temperature 1 register 4=input registers
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) = True Then  '4171=RTD temperature 1 register 4=input registers
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1809,7 +1809,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
             ' Input word 2100 is IntVal(19) of the 2081 block shown on TabPage16.
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) = True Then '2100=hv control time const 1 register 4=input registers  2=word, 0=device 3 ID
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) = True Then '2100=hv control time const 1 register 4=input registers  2=word, 0=device 3 ID
 
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
 
@@ -1822,7 +1822,7 @@ Partial Public Class frmIP2010Det1
 
             ' Two longs: window count at 4521 and minimum window count at 4523. TabPage2 reads
             ' these as two separate requests.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) = True Then  '4521=window count and min window count  2 registers start address=4521 3=holding registers
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) = True Then  '4521=window count and min window count  2 registers start address=4521 3=holding registers
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
 
@@ -1836,7 +1836,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
             ' Holding word 2376 is IntVal(5) of the 2371 block read on TabPage2.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) = True Then  ' 2376=last TC 1 register
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) = True Then  ' 2376=last TC 1 register
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
 
             Else
@@ -1848,7 +1848,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
             ' The float at 4195 is RealVal(12) of the 4171 block read further down.
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) = True Then  '4195=stable HV step 1 register 4=input registers
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) = True Then  '4195=stable HV step 1 register 4=input registers
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
 
             Else
@@ -1861,7 +1861,7 @@ Partial Public Class frmIP2010Det1
 
             ' Floats at 4545, 4547, 4549 and 4551. The first three are RealVal(2) to (4) of the
             ' 4541 read on TabPage2. The last is RealVal(0) of the 4551 read there.
-            If MDINGN.ModbusRead(4545, 4, 3, 0, 0) = True Then  '4545=last hv control, step and temperature  4 registers start address=4545 3=holding registers
+            If MDINGN.ModbusRead(4545, 4, 3, gRealtype, gSwapByte) = True Then  '4545=last hv control, step and temperature  4 registers start address=4545 3=holding registers
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHV0StepD.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1877,7 +1877,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then  ' 4171=detector diagnostic values  14 registers
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then  ' 4171=detector diagnostic values  14 registers
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1905,7 +1905,7 @@ Partial Public Class frmIP2010Det1
 
             Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) = True Then  '3081=CPU temperature 1 register 4=input registers
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) = True Then  '3081=CPU temperature 1 register 4=input registers
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1916,7 +1916,7 @@ Partial Public Class frmIP2010Det1
             Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) = True Then  '4131=system errors, status and counts  19 registers
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) = True Then  '4131=system errors, status and counts  19 registers
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1978,7 +1978,7 @@ Partial Public Class frmIP2010Det1
             ' The words at 2371 and 2372 also fill cbxHV0 and cbxHV1 on TabPage2. A value of 1
             ' adds an asterisk to that channel's labels. The second channel's labels were already
             ' enabled or disabled above by detector type.
-            If MDINGN.ModbusRead(2371, 2, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2371, 2, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -2006,7 +2006,7 @@ Partial Public Class frmIP2010Det1
             ' Three longs from input 3109: overall error status (bits 0 and 1), init error status
             ' (bits 0 to 3) and runtime error status (bits 0 to 5). Each is decoded into its own
             ' list with the same "None" and "(k of n)" rules as the other flag words.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) = True Then
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) = True Then
                 errcount = 0
                 MaxErrcount = 0
                 If (CLng(gUnsignLongValStruc.LongVal(0)) And &H1I) <> 0 Then

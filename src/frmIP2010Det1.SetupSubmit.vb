@@ -300,7 +300,7 @@ Partial Public Class frmIP2010Det1
         gIntValStruc.IntVal(1) = txtDynamicTC.Text
 
         'Start Modbus: 0x085D = 2141, ByteCount = 16, RegNum = 2
-        If Not MDINGN.ModbusWrite(2141, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) Then
             ' On any failed write the sequence stops here. Blocks already sent stay written to the
             ' instrument, but WriteFlash is never reached.
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -324,7 +324,7 @@ Partial Public Class frmIP2010Det1
         '7 INTS
         'second is a dropdown list and should be set to the mornitor code first.
         'the third drop down list is associated with the preceding drop down list.
-        If Not MDINGN.ModbusWrite(2371, 7, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -338,7 +338,7 @@ Partial Public Class frmIP2010Det1
 
         '0x11BD = 4541
         '2 FLOATS
-        If Not MDINGN.ModbusWrite(4541, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -348,7 +348,7 @@ Partial Public Class frmIP2010Det1
         gIntValStruc.IntVal(0) = txtDensityTC.Text
         gIntValStruc.IntVal(1) = txtFlowTC.Text
         'Write Target: 0x0861 = 2145, ByteCount = 16, RegNum = 2
-        If Not MDINGN.ModbusWrite(2145, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -360,7 +360,7 @@ Partial Public Class frmIP2010Det1
         gIntValStruc.IntVal(1) = txtMaxThresholdHold.Text
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
         'Fixed Threshold Type: 0x0867 = 2151, ByteCount = 16, RegNum = 3
-        If Not MDINGN.ModbusWrite(2151, 3, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -372,7 +372,7 @@ Partial Public Class frmIP2010Det1
         gRealValStruc.RealVal(0) = txtDynamicThreshold.Text
         '0x1073 = 4211
         '1 FLOAT
-        If Not MDINGN.ModbusWrite(4211, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -383,7 +383,7 @@ Partial Public Class frmIP2010Det1
 
         gRealValStruc.RealVal(0) = txtSafeguardThreshold.Text
         ' 0x1077 = 4215, 1 FLOAT, four registers after the dynamic threshold at 4211.
-        If Not MDINGN.ModbusWrite(4215, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -394,7 +394,7 @@ Partial Public Class frmIP2010Det1
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit.SelectedIndex
 
         'Start Modbus: 0x07F4 = 2036, ByteCount = 16, RegNum = 1
-        If Not MDINGN.ModbusWrite(2036, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -406,7 +406,7 @@ Partial Public Class frmIP2010Det1
 
         '0x0FFF = 4095
         '1 FLOATS
-        If Not MDINGN.ModbusWrite(4095, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -422,7 +422,7 @@ Partial Public Class frmIP2010Det1
             gUnsignLongValStruc.LongVal(2) = txtAGCTime.Text
             gUnsignLongValStruc.LongVal(3) = txtAGCExtraWinCnt.Text
             '0x11D1 = 4561, ByteCount = 16, RegNum = 4
-            If Not MDINGN.ModbusWrite(4561, 4, 16, 4, 0) Then
+            If Not MDINGN.ModbusWrite(4561, 4, 16, gULongType, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -432,7 +432,7 @@ Partial Public Class frmIP2010Det1
 
             gRealValStruc.RealVal(0) = txtAGCHVStabThres.Text
             'Start Modbus: 0x11C9 = 4553, ByteCount = 16, RegNum = 1
-            If Not MDINGN.ModbusWrite(4553, 1, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4553, 1, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

@@ -162,7 +162,7 @@ Partial Public Class frmIP2010Det2
         Dim ctr As Integer = 0
 
 
-        result = MDINGN.ModbusRead(4155, 1, 4, 4, 0)
+        result = MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte)
         If result Then
             data1 = gUnsignLongValStruc.LongVal(0)
         Else
@@ -175,7 +175,7 @@ Partial Public Class frmIP2010Det2
 
         If gHistLog Then
             ' This second read runs only while history logging is on.
-            result = MDINGN.ModbusRead(4021, 4, 4, 0, 0)
+            result = MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte)
             If result Then
                 ' Each log line holds the count, then the four real values, separated by commas.
                 Log2(data1 _

@@ -197,7 +197,7 @@ Partial Public Class frmIP2010Det2
         ' alarm in this order: source, action delay, action, message. Alarm n uses IntVal(4*(n-1))
         ' to IntVal(4*(n-1)+3). For example, alarm 5 uses indexes 16 to 19 and alarm 16 uses 60 to
         ' 63.
-        If MDINGN.ModbusRead(GlobalVar.DETECTOR_2241_MEMREAD, GlobalVar.DETECTOR_64_16BIT, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(GlobalVar.DETECTOR_2241_MEMREAD, GlobalVar.DETECTOR_64_16BIT, 3, gInttype, gSwapByte) = True Then
             ' Each raw value is used directly as a SelectedIndex. The combo box items must be in
             ' the same order as the codes the device returns.
             cbxSourceID1.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
@@ -296,7 +296,7 @@ Partial Public Class frmIP2010Det2
         ' three per alarm in this order: set point, clear point, hold value. Alarm n uses
         ' RealVal(3*(n-1)) to RealVal(3*(n-1)+2). For example, alarm 4 uses indexes 9 to 11 and
         ' alarm 16 uses 45 to 47.
-        If MDINGN.ModbusRead(GlobalVar.DETECTOR_4361_MEMREAD, GlobalVar.DETECTOR_48_16BIT, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(GlobalVar.DETECTOR_4361_MEMREAD, GlobalVar.DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) = True Then
             txtSetPoint1.Text = GlobalVar.gRealValStruc.RealVal(0)
             txtClearPoint1.Text = GlobalVar.gRealValStruc.RealVal(1)
             txtHoldValue1.Text = GlobalVar.gRealValStruc.RealVal(2)
@@ -373,7 +373,7 @@ Partial Public Class frmIP2010Det2
         ' When this read returns True, all 16 alarm states come from one word,
         ' gUIntValStruc.IntVal(0). Bit n-1 holds alarm n. For example, a word of 5 sets bits 0 and
         ' 2, so alarms 1 and 3 show "Set" and the rest show "Clear".
-        If MDINGN.ModbusRead(GlobalVar.TAC_2051_MEMREAD, GlobalVar.TAC_1_16BIT, 4, 6, 0) = True Then
+        If MDINGN.ModbusRead(GlobalVar.TAC_2051_MEMREAD, GlobalVar.TAC_1_16BIT, 4, gUInttype, gSwapByte) = True Then
             ' The masks double from 1 to 32768, so every bit of the 16-bit word is checked exactly
             ' once.
             If (GlobalVar.gUIntValStruc.IntVal(0) And 1) <> 0 Then

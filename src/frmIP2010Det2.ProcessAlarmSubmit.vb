@@ -109,7 +109,7 @@ Partial Public Class frmIP2010Det2
         ' Function code 16 is the Modbus write-multiple-registers request. Across this form the
         ' fourth argument follows the buffer being sent: 2 for gIntValStruc, 0 for gRealValStruc
         ' and 4 for gUnsignLongValStruc.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then
             ' A failed write beeps and returns before the real block and before WriteFlash, so
             ' this click saves nothing to flash.
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -188,7 +188,7 @@ Partial Public Class frmIP2010Det2
 
         ' This write is reached only if the integer block succeeded. If it fails, the integer
         ' block already sent is not followed by WriteFlash.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -257,7 +257,7 @@ SubmitArmError:
         GlobalVar.gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
 
 
-        If MDINGN.ModbusWrite(2001, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -272,7 +272,7 @@ SubmitArmError:
 
         System.Threading.Thread.Sleep(50)
 
-        If MDINGN.ModbusWrite(4001, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -313,7 +313,7 @@ InvalidInput:
         GlobalVar.gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
 
-        If MDINGN.ModbusWrite(2011, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -330,7 +330,7 @@ InvalidInput:
 
         System.Threading.Thread.Sleep(50)
 
-        If MDINGN.ModbusWrite(4033, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -391,7 +391,7 @@ InvalidInput:
         GlobalVar.gRealValStruc.RealVal(1) = CSng(txtLastHV0Step.Text)
         GlobalVar.gRealValStruc.RealVal(2) = CSng(txtLastTemp.Text)
 
-        If MDINGN.ModbusWrite(4545, 3, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -403,7 +403,7 @@ InvalidInput:
         ' A count of 1 sends only IntVal(0), to 2376.
         GlobalVar.gIntValStruc.IntVal(0) = CInt(txtLastTC.Text)
 
-        If MDINGN.ModbusWrite(2376, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -414,7 +414,7 @@ InvalidInput:
         GlobalVar.gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         GlobalVar.gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
 
-        If MDINGN.ModbusWrite(4521, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -438,7 +438,7 @@ InvalidInput:
 
             ' Five unsigned longs at indexes 0 to 4: window count 0, tail count 0, window count 1,
             ' tail count 1, stability count.
-            If MDINGN.ModbusWrite(4529, 5, 16, 4, 0) = False Then
+            If MDINGN.ModbusWrite(4529, 5, 16, gULongType, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Exit Sub
@@ -448,7 +448,7 @@ InvalidInput:
 
             GlobalVar.gRealValStruc.RealVal(0) = CSng(txtLasHV1Ctrl.Text)
 
-            If MDINGN.ModbusWrite(4551, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4551, 1, 16, gRealtype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor = Cursors.Default
                 Exit Sub

@@ -43,7 +43,7 @@ Partial Public Class frmIP2010Det2
         ' also 11. Keep the two in step if a setting is added. If this write fails, the method
         ' returns before the manual values are parsed, so neither the second write nor WriteFlash
         ' runs.
-        If Not MDINGN.ModbusWrite(2121, 11, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Return
@@ -57,7 +57,7 @@ Partial Public Class frmIP2010Det2
         gRealValStruc.RealVal(3) = CSng(txtManualFlow.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualMass.Text)
 
-        If Not MDINGN.ModbusWrite(4201, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Return
@@ -146,7 +146,7 @@ Partial Public Class frmIP2010Det2
 
             ' A zero in the returned word selects °F and any other value selects °C. If this read
             ' fails, both the gauge image and mRTdUnit keep their previous content.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 0 Then
                     mRTdUnit = "°F"
                 Else
@@ -160,7 +160,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
                 ' Copied out at once because every read and write goes through gRealValStruc and
                 ' gIntValStruc, and the next Modbus call overwrites slot 0.
                 tRTd = gRealValStruc.RealVal(0)
@@ -404,7 +404,7 @@ Partial Public Class frmIP2010Det2
         ' This gauge shows the live reading, not v1. v1 is overwritten on success, and on failure
         ' the method returns without drawing. Only this gauge is skipped; the tick handler goes on
         ' to draw the rest.
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
             tRTd = gRealValStruc.RealVal(0)
         Else
 

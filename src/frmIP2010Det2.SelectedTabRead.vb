@@ -30,7 +30,7 @@ Partial Public Class frmIP2010Det2
             ' gRealValStruc after 0, and gUnsignLongValStruc after 4. Values are copied out before
             ' the next ModbusRead, because every later read takes its results from the same global
             ' structures.
-            If My.Forms.MDINGN.ModbusRead(2141, 2, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) = True Then
 
                 ' If the device returns a value outside the combo's item range, this assignment
                 ' throws. Resume Next skips it and the combo keeps its previous selection.
@@ -49,7 +49,7 @@ Partial Public Class frmIP2010Det2
             ' repaint. The same 10 ms gap sits between all the reads that follow.
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(2145, 2, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) = True Then
 
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
@@ -64,7 +64,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(2151, 3, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) = True Then
 
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
@@ -80,7 +80,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4211, 1, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) = True Then
 
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
 
@@ -94,7 +94,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4215, 1, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) = True Then
 
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
 
@@ -109,7 +109,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
 
             ' Seven values are read here, but IntVal(2) is not shown on this tab.
-            If My.Forms.MDINGN.ModbusRead(2371, 7, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) = True Then
 
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
@@ -130,7 +130,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4541, 7, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4541, 7, 3, gRealtype, gSwapByte) = True Then
 
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
@@ -152,7 +152,7 @@ Partial Public Class frmIP2010Det2
 
             ' 4523 and 4521 are read one value at a time here. TabPage17 reads both in one call at
             ' 4521.
-            If My.Forms.MDINGN.ModbusRead(4523, 1, 3, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) = True Then
 
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
 
@@ -166,7 +166,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4521, 1, 3, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) = True Then
 
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
 
@@ -186,7 +186,7 @@ Partial Public Class frmIP2010Det2
 
                 Threading.Thread.Sleep(10)
 
-                If My.Forms.MDINGN.ModbusRead(4529, 5, 3, 4, 0) = True Then
+                If My.Forms.MDINGN.ModbusRead(4529, 5, 3, gULongType, gSwapByte) = True Then
 
                     txtLastAWinCnt0.Text = gUnsignLongValStruc.LongVal(0)
                     txtLAstATailCnt0.Text = gUnsignLongValStruc.LongVal(1)
@@ -204,7 +204,7 @@ Partial Public Class frmIP2010Det2
 
                 Threading.Thread.Sleep(10)
 
-                If My.Forms.MDINGN.ModbusRead(4561, 4, 3, 4, 0) = True Then
+                If My.Forms.MDINGN.ModbusRead(4561, 4, 3, gULongType, gSwapByte) = True Then
 
                     txtAGCFastHVThres.Text = gUnsignLongValStruc.LongVal(0)
                     txtAGCLowEvtLimit.Text = gUnsignLongValStruc.LongVal(1)
@@ -221,7 +221,7 @@ Partial Public Class frmIP2010Det2
 
                 Threading.Thread.Sleep(10)
 
-                If My.Forms.MDINGN.ModbusRead(4551, 2, 3, 0, 0) = True Then
+                If My.Forms.MDINGN.ModbusRead(4551, 2, 3, gRealtype, gSwapByte) = True Then
 
                     ' On this path txtLasHV1Ctrl and txtAGCHVStabThres end up with the values of
                     ' the 4551 read, replacing what the 4541 read put in them above.
@@ -266,7 +266,7 @@ Partial Public Class frmIP2010Det2
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
 
             ' Countinuing read the rest of the read only items on command parameters tab
-            If My.Forms.MDINGN.ModbusRead(2121, 11, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) = True Then
 
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
@@ -290,7 +290,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4201, 5, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) = True Then
 
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
@@ -308,7 +308,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
 
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
 
@@ -322,7 +322,7 @@ Partial Public Class frmIP2010Det2
 
             Threading.Thread.Sleep(10)
 
-            If My.Forms.MDINGN.ModbusRead(2013, 1, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) = True Then
 
                 ' Any value other than 0 or 1 leaves lblRTDUnit with its previous text.
                 Select Case gIntValStruc.IntVal(0)
@@ -351,7 +351,7 @@ Partial Public Class frmIP2010Det2
 
         ElseIf TabControl2.SelectedTab Is TabPage14 Then
 
-            If My.Forms.MDINGN.ModbusRead(2001, 8, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = True Then
 
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
@@ -381,7 +381,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(4001, 11, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) = True Then
 
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
@@ -406,7 +406,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(2001, 1, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) = True Then
 
                 ' Bit &H1 picks "Manual" or "Live" as the first word, and each other tested bit
                 ' that is set adds ", " and a name. For example &H11 gives "Manual, Low Alarm",
@@ -464,7 +464,7 @@ Partial Public Class frmIP2010Det2
 
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(4001, 3, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) = True Then
 
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
@@ -485,7 +485,7 @@ Partial Public Class frmIP2010Det2
 
 
         ElseIf TabControl2.SelectedTab Is TabPage15 Then
-            If My.Forms.MDINGN.ModbusRead(2011, 8, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = True Then
 
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
@@ -509,7 +509,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(4033, 11, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) = True Then
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 ' Indices 2 and 3 of this read are not shown on this tab.
@@ -529,7 +529,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(2006, 1, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) = True Then
 
                 ' Same bit layout and text rules as txtStatusD on TabPage14, including the
                 ' repeated ", Undefined".
@@ -579,7 +579,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(4007, 2, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) = True Then
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -590,7 +590,7 @@ Partial Public Class frmIP2010Det2
             btnSubmitAIR.Enabled = True
             Me.Cursor = Cursors.Default
         ElseIf TabControl2.SelectedTab Is TabPage16 Then
-            If My.Forms.MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
 
                 ' A value of 1 adds an asterisk to the two labels; any other value shows them
                 ' plain. TabPage17 applies the same rule from the same read.
@@ -615,7 +615,7 @@ Partial Public Class frmIP2010Det2
             Me.Cursor = Cursors.WaitCursor
             ' Fourteen values are read. Indices 7, 8 and 12 are not shown, and 4 and 11 are shown
             ' only when both flags are set.
-            If My.Forms.MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -644,7 +644,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(2901, 4, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) = True Then
                 ' The first value is padded to two digits and the second to three, and IntVal(2)
                 ' and IntVal(3) each become one character. For example 1, 5, 65, 66 gives
                 ' "01.005AB".
@@ -656,7 +656,7 @@ Partial Public Class frmIP2010Det2
             End If
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(2905, 20, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) = True Then
                 ' Cleared first because the loop appends. Each of the 20 values becomes one
                 ' character, so the text always has 20 characters, including a Chr(0) for every
                 ' zero value.
@@ -676,7 +676,7 @@ Partial Public Class frmIP2010Det2
             ' reset before every list, because all the lists below share them.
             i = 0
             j = 0
-            If My.Forms.MDINGN.ModbusRead(4137, 1, 4, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) = True Then
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
 
                 ' A nonzero result of And converts to True, so these tests need no "<> 0". Only
@@ -858,7 +858,7 @@ Partial Public Class frmIP2010Det2
             'End Begin read HV0 and HV1 stable bit setting on status screen
 
             Threading.Thread.Sleep(10)
-            If My.Forms.MDINGN.ModbusRead(2081, 20, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) = True Then
                 ' Values that are not listed leave the box with its previous text; the same
                 ' applies to the preamp type below.
                 Select Case gIntValStruc.IntVal(0)
@@ -943,7 +943,7 @@ Partial Public Class frmIP2010Det2
             System.Threading.Thread.Sleep(10)
             ' txtSystemStatusSummary is overwritten here by LongVal(3). This happens after the HV
             ' status labels above were already set from the 4137 read.
-            If My.Forms.MDINGN.ModbusRead(4131, 19, 4, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) = True Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1515,7 +1515,7 @@ Partial Public Class frmIP2010Det2
         ElseIf TabControl2.SelectedTab Is TabPage17 Then
             Me.Cursor = Cursors.WaitCursor
 
-            If My.Forms.MDINGN.ModbusRead(2040, 1, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) = True Then
 
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
@@ -1536,7 +1536,7 @@ Partial Public Class frmIP2010Det2
 
 
             ' txtRTDTempD is written again by the 14-value 4171 read further down.
-            If My.Forms.MDINGN.ModbusRead(4171, 1, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) = True Then
 
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
 
@@ -1556,7 +1556,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
 
 
-            If My.Forms.MDINGN.ModbusRead(2100, 1, 4, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) = True Then
 
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
 
@@ -1572,7 +1572,7 @@ Partial Public Class frmIP2010Det2
 
             ' One read at 4521 fills both counts. Index 0 is shown where TabPage2 shows the 4521
             ' read, and index 1 where it shows the 4523 read.
-            If My.Forms.MDINGN.ModbusRead(4521, 2, 3, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) = True Then
 
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
@@ -1587,7 +1587,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
 
 
-            If My.Forms.MDINGN.ModbusRead(2376, 1, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) = True Then
 
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
 
@@ -1601,7 +1601,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
 
 
-            If My.Forms.MDINGN.ModbusRead(4195, 1, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) = True Then
 
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
 
@@ -1619,7 +1619,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
 
 
-            If My.Forms.MDINGN.ModbusRead(4545, 4, 3, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4545, 4, 3, gRealtype, gSwapByte) = True Then
 
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHV0StepD.Text = gRealValStruc.RealVal(1)
@@ -1637,7 +1637,7 @@ Partial Public Class frmIP2010Det2
 
             ' Same 14-value read and index use as TabPage16, but a failure here does not reset the
             ' serial port.
-            If My.Forms.MDINGN.ModbusRead(4171, 14, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) = True Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1662,7 +1662,7 @@ Partial Public Class frmIP2010Det2
             ' and the failure path. Any new exit between these lines must also set it to 2.
             gApp = 1
             'Begin read CPU temp.
-            If My.Forms.MDINGN.ModbusRead(3081, 1, 4, 0, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) = True Then
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1678,7 +1678,7 @@ Partial Public Class frmIP2010Det2
 
             ' Same 19-value read as TabPage16, but this tab only fills the text boxes. The error
             ' lists are built only on TabPage16.
-            If My.Forms.MDINGN.ModbusRead(4131, 19, 4, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) = True Then
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1735,7 +1735,7 @@ Partial Public Class frmIP2010Det2
             End If
             ' Only two values are read. A 1 marks the matching HV monitor and control labels with
             ' an asterisk.
-            If My.Forms.MDINGN.ModbusRead(2371, 2, 3, 2, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(2371, 2, 3, gInttype, gSwapByte) = True Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -1762,7 +1762,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(10)
             ' Three values, each decoded into its own list with its own i and j. LongVal(0) uses 2
             ' bits, LongVal(1) uses 4 bits and LongVal(2) uses 6 bits; higher bits are ignored.
-            If My.Forms.MDINGN.ModbusRead(3109, 3, 4, 4, 0) = True Then
+            If My.Forms.MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) = True Then
                 i = 0
                 j = 0
                 If (gUnsignLongValStruc.LongVal(0) And &H1) Then i = i + 1

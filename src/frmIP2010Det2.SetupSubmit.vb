@@ -229,7 +229,7 @@ Partial Public Class frmIP2010Det2
             ' each block must fill its slots right before its own ModbusWrite.
             gIntValStruc.IntVal(0) = cbxDynamicTracking.SelectedIndex
             gIntValStruc.IntVal(1) = CInt(txtDynamicTC.Text)
-            If Not MDINGN.ModbusWrite(2141, 2, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -244,7 +244,7 @@ Partial Public Class frmIP2010Det2
             gIntValStruc.IntVal(4) = cbxCALSTDControl.SelectedIndex
             gIntValStruc.IntVal(5) = CInt(txtLastTC.Text)
             gIntValStruc.IntVal(6) = CInt(txtCALSTDTime.Text)
-            If Not MDINGN.ModbusWrite(2371, 7, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -254,7 +254,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(50)
             gRealValStruc.RealVal(0) = CSng(txtHVValue0.Text)
             gRealValStruc.RealVal(1) = CSng(txtHVValue1.Text)
-            If Not MDINGN.ModbusWrite(4541, 2, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -263,7 +263,7 @@ Partial Public Class frmIP2010Det2
             Threading.Thread.Sleep(50)
             gIntValStruc.IntVal(0) = CInt(txtDensityTC.Text)
             gIntValStruc.IntVal(1) = CInt(txtFlowTC.Text)
-            If Not MDINGN.ModbusWrite(2145, 2, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -273,7 +273,7 @@ Partial Public Class frmIP2010Det2
             gIntValStruc.IntVal(0) = CInt(txtMinThresholdHold.Text)
             gIntValStruc.IntVal(1) = CInt(txtMaxThresholdHold.Text)
             gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
-            If Not MDINGN.ModbusWrite(2151, 3, 16, 2, 0) Then
+            If Not MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -282,7 +282,7 @@ Partial Public Class frmIP2010Det2
             Me.Cursor = Cursors.WaitCursor
             Threading.Thread.Sleep(50)
             gRealValStruc.RealVal(0) = CSng(txtDynamicThreshold.Text)
-            If Not MDINGN.ModbusWrite(4211, 1, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -291,7 +291,7 @@ Partial Public Class frmIP2010Det2
             Me.Cursor = Cursors.WaitCursor
             Threading.Thread.Sleep(50)
             gRealValStruc.RealVal(0) = CSng(txtSafeguardThreshold.Text)
-            If Not MDINGN.ModbusWrite(4215, 1, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -308,14 +308,14 @@ Partial Public Class frmIP2010Det2
                 gUnsignLongValStruc.LongVal(1) = CULng(txtAGCLowEvtLimit.Text)
                 gUnsignLongValStruc.LongVal(2) = CULng(txtAGCTime.Text)
                 gUnsignLongValStruc.LongVal(3) = CULng(txtAGCExtraWinCnt.Text)
-                If Not MDINGN.ModbusWrite(4561, 4, 16, 4, 0) Then
+                If Not MDINGN.ModbusWrite(4561, 4, 16, gULongType, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Threading.Thread.Sleep(10)
                 gRealValStruc.RealVal(0) = CSng(txtAGCHVStabThres.Text)
-                If Not MDINGN.ModbusWrite(4553, 1, 16, 0, 0) Then
+                If Not MDINGN.ModbusWrite(4553, 1, 16, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub

@@ -157,7 +157,7 @@ Partial Public Class frmIP2010Det3
             ' The two 10 ms sleeps run on the UI thread, so each tick blocks the form for at least
             ' 20 ms plus the Modbus time.
             Thread.Sleep(10)
-            If (MDINGN.ModbusRead(4155, 1, 4, 4, 0) = True) Then
+            If (MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) = True) Then
 
                 ' The count is read from the shared struct only when the read succeeds. On failure
                 ' the handler exits before the shift, so that tick adds no sample to the chart.
@@ -173,7 +173,7 @@ Partial Public Class frmIP2010Det3
             ' This second read runs only while history logging is on. If it fails, the handler
             ' exits before the shift, so that tick adds no sample to the chart.
             If gHistLog = True Then
-                If (MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True) Then
+                If (MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True) Then
                     ' Each log line is the count followed by the four real values from the same
                     ' read, comma separated, in that order.
                     Log2(CStr(data1) + ", " + CStr(gRealValStruc.RealVal(0)) + ", " + CStr(gRealValStruc.RealVal(1)) + ", " + CStr(gRealValStruc.RealVal(2)) + ", " + CStr(gRealValStruc.RealVal(3)))

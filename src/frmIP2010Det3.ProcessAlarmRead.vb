@@ -207,7 +207,7 @@ Partial Public Class frmIP2010Det3
         ' The 64 values are four per alarm for sixteen alarms, in the order source, action delay,
         ' action, message. Alarm n starts at IntVal(4 * (n - 1)). For example, alarm 5 uses
         ' IntVal(16) to IntVal(19).
-        If Not MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -302,7 +302,7 @@ Partial Public Class frmIP2010Det3
 
         ' The 48 values are three per alarm: set point, clear point, hold value. Alarm n starts at
         ' RealVal(3 * (n - 1)). For example, alarm 16 uses RealVal(45) to RealVal(47).
-        If Not MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If Not MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -374,7 +374,7 @@ Partial Public Class frmIP2010Det3
         Threading.Thread.Sleep(50)
 
         ' One word holds the state of all sixteen alarms. Bit k - 1 belongs to alarm k.
-        If Not MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If Not MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -108,7 +108,7 @@ Partial Public Class frmIP2010Det3
         ' gRealValStruc and 4 after gUnsignLongValStruc. The count of 64 is 16 rows times 4 slots.
         ' On failure the routine beeps and stops, so the real block and the flash save are
         ' skipped.
-        If MDINGN.ModbusWrite(2241, 64, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -185,7 +185,7 @@ Partial Public Class frmIP2010Det3
         Thread.Sleep(50)
         ' If this write fails, the integer block is already on the device but is not saved to
         ' flash.
-        If MDINGN.ModbusWrite(4361, 48, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -236,7 +236,7 @@ SubmitArmError:
         gIntValStruc.IntVal(6) = cbxCALPointD.SelectedIndex
         gIntValStruc.IntVal(7) = cbxFlowTimeUnitD.SelectedIndex
 
-        If MDINGN.ModbusWrite(2001, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -249,7 +249,7 @@ SubmitArmError:
         gRealValStruc.RealVal(4) = txtManualValueD.Text
         Thread.Sleep(50)
 
-        If MDINGN.ModbusWrite(4001, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -284,7 +284,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
-        If MDINGN.ModbusWrite(2011, 8, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -295,7 +295,7 @@ InvalidInput:
         gRealValStruc.RealVal(4) = txtManualValueR.Text
         Thread.Sleep(50)
 
-        If MDINGN.ModbusWrite(4033, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -357,7 +357,7 @@ InvalidInput:
         gRealValStruc.RealVal(1) = txtLastHV0Step.Text
         gRealValStruc.RealVal(2) = txtLastTemp.Text
 
-        If MDINGN.ModbusWrite(4545, 3, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -366,7 +366,7 @@ InvalidInput:
         Thread.Sleep(50)
 
         gIntValStruc.IntVal(0) = txtLastTC.Text
-        If MDINGN.ModbusWrite(2376, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -377,7 +377,7 @@ InvalidInput:
         ' the type argument is 4.
         gUnsignLongValStruc.LongVal(0) = txtWCount1.Text
         gUnsignLongValStruc.LongVal(1) = txtMinWCount1.Text
-        If MDINGN.ModbusWrite(4521, 2, 16, 4, 0) = False Then
+        If MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -395,7 +395,7 @@ InvalidInput:
             gUnsignLongValStruc.LongVal(3) = txtLastATailCnt1.Text
             gUnsignLongValStruc.LongVal(4) = txtLastStabCnt.Text
 
-            If MDINGN.ModbusWrite(4529, 5, 16, 4, 0) = False Then
+            If MDINGN.ModbusWrite(4529, 5, 16, gULongType, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -406,7 +406,7 @@ InvalidInput:
             ' the HV0 control value.
             gRealValStruc.RealVal(0) = txtLasHV1Ctrl.Text
 
-            If MDINGN.ModbusWrite(4551, 1, 16, 0, 0) = False Then
+            If MDINGN.ModbusWrite(4551, 1, 16, gRealtype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

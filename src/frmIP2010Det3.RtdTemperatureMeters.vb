@@ -39,7 +39,7 @@ Partial Class frmIP2010Det3
 
         ' If this write fails, the handler exits before the manual values are sent and before
         ' WriteFlash. Nothing from this submit is then saved to memory.
-        If MDINGN.ModbusWrite(2121, 11, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -56,7 +56,7 @@ Partial Class frmIP2010Det3
 
         ' This write runs only after the first one succeeded. On failure the first block may
         ' already be on the device, but it is not saved to flash.
-        If MDINGN.ModbusWrite(4201, 5, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -165,7 +165,7 @@ Partial Class frmIP2010Det3
 
             ' The unit read comes back in gIntValStruc.IntVal(0), the same slot the submit handler
             ' uses for the density input.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
 
                 ' A value of 0 selects °F; any other value selects °C. mRTdUnit is set only here,
                 ' so t1 shows no unit until this tab has been opened.
@@ -185,7 +185,7 @@ Partial Class frmIP2010Det3
 
             ' If this read fails, the handler exits without drawing and the viewer keeps its
             ' previous image.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
                 percent = gRealValStruc.RealVal(0)
             Else  ' errormessage sound will replace critical message
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -402,7 +402,7 @@ Partial Class frmIP2010Det3
 
         ' On a failed read, t1 exits and WinChartViewer11 keeps its last image. t2 to t10 still
         ' run, because each is called separately.
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) = True Then
             percent = gRealValStruc.RealVal(0)
         Else  ' errormessage sound will replace critical message
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

@@ -23,7 +23,7 @@ Partial Public Class frmIP2010Det3
             ' values. Addresses across this method line up as one register per integer and two per
             ' real or unsigned long. Values are copied out straight after each call, before the
             ' next read fills the same buffer again.
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) Then 'DYNAMIC TRACKING
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) Then 'DYNAMIC TRACKING
                 cbxDynamicTracking.SelectedIndex = gIntValStruc.IntVal(0)
                 txtDynamicTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -34,7 +34,7 @@ Partial Public Class frmIP2010Det3
             ' Keeps a short gap between consecutive requests on the serial link; the reads below
             ' are spaced by the same 10 ms pause.
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) Then 'DENSITY, FLOW TIME CONSTANT
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) Then 'DENSITY, FLOW TIME CONSTANT
                 txtDensityTC.Text = gIntValStruc.IntVal(0)
                 txtFlowTC.Text = gIntValStruc.IntVal(1)
             Else
@@ -43,7 +43,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) Then 'DYNAMIC THRESHOLD HOLD
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) Then 'DYNAMIC THRESHOLD HOLD
                 txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
                 txtMaxThresholdHold.Text = gIntValStruc.IntVal(1)
                 cbxXrayThreshold.SelectedIndex = gIntValStruc.IntVal(2)
@@ -55,7 +55,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' One real at 4211; the safeguard threshold below starts two registers after 4213, at
             ' 4215.
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) Then 'DYNAMIC THRESHOLD
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) Then 'DYNAMIC THRESHOLD
                 txtDynamicThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -63,7 +63,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) Then 'SAFEGUARD THRESHOLD
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) Then 'SAFEGUARD THRESHOLD
                 txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -74,7 +74,7 @@ Partial Public Class frmIP2010Det3
             ' Seven integers span 2371 to 2377, and IntVal(2), register 2373, is not shown.
             ' IntVal(5) is register 2376, which the diagnostics tab reads on its own as the last
             ' TC.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) Then 'HV0, HV1,wire type
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) Then 'HV0, HV1,wire type
                 cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxRTDWireType.SelectedIndex = gIntValStruc.IntVal(3)
@@ -91,7 +91,7 @@ Partial Public Class frmIP2010Det3
             ' Seven reals at two registers each cover 4541 to 4554. RealVal(2) starts at 4545,
             ' where the diagnostics tab's HV control block begins. RealVal(5) starts at 4541 + 2 ×
             ' 5 = 4551.
-            If MDINGN.ModbusRead(4541, 7, 3, 0, 0) Then 'Live HV0, HV1
+            If MDINGN.ModbusRead(4541, 7, 3, gRealtype, gSwapByte) Then 'Live HV0, HV1
                 txtHVValue0.Text = gRealValStruc.RealVal(0)
                 txtHVValue1.Text = gRealValStruc.RealVal(1)
                 txtLasHV0Ctrl.Text = gRealValStruc.RealVal(2)
@@ -108,7 +108,7 @@ Partial Public Class frmIP2010Det3
             ' The two count registers are unsigned longs two addresses apart: 4523 here and 4521
             ' below. They match LongVal(1) and LongVal(0) of the single read of 4521 on the
             ' diagnostics tab.
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) Then 'THRESHOLD, MIN COUNT,LAST EVENT COUNT
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) Then 'THRESHOLD, MIN COUNT,LAST EVENT COUNT
                 txtMinWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -116,7 +116,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) Then 'THRESHOLD, WELL COUNT,LAST EVENT COUNT
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) Then 'THRESHOLD, WELL COUNT,LAST EVENT COUNT
                 txtWCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -128,7 +128,7 @@ Partial Public Class frmIP2010Det3
                 ' The second detector channel is read only when both flags are set.
                 Threading.Thread.Sleep(10)
                 ' Five unsigned longs cover 4529 to 4538.
-                If MDINGN.ModbusRead(4529, 5, 3, 4, 0) Then 'Last Event
+                If MDINGN.ModbusRead(4529, 5, 3, gULongType, gSwapByte) Then 'Last Event
                     txtLastAWinCnt0.Text = gUnsignLongValStruc.LongVal(0)
                     txtLAstATailCnt0.Text = gUnsignLongValStruc.LongVal(1)
                     txtLastAWinCnt1.Text = gUnsignLongValStruc.LongVal(2)
@@ -141,7 +141,7 @@ Partial Public Class frmIP2010Det3
                 End If
                 Threading.Thread.Sleep(10)
                 ' Four unsigned longs cover 4561 to 4568.
-                If MDINGN.ModbusRead(4561, 4, 3, 4, 0) Then ''AGC Fast
+                If MDINGN.ModbusRead(4561, 4, 3, gULongType, gSwapByte) Then ''AGC Fast
                     txtAGCFastHVThres.Text = gUnsignLongValStruc.LongVal(0)
                     txtAGCLowEvtLimit.Text = gUnsignLongValStruc.LongVal(1)
                     txtAGCTime.Text = gUnsignLongValStruc.LongVal(2)
@@ -155,7 +155,7 @@ Partial Public Class frmIP2010Det3
                 ' Two reals at 4551 and 4553 are the same registers as RealVal(5) and RealVal(6)
                 ' of the 4541 block: 4541 + 2 × 5 = 4551 and 4541 + 2 × 6 = 4553. txtLasHV1Ctrl
                 ' and txtAGCHVStabThres are therefore written twice from the same addresses.
-                If MDINGN.ModbusRead(4551, 2, 3, 0, 0) Then ''HV1
+                If MDINGN.ModbusRead(4551, 2, 3, gRealtype, gSwapByte) Then ''HV1
                     txtLasHV1Ctrl.Text = gRealValStruc.RealVal(0)
                     txtAGCHVStabThres.Text = gRealValStruc.RealVal(1)
                 Else
@@ -191,7 +191,7 @@ Partial Public Class frmIP2010Det3
         ElseIf TabControl2.SelectedTab Is TabPage3 Then
             ' Eleven integer settings span 2121 to 2131, one register each, mapped in order onto
             ' the input and unit combo boxes.
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) Then 'SENSOR INPUT1-6,EU1-5,HV Setting, temp wire, X ray threshold
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) Then 'SENSOR INPUT1-6,EU1-5,HV Setting, temp wire, X ray threshold
                 cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -211,7 +211,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Five reals at two registers each cover 4201 to 4210; the next block read starts at
             ' 4211.
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) Then 'Manual Density, Temp Press,Flow,Mass rate
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) Then 'Manual Density, Temp Press,Flow,Mass rate
                 txtManualDensity.Text = gRealValStruc.RealVal(0)
                 txtManualTemp.Text = gRealValStruc.RealVal(1)
                 txtManualPressure.Text = gRealValStruc.RealVal(2)
@@ -226,7 +226,7 @@ Partial Public Class frmIP2010Det3
             ' The third argument is 4 for the live readings and 3 for the stored settings
             ' throughout this method. 4007 is the first live value of the RTD input, the same
             ' start as the RTD tab's live read.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then 'RTD value for RTD selected as Temp
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then 'RTD value for RTD selected as Temp
                 txtRTDTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -234,7 +234,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then 'RTD/Temp Unit
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then 'RTD/Temp Unit
                 ' Only 0 and 1 change the label; any other value leaves the previous unit text.
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
@@ -258,7 +258,7 @@ Partial Public Class frmIP2010Det3
             btnSubmitDet1.Enabled = True
         ElseIf TabControl2.SelectedTab Is TabPage14 Then 'RVN
             ' Eight integers from 2001, one register each; IntVal(1) and IntVal(3) are not shown.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) Then 'INPUT TYPE, EU
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then 'INPUT TYPE, EU
                 cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)
@@ -284,7 +284,7 @@ Partial Public Class frmIP2010Det3
             ' Eleven reals cover 4001 to 4022. Raw values are rounded to three decimals, so
             ' 1.23456 shows as "1.235". The other values use the default number-to-text
             ' conversion.
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) Then 'FLOAT PARAMETER
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) Then 'FLOAT PARAMETER
                 txtMinVoltD.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltD.Text = gRealValStruc.RealVal(1)
                 txtMinValueD.Text = gRealValStruc.RealVal(2)
@@ -307,7 +307,7 @@ Partial Public Class frmIP2010Det3
             ' the checks, not in bit order. For example 19 (1 + 2 + 16) gives "Manual, In
             ' Calibration, Low Alarm" and 0 gives "Live". 18432 (2048 + 16384) gives "Live, Out of
             ' Range, Undefined". Bits not tested here add nothing.
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) Then 'ANALOG INPUT  STATUS
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) Then 'ANALOG INPUT  STATUS
                 txtStatusD.Text = ""
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
                     txtStatusD.Text = "Manual"
@@ -355,7 +355,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Three live reals sit at 4001, 4003 and 4005. The RTD input's live values follow at
             ' 4007, which is 4001 + 2 × 3.
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) Then
                 txtLiveValueD.Text = gRealValStruc.RealVal(0)
                 txtCurrentValueD.Text = gRealValStruc.RealVal(1)
                 txtRawValueD.Text = Format(gRealValStruc.RealVal(2), "0.000")
@@ -369,7 +369,7 @@ Partial Public Class frmIP2010Det3
         ElseIf TabControl2.SelectedTab Is TabPage15 Then 'RTD
             ' Eight integers from 2011; IntVal(1) and IntVal(3) are not shown. IntVal(7) sets the
             ' same cbxRTDWireType that the HV tab sets from register 2374.
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then 'INPUT TYPE, EU
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then 'INPUT TYPE, EU
                 cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
                 cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)
@@ -387,7 +387,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Eleven reals from 4033, and RealVal(2) and RealVal(3) are not shown. Raw values are
             ' rounded to one decimal, so 108.46 shows as "108.5".
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then 'FLOAT PARAMETER
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then 'FLOAT PARAMETER
                 txtMinVoltR.Text = gRealValStruc.RealVal(0)
                 txtMaxVoltR.Text = gRealValStruc.RealVal(1)
                 txtManualValueR.Text = gRealValStruc.RealVal(4)
@@ -404,7 +404,7 @@ Partial Public Class frmIP2010Det3
             End If
             Threading.Thread.Sleep(10)
             ' Same status decoding as the density input, here for register 2006.
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then 'ANALOG INPUT  STATUS
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then 'ANALOG INPUT  STATUS
                 txtStatusR.Text = ""
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
                     txtStatusR.Text = "Manual"
@@ -451,7 +451,7 @@ Partial Public Class frmIP2010Det3
             End If
             Threading.Thread.Sleep(10)
             ' Two live reals at 4007 and 4009.
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then
                 txtLiveValueR.Text = gRealValStruc.RealVal(0)
                 txtRawValueR.Text = Format(gRealValStruc.RealVal(1), "0.0")
             Else
@@ -465,7 +465,7 @@ Partial Public Class frmIP2010Det3
             ' When the acquisition period register reads 1, both count labels get a trailing
             ' asterisk. Any other value removes it, so the marker follows the last successful
             ' read.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then 'ACQUISITION PERIOD
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then 'ACQUISITION PERIOD
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -488,7 +488,7 @@ Partial Public Class frmIP2010Det3
             ' RealVal(12) starts at 4171 + 2 × 12 = 4195, the register the diagnostics tab reads
             ' as the stable HV step. RealVal(4) and (11) belong to the second channel and are
             ' shown only when both flags are set. Otherwise those boxes keep their previous text.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -515,7 +515,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Version text is two digits, a dot, three digits, then two registers taken as
             ' character codes. For example 2, 15, 65 and 66 give "02.015AB".
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) Then
                 txtIBPVersion.Text = Format(gIntValStruc.IntVal(0), "00") & "." & Format(gIntValStruc.IntVal(1), "000") & (Chr(gIntValStruc.IntVal(2))) & (Chr(gIntValStruc.IntVal(3)))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -525,7 +525,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Twenty registers hold one character code each. The loop runs for index 0 through 19,
             ' exactly the twenty values read. A zero code still appends a character.
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) Then
                 txtCompileDTIBP.Text = ""
                 index = 0
                 Do
@@ -544,7 +544,7 @@ Partial Public Class frmIP2010Det3
             ' position out of the total, and the second lists them. Both passes must test the same
             ' bits, or the "of" totals disagree. For example 5 lists "hardware init error  (1 of
             ' 2)" and "DAC related error  (2 of 2)". Only bits up to 1048576 are decoded.
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then 'system status summary
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then 'system status summary
                 txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
                 If (gUnsignLongValStruc.LongVal(0) And 1) <> 0 Then
                     index = index + 1
@@ -757,7 +757,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Twenty integers span 2081 to 2100. IntVal(19) is register 2100, which the
             ' diagnostics tab reads alone for the HV control TC.
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) Then 'power type and CPLD config
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) Then 'power type and CPLD config
                 ' Values other than those listed leave the previous text in place.
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
@@ -869,7 +869,7 @@ Partial Public Class frmIP2010Det3
             ' Nineteen unsigned longs, two registers each, span 4131 to 4168. LongVal(3) starts at
             ' 4131 + 2 × 3 = 4137, the summary register read above, so txtSystemStatusSummary is
             ' replaced by this later reading. LongVal(8) to (10) and (14) are not shown.
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) Then 'system status?
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) Then 'system status?
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1516,7 +1516,7 @@ Partial Public Class frmIP2010Det3
             ' RealVal(12) of the 4171 block, 4545 is RealVal(2) of the 4541 block, and 2376 is
             ' IntVal(5) of the 2371 block.
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then 'ACQUISITION PERIOD
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then 'ACQUISITION PERIOD
                 If gIntValStruc.IntVal(0) = 1 Then
                     Label248.Text = "Data Count*"
                     Label231.Text = "CAL/STD Count/sec*"
@@ -1532,7 +1532,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Only this first read at 4171 cycles the serial port on failure; the full 14-value
             ' read of the same block further down does not.
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) Then ' IBP
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) Then ' IBP
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1543,7 +1543,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) Then
                 txtHVControlTC.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1552,7 +1552,7 @@ Partial Public Class frmIP2010Det3
             End If
             Threading.Thread.Sleep(10)
             ' Two unsigned longs at 4521 and 4523.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) Then
                 txtWCount1D.Text = gUnsignLongValStruc.LongVal(0)
                 txtMinWCount1D.Text = gUnsignLongValStruc.LongVal(1)
             Else
@@ -1562,7 +1562,7 @@ Partial Public Class frmIP2010Det3
             End If
             Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) Then 'Last TC
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) Then 'Last TC
                 txtLastTCD.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1570,7 +1570,7 @@ Partial Public Class frmIP2010Det3
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) Then 'Stable HV step
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) Then 'Stable HV step
                 txtStableHVStep1.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1580,7 +1580,7 @@ Partial Public Class frmIP2010Det3
             Threading.Thread.Sleep(10)
             ' Four reals at 4545, 4547, 4549 and 4551. The last is the same HV control 2 register
             ' the HV tab reads at 4551.
-            If MDINGN.ModbusRead(4545, 4, 3, 0, 0) Then 'HV control 1 and 2
+            If MDINGN.ModbusRead(4545, 4, 3, gRealtype, gSwapByte) Then 'HV control 1 and 2
                 txtLasHVControl1D.Text = gRealValStruc.RealVal(0)
                 txtLastHV0StepD.Text = gRealValStruc.RealVal(1)
                 txtLastTempD.Text = gRealValStruc.RealVal(2)
@@ -1595,7 +1595,7 @@ Partial Public Class frmIP2010Det3
 
             ' Same 14-value block and mapping as on the status tab; a failure here only beeps and
             ' leaves.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 txtRTDTempD.Text = gRealValStruc.RealVal(0)
                 txtAIRaw.Text = gRealValStruc.RealVal(1)
                 txtIBPTemp.Text = gRealValStruc.RealVal(2)
@@ -1618,7 +1618,7 @@ Partial Public Class frmIP2010Det3
             ' success and failure paths of each. Any new exit between these points must restore it
             ' too.
             gApp = 1
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) Then 'CPU TEMP
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) Then 'CPU TEMP
                 txtCPUTemp.Text = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1628,7 +1628,7 @@ Partial Public Class frmIP2010Det3
             End If
             gApp = 3
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) Then 'system status?
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) Then 'system status?
                 txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1684,7 +1684,7 @@ Partial Public Class frmIP2010Det3
             ' These are the first two integers of the 2371 block, the registers behind cbxHV0 and
             ' cbxHV1 on the HV tab. A value of 1 marks the matching monitor and control labels
             ' with an asterisk.
-            If MDINGN.ModbusRead(2371, 2, 3, 2, 0) Then 'HV monitor & control units
+            If MDINGN.ModbusRead(2371, 2, 3, gInttype, gSwapByte) Then 'HV monitor & control units
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -1709,7 +1709,7 @@ Partial Public Class frmIP2010Det3
             ' Three unsigned longs from 3109: a summary word whose bits are labelled SYS INIT and
             ' RUNTIME, then the init and runtime words. Each is decoded with the same
             ' count-then-list pattern.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) Then 'diag, SysInit, Runtime error code
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) Then 'diag, SysInit, Runtime error code
                 Dim index As Integer = 0
 
                 Dim index1 As Integer = 0

@@ -314,7 +314,7 @@ Partial Public Class frmIP2010Det3
         ' Each block below writes its registers straight to the device. A failed write beeps and
         ' leaves at once, so blocks already sent stay written on the instrument, later blocks are
         ' skipped and nothing is saved to flash.
-        If MDINGN.ModbusWrite(2141, 2, 16, 2, 0) = False Then 'Write to Device 2 uint starting at modbus address 2141
+        If MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) = False Then 'Write to Device 2 uint starting at modbus address 2141
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -345,7 +345,7 @@ Partial Public Class frmIP2010Det3
         gIntValStruc.IntVal(5) = txtLastTC.Text
         gIntValStruc.IntVal(6) = txtCALSTDTime.Text
 
-        If MDINGN.ModbusWrite(2371, 7, 16, 2, 0) = False Then 'Write to Device 7 uint starting at modbus address 2371
+        If MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) = False Then 'Write to Device 7 uint starting at modbus address 2371
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -359,7 +359,7 @@ Partial Public Class frmIP2010Det3
         ' These values are stored as reals, so fractional text is kept rather than rounded.
         gRealValStruc.RealVal(0) = txtHVValue0.Text
         gRealValStruc.RealVal(1) = txtHVValue1.Text
-        If MDINGN.ModbusWrite(4541, 2, 16, 0, 0) = False Then 'Write to Device 2 Real starting at modbus address 4541
+        If MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) = False Then 'Write to Device 2 Real starting at modbus address 4541
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -370,7 +370,7 @@ Partial Public Class frmIP2010Det3
         System.Threading.Thread.Sleep(50)
         gIntValStruc.IntVal(0) = txtDensityTC.Text
         gIntValStruc.IntVal(1) = txtFlowTC.Text
-        If MDINGN.ModbusWrite(2145, 2, 16, 2, 0) = False Then 'Write to Device 2 uint starting at modbus address 2145
+        If MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) = False Then 'Write to Device 2 uint starting at modbus address 2145
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -382,7 +382,7 @@ Partial Public Class frmIP2010Det3
         gIntValStruc.IntVal(0) = txtMinThresholdHold.Text
         gIntValStruc.IntVal(1) = txtMaxThresholdHold.Text
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
-        If MDINGN.ModbusWrite(2151, 3, 16, 2, 0) = False Then 'Write to Device 3 uint starting at modbus address 2151
+        If MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) = False Then 'Write to Device 3 uint starting at modbus address 2151
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -395,7 +395,7 @@ Partial Public Class frmIP2010Det3
 
         ' The two single reals at 4211 and 4215 are not adjacent, so each goes out in its own
         ' write.
-        If MDINGN.ModbusWrite(4211, 1, 16, 0, 0) = False Then 'Write to Device 1 Real starting at modbus address 4211
+        If MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) = False Then 'Write to Device 1 Real starting at modbus address 4211
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -405,7 +405,7 @@ Partial Public Class frmIP2010Det3
         System.Threading.Thread.Sleep(50)
         gRealValStruc.RealVal(0) = txtSafeguardThreshold.Text
 
-        If MDINGN.ModbusWrite(4215, 1, 16, 0, 0) = False Then 'Write to Device 1 Real starting at modbus address 4215
+        If MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) = False Then 'Write to Device 1 Real starting at modbus address 4215
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -437,7 +437,7 @@ Partial Public Class frmIP2010Det3
             '4553 	xF12.09 	HV Stable Th
             'This is used to write unsigned long
 
-            If MDINGN.ModbusWrite(4561, 4, 16, 4, 0) = False Then 'Write to Device 4 unsigned long starting at modbus address 4561
+            If MDINGN.ModbusWrite(4561, 4, 16, gULongType, gSwapByte) = False Then 'Write to Device 4 unsigned long starting at modbus address 4561
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -446,7 +446,7 @@ Partial Public Class frmIP2010Det3
             ' Only a 10 ms pause is used between the two AGC writes, against 50 ms elsewhere.
             System.Threading.Thread.Sleep(10)
             gRealValStruc.RealVal(0) = txtAGCHVStabThres.Text 'HV stable threshold
-            If MDINGN.ModbusWrite(4553, 1, 16, 0, 0) = False Then 'Write to Device 1 Real starting at modbus address 4553
+            If MDINGN.ModbusWrite(4553, 1, 16, gRealtype, gSwapByte) = False Then 'Write to Device 1 Real starting at modbus address 4553
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

@@ -220,7 +220,7 @@ Partial Public Class frmIP2010Det4
 
             '****************************************** Begin of read Data ******************************************************
             Dim ErrorFlag As Integer = 0
-            If MDINGN.ModbusRead(4155, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4155, 1, 4, gULongType, gSwapByte) Then
                 data1 = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -232,7 +232,7 @@ Partial Public Class frmIP2010Det4
             ' This runs only when history logging is on. A failed read here returns before the
             ' shift, so no point is charted for this tick, as with a failed count read.
             If gHistLog Then
-                If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then ' change into background read
+                If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then ' change into background read
                     ' Each log line is the count followed by four real values, comma separated,
                     ' for example "1234, 0.5, 1.2, 3.1, 4".
                     Log2(CStr(data1) + ", " + CStr(gRealValStruc.RealVal(0)) + ", " + CStr(gRealValStruc.RealVal(1)) + ", " + CStr(gRealValStruc.RealVal(2)) + ", " + CStr(gRealValStruc.RealVal(3))) ' unsigned long 

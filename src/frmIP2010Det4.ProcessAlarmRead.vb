@@ -205,7 +205,7 @@ Partial Public Class frmIP2010Det4
         ' which stops the load and leaves btnSubmitArm disabled.
         On Error GoTo ReadFailed
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             ' Four values per alarm, in the order source, delay, action, message. Alarm n starts
             ' at index 4*(n-1); for alarm 5 that is indices 16 to 19. The count of 64 requested is
             ' 16 alarms times 4.
@@ -286,7 +286,7 @@ Partial Public Class frmIP2010Det4
         ' the wait, and the wait cursor stays shown.
         System.Threading.Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             ' Three values per alarm, in the order set point, clear point, hold value. Alarm n
             ' starts at index 3*(n-1); for alarm 5 that is indices 12 to 14. The count of 48
             ' requested is 16 alarms times 3. With Option Strict Off, each value becomes text
@@ -346,7 +346,7 @@ Partial Public Class frmIP2010Det4
         End If
         System.Threading.Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             ' One word holds all 16 tripped flags, with bit n-1 for alarm n. A nonzero And result
             ' counts as True. For example, a value of 5 sets bits 0 and 2, so alarms 1 and 3 show
             ' "Set" and all others show "Clear".

@@ -86,7 +86,7 @@ Partial Public Class frmIP2010Det4
 
         ' The 64 integers go out first; if this write fails the method beeps and returns before
         ' the set points are sent or flash is written.
-        If Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -145,7 +145,7 @@ Partial Public Class frmIP2010Det4
         Threading.Thread.Sleep(50)
         ' The fourth argument matches the buffer just filled: every call here passes 2 after
         ' filling gIntValStruc, 0 after gRealValStruc and 4 after gUnsignLongValStruc.
-        If Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -194,7 +194,7 @@ SubmitArmError:
 
         ' The integer write must succeed before the calibration reals are filled and sent, and
         ' WriteFlash runs only after both succeed.
-        If Not MDINGN.ModbusWrite(2001, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2001, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -205,7 +205,7 @@ SubmitArmError:
         gRealValStruc.RealVal(3) = CSng(txtMaxValueD.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueD.Text)
         Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4001, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4001, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -236,7 +236,7 @@ InvalidInput:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2011, 8, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -245,7 +245,7 @@ InvalidInput:
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
         Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4033, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -301,7 +301,7 @@ InvalidInput:
         gRealValStruc.RealVal(0) = CSng(txtLasHV0Ctrl.Text)
         gRealValStruc.RealVal(1) = CSng(txtLastHV0Step.Text)
         gRealValStruc.RealVal(2) = CSng(txtLastTemp.Text)
-        If Not MDINGN.ModbusWrite(4545, 3, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4545, 3, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -309,7 +309,7 @@ InvalidInput:
         Threading.Thread.Sleep(50)
 
         gIntValStruc.IntVal(0) = CInt(txtLastTC.Text)
-        If Not MDINGN.ModbusWrite(2376, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2376, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -319,7 +319,7 @@ InvalidInput:
         ' negative number cannot be held here.
         gUnsignLongValStruc.LongVal(0) = CULng(txtWCount1.Text)
         gUnsignLongValStruc.LongVal(1) = CULng(txtMinWCount1.Text)
-        If Not MDINGN.ModbusWrite(4521, 2, 16, 4, 0) Then
+        If Not MDINGN.ModbusWrite(4521, 2, 16, gULongType, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -337,7 +337,7 @@ InvalidInput:
             gUnsignLongValStruc.LongVal(4) = CULng(txtLastStabCnt.Text)
 
             ' Five unsigned longs start at 4529, right after the two written at 4521.
-            If Not MDINGN.ModbusWrite(4529, 5, 16, 4, 0) Then
+            If Not MDINGN.ModbusWrite(4529, 5, 16, gULongType, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -345,7 +345,7 @@ InvalidInput:
             Me.Cursor = Cursors.WaitCursor
             Threading.Thread.Sleep(50)
             gRealValStruc.RealVal(0) = CSng(txtLasHV1Ctrl.Text)
-            If Not MDINGN.ModbusWrite(4551, 1, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4551, 1, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

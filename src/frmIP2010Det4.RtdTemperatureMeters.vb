@@ -40,7 +40,7 @@ Partial Public Class frmIP2010Det4
 
         ' The 11 passed here matches the eleven IntVal slots filled above (indexes 0 to 10). Keep
         ' the count and the slots in step when adding or removing a setting.
-        If Not MDINGN.ModbusWrite(2121, 11, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2121, 11, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Return
@@ -57,7 +57,7 @@ Partial Public Class frmIP2010Det4
 
         ' The 5 passed here matches RealVal(0) to RealVal(4) filled above. If the integer write
         ' fails, the method has already returned, so the manual values are never sent.
-        If Not MDINGN.ModbusWrite(4201, 5, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4201, 5, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Return
@@ -140,7 +140,7 @@ Partial Public Class frmIP2010Det4
 
             ' ModbusRead leaves its result in gIntValStruc.IntVal(0), the same buffer the submit
             ' handler writes from. Here 0 means °F and any other value means °C.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 ' mRTdUnit is kept in a field because t1 reads it on every timer tick. Until this
                 ' page has been selected with a successful read, t1 draws with whatever the field
                 ' last held.
@@ -159,7 +159,7 @@ Partial Public Class frmIP2010Det4
 
             System.Threading.Thread.Sleep(50)
             'Read RTd Temp
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then 'RTd Temp
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then 'RTd Temp
                 mRTd = gRealValStruc.RealVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -371,7 +371,7 @@ Partial Public Class frmIP2010Det4
         ' This repeats the TabPage4 read on every tick and overwrites gRealValStruc.RealVal(0). A
         ' failed read returns without redrawing, and the beep sounds once per tick while it keeps
         ' failing.
-        If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then 'RTd Temp
+        If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then 'RTd Temp
             v11 = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)

@@ -29,7 +29,7 @@ Partial Public Class frmIP2010Det4
         ' stalls the form.
         Me.Cursor = Cursors.WaitCursor
         If TabControl2.SelectedTab Is TabPage2 Then '' Setting Tab
-            If MDINGN.ModbusRead(2141, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2141, 2, 3, gInttype, gSwapByte) Then
                 ' A device value outside this combo box's item range raises here. The error is
                 ' passed over and the previous selection stays.
                 Me.cbxDynamicTracking.SelectedIndex = gIntValStruc.IntVal(0)
@@ -47,7 +47,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
 
             ' Two integers at 2145 and 2146, one register each.
-            If MDINGN.ModbusRead(2145, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2145, 2, 3, gInttype, gSwapByte) Then
                 '' Density Threshold time constants
                 Me.txtDensityTC.Text = CStr(gIntValStruc.IntVal(0))
                 '' Flow Threshold time constants
@@ -60,7 +60,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
 
             ' Three integers at 2151 to 2153, in the order shown.
-            If MDINGN.ModbusRead(2151, 3, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2151, 3, 3, gInttype, gSwapByte) Then
                 Me.txtMinThresholdHold.Text = CStr(gIntValStruc.IntVal(0))
                 Me.txtMaxThresholdHold.Text = CStr(gIntValStruc.IntVal(1))
                 '' X-ray disable level
@@ -72,7 +72,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4211, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4211, 1, 3, gRealtype, gSwapByte) Then
                 ' CStr formats reals in full precision with the current culture's decimal
                 ' separator, unlike the fixed formats used on the AI tabs.
                 Me.txtDynamicThreshold.Text = CStr(gRealValStruc.RealVal(0))
@@ -83,7 +83,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4215, 1, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4215, 1, 3, gRealtype, gSwapByte) Then
                 Me.txtSafeguardThreshold.Text = CStr(gRealValStruc.RealVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -95,7 +95,7 @@ Partial Public Class frmIP2010Det4
             ' Seven integers at 2371 to 2377. Index 2 (2373) is read but not shown. cbxRTDWireType
             ' is filled here from 2374, and on the RTD tab from index 7 of the 2011 block (2018).
             ' Whichever tab was refreshed last decides its value.
-            If MDINGN.ModbusRead(2371, 7, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 7, 3, gInttype, gSwapByte) Then
                 Me.cbxHV0.SelectedIndex = gIntValStruc.IntVal(0)
                 Me.cbxHV1.SelectedIndex = gIntValStruc.IntVal(1)
                 Me.cbxRTDWireType.SelectedIndex = gIntValStruc.IntVal(3)
@@ -112,7 +112,7 @@ Partial Public Class frmIP2010Det4
 
             ' Reals take two registers each in this map. The Diagnostic detail tab reads four
             ' reals at 4545 and gets indices 2 to 5 of this block (4541 + 2×2 = 4545).
-            If MDINGN.ModbusRead(4541, 7, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4541, 7, 3, gRealtype, gSwapByte) Then
                 Me.txtHVValue0.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtHVValue1.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtLasHV0Ctrl.Text = CStr(gRealValStruc.RealVal(2))
@@ -130,7 +130,7 @@ Partial Public Class frmIP2010Det4
 
             ' 4523 and 4521 are the pair that TabPage17 fetches in one request at 4521, with the
             ' count at index 0 and the minimum at index 1. Longs also take two registers each.
-            If MDINGN.ModbusRead(4523, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4523, 1, 3, gULongType, gSwapByte) Then
                 Me.txtMinWCount1.Text = CStr(gUnsignLongValStruc.LongVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -139,7 +139,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4521, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 1, 3, gULongType, gSwapByte) Then
                 Me.txtWCount1.Text = CStr(gUnsignLongValStruc.LongVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -153,7 +153,7 @@ Partial Public Class frmIP2010Det4
             If bDetExist And bInterfacePROType Then
                 System.Threading.Thread.Sleep(10)
                 ' Five longs at 4529 to 4537.
-                If MDINGN.ModbusRead(4529, 5, 3, 4, 0) Then
+                If MDINGN.ModbusRead(4529, 5, 3, gULongType, gSwapByte) Then
                     Me.txtLastAWinCnt0.Text = CStr(gUnsignLongValStruc.LongVal(0))
                     Me.txtLAstATailCnt0.Text = CStr(gUnsignLongValStruc.LongVal(1))
                     Me.txtLastAWinCnt1.Text = CStr(gUnsignLongValStruc.LongVal(2))
@@ -168,7 +168,7 @@ Partial Public Class frmIP2010Det4
                 System.Threading.Thread.Sleep(10)
 
                 ' Four longs at 4561 to 4567.
-                If MDINGN.ModbusRead(4561, 4, 3, 4, 0) Then
+                If MDINGN.ModbusRead(4561, 4, 3, gULongType, gSwapByte) Then
                     Me.txtAGCFastHVThres.Text = CStr(gUnsignLongValStruc.LongVal(0))
                     Me.txtAGCLowEvtLimit.Text = CStr(gUnsignLongValStruc.LongVal(1))
                     Me.txtAGCTime.Text = CStr(gUnsignLongValStruc.LongVal(2))
@@ -183,7 +183,7 @@ Partial Public Class frmIP2010Det4
 
                 ' 4551 and 4553 are indices 5 and 6 of the block read at 4541 (4541 + 2×5 = 4551).
                 ' This fetches those same two values again into the same text boxes.
-                If MDINGN.ModbusRead(4551, 2, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4551, 2, 3, gRealtype, gSwapByte) Then
                     Me.txtLasHV1Ctrl.Text = CStr(gRealValStruc.RealVal(0))
                     Me.txtAGCHVStabThres.Text = CStr(gRealValStruc.RealVal(1))
                 Else
@@ -220,7 +220,7 @@ Partial Public Class frmIP2010Det4
         ElseIf TabControl2.SelectedTab Is TabPage3 Then '' Measurement Unit Tab
 
             ' Eleven consecutive integers at 2121 to 2131, one per combo box in the order shown.
-            If MDINGN.ModbusRead(2121, 11, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2121, 11, 3, gInttype, gSwapByte) Then
                 Me.cbxDensityInput.SelectedIndex = gIntValStruc.IntVal(0)
                 Me.cbxTempInput.SelectedIndex = gIntValStruc.IntVal(1)
                 Me.cbxPressureInput.SelectedIndex = gIntValStruc.IntVal(2)
@@ -240,7 +240,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
             ' Five reals at 4201 to 4209, two registers apart.
-            If MDINGN.ModbusRead(4201, 5, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4201, 5, 3, gRealtype, gSwapByte) Then
                 Me.txtManualDensity.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtManualTemp.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtManualPressure.Text = CStr(gRealValStruc.RealVal(2))
@@ -254,7 +254,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
             ' Address 4007, with 4 as the third argument, is the value the RTD tab shows as its
             ' live value.
-            If MDINGN.ModbusRead(4007, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 1, 4, gRealtype, gSwapByte) Then
                 Me.txtRTDTemp.Text = CStr(gRealValStruc.RealVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -264,7 +264,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
             ' 2013 is index 2 of the 2011 block that fills cboEUR on the RTD tab. Only 0 and 1 are
             ' mapped, and any other value leaves the previous unit text.
-            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                 Select Case (gIntValStruc.IntVal(0))
                     Case 0
                         Me.lblRTDUnit.Text = "°F"
@@ -292,7 +292,7 @@ Partial Public Class frmIP2010Det4
 
         ElseIf TabControl2.SelectedTab Is TabPage14 Then '' Tabs for AI, Density
             ' Eight integers at 2001 to 2008. Indices 1 and 3 are read but not shown.
-            If MDINGN.ModbusRead(2001, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then
                 Me.cboInputTypeD.SelectedIndex = gIntValStruc.IntVal(0)
                 Me.cboEUD.SelectedIndex = gIntValStruc.IntVal(2)
                 Me.cbxManualD.SelectedIndex = gIntValStruc.IntVal(4)
@@ -323,7 +323,7 @@ Partial Public Class frmIP2010Det4
             ' values, so that argument selects a separate register table. Raw calibration values
             ' are fixed at three decimals, and Format uses the current culture's decimal
             ' separator.
-            If MDINGN.ModbusRead(4001, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 11, 3, gRealtype, gSwapByte) Then
                 Me.txtMinVoltD.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtMaxVoltD.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtMinValueD.Text = CStr(gRealValStruc.RealVal(2))
@@ -350,7 +350,7 @@ Partial Public Class frmIP2010Det4
             ' and its name. Bits 3, 8 and 11 all read "Undefined", so that word can appear up to
             ' three times. Bit 11 is tested last, so it comes after bits 13 and 14. Bits 9, 10, 12
             ' and 15 are not reported. Example: 0x0013 gives "Manual, In Calibration, Low Alarm".
-            If MDINGN.ModbusRead(2001, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2001, 1, 4, gInttype, gSwapByte) Then
                 Me.txtStatusD.Text = ""
                 '' Manual mode
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
@@ -411,7 +411,7 @@ Partial Public Class frmIP2010Det4
 
             ' Three reals at 4001, 4003 and 4005 of the input table. The RTD live value follows at
             ' 4007.
-            If MDINGN.ModbusRead(4001, 3, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4001, 3, 4, gRealtype, gSwapByte) Then
 
                 Me.txtLiveValueD.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtCurrentValueD.Text = CStr(gRealValStruc.RealVal(1))
@@ -431,7 +431,7 @@ Partial Public Class frmIP2010Det4
 
             ' Same layout as the density block at 2001, ten registers higher. Indices 1 and 3 are
             ' read but not shown.
-            If MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then
                 Me.cboInputTypeR.SelectedIndex = gIntValStruc.IntVal(0)
                 Me.cboEUR.SelectedIndex = gIntValStruc.IntVal(2)
                 Me.cbxManualR.SelectedIndex = gIntValStruc.IntVal(4)
@@ -452,7 +452,7 @@ Partial Public Class frmIP2010Det4
 
             ' Indices 2 and 3 are read but not shown on this tab. Raw values use one decimal here
             ' instead of three.
-            If MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then
                 Me.txtMinVoltR.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtMaxVoltR.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtManualValueR.Text = CStr(gRealValStruc.RealVal(4))
@@ -474,7 +474,7 @@ Partial Public Class frmIP2010Det4
 
             ' Same bit decoding as the density status read at 2001, including the repeated
             ' "Undefined" entries.
-            If MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then
                 Me.txtStatusR.Text = ""
                 '' Manual mode
                 If (gIntValStruc.IntVal(0) And 1) <> 0 Then
@@ -534,7 +534,7 @@ Partial Public Class frmIP2010Det4
 
             System.Threading.Thread.Sleep(10)
 
-            If MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then
 
 
                 Me.txtLiveValueR.Text = CStr(gRealValStruc.RealVal(0))
@@ -553,7 +553,7 @@ Partial Public Class frmIP2010Det4
         ElseIf TabControl2.SelectedTab Is TabPage16 Then
             ' A value of 1 marks both count labels with an asterisk. TabPage17 repeats this read
             ' for the same labels.
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Me.Label248.Text = "Data Count*"
                     Me.Label231.Text = "CAL/STD Count/sec*"
@@ -575,7 +575,7 @@ Partial Public Class frmIP2010Det4
             ' Fourteen reals at 4171 to 4197. Indices 7, 8 and 12 are not shown here, and index 12
             ' (4195) is read on its own on TabPage17. Second-channel values are shown only when
             ' both flags are set.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 Me.txtRTDTempD.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtAIRaw.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtIBPTemp.Text = CStr(gRealValStruc.RealVal(2))
@@ -603,7 +603,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
 
 
-            If MDINGN.ModbusRead(2901, 4, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) Then
                 ' A two-digit major number, a three-digit minor number, then two registers taken
                 ' as character codes. Example: 3, 7, 65, 66 gives "03.007AB".
                 Me.txtIBPVersion.Text = Format(gIntValStruc.IntVal(0), "00") & "." & Format(gIntValStruc.IntVal(1), "000") & Chr(gIntValStruc.IntVal(2)) & Chr(gIntValStruc.IntVal(3))
@@ -617,7 +617,7 @@ Partial Public Class frmIP2010Det4
 
             ' Twenty registers, one character each. The loop runs for indices 0 to 19, and a zero
             ' register still appends Chr(0).
-            If MDINGN.ModbusRead(2905, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) Then
                 Me.txtCompileDTIBP.Text = ""
                 Val = 0
                 Do
@@ -637,7 +637,7 @@ Partial Public Class frmIP2010Det4
             ' Same register as index 3 of the 4131 block read below (4131 + 2×3 = 4137), which
             ' writes it into txtSystemStatusSummary again. The HV status labels below use this
             ' earlier copy.
-            If MDINGN.ModbusRead(4137, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte) Then
                 Me.txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
                 ''Fault Status Flags
                 '' Bit 0 set indicates hardware init error (red)
@@ -916,7 +916,7 @@ Partial Public Class frmIP2010Det4
 
             ' Twenty integers at 2081 to 2100. Power and preamp codes outside the listed cases
             ' leave the previous text. Index 19 (2100) is the value TabPage17 reads alone at 2100.
-            If MDINGN.ModbusRead(2081, 20, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte) Then
                 Select Case gIntValStruc.IntVal(0)
                     Case 0
                         Me.txtPowerType.Text = "Remote Transmitter"
@@ -1056,7 +1056,7 @@ Partial Public Class frmIP2010Det4
             ' Nineteen longs at 4131 to 4167. Indices 8 to 10 and 14 are not shown. Index 3 is
             ' register 4137 again. The words are stored as text through implicit conversion and
             ' parsed back with CLng for the decoding below.
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) Then
                 Me.txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 Me.txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 Me.txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -1900,7 +1900,7 @@ Partial Public Class frmIP2010Det4
             ' This tab's reads overlap the previous tab's. 2040, 4171, 4131 and the HV registers
             ' are fetched again for this tab's controls.
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(2040, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2040, 1, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Me.Label248.Text = "Data Count*"
                     Me.Label231.Text = "CAL/STD Count/sec*"
@@ -1917,7 +1917,7 @@ Partial Public Class frmIP2010Det4
             ' A single value at 4171, overwritten by the fourteen-real read of the same block
             ' further down. A failure here is the only one on this tab that also cycles the serial
             ' port.
-            If MDINGN.ModbusRead(4171, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte) Then
                 Me.txtRTDTempD.Text = CStr(gRealValStruc.RealVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1931,7 +1931,7 @@ Partial Public Class frmIP2010Det4
 
             ' 2100 is index 19 of the 2081 block, the same value TabPage16 writes into
             ' txtHVControlTC.
-            If MDINGN.ModbusRead(2100, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2100, 1, 4, gInttype, gSwapByte) Then
                 Me.txtHVControlTC.Text = CStr(gIntValStruc.IntVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1942,7 +1942,7 @@ Partial Public Class frmIP2010Det4
 
             ' Two longs. 4521 is the count and 4523 the minimum, the same registers the Setting
             ' tab reads one at a time.
-            If MDINGN.ModbusRead(4521, 2, 3, 4, 0) Then
+            If MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte) Then
                 Me.txtWCount1D.Text = CStr(gUnsignLongValStruc.LongVal(0))
                 Me.txtMinWCount1D.Text = CStr(gUnsignLongValStruc.LongVal(1))
             Else
@@ -1952,7 +1952,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
             ' 2376 is index 5 of the 2371 block, shown as txtLastTC on the Setting tab.
-            If MDINGN.ModbusRead(2376, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte) Then
                 Me.txtLastTCD.Text = CStr(gIntValStruc.IntVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1961,7 +1961,7 @@ Partial Public Class frmIP2010Det4
             End If
             System.Threading.Thread.Sleep(10)
             ' 4195 is index 12 of the 4171 block (4171 + 2×12 = 4195).
-            If MDINGN.ModbusRead(4195, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte) Then
                 Me.txtStableHVStep1.Text = CStr(gRealValStruc.RealVal(0))
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -1971,7 +1971,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
             ' Indices 2 to 5 of the 4541 block (4541 + 2×2 = 4545), shown on the Setting tab as
             ' the last HV control, step, temperature and second control values.
-            If MDINGN.ModbusRead(4545, 4, 3, 0, 0) Then
+            If MDINGN.ModbusRead(4545, 4, 3, gRealtype, gSwapByte) Then
                 Me.txtLasHVControl1D.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtLastHV0StepD.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtLastTempD.Text = CStr(gRealValStruc.RealVal(2))
@@ -1985,7 +1985,7 @@ Partial Public Class frmIP2010Det4
             System.Threading.Thread.Sleep(10)
 
             ' Same block and index mapping as on TabPage16.
-            If MDINGN.ModbusRead(4171, 14, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte) Then
                 Me.txtRTDTempD.Text = CStr(gRealValStruc.RealVal(0))
                 Me.txtAIRaw.Text = CStr(gRealValStruc.RealVal(1))
                 Me.txtIBPTemp.Text = CStr(gRealValStruc.RealVal(2))
@@ -2011,7 +2011,7 @@ Partial Public Class frmIP2010Det4
             ' below restore it before any further read.
             GlobalVar.gApp = 1 ''Set the application ID to write short integer values to the instrument
 
-            If MDINGN.ModbusRead(3081, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte) Then
                 Me.txtCPUTemp.Text = CStr(gRealValStruc.RealVal(0))
 
 
@@ -2024,7 +2024,7 @@ Partial Public Class frmIP2010Det4
             GlobalVar.gApp = 4 ''Set back to normal
             System.Threading.Thread.Sleep(10)
             ' Same block as on TabPage16. Index 3 feeds the HV stability labels below.
-            If MDINGN.ModbusRead(4131, 19, 4, 4, 0) Then
+            If MDINGN.ModbusRead(4131, 19, 4, gULongType, gSwapByte) Then
                 Me.txtSysyemErr1.Text = gUnsignLongValStruc.LongVal(0)
                 Me.txtSysyemErr2.Text = gUnsignLongValStruc.LongVal(1)
                 Me.txtSoftwareErr.Text = gUnsignLongValStruc.LongVal(2)
@@ -2090,7 +2090,7 @@ Partial Public Class frmIP2010Det4
 
             ' The integers at 2371 and 2372 that fill cbxHV0 and cbxHV1 on the Setting tab. A
             ' value of 1 adds an asterisk to the matching labels.
-            If MDINGN.ModbusRead(2371, 2, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2371, 2, 3, gInttype, gSwapByte) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     Me.lblHVMonitor0.Text = "HV Monitor Voltage 1*"
                     Me.lblHV0Control.Text = "HV 1 Volt(Auto Control)*"
@@ -2119,7 +2119,7 @@ Partial Public Class frmIP2010Det4
 
             ' Three longs at 3109, 3111 and 3113. Val and Val1 here are new locals scoped to this
             ' block, separate from those in the TabPage16 branch.
-            If MDINGN.ModbusRead(3109, 3, 4, 4, 0) Then
+            If MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte) Then
                 Dim Val As Integer = 0
                 Dim Val1 As Integer = 0
 

@@ -343,7 +343,7 @@ Partial Public Class frmIP2010Det4
         ' gUnsignLongValStruc. Adding a slot means raising the count as well. A False return
         ' beeps, restores the cursor and exits, so writes already sent in this click are not
         ' followed by WriteFlash.
-        If Not MDINGN.ModbusWrite(2141, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2141, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -362,7 +362,7 @@ Partial Public Class frmIP2010Det4
         GlobalVar.gIntValStruc.IntVal(5) = CInt(Me.txtLastTC.Text)
         GlobalVar.gIntValStruc.IntVal(6) = CInt(Me.txtCALSTDTime.Text)
 
-        If Not MDINGN.ModbusWrite(2371, 7, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2371, 7, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -376,7 +376,7 @@ Partial Public Class frmIP2010Det4
         GlobalVar.gRealValStruc.RealVal(0) = CSng(Me.txtHVValue0.Text)
         GlobalVar.gRealValStruc.RealVal(1) = CSng(Me.txtHVValue1.Text)
 
-        If Not MDINGN.ModbusWrite(4541, 2, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4541, 2, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -388,7 +388,7 @@ Partial Public Class frmIP2010Det4
         GlobalVar.gIntValStruc.IntVal(0) = CInt(Me.txtDensityTC.Text)
         GlobalVar.gIntValStruc.IntVal(1) = CInt(Me.txtFlowTC.Text)
 
-        If Not MDINGN.ModbusWrite(2145, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2145, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -400,7 +400,7 @@ Partial Public Class frmIP2010Det4
         GlobalVar.gIntValStruc.IntVal(1) = CInt(Me.txtMaxThresholdHold.Text)
         GlobalVar.gIntValStruc.IntVal(2) = Me.cbxXrayThreshold.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2151, 3, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(2151, 3, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -411,7 +411,7 @@ Partial Public Class frmIP2010Det4
 
         GlobalVar.gRealValStruc.RealVal(0) = CSng(Me.txtDynamicThreshold.Text)
 
-        If Not MDINGN.ModbusWrite(4211, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4211, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -422,7 +422,7 @@ Partial Public Class frmIP2010Det4
 
         GlobalVar.gRealValStruc.RealVal(0) = CSng(Me.txtSafeguardThreshold.Text)
 
-        If Not MDINGN.ModbusWrite(4215, 1, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(4215, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -437,7 +437,7 @@ Partial Public Class frmIP2010Det4
             GlobalVar.gUnsignLongValStruc.LongVal(2) = CULng(Me.txtAGCTime.Text)
             GlobalVar.gUnsignLongValStruc.LongVal(3) = CULng(Me.txtAGCExtraWinCnt.Text)
 
-            If Not MDINGN.ModbusWrite(4561, 4, 16, 4, 0) Then
+            If Not MDINGN.ModbusWrite(4561, 4, 16, gULongType, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
@@ -447,7 +447,7 @@ Partial Public Class frmIP2010Det4
 
             GlobalVar.gRealValStruc.RealVal(0) = CSng(Me.txtAGCHVStabThres.Text)
 
-            If Not MDINGN.ModbusWrite(4553, 1, 16, 0, 0) Then
+            If Not MDINGN.ModbusWrite(4553, 1, 16, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub

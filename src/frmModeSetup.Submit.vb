@@ -82,7 +82,7 @@ Partial Public Class frmModeSetup
             ' This writes 50 registers, starting at 241 and ending at 290, which matches the 50
             ' slots filled above. On failure it beeps, restores the cursor and returns before the
             ' flash save.
-            If MDINGN.ModbusWrite(241, 50, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(241, 50, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -117,7 +117,7 @@ Partial Public Class frmModeSetup
             ' Each channel tab writes 26 registers. The start addresses are 4000 apart: 2311,
             ' 6311, 10311 and 14311, so this tab covers 2311 to 2336. Keep that spacing when
             ' adding a channel.
-            If MDINGN.ModbusWrite(2311, 26, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(2311, 26, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -151,7 +151,7 @@ Partial Public Class frmModeSetup
 
             ' This is the same 26-register write as the first channel tab, starting at 6311, which
             ' is 2311 + 4000.
-            If MDINGN.ModbusWrite(6311, 26, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(6311, 26, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -183,7 +183,7 @@ Partial Public Class frmModeSetup
 
             ' This is the same 26-register write as the first channel tab, starting at 10311,
             ' which is 2311 + 2 × 4000.
-            If MDINGN.ModbusWrite(10311, 26, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(10311, 26, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -218,7 +218,7 @@ Partial Public Class frmModeSetup
 
             ' This is the same 26-register write as the first channel tab, starting at 14311,
             ' which is 2311 + 3 × 4000.
-            If MDINGN.ModbusWrite(14311, 26, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(14311, 26, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub

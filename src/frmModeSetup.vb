@@ -14,7 +14,7 @@ Partial Public Class frmModeSetup
         ' cursor is reset.
         If TabControl1.SelectedTab Is TabPage2 Then
             ''Read ModeActions 1
-            If MDINGN.ModbusRead(241, 26, 3, 2, 0) Then
+            If MDINGN.ModbusRead(241, 26, 3, gInttype, gSwapByte) Then
                 ' Each instrument value is used directly as a list position, so each combo box's
                 ' items must stay in the order of the codes the instrument sends. A value of -1
                 ' clears the selection. Values alternate: even indices go to the mode, alarm or
@@ -59,7 +59,7 @@ Partial Public Class frmModeSetup
             ' read.
             Threading.Thread.Sleep(10)
             ''read Ao mapping
-            If MDINGN.ModbusRead(267, 24, 3, 2, 0) Then
+            If MDINGN.ModbusRead(267, 24, 3, gInttype, gSwapByte) Then
                 cbxAOMinAlmA.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxAOMinActionA.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxAOMaxAlmA.SelectedIndex = gIntValStruc.IntVal(2)
@@ -105,7 +105,7 @@ Partial Public Class frmModeSetup
             Threading.Thread.Sleep(10)
             ' Reads 25 values starting at 221, one per box, filling IntVal(0) to IntVal(24) in
             ' order.
-            If MDINGN.ModbusRead(221, 25, 4, 2, 0) Then
+            If MDINGN.ModbusRead(221, 25, 4, gInttype, gSwapByte) Then
                 cbxSTDModeS.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxCALModeS.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxHoldModeS.SelectedIndex = gIntValStruc.IntVal(2)
@@ -148,7 +148,7 @@ Partial Public Class frmModeSetup
 
         ElseIf TabControl1.SelectedTab Is TabPage4 Then
             ''tab4
-            If MDINGN.ModbusRead(2311, 26, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2311, 26, 3, gInttype, gSwapByte) Then
                 ' Each sub-unit block uses the same 26-value layout as the main gauge block.
                 ' Indices 4 to 7, 10, 11 and 14 to 17 are read but have no box on these tabs. Each
                 ' sub-unit sits 4000 registers above the one before: 2311, 6311, 10311, 14311.
@@ -178,7 +178,7 @@ Partial Public Class frmModeSetup
             ' Reads 13 values per sub-unit, at 2061, 6061, 10061 and 14061 for units 1 to 4.
             ' Positions 0, 1, 4, 6 and 9 to 12 map to the same boxes as the first 13 positions of
             ' the read at 221.
-            If MDINGN.ModbusRead(2061, 13, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2061, 13, 4, gInttype, gSwapByte) Then
                 cbxSTDModeS1.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxCALModeS1.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxXrayModeS1.SelectedIndex = gIntValStruc.IntVal(4)
@@ -198,7 +198,7 @@ Partial Public Class frmModeSetup
 
 
             ''tab5
-            If MDINGN.ModbusRead(6311, 26, 3, 2, 0) Then
+            If MDINGN.ModbusRead(6311, 26, 3, gInttype, gSwapByte) Then
                 ' Same layout and failure handling as the sub-unit 1 tab, shifted 4000 registers
                 ' up.
                 cbxSTDMode2.SelectedIndex = gIntValStruc.IntVal(0)
@@ -226,7 +226,7 @@ Partial Public Class frmModeSetup
             Threading.Thread.Sleep(10)
             ' The failure handling matches the first read, but here the first block's boxes have
             ' already been updated.
-            If MDINGN.ModbusRead(6061, 13, 4, 2, 0) Then
+            If MDINGN.ModbusRead(6061, 13, 4, gInttype, gSwapByte) Then
                 cbxSTDModeS2.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxCALModeS2.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxXrayModeS2.SelectedIndex = gIntValStruc.IntVal(4)
@@ -246,7 +246,7 @@ Partial Public Class frmModeSetup
             ' The Sleep sits before this tab's first read as well as between its two reads.
             Threading.Thread.Sleep(10)
             ''tab6
-            If MDINGN.ModbusRead(10311, 26, 3, 2, 0) Then
+            If MDINGN.ModbusRead(10311, 26, 3, gInttype, gSwapByte) Then
                 cbxSTDMode3.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxSTDAction3.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxCALMode3.SelectedIndex = gIntValStruc.IntVal(2)
@@ -270,7 +270,7 @@ Partial Public Class frmModeSetup
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(10061, 13, 4, 2, 0) Then
+            If MDINGN.ModbusRead(10061, 13, 4, gInttype, gSwapByte) Then
                 cbxSTDModeS3.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxCALModeS3.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxXrayModeS3.SelectedIndex = gIntValStruc.IntVal(4)
@@ -289,7 +289,7 @@ Partial Public Class frmModeSetup
 
         ElseIf TabControl1.SelectedTab Is TabPage7 Then
             ''tab7
-            If MDINGN.ModbusRead(14311, 26, 3, 2, 0) Then
+            If MDINGN.ModbusRead(14311, 26, 3, gInttype, gSwapByte) Then
                 ' Same layout as the other sub-unit tabs, at 14311 and 14061.
                 cbxSTDMode4.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxSTDAction4.SelectedIndex = gIntValStruc.IntVal(1)
@@ -313,7 +313,7 @@ Partial Public Class frmModeSetup
                 Exit Sub
             End If
             Threading.Thread.Sleep(10)
-            If MDINGN.ModbusRead(14061, 13, 4, 2, 0) Then
+            If MDINGN.ModbusRead(14061, 13, 4, gInttype, gSwapByte) Then
                 cbxSTDModeS4.SelectedIndex = gIntValStruc.IntVal(0)
                 cbxCALModeS4.SelectedIndex = gIntValStruc.IntVal(1)
                 cbxXrayModeS4.SelectedIndex = gIntValStruc.IntVal(4)

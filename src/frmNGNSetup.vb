@@ -91,7 +91,7 @@ Public Class frmNGNSetup
         Me.Cursor = Cursors.WaitCursor
 
 
-        If MDINGN.ModbusRead(151, 9, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(151, 9, 3, gInttype, gSwapByte) = True Then
 
             ' Device values are used directly as SelectedIndex, so each combo's item order must
             ' match the device encoding. For example, data bits index 0 is "8" and baudrate index
@@ -116,7 +116,7 @@ Public Class frmNGNSetup
         System.Threading.Thread.Sleep(50)
 
 
-        If MDINGN.ModbusRead(101, 3, 4, 6, 0) = True Then
+        If MDINGN.ModbusRead(101, 3, 4, gUInttype, gSwapByte) = True Then
 
             txtRxCount1.Text = gUIntValStruc.IntVal(0)
             txtTxCount1.Text = gUIntValStruc.IntVal(1)
@@ -129,7 +129,7 @@ Public Class frmNGNSetup
             Exit Sub
 
         End If
-        If MDINGN.ModbusRead(162, 9, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(162, 9, 3, gInttype, gSwapByte) = True Then
 
             cbxPortEnabled2.SelectedIndex = gIntValStruc.IntVal(0)
             cbxCommBaudrate2.SelectedIndex = gIntValStruc.IntVal(1)
@@ -149,7 +149,7 @@ Public Class frmNGNSetup
         End If
 
         System.Threading.Thread.Sleep(50)
-        If MDINGN.ModbusRead(108, 3, 4, 6, 0) = True Then
+        If MDINGN.ModbusRead(108, 3, 4, gUInttype, gSwapByte) = True Then
             txtRxCount2.Text = gUIntValStruc.IntVal(0)
             txtTxCount2.Text = gUIntValStruc.IntVal(1)
             txtErrorCount2.Text = gUIntValStruc.IntVal(2)
@@ -165,7 +165,7 @@ Public Class frmNGNSetup
         ' the gateway at 9-12 and the MAC bytes at 13-18. Counting from 173, the MAC starts at 186
         ' (173 + 13), which is where btnMAC_Click writes it, and index 19 is 192, where
         ' btnSubmit1_Click writes the ports.
-        If MDINGN.ModbusRead(173, 23, 3, 6, 0) = True Then
+        If MDINGN.ModbusRead(173, 23, 3, gUInttype, gSwapByte) = True Then
 
             cbxPortEnabled3.SelectedIndex = gUIntValStruc.IntVal(0)
             For n = 0 To 3
@@ -243,7 +243,7 @@ ReadFailed:
             gIntValStruc.IntVal(7) = cbXCommProtocol1.SelectedIndex
             gIntValStruc.IntVal(8) = cbxCommFloatFormat1.SelectedIndex
             Me.Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusWrite(151, 9, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(151, 9, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -261,7 +261,7 @@ ReadFailed:
                 gIntValStruc.IntVal(7) = cbXCommProtocol2.SelectedIndex
                 gIntValStruc.IntVal(8) = cbxCommFloatFormat2.SelectedIndex
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(162, 9, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(162, 9, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -288,7 +288,7 @@ ReadFailed:
                 Me.Cursor = Cursors.WaitCursor
                 ' Only 13 values are written, stopping before 186 so the MAC registers are left
                 ' alone. The rest of the block resumes at 192.
-                If MDINGN.ModbusWrite(173, 13, 16, 6, 0) = False Then
+                If MDINGN.ModbusWrite(173, 13, 16, gUInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -300,7 +300,7 @@ ReadFailed:
                 gUIntValStruc.IntVal(1) = txtIPPort.Text
                 gUIntValStruc.IntVal(2) = cbXCommProtocol3.SelectedIndex
                 gUIntValStruc.IntVal(3) = cbxCommFloatFormat3.SelectedIndex
-                If MDINGN.ModbusWrite(192, 4, 16, 6, 0) = False Then
+                If MDINGN.ModbusWrite(192, 4, 16, gUInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -351,7 +351,7 @@ SubmitFailed:
         ' This is the same value that txtpasswordMAC_TextChanged compares against. It is written
         ' to 196 before the MAC block.
         gUIntValStruc.IntVal(0) = 23130UI
-        If MDINGN.ModbusWrite(196, 1, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(196, 1, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -365,14 +365,14 @@ SubmitFailed:
         gUIntValStruc.IntVal(2) = CInt("&H" & mtxtMACAddressNew.Text.Substring(6, 2))
         gUIntValStruc.IntVal(1) = CInt("&H" & mtxtMACAddressNew.Text.Substring(8, 2))
         gUIntValStruc.IntVal(0) = CInt("&H" & mtxtMACAddressNew.Text.Substring(10, 2))
-        If MDINGN.ModbusWrite(186, 6, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(186, 6, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
         System.Threading.Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(301, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(301, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             txtpasswordMAC.Text = ""

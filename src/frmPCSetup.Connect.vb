@@ -21,7 +21,7 @@ Partial Public Class frmPCSetup
 
         ' Function code 3. Only the first three returned values are shown, whatever count is
         ' entered.
-        If MDINGN.ModbusRead(txtStartAddress.Text, txtCount.Text, 3, regtype, 0) = True Then
+        If MDINGN.ModbusRead(txtStartAddress.Text, txtCount.Text, 3, regtype, gSwapByte) = True Then
             WriteMessage(Date.Now & " -> " & gSendHexString)
             WriteMessage(Date.Now & " -> " & gRecvHexString)
             If cboDataType.SelectedIndex = 0 Then
@@ -85,7 +85,7 @@ Partial Public Class frmPCSetup
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Function code 16 writes the count entered, starting at the given address.
-        MDINGN.ModbusWrite(txtStartAddress.Text, txtCount.Text, 16, regtype, 0)
+        MDINGN.ModbusWrite(txtStartAddress.Text, txtCount.Text, 16, regtype, gSwapByte)
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class frmPCSetup
                 Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
                 gTryOut = 0
 recheck:
-                If MDINGN.ModbusRead(201, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(201, 1, 4, gInttype, gSwapByte) Then
 
                     ' Values other than 0 to 3 leave the mode name empty in the status label.
                     Select Case gIntValStruc.IntVal(0)
@@ -188,7 +188,7 @@ recheck:
                     gTryOut = 0
 checkFirstLaunch:
 
-                    If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                         ' A value of zero or less at register 4457 opens the first-run wizard; any
                         ' positive value opens the main application screen.
                         If gRealValStruc.RealVal(0) <= 0 Then
@@ -254,7 +254,7 @@ checkFirstLaunch:
 
                 ckPort.Enabled = False
                 btnDisconnect.Enabled = True
-                gConnectType = 1
+                gConnectType = Ethernet
 
                 If MDINGN.EthernetConnect = False Then
                     ckPort.Checked = False
@@ -289,7 +289,7 @@ checkFirstLaunch:
                 Threading.Thread.Sleep(100)
 checkFirstLaunch1:
 
-                If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
 
                     Me.Close()
                     Threading.Thread.Sleep(200)
@@ -404,7 +404,7 @@ checkFirstLaunch1:
 
     Private Sub cboPCPort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPCPort.SelectedIndexChanged
         If cboPCPort.Text = "TCP/IP" Then
-            gConnectType = 1
+            gConnectType = Ethernet
             panIP.Enabled = True
             cboPCBaudrate.Enabled = False
             cboPCParity.Enabled = False

@@ -36,7 +36,7 @@ read1:
             ' The register block for pass i starts at 2121 + i * 4000, so passes 0 to 3 read 14
             ' registers each at 2121, 6121, 10121 and 14121. Values are taken from
             ' GlobalVar.gIntValStruc.IntVal in register order.
-            If MDINGN.ModbusRead(2121 + (i * 4000), 14, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2121 + (i * 4000), 14, 3, gInttype, gSwapByte) = True Then
                 cbxDensityInput.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
                 cbxTempInput.SelectedIndex = GlobalVar.gIntValStruc.IntVal(1)
                 cbxPressureInput.SelectedIndex = GlobalVar.gIntValStruc.IntVal(2)
@@ -74,7 +74,7 @@ read1:
             Threading.Thread.Sleep(50)
 
             'Primary Measurement
-            If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then
                 cbxPrimary.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -85,7 +85,7 @@ read1:
             Threading.Thread.Sleep(50)
 
             'Density Unit
-            If MDINGN.ModbusRead(2061, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) = True Then
                 cbxDensityUnit.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -95,7 +95,7 @@ read1:
 
             Threading.Thread.Sleep(50)
             'Material Type
-            If MDINGN.ModbusRead(2035, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) = True Then
                 ' Setting this index raises cbxMaterialType_SelectedIndexChanged whenever the
                 ' index changes. That handler clears and refills cbxPrimary and cbxMeasurement2 to
                 ' 4 and selects "Density" in each. When the index changes, registers 2091 and 2063
@@ -105,7 +105,7 @@ read1:
                 If cbxMaterialType.SelectedIndex <> iOldMaterial Then
                     Call ReadAdditionalMeas()
                     Threading.Thread.Sleep(50)
-                    If MDINGN.ModbusRead(2063, 1, 3, 2, 0) = True Then
+                    If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) = True Then
                         cbxPrimary.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -284,7 +284,7 @@ read1:
         GlobalVar.gTryOut = 0
 
 read4:
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) = True Then
             cbxMeasurement2.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
             cbxDensityUnit2.SelectedIndex = GlobalVar.gIntValStruc.IntVal(1)
             cbxMeasurement3.SelectedIndex = GlobalVar.gIntValStruc.IntVal(2)
@@ -307,7 +307,7 @@ read4:
         GlobalVar.gTryOut = 0
 
 read4b:
-        If MDINGN.ModbusRead(2091, 6, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2091, 6, 3, gInttype, gSwapByte) = True Then
             cbxMeasurement2.SelectedIndex = GlobalVar.gIntValStruc.IntVal(0)
             cbxDensityUnit2.SelectedIndex = GlobalVar.gIntValStruc.IntVal(1)
             cbxMeasurement3.SelectedIndex = GlobalVar.gIntValStruc.IntVal(2)

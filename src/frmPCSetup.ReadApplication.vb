@@ -35,7 +35,7 @@ Partial Public Class frmPCSetup
 
         ' Reads 14 values starting at 2121. IntVal(11) and IntVal(12) are not placed in any
         ' control. On failure the method returns before the density-unit enabling below runs.
-        If Not MDINGN.ModbusRead(2121, 14, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(2121, 14, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -116,7 +116,7 @@ GetApp1:
         ' Up to three attempts, 100 ms apart. After the third failure the method beeps and exits.
         ' Channels already read keep their new gApplication entries, and later channels keep their
         ' previous values.
-        If Not MDINGN.ModbusRead(2031, 1, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(2031, 1, 3, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -142,7 +142,7 @@ GetApp1:
 GetApp2:
         ' Channel addresses step by 4000: 2031, 6031, 10031 and 14031 map to gApplication(0)
         ' through (3).
-        If Not MDINGN.ModbusRead(6031, 1, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(6031, 1, 3, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -163,7 +163,7 @@ GetApp2:
         System.Threading.Thread.Sleep(10)
         gTryOut = 0
 GetApp3:
-        If Not MDINGN.ModbusRead(10031, 1, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(10031, 1, 3, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -184,7 +184,7 @@ GetApp3:
         System.Threading.Thread.Sleep(10)
         gTryOut = 0
 GetApp4:
-        If Not MDINGN.ModbusRead(14031, 1, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(14031, 1, 3, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then

@@ -26,7 +26,7 @@ Public Class frmRestart
 
         ' On a failed write the user gets only a beep, with no message, and the cursor is
         ' restored.
-        If MDINGN.ModbusWrite(210, 1, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(210, 1, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor() = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -107,7 +107,7 @@ Public Class frmRestart
 
             ' This differs from the warm start write only in the first argument, 211 instead of
             ' 210.
-            If MDINGN.ModbusWrite(211, 1, 16, 6, 0) = False Then
+            If MDINGN.ModbusWrite(211, 1, 16, gUInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Cursor() = System.Windows.Forms.Cursors.Default
                 Exit Sub

@@ -33,7 +33,7 @@ Partial Public Class frmSystemStatus
         Select Case True
             ' The summary word comes back in gUnsignLongValStruc. The decodes below read
             ' LongVal(0) only after this call has returned True.
-            Case MDINGN.ModbusRead(4137, 1, 4, 4, 0)
+            Case MDINGN.ModbusRead(4137, 1, 4, gULongType, gSwapByte)
                 txtSystemStatusSummary.Text = CStr(gUnsignLongValStruc.LongVal(0))
                 ' The first pass counts the set bits among 0 to 15 so the list entries can be
                 ' numbered "n of N". Example: 1027 (0x403) sets bits 0, 1 and 10, giving 3, so the
@@ -216,7 +216,7 @@ Partial Public Class frmSystemStatus
         ' TabPage3, gets the live readings and error words.
         If TabControl1.SelectedTab Is TabPage1 Then
             Select Case True
-                Case MDINGN.ModbusRead(209, 1, 3, 2, 0)
+                Case MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte)
                     ' Register 209 selects the order of the three date fields read next. A value
                     ' that does not fit a Byte raises an error that is skipped, leaving
                     ' TempVarByte2 at its initial 0 and so selecting the first order.
@@ -229,7 +229,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(162, 16, 4, 2, 0)
+                Case MDINGN.ModbusRead(162, 16, 4, gInttype, gSwapByte)
                     ' Only 0, 1 and 2 build a date. Example with IntVal(0) to IntVal(2) = 3, 14,
                     ' 24: order 0 gives "14/03/24", order 1 gives "03/14/24" and order 2 gives
                     ' "24/14/03". Format with "00" pads single digits to two.
@@ -265,7 +265,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(154, 3, 4, 2, 0)
+                Case MDINGN.ModbusRead(154, 3, 4, gInttype, gSwapByte)
                     ' The device values are used directly as combo indexes, so they must fall
                     ' inside each combo's item list. An out-of-range value is skipped and the
                     ' previous selection stays.
@@ -278,7 +278,7 @@ Partial Public Class frmSystemStatus
             End Select
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(1015, 4, 3, 2, 0)
+                Case MDINGN.ModbusRead(1015, 4, 3, gInttype, gSwapByte)
                     ' The version text is a two-digit major number, a three-digit minor number,
                     ' and two character codes appended as they are. Example: 2, 15, 65, 66 gives
                     ' "02.015AB". The system, bootloader and IBP versions use the same layout.
@@ -290,7 +290,7 @@ Partial Public Class frmSystemStatus
             End Select
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(1019, 20, 3, 2, 0)
+                Case MDINGN.ModbusRead(1019, 20, 3, gInttype, gSwapByte)
                     txtFieldbusIODT.Text = ""
                     ' Twenty registers, one character code each, concatenated without trimming or
                     ' added spacing.
@@ -305,7 +305,7 @@ Partial Public Class frmSystemStatus
 
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(157, 4, 4, 2, 0)
+                Case MDINGN.ModbusRead(157, 4, 4, gInttype, gSwapByte)
                     txtSystemVersion.Text = Format((gIntValStruc.IntVal(0)), "00") + "." + Format((gIntValStruc.IntVal(1)), "000") + Chr(gIntValStruc.IntVal(2)) + Chr(gIntValStruc.IntVal(3))
                 Case Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)  '  error
@@ -315,7 +315,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(308, 14, 3, 2, 0)
+                Case MDINGN.ModbusRead(308, 14, 3, gInttype, gSwapByte)
                     ' Indices 0 to 3 of the 14-value block hold the version, and 4 to 13 the
                     ' ten-character part number.
                     txtRBPVersion.Text = Format((gIntValStruc.IntVal(0)), "00") + "." + Format((gIntValStruc.IntVal(1)), "000") + Chr(gIntValStruc.IntVal(2)) + Chr(gIntValStruc.IntVal(3))
@@ -331,7 +331,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(178, 19, 4, 2, 0)
+                Case MDINGN.ModbusRead(178, 19, 4, gInttype, gSwapByte)
                     txtCompileDT.Text = ""
                     ' 19 character codes, with two spaces inserted after the eleventh (index 10),
                     ' so characters 11 to 18 are set apart from the first eleven. The system, RBP
@@ -351,7 +351,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(322, 19, 3, 2, 0)
+                Case MDINGN.ModbusRead(322, 19, 3, gInttype, gSwapByte)
                     txtRBPCompileDT.Text = ""
                     For i = 0 To 18
                         txtRBPCompileDT.Text = txtRBPCompileDT.Text + Chr(gIntValStruc.IntVal(i))
@@ -368,7 +368,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(121, 2, 4, 2, 0)
+                Case MDINGN.ModbusRead(121, 2, 4, gInttype, gSwapByte)
                     txtCPLDsoft.Text = (gIntValStruc.IntVal(0))
                     txtCPLDBoard.Text = (gIntValStruc.IntVal(1))
                 Case Else
@@ -379,7 +379,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(3081, 3, 4, 0, 0)
+                Case MDINGN.ModbusRead(3081, 3, 4, gRealtype, gSwapByte)
                     ' On TabPage1 this address is read as three reals: the CPU temperature and two
                     ' reference voltages. The other tabs read only the first of them.
                     txtCPUTemp.Text = (gRealValStruc.RealVal(0))
@@ -393,7 +393,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(1701, 24, 4, 2, 0)
+                Case MDINGN.ModbusRead(1701, 24, 4, gInttype, gSwapByte)
                     ' The 24-value block carries the version in 0 to 3, the bootloader part number
                     ' in 4 to 13, and the CPU part number in 14 to 23. Each part number is ten
                     ' characters.
@@ -419,7 +419,7 @@ Partial Public Class frmSystemStatus
             ' two characters after it.
             If Val(Mid(txtSystemVersion.Text, 1, InStr(txtSystemVersion.Text, ".") + 3)) > 3 Then
                 Select Case True
-                    Case MDINGN.ModbusRead(1725, 19, 4, 2, 0)
+                    Case MDINGN.ModbusRead(1725, 19, 4, gInttype, gSwapByte)
                         txtBootloaderDT.Text = ""
                         For i = 0 To 18
                             txtBootloaderDT.Text = txtBootloaderDT.Text + Chr(gIntValStruc.IntVal(i))
@@ -438,7 +438,7 @@ Partial Public Class frmSystemStatus
         Else
 
             Select Case True
-                Case MDINGN.ModbusRead(2081, 20, 4, 2, 0)
+                Case MDINGN.ModbusRead(2081, 20, 4, gInttype, gSwapByte)
                     ' Power board type codes. A code other than 0, 1, 2 or 255 matches no case and
                     ' leaves the box showing its previous text.
                     Select Case (gIntValStruc.IntVal(0))
@@ -558,7 +558,7 @@ Partial Public Class frmSystemStatus
             Select Case True
                 ' The single value read here is shown until the 14-value read of the same address
                 ' further down replaces it in txtRTDTemp.
-                Case MDINGN.ModbusRead(4171, 1, 4, 0, 0)
+                Case MDINGN.ModbusRead(4171, 1, 4, gRealtype, gSwapByte)
                     txtRTDTemp.Text = (gRealValStruc.RealVal(0))
 
                 Case Else
@@ -569,7 +569,7 @@ Partial Public Class frmSystemStatus
 
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(3081, 1, 4, 0, 0)
+                Case MDINGN.ModbusRead(3081, 1, 4, gRealtype, gSwapByte)
                     txtCPUTemp.Text = (gRealValStruc.RealVal(0))
 
                 Case Else
@@ -580,7 +580,7 @@ Partial Public Class frmSystemStatus
 
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(4131, 14, 4, 4, 0)
+                Case MDINGN.ModbusRead(4131, 14, 4, gULongType, gSwapByte)
                     ' The error words go into text boxes first, and the decodes below parse them
                     ' back with CLng. The decodes run only after this read succeeded, since a
                     ' failure leaves the method before reaching them.
@@ -1218,7 +1218,7 @@ Partial Public Class frmSystemStatus
             Select Case True
                 ' Index 0 of this block overwrites the RTD temperature shown from the earlier
                 ' single read in this branch.
-                Case MDINGN.ModbusRead(4171, 14, 4, 0, 0)
+                Case MDINGN.ModbusRead(4171, 14, 4, gRealtype, gSwapByte)
                     txtRTDTemp.Text = (gRealValStruc.RealVal(0))
                     txtAIRaw.Text = (gRealValStruc.RealVal(1))
                     txtIBPTemp.Text = (gRealValStruc.RealVal(2))
@@ -1237,7 +1237,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(4521, 2, 3, 4, 0)
+                Case MDINGN.ModbusRead(4521, 2, 3, gULongType, gSwapByte)
                     txtWCount1.Text = CStr(gUnsignLongValStruc.LongVal(0))
                     txtMinWCount1.Text = CStr(gUnsignLongValStruc.LongVal(1))
 
@@ -1249,7 +1249,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(2376, 1, 3, 2, 0)
+                Case MDINGN.ModbusRead(2376, 1, 3, gInttype, gSwapByte)
                     txtLastTC.Text = (gIntValStruc.IntVal(0))
                 Case Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)  '  error
@@ -1258,7 +1258,7 @@ Partial Public Class frmSystemStatus
             End Select
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(4195, 1, 4, 0, 0)
+                Case MDINGN.ModbusRead(4195, 1, 4, gRealtype, gSwapByte)
                     txtStableHVStep1.Text = (gRealValStruc.RealVal(0))
                 Case Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)  '  error
@@ -1268,7 +1268,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(4545, 3, 3, 0, 0)
+                Case MDINGN.ModbusRead(4545, 3, 3, gRealtype, gSwapByte)
                     txtLasHVControl1.Text = (gRealValStruc.RealVal(0))
                     txtLastHVStep1.Text = (gRealValStruc.RealVal(1))
                     txtLastTemp.Text = (gRealValStruc.RealVal(2))
@@ -1279,7 +1279,7 @@ Partial Public Class frmSystemStatus
             End Select
             System.Threading.Thread.Sleep(50)
             Select Case True
-                Case MDINGN.ModbusRead(2901, 4, 4, 2, 0)
+                Case MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte)
                     txtIBPVersion.Text = Format((gIntValStruc.IntVal(0)), "00") + "." + Format((gIntValStruc.IntVal(1)), "000") + Chr(gIntValStruc.IntVal(2)) + Chr(gIntValStruc.IntVal(3))
                 Case Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)  '  error
@@ -1289,7 +1289,7 @@ Partial Public Class frmSystemStatus
             System.Threading.Thread.Sleep(50)
 
             Select Case True
-                Case MDINGN.ModbusRead(2905, 20, 4, 2, 0)
+                Case MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte)
                     txtCompileDTIBP.Text = ""
                     ' Twenty character codes joined without the two-space gap that the other build
                     ' dates get after index 10.
@@ -1306,7 +1306,7 @@ Partial Public Class frmSystemStatus
             If TabControl1.SelectedTab Is TabPage3 Then
 
                 Select Case True
-                    Case MDINGN.ModbusRead(2371, 1, 3, 2, 0)
+                    Case MDINGN.ModbusRead(2371, 1, 3, gInttype, gSwapByte)
                         ' A flag of 1 marks both HV channel labels with an asterisk; any other
                         ' value shows them without it.
                         If gIntValStruc.IntVal(0) = 1 Then
@@ -1330,7 +1330,7 @@ Partial Public Class frmSystemStatus
                     ' error bits 0 to 5. Each combo is rebuilt with the same count-then-number
                     ' scheme. Example: LongVal(1) = 5 lists "MCF54451 INIT (1 of 2)" and "SYS INIT
                     ' (2 of 2)".
-                    Case MDINGN.ModbusRead(3109, 3, 4, 4, 0)
+                    Case MDINGN.ModbusRead(3109, 3, 4, gULongType, gSwapByte)
                         StartBit = 0
                         ErrCount = 0
 

@@ -35,7 +35,7 @@ PowerSupply:
       ' gRealValStruc and 4 by gUnsignLongValStruc. Changing that argument means reading a
       ' different buffer. Six values are requested here but only slots 0, 1, 4 and 5 are shown. If
       ' this read fails, there is no beep and the refresh carries on with the version read.
-      If MDINGN.ModbusRead(2081, 6, 4, 2, 0) = True Then
+      If MDINGN.ModbusRead(2081, 6, 4, gInttype, gSwapByte) = True Then
          ' A code that has no Case, for example 4, changes nothing, so the box keeps its previous
          ' text.
          Select Case gIntValStruc.IntVal(0)
@@ -59,7 +59,7 @@ PowerSupply:
       Threading.Thread.Sleep(10)
 
 IBPVERSION:
-      If MDINGN.ModbusRead(2901, 4, 4, 2, 0) = True Then
+      If MDINGN.ModbusRead(2901, 4, 4, gInttype, gSwapByte) = True Then
          ' Two numbers and two character codes form the version. For example, 3, 12, 65 and 66
          ' give "03.012AB".
          txtIBPVersion.Text = Format(gIntValStruc.IntVal(0), "00") & "." & Format(gIntValStruc.IntVal(1), "000") & Chr(gIntValStruc.IntVal(2)) & Chr(gIntValStruc.IntVal(3))
@@ -75,7 +75,7 @@ IBPVERSION:
 
 COMPILEDT:
       ' Twenty registers, each holding one character code, are joined in register order.
-      If MDINGN.ModbusRead(2905, 20, 4, 2, 0) = True Then
+      If MDINGN.ModbusRead(2905, 20, 4, gInttype, gSwapByte) = True Then
          ' The box is cleared first because the loop appends to it. Without the clear, each
          ' refresh would add a second copy of the date.
          txtCompileDTIBP.Text = ""
@@ -93,7 +93,7 @@ AdcInput:
       Cursor = Cursors.WaitCursor
       ' The 14 reals arrive in register order and are mapped by slot index. Adding or moving a
       ' reading means changing both the count and the slot mapping below.
-      If MDINGN.ModbusRead(51795, 14, 4, 0, 0) = True Then
+      If MDINGN.ModbusRead(51795, 14, 4, gRealtype, gSwapByte) = True Then
          txtADCVref1024V.Text = gRealValStruc.RealVal(0)
          txtADC5VMonitorInput.Text = gRealValStruc.RealVal(1)
          txtADC12VMonitorInput.Text = gRealValStruc.RealVal(2)
@@ -120,7 +120,7 @@ AdcInput:
 Arealtime:
       Cursor = Cursors.WaitCursor
       ' A single real is read here and shown as the RTD temperature.
-      If MDINGN.ModbusRead(51015, 1, 4, 0, 0) = True Then
+      If MDINGN.ModbusRead(51015, 1, 4, gRealtype, gSwapByte) = True Then
          txtRTDTemperature.Text = gRealValStruc.RealVal(0)
       Else
          My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -131,7 +131,7 @@ Arealtime:
 
 PulseValue:
       ' Slot 0 goes to the "avgs" box and slot 1 to the "avg" box.
-      If MDINGN.ModbusRead(51791, 2, 4, 0, 0) = True Then
+      If MDINGN.ModbusRead(51791, 2, 4, gRealtype, gSwapByte) = True Then
          txtPulsesignalAmpavgs.Text = gRealValStruc.RealVal(0)
          txtPulsesignalAmpavg.Text = gRealValStruc.RealVal(1)
       Else
@@ -146,7 +146,7 @@ SysErr1:
       Threading.Thread.Sleep(10)
       ' Three 32-bit words arrive in this order: system error 1, system error 2 and the software
       ' error word.
-      If MDINGN.ModbusRead(51001, 3, 4, 4, 0) = True Then
+      If MDINGN.ModbusRead(51001, 3, 4, gULongType, gSwapByte) = True Then
          ' The sections below parse this text back with CLng for every bit test. It must therefore
          ' stay a plain decimal integer, and any other formatting would stop the tests from
          ' matching.
@@ -702,7 +702,7 @@ SysEvent:
       ' The summary is one 32-bit value, and the sixteen lowest bits are decoded. Unlike the error
       ' words, the bits are tested on the buffer value itself rather than on the box text. The raw
       ' number still goes to txtSystemStatusSummary.
-      If MDINGN.ModbusRead(51007, 1, 4, 4, 0) = True Then
+      If MDINGN.ModbusRead(51007, 1, 4, gULongType, gSwapByte) = True Then
          ' The raw summary value is shown as text before it is decoded.
          txtSystemStatusSummary.Text = gUnsignLongValStruc.LongVal(0)
          If (CLng(gUnsignLongValStruc.LongVal(0)) And &H1) = &H1 Then x = x + 1

@@ -49,7 +49,7 @@ Partial Public Class frmTalratraDetector
         ' Third argument 16 is the Modbus write-multiple-registers code; 3 and 4 in the reads are
         ' read-holding and read-input registers. The fourth argument tracks the buffer: 6 is used
         ' with gUIntValStruc, 2 with gIntValStruc and 0 with gRealValStruc throughout this form.
-        If Not MDINGN.ModbusWrite(50022, 24, 16, 6, 0) Then
+        If Not MDINGN.ModbusWrite(50022, 24, 16, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -71,7 +71,7 @@ Partial Public Class frmTalratraDetector
 
         ' Reached only if the threshold write succeeded. A failure in either write exits before
         ' WriteFlash, so nothing from this submit is saved to flash.
-        If Not MDINGN.ModbusWrite(52201, 8, 16, 0, 0) Then
+        If Not MDINGN.ModbusWrite(52201, 8, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -102,7 +102,7 @@ SubmitError:
     Sub RefreshAIR()
         On Error Resume Next
         '=======================================
-        If Not MDINGN.ModbusRead(2011, 8, 3, 2, 0) Then '02011~02018(2010+1~2010+8 in dec)
+        If Not MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then '02011~02018(2010+1~2010+8 in dec)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -126,7 +126,7 @@ SubmitError:
         End If
         System.Threading.Thread.Sleep(10)
         '=======================================
-        If Not MDINGN.ModbusRead(4033, 11, 3, 0, 0) Then '14033~14043(4032+1~4032+11 in dec)
+        If Not MDINGN.ModbusRead(4033, 11, 3, gRealtype, gSwapByte) Then '14033~14043(4032+1~4032+11 in dec)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -147,7 +147,7 @@ SubmitError:
         End If
         System.Threading.Thread.Sleep(10)
         '=======================================
-        If Not MDINGN.ModbusRead(2006, 1, 4, 2, 0) Then '02006, point 6 (2005+1) in dec
+        If Not MDINGN.ModbusRead(2006, 1, 4, gInttype, gSwapByte) Then '02006, point 6 (2005+1) in dec
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -176,7 +176,7 @@ SubmitError:
         End If
         System.Threading.Thread.Sleep(10)
         '=======================================
-        If Not MDINGN.ModbusRead(4007, 2, 4, 0, 0) Then '14007~14012(4006+1~4006+2 in dec)
+        If Not MDINGN.ModbusRead(4007, 2, 4, gRealtype, gSwapByte) Then '14007~14012(4006+1~4006+2 in dec)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -207,7 +207,7 @@ SubmitError:
         gIntValStruc.IntVal(6) = cbxCALPointR.SelectedIndex
         gIntValStruc.IntVal(7) = cbxRTDWireType.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(2011, 8, 16, 2, 0) Then '02011~02018(2010+1~2010+8 in dec)
+        If Not MDINGN.ModbusWrite(2011, 8, 16, gInttype, gSwapByte) Then '02011~02018(2010+1~2010+8 in dec)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -216,7 +216,7 @@ SubmitError:
         ' The write below covers slots 0-4. Slots 2 and 3 keep the values just read from the
         ' device. The EU and raw calibration points in slots 5-10 are displayed but never written
         ' by this form.
-        If Not MDINGN.ModbusRead(4033, 5, 3, 0, 0) Then
+        If Not MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -226,7 +226,7 @@ SubmitError:
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
 
         System.Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusWrite(4033, 5, 16, 0, 0) Then '14033~14043(4032+1~4032+11 in dec)
+        If Not MDINGN.ModbusWrite(4033, 5, 16, gRealtype, gSwapByte) Then '14033~14043(4032+1~4032+11 in dec)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -282,7 +282,7 @@ SubmitError:
         Cursor = Cursors.WaitCursor
         ' Reads 22 unsigned values starting at 50001. Slots 10, 18 and 19 are not displayed. The
         ' dead zones are the last two, 50021 and 50022.
-        If Not MDINGN.ModbusRead(50001, 22, 4, 6, 0) Then
+        If Not MDINGN.ModbusRead(50001, 22, 4, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -313,7 +313,7 @@ SubmitError:
         System.Threading.Thread.Sleep(50)
         ' Register 50011 also falls inside the block above as slot 10. It is read again on its own
         ' through the signed buffer for the bin number.
-        If Not MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+        If Not MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default
@@ -324,7 +324,7 @@ SubmitError:
         End If
 
         System.Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusRead(51823, 2, 4, 0, 0) Then
+        If Not MDINGN.ModbusRead(51823, 2, 4, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
 
             Cursor = Cursors.Default

@@ -26,7 +26,7 @@ Partial Public Class frmTalratraDetector
         ' Each ModbusRead fills a shared global buffer chosen by the fourth argument: 2 fills
         ' gIntValStruc, 6 fills gUIntValStruc and 0 fills gRealValStruc. The next read
         ' overwrites it, so every value must be copied into the form before the next call.
-        If MDINGN.ModbusRead(50011, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50011, 4, 3, gInttype, gSwapByte) Then
             ' The raw register value becomes SelectedIndex. Each combo box's item list must
             ' stay in the device's code order, or the wrong item is shown and the wrong code
             ' is written back.
@@ -41,7 +41,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50114, 1, 3, 6, 0) Then
+        If MDINGN.ModbusRead(50114, 1, 3, gUInttype, gSwapByte) Then
 
             cbxProjectPolyOrder.SelectedIndex = gUIntValStruc.IntVal(0)
         Else
@@ -52,7 +52,7 @@ Partial Public Class frmTalratraDetector
 
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(52217, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52217, 1, 3, gRealtype, gSwapByte) Then
             txtHVValue0.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -62,7 +62,7 @@ Partial Public Class frmTalratraDetector
         Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(50105, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50105, 1, 3, gInttype, gSwapByte) Then
 
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
@@ -79,7 +79,7 @@ Partial Public Class frmTalratraDetector
 
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(52333, 3, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52333, 3, 3, gRealtype, gSwapByte) Then
             txtStartPosition.Text = gRealValStruc.RealVal(0)
             txtTouchAngle.Text = gRealValStruc.RealVal(1)
             txtTouchPosition.Text = gRealValStruc.RealVal(2)
@@ -89,7 +89,7 @@ Partial Public Class frmTalratraDetector
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50020, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50020, 2, 3, gInttype, gSwapByte) Then
             cbxBinSize.SelectedIndex = gIntValStruc.IntVal(0)
             cbxDetectorLength.SelectedIndex = gIntValStruc.IntVal(1)
         Else
@@ -99,7 +99,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50101, 3, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50101, 3, 3, gInttype, gSwapByte) Then
             cbxDetectorType.SelectedIndex = gIntValStruc.IntVal(0)
             cbxNumberofDetector.SelectedIndex = gIntValStruc.IntVal(1)
             cbxDetectorDirection.SelectedIndex = gIntValStruc.IntVal(2)
@@ -110,7 +110,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
 
             cbxReconstructionMethod.SelectedIndex = gIntValStruc.IntVal(0)
         Else
@@ -120,7 +120,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(52355, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52355, 1, 3, gRealtype, gSwapByte) Then
             txtHistogramTimeConstant.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -130,7 +130,7 @@ Partial Public Class frmTalratraDetector
         Thread.Sleep(10)
 
 
-        If MDINGN.ModbusRead(52377, 10, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52377, 10, 3, gRealtype, gSwapByte) Then
             txtDetectorCoeffa0.Text = gRealValStruc.RealVal(0)
             txtDetectorCoeffa1.Text = gRealValStruc.RealVal(1)
             txtDetectorCoeffa2.Text = gRealValStruc.RealVal(2)
@@ -148,7 +148,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50215, 3, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50215, 3, 3, gInttype, gSwapByte) Then
             ' Both thresholds are shown as plain integers. The third value in the block is a
             ' combo index.
             txtMinThresholdHold.Text = gIntValStruc.IntVal(0)
@@ -161,7 +161,7 @@ Partial Public Class frmTalratraDetector
         End If
         Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(52501, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52501, 1, 3, gRealtype, gSwapByte) Then
             txtSafeguardThreshold.Text = gRealValStruc.RealVal(0)
 
         Else
@@ -171,7 +171,7 @@ Partial Public Class frmTalratraDetector
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(52329, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52329, 1, 3, gRealtype, gSwapByte) Then
             txtDetectorDeadZone.Text = gRealValStruc.RealVal(0)
 
         Else
@@ -205,7 +205,7 @@ Partial Public Class frmTalratraDetector
         gIntValStruc.IntVal(1) = cbxHV1.SelectedIndex
         gIntValStruc.IntVal(2) = cbxSourceType.SelectedIndex
         gIntValStruc.IntVal(3) = cbxCALSTDControl.SelectedIndex
-        If MDINGN.ModbusWrite(50011, 4, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(50011, 4, 16, gInttype, gSwapByte) = True Then
         Else
             ' A failed write stops the sequence. Blocks already sent are not undone, and the
             ' flash save at the end is skipped.
@@ -216,7 +216,7 @@ Partial Public Class frmTalratraDetector
         Me.Cursor = Cursors.WaitCursor
         Thread.Sleep(50)
         gRealValStruc.RealVal(0) = txtHVValue0.Text
-        If MDINGN.ModbusWrite(52217, 1, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52217, 1, 16, gRealtype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -228,7 +228,7 @@ Partial Public Class frmTalratraDetector
 
         ' This block goes through the unsigned buffer (type 6), the same one its read uses.
         gUIntValStruc.IntVal(0) = cbxProjectPolyOrder.SelectedIndex
-        If MDINGN.ModbusWrite(50114, 1, 16, 6, 0) = True Then
+        If MDINGN.ModbusWrite(50114, 1, 16, gUInttype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -239,7 +239,7 @@ Partial Public Class frmTalratraDetector
         gRealValStruc.RealVal(0) = txtStartPosition.Text
         gRealValStruc.RealVal(1) = txtTouchAngle.Text
         gRealValStruc.RealVal(2) = txtTouchPosition.Text
-        If MDINGN.ModbusWrite(52333, 3, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52333, 3, 16, gRealtype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -248,7 +248,7 @@ Partial Public Class frmTalratraDetector
         Thread.Sleep(50)
         gIntValStruc.IntVal(0) = cbxBinSize.SelectedIndex
         gIntValStruc.IntVal(1) = cbxDetectorLength.SelectedIndex
-        If MDINGN.ModbusWrite(50020, 2, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(50020, 2, 16, gInttype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -259,7 +259,7 @@ Partial Public Class frmTalratraDetector
         gIntValStruc.IntVal(0) = cbxDetectorType.SelectedIndex
         gIntValStruc.IntVal(1) = cbxNumberofDetector.SelectedIndex
         gIntValStruc.IntVal(2) = cbxDetectorDirection.SelectedIndex
-        If MDINGN.ModbusWrite(50101, 3, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(50101, 3, 16, gInttype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -268,7 +268,7 @@ Partial Public Class frmTalratraDetector
         Thread.Sleep(50)
         Me.Cursor = Cursors.WaitCursor
         gIntValStruc.IntVal(0) = cbxReconstructionMethod.SelectedIndex
-        If MDINGN.ModbusWrite(50106, 1, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(50106, 1, 16, gInttype, gSwapByte) = True Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -277,7 +277,7 @@ Partial Public Class frmTalratraDetector
         End If
 
         gRealValStruc.RealVal(0) = txtHistogramTimeConstant.Text
-        If MDINGN.ModbusWrite(52355, 1, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52355, 1, 16, gRealtype, gSwapByte) = True Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -295,7 +295,7 @@ Partial Public Class frmTalratraDetector
         gRealValStruc.RealVal(7) = txtDetectorCoeffa7.Text
         gRealValStruc.RealVal(8) = txtDetectorCoeffa8.Text
         gRealValStruc.RealVal(9) = txtDetectorCoeffa9.Text
-        If MDINGN.ModbusWrite(52377, 10, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52377, 10, 16, gRealtype, gSwapByte) = True Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -308,7 +308,7 @@ Partial Public Class frmTalratraDetector
         gIntValStruc.IntVal(0) = txtMinThresholdHold.Text
         gIntValStruc.IntVal(1) = txtMaxThresholdHold.Text
         gIntValStruc.IntVal(2) = cbxXrayThreshold.SelectedIndex
-        If MDINGN.ModbusWrite(50215, 3, 16, 2, 0) = True Then
+        If MDINGN.ModbusWrite(50215, 3, 16, gInttype, gSwapByte) = True Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
@@ -318,7 +318,7 @@ Partial Public Class frmTalratraDetector
 
         Thread.Sleep(50)
         gRealValStruc.RealVal(0) = txtSafeguardThreshold.Text
-        If MDINGN.ModbusWrite(52501, 1, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52501, 1, 16, gRealtype, gSwapByte) = True Then
 
 
         Else
@@ -329,7 +329,7 @@ Partial Public Class frmTalratraDetector
 
         Thread.Sleep(10)
         gRealValStruc.RealVal(0) = txtDetectorDeadZone.Text
-        If MDINGN.ModbusWrite(52329, 1, 16, 0, 0) = True Then
+        If MDINGN.ModbusWrite(52329, 1, 16, gRealtype, gSwapByte) = True Then
 
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -458,7 +458,7 @@ SubmitError:
         Thread.Sleep(10)
         ' There are 24 consecutive unsigned values: 8 low, then 8 high, then 8 sum thresholds.
         ' Channel n sits at n, 8+n and 16+n, so txtAMPHighThreshold3 is index 11.
-        If MDINGN.ModbusRead(50022, 24, 3, 6, 0) Then
+        If MDINGN.ModbusRead(50022, 24, 3, gUInttype, gSwapByte) Then
             txtAMPLowThreshold0.Text = gUIntValStruc.IntVal(0)
             txtAMPLowThreshold1.Text = gUIntValStruc.IntVal(1)
             txtAMPLowThreshold2.Text = gUIntValStruc.IntVal(2)
@@ -492,7 +492,7 @@ SubmitError:
         Thread.Sleep(10)
 
         ' Eight resistance ratios, one per channel, are read as reals in channel order.
-        If MDINGN.ModbusRead(52201, 8, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52201, 8, 3, gRealtype, gSwapByte) Then
             txtResistanceRatio0.Text = gRealValStruc.RealVal(0)
             txtResistanceRatio1.Text = gRealValStruc.RealVal(1)
             txtResistanceRatio2.Text = gRealValStruc.RealVal(2)

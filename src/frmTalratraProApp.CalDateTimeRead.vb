@@ -159,7 +159,7 @@ Partial Public Class frmTalratraProApp
 
         ' The reconstruction method goes to register 50106 as a single value staged in IntVal(0).
         ' If this write fails, the unit write and WriteFlash are both skipped.
-        If Not MDINGN.ModbusWrite(50106, 1, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(50106, 1, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -170,7 +170,7 @@ Partial Public Class frmTalratraProApp
         gIntValStruc.IntVal(1) = cbxDetectorLengthUnit.SelectedIndex
         ' The density unit and detector length unit go as two consecutive values from 50104,
         ' staged in IntVal(0) and IntVal(1) in that order.
-        If Not MDINGN.ModbusWrite(50104, 2, 16, 2, 0) Then
+        If Not MDINGN.ModbusWrite(50104, 2, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -257,7 +257,7 @@ Partial Public Class frmTalratraProApp
         ' the later reads in this pass are skipped.
         Do
 
-            If MDINGN.ModbusRead(51827, 1, 4, 0, 0) Then
+            If MDINGN.ModbusRead(51827, 1, 4, gRealtype, gSwapByte) Then
                 Percent = gRealValStruc.RealVal(0)
 
             Else
@@ -288,7 +288,7 @@ Partial Public Class frmTalratraProApp
 
         Do
 
-            If MDINGN.ModbusRead(51013, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(51013, 1, 4, gULongType, gSwapByte) Then
                 txtTimeLeftHG.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 Thread.Sleep(100)
@@ -308,7 +308,7 @@ Partial Public Class frmTalratraProApp
 
         Do
 
-            If MDINGN.ModbusRead(50020, 1, 4, 6, 0) Then
+            If MDINGN.ModbusRead(50020, 1, 4, gUInttype, gSwapByte) Then
 
                 txtNumberofProfile.Text = gUIntValStruc.IntVal(0)
 
@@ -399,7 +399,7 @@ Get_timeF0:
         ' Each failed attempt beeps, and GoTo retries until gTryOut reaches 4, so the flag gets
         ' four attempts in all. Only this first failure path restores gApp from gtempApp; a failed
         ' date read below does not.
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             timeF = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -425,7 +425,7 @@ Get_DT_Data0:
         ' The six registers from DTReg hold the three date parts in IntVal(0..2) and hours,
         ' minutes and seconds in IntVal(3..5). Format "00" pads 7 to "07", but a value above 99
         ' keeps all its digits.
-        If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte) Then
             Select Case timeF
                 Case 0
                     txtLastCALDT.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
@@ -469,7 +469,7 @@ Get_DT_Data0:
         gTryOut = 0
 Get_timeF1:
         Thread.Sleep(50)
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             timeF = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -491,7 +491,7 @@ Get_timeF1:
 Get_DT_Data1:
 
         Thread.Sleep(50)
-        If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte) Then
             Select Case timeF
                 Case 0
                     txtCALDate1.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
@@ -536,7 +536,7 @@ Get_DT_Data1:
 Get_timeF2:
 
         Thread.Sleep(50)
-        If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
             timeF = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -559,7 +559,7 @@ Get_timeF2:
 Get_DT_Data2:
 
         Thread.Sleep(50)
-        If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte) Then
             Select Case timeF
                 Case 0
                     txtCALDate2.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")

@@ -28,7 +28,7 @@ Partial Public Class frmTalratraProApp
 
         ' A failed write restores the cursor and exits, so flash is saved only after a successful
         ' write.
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(54085, 1, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(54085, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)  ' Error sound
             Cursor = Cursors.Default
             Exit Sub

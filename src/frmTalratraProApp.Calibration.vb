@@ -40,7 +40,7 @@ Partial Public Class frmTalratraProApp
 
         ' If the point count cannot be read, Load stops here, so neither the timer nor
         ' mReadmeasurement is set.
-        If (MDINGN.ModbusRead(50245, 1, 3, 2, 0) = True) Then
+        If (MDINGN.ModbusRead(50245, 1, 3, gInttype, gSwapByte) = True) Then
             CalPoint = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -157,7 +157,7 @@ Partial Public Class frmTalratraProApp
 
         ' 16 is the Modbus write-multiple-registers function code. The value written is the one
         ' placed in gIntValStruc.IntVal(0) just before the call.
-        If (MDINGN.ModbusWrite(50242, 1, 16, 2, 0) = True) Then
+        If (MDINGN.ModbusWrite(50242, 1, 16, gInttype, gSwapByte) = True) Then
 
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -176,7 +176,7 @@ Partial Public Class frmTalratraProApp
         ' Each calibration point has its own cycle-time and density registers, so these writes
         ' must follow the point chosen above.
         If cbxCALPoint.Text = "1" Then
-            If (MDINGN.ModbusWrite(50237, 1, 16, 2, 0) = True) Then
+            If (MDINGN.ModbusWrite(50237, 1, 16, gInttype, gSwapByte) = True) Then
 
             Else
                 Me.Cursor = Cursors.WaitCursor
@@ -187,7 +187,7 @@ Partial Public Class frmTalratraProApp
             End If
         ElseIf cbxCALPoint.Text = "2" Then
 
-            If (MDINGN.ModbusWrite(50238, 1, 16, 2, 0) = True) Then
+            If (MDINGN.ModbusWrite(50238, 1, 16, gInttype, gSwapByte) = True) Then
 
             Else
                 Me.Cursor = Cursors.WaitCursor
@@ -209,7 +209,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         If cbxCALPoint.Text = "1" Then
-            If (MDINGN.ModbusWrite(52543, 1, 16, 0, 0) = True) Then
+            If (MDINGN.ModbusWrite(52543, 1, 16, gRealtype, gSwapByte) = True) Then
             Else
 
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -217,7 +217,7 @@ Partial Public Class frmTalratraProApp
                 Exit Sub
             End If
         ElseIf cbxCALPoint.Text = "2" Then
-            If (MDINGN.ModbusWrite(54085, 1, 16, 0, 0) = True) Then
+            If (MDINGN.ModbusWrite(54085, 1, 16, gRealtype, gSwapByte) = True) Then
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -236,7 +236,7 @@ RetryStartCAL:
         Thread.Sleep(50)
         gIntValStruc.IntVal(0) = 1
 
-        If (MDINGN.ModbusWrite(50239, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(50239, 1, 16, gInttype, gSwapByte)) Then
             btnStartCAL.Enabled = False
             btnAbortCAL.Enabled = True
             btnAcceptCAL.Enabled = False
@@ -298,7 +298,7 @@ RetryStartCAL:
         Me.Cursor = Cursors.Default
         Application.DoEvents()
 retryRefreshCAL:
-        If (MDINGN.ModbusRead(51013, 1, 4, 4, 0) = True) Then
+        If (MDINGN.ModbusRead(51013, 1, 4, gULongType, gSwapByte) = True) Then
             txtTimeLeftCAL.Text = gUnsignLongValStruc.LongVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -315,7 +315,7 @@ retryRefreshCAL:
 
         If cbxCALPoint.Text = "1" Then
 retyCALSampling1:
-            If (MDINGN.ModbusRead(54083, 1, 3, 4, 0) = True) Then
+            If (MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) = True) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -331,7 +331,7 @@ retyCALSampling1:
         ElseIf cbxCALPoint.Text = "2" Then
 
 retyCALSampling2:
-            If (MDINGN.ModbusRead(55623, 1, 3, 4, 0) = True) Then
+            If (MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) = True) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -349,7 +349,7 @@ retyCALSampling2:
         Thread.Sleep(10)
 
 retryreadCALStatus:
-        If (MDINGN.ModbusRead(50236, 1, 3, 6, 0) = True) Then
+        If (MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) = True) Then
             ' Codes 1 to 4 are the device's calibration states. Any other code is shown as "Idle".
             Select Case (gUIntValStruc.IntVal(0))
 
@@ -387,7 +387,7 @@ retryCheckCALReady:
             gTryOut = gTryOut + 1
             If gTryOut < 4 Then
 retryAutoAbortCALbycommError:
-                If (MDINGN.ModbusRead(2042, 1, 4, 2, 0) = True) Then
+                If (MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) = True) Then
                     ' A value of 1 means the calibration was aborted by the device. Polling stops
                     ' and only Start is left enabled. Any other value enables Accept.
                     If gIntValStruc.IntVal(0) = 1 Then
@@ -424,7 +424,7 @@ retryAutoAbortCALbycommError:
             gRefresh = False
         ElseIf lblStatus.Text = "Idle" Then
 retryAutoAbortCALdbyIdle:
-            If (MDINGN.ModbusRead(2042, 1, 4, 2, 0) = True) Then
+            If (MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) = True) Then
                 If gIntValStruc.IntVal(0) = 1 Then
                     lblAutoAbortCAL.Text = "Aborted by System"
                     btnAcceptCAL.Enabled = False
@@ -468,7 +468,7 @@ retryAutoAbortCALdbyIdle:
 
         ' 1 written to 50241 accepts the calibration; Reject writes 2 to the same register.
         gIntValStruc.IntVal(0) = 1
-        If (MDINGN.ModbusWrite(50241, 1, 16, 2, 0) = True) Then
+        If (MDINGN.ModbusWrite(50241, 1, 16, gInttype, gSwapByte) = True) Then
             btnAcceptCAL.Enabled = False
 
             btnRejectCAL.Enabled = False
@@ -492,7 +492,7 @@ retryAutoAbortCALdbyIdle:
 retryCheckStatusAcceptCAL:
         Thread.Sleep(1000)
         Me.Cursor = Cursors.Default
-        If (MDINGN.ModbusRead(50236, 1, 3, 6, 0) = True) Then
+        If (MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) = True) Then
             Select Case (gUIntValStruc.IntVal(0))
 
                 Case 1
@@ -521,7 +521,7 @@ retryCheckStatusAcceptCAL:
 
         If cbxCALPoint.Text = "1" Then
 retyCALSampling3:
-            If (MDINGN.ModbusRead(54083, 1, 3, 4, 0)) Then
+            If (MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte)) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -532,7 +532,7 @@ retyCALSampling3:
 
         ElseIf cbxCALPoint.Text = "2" Then
 retyCALSampling4:
-            If (MDINGN.ModbusRead(55623, 1, 3, 4, 0)) Then
+            If (MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte)) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -556,7 +556,7 @@ retyCALSampling4:
         Thread.Sleep(100)
         gIntValStruc.IntVal(0) = 2
 
-        If (MDINGN.ModbusWrite(50241, 1, 16, 2, 0) = True) Then
+        If (MDINGN.ModbusWrite(50241, 1, 16, gInttype, gSwapByte) = True) Then
             btnAcceptCAL.Enabled = False
 
             btnRejectCAL.Enabled = False
@@ -573,7 +573,7 @@ retyCALSampling4:
 retryCheckStatusRejectCAL:
         Thread.Sleep(1000)
         Me.Cursor = Cursors.Default
-        If (MDINGN.ModbusRead(50236, 1, 3, 6, 0) = True) Then
+        If (MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) = True) Then
             Select Case (gUIntValStruc.IntVal(0))
 
                 Case 1
@@ -633,7 +633,7 @@ retryCheckStatusRejectCAL:
 retryLength:
         ' In these calls the fourth argument selects which global receives the value: 2 for
         ' gIntValStruc, 4 for gUnsignLongValStruc, 0 for gRealValStruc and 6 for gUIntValStruc.
-        If (MDINGN.ModbusRead(51823, 1, 4, 0, 0) = True) Then
+        If (MDINGN.ModbusRead(51823, 1, 4, gRealtype, gSwapByte) = True) Then
             txtDetectorLength.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -642,7 +642,7 @@ retryLength:
         End If
         Thread.Sleep(10)
 retryUnit:
-        If (MDINGN.ModbusRead(50105, 1, 3, 2, 0) = True) Then
+        If (MDINGN.ModbusRead(50105, 1, 3, gInttype, gSwapByte) = True) Then
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -654,7 +654,7 @@ WarmingUp:
         Thread.Sleep(50)
 
 retryBinNumber:
-        If (MDINGN.ModbusRead(50011, 1, 4, 2, 0) = True) Then
+        If (MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) = True) Then
             txtBinNumber.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -664,7 +664,7 @@ retryBinNumber:
         Thread.Sleep(10)
 
 retryinputCALdensity:
-        If (MDINGN.ModbusRead(52543, 1, 3, 0, 0) = True) Then
+        If (MDINGN.ModbusRead(52543, 1, 3, gRealtype, gSwapByte) = True) Then
             txtCALDensity1.Text = gRealValStruc.RealVal(0)
 
         Else
@@ -678,7 +678,7 @@ retryTotalCount:
         ' The total count comes from the register of the currently selected point. If no point is
         ' selected, the box is left unchanged.
         If cbxCALPoint.Text = "1" Then
-            If (MDINGN.ModbusRead(54083, 1, 3, 4, 0) = True) Then
+            If (MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) = True) Then
                 txtTotalCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -686,7 +686,7 @@ retryTotalCount:
                 Exit Sub
             End If
         ElseIf cbxCALPoint.Text = "2" Then
-            If (MDINGN.ModbusRead(55623, 1, 3, 4, 0) = True) Then
+            If (MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) = True) Then
                 txtTotalCount1.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)

@@ -32,7 +32,7 @@ Partial Public Class frmTalratraProApp
 
         ' Each read that fails beeps and leaves the method, so the grid and btnSubmitDG2 keep
         ' their previous state.
-        If MDINGN.ModbusRead(51823, 1, 4, 0, 0) Then 'HCHO Detector Length
+        If MDINGN.ModbusRead(51823, 1, 4, gRealtype, gSwapByte) Then 'HCHO Detector Length
             txtDetectorLength.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -41,7 +41,7 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(10)
         '' READ Detector Length Unit
-        If MDINGN.ModbusRead(50105, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50105, 1, 3, gInttype, gSwapByte) Then
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -50,7 +50,7 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(50)
         '' Read Distance to Bin Number
-        If MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then 'Bin Number
+        If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then 'Bin Number
             txtBinNumber.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -58,7 +58,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10) '' READ Cal Density 2
-        If MDINGN.ModbusRead(54085, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(54085, 1, 3, gRealtype, gSwapByte) Then
             txtCALDensity2.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -66,7 +66,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10) '' READ Total Averaged Count
-        If MDINGN.ModbusRead(55623, 1, 3, 4, 0) Then
+        If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) Then
             txtTotalCount2.Text = gUnsignLongValStruc.LongVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -176,7 +176,7 @@ Partial Public Class frmTalratraProApp
             ' read there and ends the loop.
             If icount > 25 Then
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, gRealtype, gSwapByte) Then
                         For i = 0 To 24
                             sngHistogram(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -199,7 +199,7 @@ Partial Public Class frmTalratraProApp
                 Thread.Sleep(100)
                 gTryOut = 0
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 3, gRealtype, gSwapByte) Then
                         For i = 0 To icount - 1
                             sngHistogram(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -239,7 +239,7 @@ Partial Public Class frmTalratraProApp
             gTryOut = 0
             If icount > 25 Then
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, gRealtype, gSwapByte) Then
                         For i = 0 To 24
                             sngElevation(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -258,7 +258,7 @@ Partial Public Class frmTalratraProApp
             Else
                 gTryOut = 0
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 4, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 4, gRealtype, gSwapByte) Then
                         For i = 0 To icount - 1
                             sngElevation(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -296,7 +296,7 @@ Partial Public Class frmTalratraProApp
             gTryOut = 0
             If icount > 25 Then
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, gRealtype, gSwapByte) Then
                         For i = 0 To 24
                             sngProfile(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -315,7 +315,7 @@ Partial Public Class frmTalratraProApp
             Else
                 gTryOut = 0
                 Do
-                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 4, 0, 0) Then
+                    If MDINGN.ModbusRead(StartIndex + 50 * j, icount, 4, gRealtype, gSwapByte) Then
                         For i = 0 To icount - 1
                             sngProfile(i + 25 * j) = gRealValStruc.RealVal(i)
                         Next
@@ -384,7 +384,7 @@ Partial Public Class frmTalratraProApp
 
         '' READ 40246 Set CAL Point
         Dim CalPointNum As Integer
-        If MDINGN.ModbusRead(50245, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50245, 1, 3, gInttype, gSwapByte) Then
             CalPointNum = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -404,7 +404,7 @@ Partial Public Class frmTalratraProApp
 
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50242, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50242, 1, 3, gInttype, gSwapByte) Then
             ' The register holds the point number counting from 1, so a value of 1 selects "1".
             cbxCALPoint.SelectedIndex = gIntValStruc.IntVal(0) - 1
         Else
@@ -417,7 +417,7 @@ Partial Public Class frmTalratraProApp
         ''  READ Cycle Time
         If cbxCALPoint.Text = "1" Then
 
-            If MDINGN.ModbusRead(50237, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50237, 1, 3, gInttype, gSwapByte) Then
                 txtCycleTimeCAL.Text = gIntValStruc.IntVal(0)
             Else
                 Me.Cursor = Cursors.WaitCursor
@@ -431,7 +431,7 @@ Partial Public Class frmTalratraProApp
         ElseIf cbxCALPoint.Text = "2" Then
 
             ''  READ Cycle Time
-            If MDINGN.ModbusRead(50238, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50238, 1, 3, gInttype, gSwapByte) Then
                 txtCycleTimeCAL.Text = gIntValStruc.IntVal(0)
             Else
                 Me.Cursor = Cursors.WaitCursor
@@ -445,19 +445,19 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(50)
         If cbxCALPoint.Text = "1" Then
-            If Not MDINGN.ModbusRead(52543, 1, 3, 0, 0) Then
+            If Not MDINGN.ModbusRead(52543, 1, 3, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         ElseIf cbxCALPoint.Text = "2" Then
-            If Not MDINGN.ModbusRead(54085, 1, 3, 0, 0) Then
+            If Not MDINGN.ModbusRead(54085, 1, 3, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         Else 'default
-            If Not MDINGN.ModbusRead(52543, 1, 3, 0, 0) Then
+            If Not MDINGN.ModbusRead(52543, 1, 3, gRealtype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -471,7 +471,7 @@ Partial Public Class frmTalratraProApp
         If cbxCALPoint.Text = "1" Then
 
             '' READ Average Counts 
-            If MDINGN.ModbusRead(54083, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -479,7 +479,7 @@ Partial Public Class frmTalratraProApp
                 Exit Sub
             End If
         ElseIf cbxCALPoint.Text = "2" Then
-            If MDINGN.ModbusRead(55623, 1, 3, 4, 0) Then
+            If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) Then
                 txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -496,7 +496,7 @@ Partial Public Class frmTalratraProApp
             Thread.Sleep(1000)
             Me.Cursor = Cursors.Default
 
-            If MDINGN.ModbusRead(50236, 1, 3, 6, 0) Then
+            If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) Then
                 ' The status register counts from 1: 1 is idle, 2 request received, 3 started and
                 ' 4 data ready. Any other value shows Idle without changing the buttons.
                 Select Case (gUIntValStruc.IntVal(0) - 1)
@@ -587,7 +587,7 @@ Partial Public Class frmTalratraProApp
         gIntValStruc.IntVal(0) = 1 '"Abort"
         ' The buttons and gCALRunning are reset only when the abort write succeeds; the status
         ' below is read either way.
-        If MDINGN.ModbusWrite(50240, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(50240, 1, 16, gInttype, gSwapByte) Then
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnAcceptCAL.Enabled = False
@@ -601,7 +601,7 @@ Partial Public Class frmTalratraProApp
             Thread.Sleep(1000)
             Me.Cursor = Cursors.Default
 
-            If MDINGN.ModbusRead(50236, 1, 3, 6, 0) Then
+            If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) Then
                 Select Case (gUIntValStruc.IntVal(0) - 1)
                     Case 0
                         lblStatus.Text = "Idle"
@@ -646,7 +646,7 @@ Partial Public Class frmTalratraProApp
         Me.Cursor = Cursors.WaitCursor
 
         '' READ Hold Modes"
-        If MDINGN.ModbusRead(2351, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2351, 4, 3, gInttype, gSwapByte) Then
             cbxHoldDensity.SelectedIndex = gIntValStruc.IntVal(0)
             cbxHoldFlow.SelectedIndex = gIntValStruc.IntVal(1)
             cbxHoldMass.SelectedIndex = gIntValStruc.IntVal(2)
@@ -659,7 +659,7 @@ Partial Public Class frmTalratraProApp
         End If
         Thread.Sleep(10)
         '' READ Hold Values
-        If MDINGN.ModbusRead(4501, 4, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4501, 4, 3, gRealtype, gSwapByte) Then
             txtHoldDensity.Text = gRealValStruc.RealVal(0)
             txtHoldFlow.Text = gRealValStruc.RealVal(1)
             txtHoldMass.Text = gRealValStruc.RealVal(2)

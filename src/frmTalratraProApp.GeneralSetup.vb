@@ -25,7 +25,7 @@ Partial Public Class frmTalratraProApp
         gINTValStruc.IntVal(1) = CInt(txtDecimalPlace2.Text)
         gINTValStruc.IntVal(2) = CInt(txtDecimalPlace3.Text)
         gINTValStruc.IntVal(3) = CInt(txtDecimalPlace4.Text)
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -54,7 +54,7 @@ Partial Public Class frmTalratraProApp
         Else
             gINTValStruc.IntVal(3) = cbxMeasurementType4.SelectedIndex
         End If
-        If MDINGN.ModbusWrite(50109, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50109, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmTalratraProApp
         gINTValStruc.IntVal(1) = cbxElevationBasedType2.SelectedIndex
         gINTValStruc.IntVal(2) = cbxElevationBasedType3.SelectedIndex
         gINTValStruc.IntVal(3) = cbxElevationBasedType4.SelectedIndex
-        If MDINGN.ModbusWrite(50115, 4, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50115, 4, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -86,7 +86,7 @@ Partial Public Class frmTalratraProApp
 
         ' Ten REAL values go to 52357 in this order: min and max rag layer density, elevations 1
         ' to 4, then densities 1 to 4. Text is converted to Single implicitly.
-        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
+        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -122,7 +122,7 @@ Partial Public Class frmTalratraProApp
         ' gINTValStruc is one shared buffer that every ModbusRead overwrites, so the decimal
         ' places are copied into dp1..dp4 now. They are needed for formatting after three further
         ' reads.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             dp1 = gINTValStruc.IntVal(0)
             dp2 = gINTValStruc.IntVal(1)
             dp3 = gINTValStruc.IntVal(2)
@@ -136,7 +136,7 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(10)
         ' Five values from 50108: slot 0 is the elevation-based type of measurement 1, and slots 1
         ' to 4 are measurement types 1 to 4. These are the same four values written at 50109.
-        If MDINGN.ModbusRead(50108, 5, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
             cbxElevationBasedType1.SelectedIndex = gINTValStruc.IntVal(0)
             ' The device marks the last combo entry as 255. This reverses the mapping used when
             ' submitting.
@@ -172,7 +172,7 @@ Partial Public Class frmTalratraProApp
         Me.lblM3.Text = "Measurement #3" & " (" & Me.cbxMeasurementType3.Text & ")"
         Me.lblM4.Text = "Measurement #4" & " (" & Me.cbxMeasurementType4.Text & ")"
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1ValueA.Text = ShowDecimal(gREALValStruc.RealVal(0), dp1)
             txtMea2ValueA.Text = ShowDecimal(gREALValStruc.RealVal(1), dp2)
             txtMea3ValueA.Text = ShowDecimal(gREALValStruc.RealVal(2), dp3)
@@ -183,7 +183,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gINTValStruc.IntVal(0)
             cbxDetectorLengthUnit.SelectedIndex = gINTValStruc.IntVal(1)
         Else
@@ -283,7 +283,7 @@ Partial Public Class frmTalratraProApp
             txtTouchAngle.Enabled = True
             cbxCorrectionMethod.Enabled = True
         End If
-        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then 'Reconstruction Method
+        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then 'Reconstruction Method
             cbxReconstructionMethod.SelectedIndex = gINTValStruc.IntVal(0)
             ' Reconstruction method 0 hides TabPage19, and any other method shows it.
             If cbxReconstructionMethod.SelectedIndex = 0 Then
@@ -311,7 +311,7 @@ Partial Public Class frmTalratraProApp
             txtNumberBFP.Enabled = False
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50119, 2, 3, 2, 0) Then 'Backfill Part Mode & SCAL Mode
+        If MDINGN.ModbusRead(50119, 2, 3, gInttype, gSwapByte) Then 'Backfill Part Mode & SCAL Mode
             cbxBFPartMode.SelectedIndex = gINTValStruc.IntVal(0)
             cbxBFSCALMode.SelectedIndex = gINTValStruc.IntVal(1)
         Else
@@ -320,7 +320,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(52349, 12, 3, 0, 0) Then 'Backfill Max Density Error & Max SCAL length
+        If MDINGN.ModbusRead(52349, 12, 3, gRealtype, gSwapByte) Then 'Backfill Max Density Error & Max SCAL length
             txtBFMaxDenError.Text = CStr(gREALValStruc.RealVal(0))
             txtBFMAXSCalLen.Text = CStr(gREALValStruc.RealVal(1))
         Else
@@ -331,7 +331,7 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(50)
         ' A fifth argument of 6 moves the value through gUINTValStruc, 2 through gINTValStruc and
         ' 0 through gREALValStruc.
-        If MDINGN.ModbusRead(50019, 1, 3, 6, 0) Then 'TestPoint No# of backfill part
+        If MDINGN.ModbusRead(50019, 1, 3, gUInttype, gSwapByte) Then 'TestPoint No# of backfill part
             txtNumberBFP.Text = CStr(gUINTValStruc.IntVal(0))
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -339,7 +339,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(50)
-        If MDINGN.ModbusRead(50101, 3, 3, 2, 0) Then 'Detector type, Number of detector & Detector direction
+        If MDINGN.ModbusRead(50101, 3, 3, gInttype, gSwapByte) Then 'Detector type, Number of detector & Detector direction
             cbxDetectorType.SelectedIndex = gINTValStruc.IntVal(0)
             cbxNumberofDetector.SelectedIndex = gINTValStruc.IntVal(1)
             cbxDetectorDirection.SelectedIndex = gINTValStruc.IntVal(2)
@@ -349,7 +349,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then 'Density unit
+        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then 'Density unit
             cbxDensityUnit.SelectedIndex = gINTValStruc.IntVal(0)
             cbxDetectorLengthUnit.SelectedIndex = gINTValStruc.IntVal(1)
         Else
@@ -360,7 +360,7 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(10)
         ' Beta value is slot 0 and channel flex load is slot 1. The correction factor is slot 6 of
         ' the seven values read.
-        If MDINGN.ModbusRead(52341, 7, 3, 0, 0) Then 'Beta Value, Channel flex load & Correction Factor
+        If MDINGN.ModbusRead(52341, 7, 3, gRealtype, gSwapByte) Then 'Beta Value, Channel flex load & Correction Factor
             txtBetaValue.Text = CStr(gREALValStruc.RealVal(0))
             txtChannelFlexLoad.Text = CStr(gREALValStruc.RealVal(1))
             txtCorrectionFactor.Text = CStr(gREALValStruc.RealVal(6))
@@ -370,7 +370,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50121, 1, 3, 2, 0) Then 'Correction method
+        If MDINGN.ModbusRead(50121, 1, 3, gInttype, gSwapByte) Then 'Correction method
             cbxCorrectionMethod.SelectedIndex = gINTValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -378,7 +378,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(52317, 12, 3, 0, 0) Then 'Vessel geometry--Vessel OD, Wall Thick, Insulation Thick, Liner Thick, Vessel Radius, source ele , Start point, tangent angle, tangent point & Det length
+        If MDINGN.ModbusRead(52317, 12, 3, gRealtype, gSwapByte) Then 'Vessel geometry--Vessel OD, Wall Thick, Insulation Thick, Liner Thick, Vessel Radius, source ele , Start point, tangent angle, tangent point & Det length
             txtVesselOuterDiameter.Text = CStr(gREALValStruc.RealVal(1))
             txtVesselWallThickness.Text = CStr(gREALValStruc.RealVal(2))
             txtInsulationThickness.Text = CStr(gREALValStruc.RealVal(4))
@@ -398,7 +398,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50107, 1, 3, 2, 0) Then 'Orientation
+        If MDINGN.ModbusRead(50107, 1, 3, gInttype, gSwapByte) Then 'Orientation
             cbxOriention.SelectedIndex = gINTValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -430,7 +430,7 @@ ReadFailed:
         Thread.Sleep(100)
         Cursor = Cursors.WaitCursor
         gINTValStruc.IntVal(0) = cbxNumberofDetector.SelectedIndex ' No. of Detector
-        If MDINGN.ModbusWrite(50102, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50102, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -439,7 +439,7 @@ ReadFailed:
         Cursor = Cursors.WaitCursor
         gINTValStruc.IntVal(0) = cbxBFPartMode.SelectedIndex ' Backfill Part Mode
         gINTValStruc.IntVal(1) = cbxBFSCALMode.SelectedIndex ' Backfill Partial SCAL mode
-        If MDINGN.ModbusWrite(50119, 2, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50119, 2, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -447,7 +447,7 @@ ReadFailed:
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtBFMaxDenError.Text ' Backfill Max Density Error
         gREALValStruc.RealVal(1) = txtBFMAXSCalLen.Text ' Backfill Max SCAL length
-        If MDINGN.ModbusWrite(52349, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52349, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -457,21 +457,21 @@ ReadFailed:
         ' The number of backfill parts goes through the unsigned buffer, matching the read at
         ' 50019.
         gUINTValStruc.IntVal(0) = txtNumberBFP.Text ' Number of backfill part
-        If MDINGN.ModbusWrite(50019, 1, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(50019, 1, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtBetaValue.Text ' Beta value
-        If MDINGN.ModbusWrite(52341, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52341, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtCorrectionFactor.Text ' Correction Factor
-        If MDINGN.ModbusWrite(52353, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52353, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -479,7 +479,7 @@ ReadFailed:
         Thread.Sleep(50)
         Cursor = Cursors.WaitCursor
         gINTValStruc.IntVal(0) = cbxCorrectionMethod.SelectedIndex ' Correction Method
-        If MDINGN.ModbusWrite(50121, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50121, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -488,7 +488,7 @@ ReadFailed:
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtVesselOuterDiameter.Text ' Vessel OD
         gREALValStruc.RealVal(1) = txtVesselWallThickness.Text ' Wall thickness
-        If MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52319, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -497,21 +497,21 @@ ReadFailed:
         ' Insulation and liner go to 52325, so the real at 52323 is left untouched.
         gREALValStruc.RealVal(0) = txtInsulationThickness.Text ' Insulation thickness
         gREALValStruc.RealVal(1) = txtLinerThickness.Text ' Liner Thickness
-        If MDINGN.ModbusWrite(52325, 2, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52325, 2, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(50)
         gREALValStruc.RealVal(0) = txtSourceElevation.Text ' Source elevation
-        If MDINGN.ModbusWrite(52331, 1, 16, 0, 0) = False Then
+        If MDINGN.ModbusWrite(52331, 1, 16, gRealtype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
         End If
         Thread.Sleep(50)
         gINTValStruc.IntVal(0) = cbxOriention.SelectedIndex ' Orientation
-        If MDINGN.ModbusWrite(50107, 1, 16, 2, 0) = False Then
+        If MDINGN.ModbusWrite(50107, 1, 16, gInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -551,7 +551,7 @@ GeneralFailed:
 
             ' The reconstruction method decides whether TabPage19 is shown before the measurement
             ' data is refreshed.
-            If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
                 cbxReconstructionMethod.SelectedIndex = gINTValStruc.IntVal(0)
                 If cbxReconstructionMethod.SelectedIndex = 0 Then
                     HideTabPage2(TabPage19)

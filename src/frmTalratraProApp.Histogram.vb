@@ -110,7 +110,7 @@ Partial Public Class frmTalratraProApp
 
         ' Sends the 64 integers just filled, starting at 2241. If the write is refused, it beeps
         ' and returns before the setpoints or the flash save are touched.
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(2241, 64, 16, 2, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(2241, 64, 16, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(47) = CSng(txtHoldValue16.Text)
 
         System.Threading.Thread.Sleep(10)
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4361, 48, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(4361, 48, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
@@ -243,7 +243,7 @@ Again:
         ' unchanged and mReadOK is still False. In these calls the fourth argument matches the
         ' buffer read afterwards: 0 with gRealValStruc, 2 with gIntValStruc, 6 with gUIntValStruc
         ' and 4 with gUnsignLongValStruc.
-        If Not MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+        If Not MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(200)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -260,7 +260,7 @@ Again:
         System.Threading.Thread.Sleep(100)
         gTryOut = 0
 Again2:
-        If Not MDINGN.ModbusRead(51825, 2, 4, 0, 0) Then
+        If Not MDINGN.ModbusRead(51825, 2, 4, gRealtype, gSwapByte) Then
             System.Threading.Thread.Sleep(200)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -290,7 +290,7 @@ Again2:
         System.Threading.Thread.Sleep(100)
         gTryOut = 0
 Again1:
-        If Not MDINGN.ModbusRead(50020, 1, 4, 6, 0) Then
+        If Not MDINGN.ModbusRead(50020, 1, 4, gUInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(200)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -306,7 +306,7 @@ Again1:
         System.Threading.Thread.Sleep(50)
         gTryOut = 0
 Again3:
-        If Not MDINGN.ModbusRead(51013, 1, 4, 4, 0) Then
+        If Not MDINGN.ModbusRead(51013, 1, 4, gULongType, gSwapByte) Then
             System.Threading.Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -323,7 +323,7 @@ Again3:
         System.Threading.Thread.Sleep(100)
         gTryOut = 0
 Again7:
-        If Not MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
             System.Threading.Thread.Sleep(200)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then
@@ -367,7 +367,7 @@ Again7:
 
         System.Threading.Thread.Sleep(50)
         ' Unlike the earlier reads, this selector read gets a single attempt.
-        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 0 Then ' Density
                 ReadProfileDensity(52001)
             Else ' Divergent Doppler
@@ -437,7 +437,7 @@ Again7:
             gTryOut = 0
 Again:
             If temp1 > 25 Then
-                If Not MDINGN.ModbusRead(51019 + (50 * L), 25, 4, 0, 0) Then
+                If Not MDINGN.ModbusRead(51019 + (50 * L), 25, 4, gRealtype, gSwapByte) Then
                     System.Threading.Thread.Sleep(100)
                     gTryOut = gTryOut + 1
                     If gTryOut < 3 Then
@@ -455,7 +455,7 @@ Again:
             Else
                 gTryOut = 0
 Again1:
-                If Not MDINGN.ModbusRead(51019 + (50 * L), temp1, 4, 0, 0) Then
+                If Not MDINGN.ModbusRead(51019 + (50 * L), temp1, 4, gRealtype, gSwapByte) Then
                     System.Threading.Thread.Sleep(100)
                     gTryOut = gTryOut + 1
                     If gTryOut < 3 Then
@@ -493,7 +493,7 @@ Again1:
             gTryOut = 0
 Again:
             If temp1 > 25 Then
-                If Not MDINGN.ModbusRead(DensityStart + (50 * L), 25, 4, 0, 0) Then
+                If Not MDINGN.ModbusRead(DensityStart + (50 * L), 25, 4, gRealtype, gSwapByte) Then
                     System.Threading.Thread.Sleep(100)
                     gTryOut = gTryOut + 1
                     If gTryOut < 3 Then
@@ -511,7 +511,7 @@ Again:
             Else
                 gTryOut = 0
 Again1:
-                If Not MDINGN.ModbusRead(DensityStart + (50 * L), temp1, 4, 0, 0) Then
+                If Not MDINGN.ModbusRead(DensityStart + (50 * L), temp1, 4, gRealtype, gSwapByte) Then
                     System.Threading.Thread.Sleep(100)
                     gTryOut = gTryOut + 1
                     If gTryOut < 3 Then

@@ -15,7 +15,7 @@ Partial Public Class frmTalratraProApp
         Cursor = Cursors.WaitCursor
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
             VarIndex = gIntValStruc.IntVal(0)
             VarIndex1 = gIntValStruc.IntVal(1)
             VarIndex2 = gIntValStruc.IntVal(2)
@@ -28,7 +28,7 @@ Partial Public Class frmTalratraProApp
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50108, 5, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
             cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
 
             If gIntValStruc.IntVal(1) = &HFF Then
@@ -66,7 +66,7 @@ Partial Public Class frmTalratraProApp
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1Value.Text = ShowDecimal(gRealValStruc.RealVal(0), VarIndex)
             txtMea2Value.Text = ShowDecimal(gRealValStruc.RealVal(1), VarIndex1)
             txtMea3Value.Text = ShowDecimal(gRealValStruc.RealVal(2), VarIndex2)
@@ -77,7 +77,7 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
         Else
@@ -131,7 +131,7 @@ Partial Public Class frmTalratraProApp
         gIntValStruc.IntVal(1) = cbxHoldFlow.SelectedIndex
         gIntValStruc.IntVal(2) = cbxHoldMass.SelectedIndex
         gIntValStruc.IntVal(3) = cbxHoldTemp.SelectedIndex
-        If MDINGN.ModbusWrite(2351, 4, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2351, 4, 16, gInttype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -148,7 +148,7 @@ Partial Public Class frmTalratraProApp
             Cursor = Cursors.Default
             Exit Sub
         End If
-        If MDINGN.ModbusWrite(4501, 4, 16, 0, 0) Then
+        If MDINGN.ModbusWrite(4501, 4, 16, gRealtype, gSwapByte) Then
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
@@ -210,7 +210,7 @@ Partial Public Class frmTalratraProApp
         On Error GoTo ReadFailed
         Cursor = Cursors.WaitCursor
 
-        If MDINGN.ModbusRead(2241, 64, 3, 2, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_2241_MEMREAD, DETECTOR_64_16BIT, 3, gInttype, gSwapByte) Then
             cbxSourceID1.SelectedIndex = gIntValStruc.IntVal(0)
             txtActionDelay1.Text = CStr(gIntValStruc.IntVal(1))
             cbxAction1.SelectedIndex = gIntValStruc.IntVal(2)
@@ -299,7 +299,7 @@ Partial Public Class frmTalratraProApp
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(4361, 48, 3, 0, 0) Then
+        If MDINGN.ModbusRead(DETECTOR_4361_MEMREAD, DETECTOR_48_16BIT, 3, gRealtype, gSwapByte) Then
             txtSetPoint1.Text = CStr(gRealValStruc.RealVal(0))
             txtClearPoint1.Text = CStr(gRealValStruc.RealVal(1))
             txtHoldValue1.Text = CStr(gRealValStruc.RealVal(2))
@@ -372,7 +372,7 @@ Partial Public Class frmTalratraProApp
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(2051, 1, 4, 6, 0) Then
+        If MDINGN.ModbusRead(TAC_2051_MEMREAD, TAC_1_16BIT, 4, gUInttype, gSwapByte) Then
             If (gUIntValStruc.IntVal(0) And 1UL) <> 0UL Then
                 txtAlarmStatus1.Text = "Set"
             Else

@@ -26,7 +26,7 @@ Partial Public Class frmTalratraProApp
         ' Function code 3 is the Modbus read holding registers request. This address must stay the
         ' same as the one btnSubmitSelf_Click writes to, so edited values go back to the registers
         ' they came from.
-        If MDINGN.ModbusRead(50301, 16, 3, 6, 0) Then
+        If MDINGN.ModbusRead(50301, 16, 3, gUInttype, gSwapByte) Then
             ' The values come from the shared gUIntValStruc buffer, and the next read refills the
             ' same slots 0 to 15. Each block therefore has to be copied out before the next
             ' ModbusRead.
@@ -55,7 +55,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50685, 16, 3, 6, 0) Then
+        If MDINGN.ModbusRead(50685, 16, 3, gUInttype, gSwapByte) Then
             txtEndBin1.Text = gUIntValStruc.IntVal(0)
             txtEndBin2.Text = gUIntValStruc.IntVal(1)
             txtEndBin3.Text = gUIntValStruc.IntVal(2)
@@ -81,7 +81,7 @@ Partial Public Class frmTalratraProApp
         Thread.Sleep(10)
         ' Integer blocks pass 6 as the fourth argument and real blocks pass 0. The write of the
         ' same block passes the same value.
-        If MDINGN.ModbusRead(55701, 16, 3, 0, 0) Then
+        If MDINGN.ModbusRead(55701, 16, 3, gRealtype, gSwapByte) Then
             txtElevation1.Text = gRealValStruc.RealVal(0)
             txtElevation2.Text = gRealValStruc.RealVal(1)
             txtElevation3.Text = gRealValStruc.RealVal(2)
@@ -105,7 +105,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(52545, 16, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52545, 16, 3, gRealtype, gSwapByte) Then
             txtCAL1Self1.Text = gRealValStruc.RealVal(0)
             txtCAL1Self2.Text = gRealValStruc.RealVal(1)
             txtCAL1Self3.Text = gRealValStruc.RealVal(2)
@@ -129,7 +129,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(54087, 16, 3, 0, 0) Then
+        If MDINGN.ModbusRead(54087, 16, 3, gRealtype, gSwapByte) Then
             txtCAL2Self1.Text = gRealValStruc.RealVal(0)
             txtCAL2Self2.Text = gRealValStruc.RealVal(1)
             txtCAL2Self3.Text = gRealValStruc.RealVal(2)
@@ -195,7 +195,7 @@ Partial Public Class frmTalratraProApp
         gUIntValStruc.IntVal(15) = Me.txtStartBin16.Text
         ' Function code 16 is the Modbus write multiple registers request. The second argument
         ' matches the number of slots filled: 16 here, and 1 for the density value.
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50301, 16, 16, 6, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50301, 16, 16, gUInttype, gSwapByte) Then
             ' A failed write stops here without calling WriteFlash. Blocks written before it are
             ' not saved to flash by this click.
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -221,7 +221,7 @@ Partial Public Class frmTalratraProApp
         gUIntValStruc.IntVal(13) = Me.txtEndBin14.Text
         gUIntValStruc.IntVal(14) = Me.txtEndBin15.Text
         gUIntValStruc.IntVal(15) = Me.txtEndBin16.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50685, 16, 16, 6, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(50685, 16, 16, gUInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -245,7 +245,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtElevation14.Text
         gRealValStruc.RealVal(14) = Me.txtElevation15.Text
         gRealValStruc.RealVal(15) = Me.txtElevation16.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(55701, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(55701, 16, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -269,7 +269,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtCAL1Self14.Text
         gRealValStruc.RealVal(14) = Me.txtCAL1Self15.Text
         gRealValStruc.RealVal(15) = Me.txtCAL1Self16.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52545, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52545, 16, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -293,7 +293,7 @@ Partial Public Class frmTalratraProApp
         gRealValStruc.RealVal(13) = Me.txtCAL2Self14.Text
         gRealValStruc.RealVal(14) = Me.txtCAL2Self15.Text
         gRealValStruc.RealVal(15) = Me.txtCAL2Self16.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(54087, 16, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(54087, 16, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -328,7 +328,7 @@ Partial Public Class frmTalratraProApp
         ' is skipped and the submit stops with a beep before anything is written.
         Err.Clear()
         gRealValStruc.RealVal(0) = Me.txtCALDensity1.Text
-        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52543, 1, 16, 0, 0) Then
+        If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(52543, 1, 16, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -198,7 +198,7 @@ Partial Public Class frmTalratraProApp
 
         ' On any failed read the method beeps, restores the cursor and stops. Later blocks keep
         ' their previous values, and btnSubmitMeaSetup is not enabled.
-        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) = True Then
             txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
             txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
             txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -210,7 +210,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50109, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(50109, 4, 3, gInttype, gSwapByte) = True Then
             ' A value of 255 is not used as an index; it selects the last entry of the combo.
             If gIntValStruc.IntVal(0) = 255 Then
                 cbxMeasurementType1.SelectedIndex = cbxMeasurementType1.Items.Count - 1
@@ -239,7 +239,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(50115, 4, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(50115, 4, 3, gInttype, gSwapByte) = True Then
             ' There is no 255 mapping here, so a value outside the item range stops the refresh.
             cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
             cbxElevationBasedType2.SelectedIndex = gIntValStruc.IntVal(1)
@@ -253,7 +253,7 @@ Partial Public Class frmTalratraProApp
         End If
 
         Thread.Sleep(10)
-        If MDINGN.ModbusRead(52357, 10, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(52357, 10, 3, gRealtype, gSwapByte) = True Then
             ' The ten reals come in this order: two rag layer density limits, then four DBCP
             ' elevations, then four EBCP densities.
             txtMinRagLayerDensity.Text = gRealValStruc.RealVal(0)
@@ -298,7 +298,7 @@ ReadFailed:
         Thread.Sleep(10)
         Me.Cursor = Cursors.WaitCursor
 
-        If MDINGN.ModbusRead(4021, 4, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) = True Then
             txtMea1ValueA1.Text = ShowDecimal(gRealValStruc.RealVal(0), CInt(txtDecimalPlace1.Text))
             txtMea2ValueA1.Text = ShowDecimal(gRealValStruc.RealVal(1), CInt(txtDecimalPlace2.Text))
             txtMea3ValueA1.Text = ShowDecimal(gRealValStruc.RealVal(2), CInt(txtDecimalPlace3.Text))
@@ -311,7 +311,7 @@ ReadFailed:
 
         Thread.Sleep(10)
         ' The unit combos must be set before the unit labels below copy their Text.
-        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) = True Then
+        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) = True Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
         Else

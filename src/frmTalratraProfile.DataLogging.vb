@@ -29,7 +29,7 @@ Partial Public Class frmTalratraProfile
 
         ' If the write fails, the routine beeps and exits here. WriteFlash is then never called,
         ' so flash is only saved after a successful register write.
-        If MDINGN.ModbusWrite(50119, 2, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(50119, 2, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Cursor = Cursors.Default
             Exit Sub
@@ -337,7 +337,7 @@ Partial Public Class frmTalratraProfile
         ' attempts in total, 100 ms apart, before the beep and exit.
         gTryOut = 0
 Step1:
-        If MDINGN.ModbusRead(50011, 1, 4, 2, 0) = False Then
+        If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) = False Then
             Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then GoTo Step1 'try 3 times
@@ -353,7 +353,7 @@ Step1:
 
         gTryOut = 0
 Step2:
-        If MDINGN.ModbusRead(51825, 2, 4, 0, 0) = False Then
+        If MDINGN.ModbusRead(51825, 2, 4, gRealtype, gSwapByte) = False Then
             Thread.Sleep(100)
             gTryOut = gTryOut + 1
             If gTryOut < 3 Then GoTo Step2 'try 3 times
@@ -423,7 +423,7 @@ Step2:
 
         ' The chart is rebuilt only when the instrument's profile counter changes between reads.
         ' mLogdata is overwritten here on every call.
-        If MDINGN.ModbusRead(50020, 1, 4, 2, 0) = True Then
+        If MDINGN.ModbusRead(50020, 1, 4, gInttype, gSwapByte) = True Then
             If Not mOldProfileCount = gIntValStruc.IntVal(0) Then
                 mOldProfileCount = gIntValStruc.IntVal(0)
                 mLogdata = True
@@ -439,7 +439,7 @@ Step2:
         Cursor = Cursors.Default
         Thread.Sleep(50)
         'Read and display progress bar value
-        If MDINGN.ModbusRead(51827, 1, 4, 0, 0) = True Then
+        If MDINGN.ModbusRead(51827, 1, 4, gRealtype, gSwapByte) = True Then
             percent = gRealValStruc.RealVal(0)
             txtProgress2.Text = percent
         Else

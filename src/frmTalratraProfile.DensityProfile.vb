@@ -21,7 +21,7 @@ Partial Public Class frmTalratraProfile
 Exec1:
         ' Results land in the shared gIntValStruc / gRealValStruc, so they must be copied out
         ' before the next ModbusRead overwrites them.
-        If MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
             txtBinNumber.Text = gIntValStruc.IntVal(0)
         Else
             Threading.Thread.Sleep(100)
@@ -37,7 +37,7 @@ Exec1:
         Threading.Thread.Sleep(50)
         gTryOut = 0
 Exec2:
-        If MDINGN.ModbusRead(51825, 2, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51825, 2, 4, gRealtype, gSwapByte) Then
             txtBinSize.Text = Math.Round(gRealValStruc.RealVal(0), 2)
             percent = gRealValStruc.RealVal(1)
             txtProgress.Text = percent
@@ -56,7 +56,7 @@ Exec2:
         Threading.Thread.Sleep(50)
         gTryOut = 0
 Exec3:
-        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
         Else
@@ -98,7 +98,7 @@ Exec3:
         Threading.Thread.Sleep(50)
         ' The integer at 50106 selects which register block the profile is read from: 0 means
         ' 52001, anything else means 54001.
-        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
             If gIntValStruc.IntVal(0) = 0 Then
                 If Not ReadProfileDensity(52001) Then Exit Sub
             Else
@@ -287,7 +287,7 @@ Exec3:
         Cursor = Cursors.WaitCursor
         ' When the read fails the method exits before makeImage, so the viewer keeps its previous
         ' image.
-        If MDINGN.ModbusRead(51811, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51811, 1, 4, gRealtype, gSwapByte) Then
             mValue = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -332,7 +332,7 @@ Exec3:
         m.addZone(4.5, 5, &HFF3333, &H808080)
         m.addTitle2(2, "ADC HV Out(X 100)<*br*>", "Arial Bold", 10)
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(51807, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51807, 1, 4, gRealtype, gSwapByte) Then
             mValue = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -363,7 +363,7 @@ Exec3:
         m.addZone(90, 100, &HFFCCCC)
 
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(51821, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51821, 1, 4, gRealtype, gSwapByte) Then
             mValue = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -392,7 +392,7 @@ Exec3:
         m = New ChartDirector.AngularMeter(150, 150, ChartDirector.Chart.silverColor)
         Dim mValue As Double
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(51791, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51791, 1, 4, gRealtype, gSwapByte) Then
             mValue = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -508,7 +508,7 @@ Exec3:
         End If
     End Sub
     Private Sub RefreshDenData()
-        If MDINGN.ModbusRead(50020, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(50020, 1, 4, gInttype, gSwapByte) Then
             ' A change in the device's profile count marks a new profile, and only then is the
             ' full density refresh done.
             If mOldProfileCount <> gIntValStruc.IntVal(0) Then
@@ -525,7 +525,7 @@ Exec3:
 
         Threading.Thread.Sleep(50)
 
-        If MDINGN.ModbusRead(51827, 1, 4, 0, 0) Then
+        If MDINGN.ModbusRead(51827, 1, 4, gRealtype, gSwapByte) Then
 
             percent = gRealValStruc.RealVal(0)
             txtProgress.Text = percent

@@ -58,7 +58,7 @@ Partial Public Class frmTalratraProfile
         gIntValStruc.IntVal(0) = txtBinNumber.Text
         ' Function code 16 writes a single holding register holding the bin count. A failed write
         ' returns before WriteFlash.
-        If Err.Number <> 0 OrElse gIntValStruc.IntVal(0) > sngHistogram.Length OrElse Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, 0) Then 'Set the Detector Bin Number
+        If Err.Number <> 0 OrElse gIntValStruc.IntVal(0) > sngHistogram.Length OrElse Not MDINGN.ModbusWrite(50113, 1, 16, ModbusEndian.BigEndian, gSwapByte) Then 'Set the Detector Bin Number
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -187,7 +187,7 @@ Partial Public Class frmTalratraProfile
         ' SelectedIndex is sent as the register value. It is -1 when nothing is selected.
         gIntValStruc.IntVal(0) = cbxDetectorLengthUnit.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(50105, 1, 16, ModbusEndian.BigEndian, 0) Then
+        If Not MDINGN.ModbusWrite(50105, 1, 16, ModbusEndian.BigEndian, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -196,7 +196,7 @@ Partial Public Class frmTalratraProfile
         Threading.Thread.Sleep(50)
         gIntValStruc.IntVal(0) = cbxOriention.SelectedIndex
 
-        If Not MDINGN.ModbusWrite(50107, 1, 16, ModbusEndian.BigEndian, 0) Then
+        If Not MDINGN.ModbusWrite(50107, 1, 16, ModbusEndian.BigEndian, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -231,7 +231,7 @@ Partial Public Class frmTalratraProfile
         ' they had.
         gTryOut = 0
 ReadAgain:
-        If MDINGN.ModbusRead(50119, 2, 3, 6, 0) = True Then
+        If MDINGN.ModbusRead(50119, 2, 3, gUInttype, gSwapByte) = True Then
             ' The two consecutive registers starting at 50119 hold the top and bottom dead-zone
             ' bins, in that order.
             mTopDeadBin = gUIntValStruc.IntVal(0)
@@ -374,7 +374,7 @@ ReadAgain:
         Threading.Thread.Sleep(50)
         ' Register 50106 selects the profile block. A value of 0 reads the block at 52001; any
         ' other value reads the block at 54001.
-        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) = True Then ' For Unit Inch or Cm
+        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) = True Then ' For Unit Inch or Cm
             If gIntValStruc.IntVal(0) = 0 Then
                 bBool = ReadProfileDensity(52001)
                 If bBool = False Then Exit Sub
@@ -388,7 +388,7 @@ ReadAgain:
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        bBool = MDINGN.ModbusRead(50104, 1, 3, 2, 0)
+        bBool = MDINGN.ModbusRead(50104, 1, 3, gInttype, gSwapByte)
         If bBool = True Then
             cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
             lblDUnit.Text = "(" & cbxDensityUnit.Text & ")"

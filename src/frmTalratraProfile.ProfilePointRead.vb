@@ -41,7 +41,7 @@ Partial Public Class frmTalratraProfile
             n = Math.Min(25, bins - 25 * j)
             Threading.Thread.Sleep(100)
             gTryOut = 0
-            Do Until MDINGN.ModbusRead(StartIndex + 50 * j, n, FnCode, gRealtype, 0)
+            Do Until MDINGN.ModbusRead(StartIndex + 50 * j, n, FnCode, gRealtype, gSwapByte)
                 gTryOut = gTryOut + 1
                 If gTryOut >= 3 Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -82,7 +82,7 @@ Partial Public Class frmTalratraProfile
         Dim logstr As String
 
         Cursor = Cursors.WaitCursor
-        If MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
             txtBinNumber.Text = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -139,7 +139,7 @@ Partial Public Class frmTalratraProfile
     ''' Rag layer tab: the rag layer density limits (52357, 2 REALs) and the density unit.
     ''' </summary>
     Private Sub ReadRagLayerDensity()
-        If MDINGN.ModbusRead(52357, 2, 3, 0, 0) Then
+        If MDINGN.ModbusRead(52357, 2, 3, gRealtype, gSwapByte) Then
             txtMinRagLayerDensity1.Text = gRealValStruc.RealVal(0)
             txtMaxRagLayerDensity1.Text = gRealValStruc.RealVal(1)
         Else
@@ -148,7 +148,7 @@ Partial Public Class frmTalratraProfile
             Exit Sub
         End If
         Threading.Thread.Sleep(10)
-        If MDINGN.ModbusRead(50104, 1, 3, 2, 0) Then
+        If MDINGN.ModbusRead(50104, 1, 3, gInttype, gSwapByte) Then
             cbxDensityUnit1.SelectedIndex = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -164,7 +164,7 @@ Partial Public Class frmTalratraProfile
     Private Sub RagChart()
         If Not ReadElevation(52833) Then Exit Sub
         Threading.Thread.Sleep(50)
-        If Not MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+        If Not MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
         End If

@@ -85,7 +85,7 @@ Partial Public Class frmTalratraProfile
 
         ' Each read is checked before the next one is made. On the first failure it beeps,
         ' restores the cursor and returns, leaving later fields and btnSubmitD unchanged.
-        If MDINGN.ModbusRead(50011, 1, 4, 2) Then
+        If MDINGN.ModbusRead(50011, 1, 4, gInttype) Then
 
             txtBinNumber.Text = gIntValStruc.IntVal(0)
 
@@ -124,7 +124,7 @@ Partial Public Class frmTalratraProfile
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50105, 1, 3, 2) Then
+        If MDINGN.ModbusRead(50105, 1, 3, gInttype) Then
 
             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(0)
 
@@ -137,7 +137,7 @@ Partial Public Class frmTalratraProfile
 
         Threading.Thread.Sleep(10)
 
-        If MDINGN.ModbusRead(50107, 1, 3, 2) Then
+        If MDINGN.ModbusRead(50107, 1, 3, gInttype) Then
 
             cbxOriention.SelectedIndex = gIntValStruc.IntVal(0)
 

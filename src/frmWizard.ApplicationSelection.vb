@@ -8,7 +8,7 @@ Partial Public Class frmWizard
 
         ' Ten values alternate calibration value and standard ratio for break points B6 to B10:
         ' even indices go to txtCALBn, odd indices to txtCALSTDRatioBn.
-        If MDINGN.ModbusRead(4315, 10, 3, PointType.ByteType, 0) = True Then
+        If MDINGN.ModbusRead(4315, 10, 3, PointType.ByteType, gSwapByte) = True Then
             txtCALB6.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioB6.Text = gRealValStruc.RealVal(1)
             txtCALB7.Text = gRealValStruc.RealVal(2)
@@ -45,7 +45,7 @@ Partial Public Class frmWizard
         gApp = 1
 
 
-        If MDINGN.ModbusRead(161, 1, 4, PointType.IntType, 0) = True Then
+        If MDINGN.ModbusRead(161, 1, 4, PointType.IntType, gSwapByte) = True Then
 
             If (gIntValStruc.IntVal(0) And &H1) Then
 
@@ -135,7 +135,7 @@ Partial Public Class frmWizard
 
         gApp = 1
 
-        If MDINGN.ModbusRead(157, 4, 4, PointType.IntType, 0) = True Then
+        If MDINGN.ModbusRead(157, 4, 4, PointType.IntType, gSwapByte) = True Then
             If gIntValStruc.IntVal(0) < 3 Then
                 mResult = 1
             Else
@@ -243,7 +243,7 @@ Partial Public Class frmWizard
 
             ' Seven values in order: density, standard ratio and count for point 1, the same three
             ' for point 2, then the density slope. The other branch uses the same layout.
-            If MDINGN.ModbusRead(4281, 7, 3, PointType.ByteType, 0) = True Then
+            If MDINGN.ModbusRead(4281, 7, 3, PointType.ByteType, gSwapByte) = True Then
 
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
 
@@ -284,7 +284,7 @@ Partial Public Class frmWizard
             End If
         Else
 
-            If MDINGN.ModbusRead(4281, 7, 3, PointType.ByteType, 0) = True Then
+            If MDINGN.ModbusRead(4281, 7, 3, PointType.ByteType, gSwapByte) = True Then
                 txtCALDensityP1.Text = gRealValStruc.RealVal(0)
 
                 txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
@@ -307,7 +307,7 @@ Partial Public Class frmWizard
 
             Threading.Thread.Sleep(100)
 
-            If MDINGN.ModbusRead(2209, 1, 3, PointType.IntType, 0) = True Then
+            If MDINGN.ModbusRead(2209, 1, 3, PointType.IntType, gSwapByte) = True Then
                 gCALPoint = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -346,7 +346,7 @@ Partial Public Class frmWizard
         Do
             'Read Application 1.
 
-            If MDINGN.ModbusRead(2031, 3, 3, PointType.IntType, 0) = True Then
+            If MDINGN.ModbusRead(2031, 3, 3, PointType.IntType, gSwapByte) = True Then
                 ' &HFF from the controller selects the last combo entry. gApplication(0) is not
                 ' assigned on this path, but the SelectedIndexChanged handler still sets it to
                 ' that last index whenever the selection actually changes.
@@ -397,7 +397,7 @@ Partial Public Class frmWizard
 
         Do
             'Read Application 2.
-            mValue = (MDINGN.ModbusRead(6031, 3, 3, PointType.IntType, 0) = True)
+            mValue = (MDINGN.ModbusRead(6031, 3, 3, PointType.IntType, gSwapByte) = True)
             If mValue = True Then
                 mTmp = (gIntValStruc.IntVal(0) = &HFF)
                 If mTmp = True Then
@@ -435,7 +435,7 @@ Partial Public Class frmWizard
 
         Do
             'Read Application 3.
-            mValue = (MDINGN.ModbusRead(10031, 3, 3, PointType.IntType, 0) = True)
+            mValue = (MDINGN.ModbusRead(10031, 3, 3, PointType.IntType, gSwapByte) = True)
             If mValue = True Then
                 mTmp = (gIntValStruc.IntVal(0) = &HFF)
                 If mTmp = True Then
@@ -470,7 +470,7 @@ Partial Public Class frmWizard
         Do
             'Read Application 4.
 
-            mValue = (MDINGN.ModbusRead(14031, 3, 3, PointType.IntType, 0) = True)
+            mValue = (MDINGN.ModbusRead(14031, 3, 3, PointType.IntType, gSwapByte) = True)
             If mValue = True Then
 
                 mTmp = (gIntValStruc.IntVal(0) = &HFF)

@@ -132,7 +132,7 @@ Partial Public Class frmWizard
         While 1
             Threading.Thread.Sleep(50)
             Err.Clear()
-            bReadOK = MDINGN.ModbusRead(209, 1, 3, 2, 0)
+            bReadOK = MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte)
             If Err.Number = 0 AndAlso bReadOK = True Then
                 ' This format code picks the date order used in the second read.
                 CALDTFormat = gIntValStruc.IntVal(0)
@@ -163,7 +163,7 @@ Partial Public Class frmWizard
             ' The six values arrive as IntVal(0) to IntVal(5). The first three are date fields and
             ' the last three are time fields.
             Err.Clear()
-            bReadOK = MDINGN.ModbusRead(DTReg, 6, 3, 2, 0)
+            bReadOK = MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte)
             If Err.Number = 0 AndAlso bReadOK = True Then
                 ' For example, with IntVal = {5, 12, 24, 14, 3, 9}, case 0 gives "12/05/24", case
                 ' 1 gives "05/12/24" and case 2 gives "24/05/12". For any other code the text is
@@ -210,7 +210,7 @@ Partial Public Class frmWizard
         gTryOut = 0
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
                 CALDTFormat = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -231,7 +231,7 @@ Partial Public Class frmWizard
         gTryOut = 0
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte) = True Then
                 Select Case CALDTFormat
                     Case 0
                         txtCALDate1.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
@@ -269,7 +269,7 @@ Partial Public Class frmWizard
         gTryOut = 0
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(209, 1, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) = True Then
                 CALDTFormat = gIntValStruc.IntVal(0)
                 Exit While
             Else
@@ -290,7 +290,7 @@ Partial Public Class frmWizard
         gTryOut = 0
         While 1
             Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(DTReg, 6, 3, 2, 0) = True Then
+            If MDINGN.ModbusRead(DTReg, 6, 3, gInttype, gSwapByte) = True Then
                 Select Case CALDTFormat
                     Case 0
                         txtCALDate2.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")

@@ -15,7 +15,7 @@ Partial Public Class frmWizard
         InstLength = 1
         ' On failure the cursor is reset and the remaining reads are skipped, so the date field
         ' keeps its previous text.
-        If Not MDINGN.ModbusRead(InstAddress, InstLength, ObjectID, 0, 0) Then
+        If Not MDINGN.ModbusRead(InstAddress, InstLength, ObjectID, gRealtype, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -28,7 +28,7 @@ Partial Public Class frmWizard
         InstAddress = 209
         ObjectID = 2
         InstLength = 1 'ObjectID - 16Bits Integer
-        If Not MDINGN.ModbusRead(InstAddress, InstLength, 3, ObjectID, 0) Then
+        If Not MDINGN.ModbusRead(InstAddress, InstLength, 3, ObjectID, gSwapByte) Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = Cursors.Default
             gApp = gtempApp
@@ -43,7 +43,7 @@ Partial Public Class frmWizard
         InstLength = 6 'ObjectID - 16Bits Integer
         ' Six registers are read: three date fields, then hour, minute and second in IntVal(3) to
         ' IntVal(5).
-        If MDINGN.ModbusRead(InstAddress, InstLength, 3, ObjectID, 0) Then
+        If MDINGN.ModbusRead(InstAddress, InstLength, 3, ObjectID, gSwapByte) Then
             ' TempTryOut selects the field order of the first three registers. 0 gives 1/0/2, 1
             ' gives 0/1/2, 2 gives 2/1/0. Any other value leaves the date part unchanged and only
             ' appends the time.
@@ -114,7 +114,7 @@ Partial Public Class frmWizard
         Threading.Thread.Sleep(100)
         ' Application type 2 uses the 5xxxx register map listed below. All other types use the
         ' 22xx block.
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
             'Start button
             'CALTYPE              50230                       'Auto 0, SYS(1), RTD_DET(2), RTD_ENCL(3)
             'CAL_HOLD             50231                       'Tab for SYS manual calibration
@@ -146,7 +146,7 @@ Partial Public Class frmWizard
                 InstAddress = 2201
                 ObjectID = 16
                 InstLength = 2
-                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -158,7 +158,7 @@ Partial Public Class frmWizard
                 InstAddress = 2206
                 ObjectID = 16
                 InstLength = 1
-                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Err.Number <> 0 OrElse Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -173,7 +173,7 @@ Partial Public Class frmWizard
                     InstAddress = 2203
                     ObjectID = 16
                     InstLength = 1
-                    If MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                    If MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
 
                         ' Navigation is locked while a run is active. RefreshCAL unlocks it when
                         ' the run ends or is aborted.
@@ -212,7 +212,7 @@ Partial Public Class frmWizard
             InstAddress = 50242
             ObjectID = 16
             InstLength = 1
-            If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+            If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -232,7 +232,7 @@ Partial Public Class frmWizard
                 InstAddress = 50237
                 ObjectID = 16
                 InstLength = 1
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -242,7 +242,7 @@ Partial Public Class frmWizard
                 InstAddress = 50238
                 ObjectID = 16
                 InstLength = 1
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -263,7 +263,7 @@ Partial Public Class frmWizard
                 InstAddress = 52543     'CALDEN(1)
                 ObjectID = 16
                 InstLength = 1
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 0, 0) Then
+                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -272,7 +272,7 @@ Partial Public Class frmWizard
                 InstAddress = 54085     'CALDEN(2)
                 ObjectID = 16
                 InstLength = 1
-                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 0, 0) Then
+                If Not MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gRealtype, gSwapByte) Then
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -286,7 +286,7 @@ Partial Public Class frmWizard
                 InstAddress = 50239
                 ObjectID = 16       'START_CAL 50239
                 InstLength = 1
-                If MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, 2, 0) Then
+                If MDINGN.ModbusWrite(InstAddress, InstLength, ObjectID, gInttype, gSwapByte) Then
                     lblAutoAbortCAL.Text = ""
                     btnStartCAL.Enabled = False
                     btnAbortCAL.Enabled = True
@@ -354,11 +354,11 @@ Partial Public Class frmWizard
 
     Private Sub RefreshCAL()
         Me.Cursor = Cursors.Default
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
 
             ' This reads the remaining time from 2041 as a 16-bit integer. The read at 4071 fills
             ' four reals, and slot 1 is not shown.
-            If MDINGN.ModbusRead(2041, 1, 4, 2, 0) Then
+            If MDINGN.ModbusRead(2041, 1, 4, gInttype, gSwapByte) Then
                 txtTimeLeftCAL.Text = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -369,7 +369,7 @@ Partial Public Class frmWizard
                 End If
             End If
             System.Threading.Thread.Sleep(50)
-            If MDINGN.ModbusRead(4071, 4, 4, 0, 0) Then
+            If MDINGN.ModbusRead(4071, 4, 4, gRealtype, gSwapByte) Then
                 txtTemperatureCAL.Text = gRealValStruc.RealVal(0)
                 txtDetAVGCountCAL.Text = gRealValStruc.RealVal(2)
                 txtCALSTDRatioLatest.Text = gRealValStruc.RealVal(3)
@@ -389,7 +389,7 @@ Partial Public Class frmWizard
                 gTryOut += 1
                 If gTryOut >= 4 Then
                     gTryOut = 0
-                    If MDINGN.ModbusRead(2042, 1, 4, 2, 0) Then
+                    If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) Then
                         If gIntValStruc.IntVal(0) = 1 Then
                             lblAutoAbortCAL.Text = "Aborted by System"
                             btnAcceptCAL.Enabled = False
@@ -424,7 +424,7 @@ Partial Public Class frmWizard
         Else
             ' For type 2, the time left is read from 51013 as an unsigned long (type 4), and the
             ' count register depends on the selected point.
-            If MDINGN.ModbusRead(51013, 1, 4, 4, 0) Then
+            If MDINGN.ModbusRead(51013, 1, 4, gULongType, gSwapByte) Then
                 txtTimeLeftCAL.Text = gUnsignLongValStruc.LongVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -438,7 +438,7 @@ Partial Public Class frmWizard
 
             System.Threading.Thread.Sleep(10)
             If cbxCALPoint.Text = "1" Then
-                If MDINGN.ModbusRead(54083, 1, 3, 4, 0) Then
+                If MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) Then
                     txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -450,7 +450,7 @@ Partial Public Class frmWizard
                     End If
                 End If
             ElseIf cbxCALPoint.Text = "2" Then
-                If MDINGN.ModbusRead(55623, 1, 3, 4, 0) Then
+                If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) Then
                     txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -464,7 +464,7 @@ Partial Public Class frmWizard
             End If
 
             'CAL_STATUS           50236                       'Status  '1, 2 , 3
-            If MDINGN.ModbusRead(50236, 1, 3, 6, 0) Then
+            If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) Then
                 ' Any status other than 2, 3 or 4 shows "Idle", including unknown values. The
                 ' block below compares against these exact label strings, so renaming them changes
                 ' the control flow.
@@ -499,7 +499,7 @@ Partial Public Class frmWizard
                 gTryOut += 1
                 If gTryOut >= 4 Then
                     gTryOut = 0
-                    If MDINGN.ModbusRead(2042, 1, 4, 2, 0) Then
+                    If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) Then
                         If gIntValStruc.IntVal(0) = 1 Then
                             lblAutoAbortCAL.Text = "Aborted by System"
                             btnAcceptCAL.Enabled = False
@@ -537,7 +537,7 @@ Partial Public Class frmWizard
             ElseIf lblStatus.Text = "Idle" Then
                 ' Idle with abort flag 1 is treated as an abort by the system. Idle with flag 0
                 ' leaves polling running.
-                If MDINGN.ModbusRead(2042, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2042, 1, 4, gInttype, gSwapByte) Then
 
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortCAL.Text = "Aborted by System"
@@ -613,7 +613,7 @@ Partial Public Class frmWizard
         Me.Cursor = Cursors.Default
         Application.DoEvents()
 
-        If MDINGN.ModbusRead(2032, 1, 4, 2, 0) Then
+        If MDINGN.ModbusRead(2032, 1, 4, gInttype, gSwapByte) Then
             txtTimeLeftSTD.Text = gIntValStruc.IntVal(0)
         Else
             ' Unlike RefreshCAL, four failures here clear gRefresh and end the polling loop
@@ -628,7 +628,7 @@ Partial Public Class frmWizard
         End If
 
         System.Threading.Thread.Sleep(50)
-        If MDINGN.ModbusRead(4463, 1, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4463, 1, 3, gRealtype, gSwapByte) Then
             txtDetAVGCount.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -652,7 +652,7 @@ Partial Public Class frmWizard
                 ' Flag 1 means aborted. An automatic start resets the buttons without offering
                 ' Accept. Otherwise, or after one failed read, control falls through to enable
                 ' Accept and Reject.
-                If MDINGN.ModbusRead(2039, 1, 4, 2, 0) Then
+                If MDINGN.ModbusRead(2039, 1, 4, gInttype, gSwapByte) Then
                     If gIntValStruc.IntVal(0) = 1 Then
                         lblAutoAbortSTD.Text = "Aborted by System"
                         btnAccept.Enabled = False

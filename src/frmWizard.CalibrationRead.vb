@@ -15,7 +15,7 @@ Partial Public Class frmWizard
 
     ' Twenty reals come back interleaved: an even index is a breakpoint and the odd index after it
     ' is its STD ratio, for points 1 to 10. For point 3 that is RealVal(4) and RealVal(5).
-    If MDINGN.ModbusRead(4295, 11 + 9, 3, 0, 0) = True Then
+    If MDINGN.ModbusRead(4295, 11 + 9, 3, gRealtype, gSwapByte) = True Then
       Me.txtCALB1.Text = gRealValStruc.RealVal(0)
       Me.txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
       Me.txtCALB2.Text = gRealValStruc.RealVal(2)
@@ -45,7 +45,7 @@ Partial Public Class frmWizard
     End If
     System.Threading.Thread.Sleep(10)
     ' Ten count rates, one per breakpoint, in the same order.
-    If MDINGN.ModbusRead(4471, 10, 3, 0, 0) = True Then
+    If MDINGN.ModbusRead(4471, 10, 3, gRealtype, gSwapByte) = True Then
       Me.txtCountB1.Text = gRealValStruc.RealVal(0)
       Me.txtCountB2.Text = gRealValStruc.RealVal(1)
       Me.txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -99,7 +99,7 @@ Partial Public Class frmWizard
     System.Threading.Thread.Sleep(50)
     Me.Cursor = Cursors.WaitCursor
     System.Threading.Thread.Sleep(10)
-    If MDINGN.ModbusRead(50242, 1, 3, 2, 0) = True Then
+    If MDINGN.ModbusRead(50242, 1, 3, gInttype, gSwapByte) = True Then
       ' A stored point of 0 is shown as point 1, so the branches below still pick a register set.
       If gIntValStruc.IntVal(0) = 0 Then
         cbxCALPoint.Text = CStr(1)
@@ -116,7 +116,7 @@ Partial Public Class frmWizard
     ' Point 1 and point 2 each have their own cycle time, detector length, density and count
     ' registers. Any other point value skips these reads.
     If Me.cbxCALPoint.Text = "1" Then
-      If MDINGN.ModbusRead(50237, 1, 3, 2, 0) = True Then
+      If MDINGN.ModbusRead(50237, 1, 3, gInttype, gSwapByte) = True Then
         Me.txtCycleTimeCALNP.Text = gIntValStruc.IntVal(0)
         ReadCALDT(50246)
       Else
@@ -126,7 +126,7 @@ Partial Public Class frmWizard
         Exit Sub
       End If
     ElseIf Me.cbxCALPoint.Text = "2" Then
-      If MDINGN.ModbusRead(50238, 1, 3, 2, 0) = True Then
+      If MDINGN.ModbusRead(50238, 1, 3, gInttype, gSwapByte) = True Then
         Me.txtCycleTimeCALNP.Text = gIntValStruc.IntVal(0)
         ReadCALDT(50252)
       Else
@@ -138,7 +138,7 @@ Partial Public Class frmWizard
     End If
     System.Threading.Thread.Sleep(50)
     If Me.cbxCALPoint.Text = "1" Then
-      If MDINGN.ModbusRead(52543, 1, 3, 0, 0) = True Then
+      If MDINGN.ModbusRead(52543, 1, 3, gRealtype, gSwapByte) = True Then
 
       Else
         My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -146,7 +146,7 @@ Partial Public Class frmWizard
         Exit Sub
       End If
     ElseIf Me.cbxCALPoint.Text = "2" Then
-      If MDINGN.ModbusRead(54085, 1, 3, 0, 0) = True Then
+      If MDINGN.ModbusRead(54085, 1, 3, gRealtype, gSwapByte) = True Then
       Else
         My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
         Me.Cursor = Cursors.Default
@@ -158,14 +158,14 @@ Partial Public Class frmWizard
     Me.txtCALDensity.Text = gRealValStruc.RealVal(0)
     System.Threading.Thread.Sleep(10)
     If Me.cbxCALPoint.Text = "1" Then
-      If MDINGN.ModbusRead(54083, 1, 3, 4, 0) = True Then
+      If MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) = True Then
         Me.txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
       Else
         My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
         Me.Cursor = Cursors.Default
       End If
     ElseIf Me.cbxCALPoint.Text = "2" Then
-      If MDINGN.ModbusRead(55623, 1, 3, 4, 0) = True Then
+      If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) = True Then
         Me.txtDetAVGCountCAL.Text = gUnsignLongValStruc.LongVal(0)
       Else
         My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -179,7 +179,7 @@ Partial Public Class frmWizard
     Do
       System.Threading.Thread.Sleep(1000)
       Me.Cursor = Cursors.Default
-      If MDINGN.ModbusRead(50236, 1, 3, 6, 0) = True Then
+      If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) = True Then
         Select Case gUIntValStruc.IntVal(0)
           Case 1 '(50236),Idle State System in Calibration Mode
             Me.lblStatus.Text = "Idle"
@@ -262,7 +262,7 @@ Partial Public Class frmWizard
     System.Threading.Thread.Sleep(10)
     System.Threading.Thread.Sleep(10)
     'Read Final Measured Density
-    If MDINGN.ModbusRead(52543, 1, 3, 0, 0) = True Then
+    If MDINGN.ModbusRead(52543, 1, 3, gRealtype, gSwapByte) = True Then
       Me.txtCALDensity1.Text = gRealValStruc.RealVal(0)
     Else
       My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -272,7 +272,7 @@ Partial Public Class frmWizard
 
     System.Threading.Thread.Sleep(10)
     'Read Total Count
-    If MDINGN.ModbusRead(54083, 1, 3, 4, 0) = True Then
+    If MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) = True Then
       Me.txtTotalCount1.Text = gUnsignLongValStruc.LongVal(0)
     Else
       My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -328,7 +328,7 @@ Partial Public Class frmWizard
     Me.Cursor = Cursors.WaitCursor
     ' RefreshDG2 refreshes the bin count from the gauge first. RefreshDG1 uses whatever
     ' txtBinNumber already holds.
-    If MDINGN.ModbusRead(50011, 1, 4, 2, 0) = True Then
+    If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) = True Then
       Me.txtBinNumber.Text = gIntValStruc.IntVal(0)
     Else
       My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -338,7 +338,7 @@ Partial Public Class frmWizard
 
     System.Threading.Thread.Sleep(10)
     'Read Final Measured Density
-    If MDINGN.ModbusRead(54085, 1, 3, 0, 0) = True Then
+    If MDINGN.ModbusRead(54085, 1, 3, gRealtype, gSwapByte) = True Then
       Me.txtCALDensity2.Text = gRealValStruc.RealVal(0)
     Else
       My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -348,7 +348,7 @@ Partial Public Class frmWizard
 
     System.Threading.Thread.Sleep(10)
     'Read Total Count
-    If MDINGN.ModbusRead(55623, 1, 3, 4, 0) = True Then
+    If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) = True Then
       Me.txtTotalCount2.Text = gUnsignLongValStruc.LongVal(0)
     Else
       My.Computer.Audio.PlaySystemSound(SystemSounds.Beep)
@@ -402,7 +402,7 @@ Partial Public Class frmWizard
       If RemainN > 25 Then
         ' A full chunk gets a single attempt, and any failure abandons the rest of the histogram.
         ' Only the final chunk is retried, up to three times 100 ms apart.
-        If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, 0, 0) = True Then
+        If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, gRealtype, gSwapByte) = True Then
           For index5 = 0 To 24
             sngHistogram(index5 + 25 * j) = gRealValStruc.RealVal(index5)
           Next
@@ -414,7 +414,7 @@ Partial Public Class frmWizard
       Else
         gTryOut = 0
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 3, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 3, gRealtype, gSwapByte) = True Then
             For index5 = 0 To RemainN - 1
               sngHistogram(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next
@@ -452,7 +452,7 @@ Partial Public Class frmWizard
       gTryOut = 0
       If RemainN > 25 Then
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 4, gRealtype, gSwapByte) = True Then
             For index5 = 0 To 24
               sngElevation(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next
@@ -470,7 +470,7 @@ Partial Public Class frmWizard
       Else
         gTryOut = 0
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 4, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 4, gRealtype, gSwapByte) = True Then
             For index5 = 0 To RemainN - 1
               sngElevation(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next
@@ -509,7 +509,7 @@ Partial Public Class frmWizard
       gTryOut = 0
       If RemainN > 25 Then
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, 25, 3, gRealtype, gSwapByte) = True Then
             For index5 = 0 To 24
               sngProfile(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next
@@ -527,7 +527,7 @@ Partial Public Class frmWizard
       Else
         gTryOut = 0
         Do
-          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 3, 0, 0) = True Then
+          If MDINGN.ModbusRead(StartIndex + 50 * j, RemainN, 3, gRealtype, gSwapByte) = True Then
             For index5 = 0 To RemainN - 1
               sngProfile(index5 + 25 * j) = gRealValStruc.RealVal(index5)
             Next

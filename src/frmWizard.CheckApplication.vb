@@ -45,7 +45,7 @@ Partial Public Class frmWizard
                     End If
                     ' When the write fails, the method returns before gApplication and the panels
                     ' are updated, so the screen keeps the previous application's layout.
-                    If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2031, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Return False
@@ -124,7 +124,7 @@ Partial Public Class frmWizard
                     Else
                         GlobalVar.gIntValStruc.IntVal(0) = cbxApplication2.SelectedIndex
                     End If
-                    If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2031, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Return False
@@ -178,7 +178,7 @@ Partial Public Class frmWizard
                     Else
                         GlobalVar.gIntValStruc.IntVal(0) = cbxApplication3.SelectedIndex
                     End If
-                    If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2031, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Return False
@@ -227,7 +227,7 @@ Partial Public Class frmWizard
                     Else
                         GlobalVar.gIntValStruc.IntVal(0) = cbxApplication4.SelectedIndex
                     End If
-                    If MDINGN.ModbusWrite(2031, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2031, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Return False
@@ -345,7 +345,7 @@ Partial Public Class frmWizard
             ' and writes gApplication(2). Cases "Application 5" to "Application 10" set neither,
             ' so this reads whatever an earlier call left. gApp must be at least 1 here, or the
             ' index is -1.
-            If GlobalVar.gApplication(GlobalVar.gApp - 1) = 2 Then 'If TALRATRA Pro 1
+            If GlobalVar.gApplication(GlobalVar.gApp - 1) = NITUSPRO Then 'If TALRATRA Pro 1
                 mStr = "General Setup"
                 mStrAll = mStrApp & "-" & mStr
                 Me.Text = "Wizard - " & mStr

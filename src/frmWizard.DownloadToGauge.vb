@@ -51,7 +51,7 @@ Partial Public Class frmWizard
 
                 ' gApp is a 1-based index into gApplication. The value 2 takes the Vol branch,
                 ' and every other value takes these writes.
-                If gApplication(gApp - 1) <> 2 Then
+                If gApplication(gApp - 1) <> NITUSPRO Then
                     'Press or Gas
 
                     For i = 1 To 4
@@ -72,7 +72,7 @@ Partial Public Class frmWizard
                     ' gUIntValStruc and 4 with gUnsignLongValStruc. The count values are taken
                     ' from that buffer starting at index 0. A False result beeps, restores the
                     ' cursor and exits, which skips WriteFlash2.
-                    If MDINGN.ModbusWrite(2032, 4, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2032, 4, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -85,7 +85,7 @@ Partial Public Class frmWizard
                     ' Int2 was already sent second in the 2032 block. It is also sent on its
                     ' own to 2373.
                     gIntValStruc.IntVal(0) = mInt(1)
-                    If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -94,7 +94,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int5")
-                    If MDINGN.ModbusWrite(2061, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -104,7 +104,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
 
                     gIntValStruc.IntVal(0) = mSection.Get("Int6")
-                    If MDINGN.ModbusWrite(2063, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -113,7 +113,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
 
                     gIntValStruc.IntVal(0) = mSection.Get("Int7")
-                    If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -124,7 +124,7 @@ Partial Public Class frmWizard
                     gIntValStruc.IntVal(0) = mSection.Get("Int8")
                     gIntValStruc.IntVal(1) = mSection.Get("Int9")
 
-                    If MDINGN.ModbusWrite(2132, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2132, 2, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -134,7 +134,7 @@ Partial Public Class frmWizard
                     ' value of the 2032 block and is then sent again on its own.
                     Threading.Thread.Sleep(500)
                     gIntValStruc.IntVal(0) = mSection.Get("Int4")
-                    If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -156,7 +156,7 @@ Partial Public Class frmWizard
                     gRealValStruc.RealVal(6) = mSection.Get("Float8")
                     gRealValStruc.RealVal(7) = mSection.Get("Float9")
 
-                    If MDINGN.ModbusWrite(4141, 8, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4141, 8, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -165,7 +165,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
 
                     gRealValStruc.RealVal(0) = mSection.Get("Float5")
-                    If MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -175,7 +175,7 @@ Partial Public Class frmWizard
                     'Vol
                     Me.Cursor = Cursors.WaitCursor
                     gIntValStruc.IntVal(0) = mSection.Get("Int1")
-                    If MDINGN.ModbusWrite(50102, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50102, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int2")
-                    If MDINGN.ModbusWrite(50013, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50013, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -193,7 +193,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
 
                     gIntValStruc.IntVal(0) = mSection.Get("Int3")
-                    If MDINGN.ModbusWrite(50121, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50121, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -203,7 +203,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
 
                     gIntValStruc.IntVal(0) = mSection.Get("Int4")
-                    If MDINGN.ModbusWrite(50107, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50107, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -215,7 +215,7 @@ Partial Public Class frmWizard
                     ' Int11, Int12, Int13 and Float3 below.
                     gIntValStruc.IntVal(0) = mSection.Get("Int9")
                     gIntValStruc.IntVal(1) = mSection.Get("Int5")
-                    If MDINGN.ModbusWrite(50020, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50020, 2, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -226,7 +226,7 @@ Partial Public Class frmWizard
                     gIntValStruc.IntVal(1) = mSection.Get("Int6")
                     gIntValStruc.IntVal(2) = mSection.Get("Int7")
 
-                    If MDINGN.ModbusWrite(50104, 3, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50104, 3, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -234,7 +234,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int10")
-                    If MDINGN.ModbusWrite(50114, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50114, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -247,7 +247,7 @@ Partial Public Class frmWizard
                     ' The address is offset by Int5, the same value sent second in the 50020
                     ' block. Example: Int5 = 3 gives 50022 + 3 = 50025. Int12 and Int13 below
                     ' use the same offset from 50030 and 50038.
-                    If MDINGN.ModbusWrite(CInt(50022 + CDbl(mSection.Get("Int5"))), 1, 16, 6, 0) = False Then
+                    If MDINGN.ModbusWrite(CInt(50022 + CDbl(mSection.Get("Int5"))), 1, 16, gUInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -255,7 +255,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gUIntValStruc.IntVal(0) = mSection.Get("Int12")
-                    If MDINGN.ModbusWrite(CInt(50030 + CDbl(mSection.Get("Int5"))), 1, 16, 6, 0) = False Then
+                    If MDINGN.ModbusWrite(CInt(50030 + CDbl(mSection.Get("Int5"))), 1, 16, gUInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -263,7 +263,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gUIntValStruc.IntVal(0) = mSection.Get("Int13")
-                    If MDINGN.ModbusWrite(CInt(50038 + CDbl(mSection.Get("Int5"))), 1, 16, 6, 0) = False Then
+                    If MDINGN.ModbusWrite(CInt(50038 + CDbl(mSection.Get("Int5"))), 1, 16, gUInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -272,7 +272,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int14")
                     gIntValStruc.IntVal(1) = mSection.Get("Int15")
-                    If MDINGN.ModbusWrite(50119, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50119, 2, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -280,7 +280,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int16")
-                    If MDINGN.ModbusWrite(50019, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(50019, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -288,7 +288,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float1")
-                    If MDINGN.ModbusWrite(52333, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52333, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -296,7 +296,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float2")
-                    If MDINGN.ModbusWrite(52331, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52331, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -306,7 +306,7 @@ Partial Public Class frmWizard
                     gRealValStruc.RealVal(0) = mSection.Get("Float3")
                     ' Here Int5 is doubled before it is added. Example: Int5 = 3 gives 52201 +
                     ' 6 = 52207.
-                    If MDINGN.ModbusWrite(CInt(52201 + (CDbl(mSection.Get("Int5")) * 2)), 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(CInt(52201 + (CDbl(mSection.Get("Int5")) * 2)), 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -315,7 +315,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float4")
                     gRealValStruc.RealVal(1) = mSection.Get("Float5")
-                    If MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52319, 2, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -323,7 +323,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float6")
-                    If MDINGN.ModbusWrite(52325, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52325, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -331,7 +331,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float9")
-                    If MDINGN.ModbusWrite(52355, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52355, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -340,7 +340,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float7")
                     gRealValStruc.RealVal(1) = mSection.Get("Float8")
-                    If MDINGN.ModbusWrite(52335, 2, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52335, 2, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -359,7 +359,7 @@ Partial Public Class frmWizard
                     gRealValStruc.RealVal(7) = mSection.Get("Float17")
                     gRealValStruc.RealVal(8) = mSection.Get("Float18")
                     gRealValStruc.RealVal(9) = mSection.Get("Float19")
-                    If MDINGN.ModbusWrite(52377, 10, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52377, 10, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -368,7 +368,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float20")
                     gRealValStruc.RealVal(1) = mSection.Get("Float21")
-                    If MDINGN.ModbusWrite(52349, 2, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(52349, 2, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -390,14 +390,14 @@ Partial Public Class frmWizard
                 Me.Cursor = Cursors.WaitCursor
                 ' The count is 1, so only IntVal(0) (Int1) is sent. IntVal(1) is replaced
                 ' before the next write.
-                If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = mInt(1)
-                If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -415,7 +415,7 @@ Partial Public Class frmWizard
                 gIntValStruc.IntVal(3) = mInt(3)
 
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2067, 4, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2067, 4, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -423,7 +423,7 @@ Partial Public Class frmWizard
 
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = mSection.Get("Int7")
-                If MDINGN.ModbusWrite(2036, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -431,7 +431,7 @@ Partial Public Class frmWizard
 
                 Threading.Thread.Sleep(50)
                 gRealValStruc.RealVal(0) = mSection.Get("Float1")
-                If MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -442,7 +442,7 @@ Partial Public Class frmWizard
                 If gApp = 1 Then
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int8")
-                    If MDINGN.ModbusWrite(6036, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(6036, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -450,7 +450,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int9")
-                    If MDINGN.ModbusWrite(10036, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(10036, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -458,7 +458,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float2")
-                    If MDINGN.ModbusWrite(8095, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(8095, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -466,7 +466,7 @@ Partial Public Class frmWizard
 
                     Threading.Thread.Sleep(50)
                     gRealValStruc.RealVal(0) = mSection.Get("Float3")
-                    If MDINGN.ModbusWrite(12095, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(12095, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -475,7 +475,7 @@ Partial Public Class frmWizard
 
                 Threading.Thread.Sleep(50)
                 gRealValStruc.RealVal(0) = mSection.Get("Float4")
-                If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -483,7 +483,7 @@ Partial Public Class frmWizard
 
                 Threading.Thread.Sleep(50)
                 gRealValStruc.RealVal(0) = mSection.Get("Float5")
-                If MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4287, 1, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -499,7 +499,7 @@ Partial Public Class frmWizard
                 gIntValStruc.IntVal(2) = mSection.Get("Int3")
                 gIntValStruc.IntVal(3) = mSection.Get("Int5")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2191, 4, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2191, 4, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -508,7 +508,7 @@ Partial Public Class frmWizard
                 Threading.Thread.Sleep(50)
                 gIntValStruc.IntVal(0) = mSection.Get("Int4")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2013, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2013, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -518,7 +518,7 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(0) = mSection.Get("Float1")
                 gRealValStruc.RealVal(1) = mSection.Get("Float2")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(4265, 2, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4265, 2, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -532,7 +532,7 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(3) = mSection.Get("Float6")
                 gRealValStruc.RealVal(4) = mSection.Get("Float7")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(4231, 5, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4231, 5, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -544,7 +544,7 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(1) = mSection.Get("Float9")
                 gRealValStruc.RealVal(2) = mSection.Get("Float10")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(4249, 3, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4249, 3, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -554,7 +554,7 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(0) = mSection.Get("Float11")
                 gRealValStruc.RealVal(1) = mSection.Get("Float12")
 
-                If MDINGN.ModbusWrite(4001, 2, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4001, 2, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -564,11 +564,11 @@ Partial Public Class frmWizard
 
             Case "Gauge Calibration"
 
-                If gApplication(gApp - 1) <> 2 Then
+                If gApplication(gApp - 1) <> NITUSPRO Then
                     gIntValStruc.IntVal(0) = mSection.Get("Int1")
                     gIntValStruc.IntVal(1) = mSection.Get("Int2")
                     Me.Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2201, 2, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -577,7 +577,7 @@ Partial Public Class frmWizard
                     Threading.Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = mSection.Get("Int3")
                     Me.Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusWrite(2209, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2209, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -589,7 +589,7 @@ Partial Public Class frmWizard
                     For i = 1 To 27
                         gRealValStruc.RealVal(i - 1) = mSection.Get("Float" & i)
                     Next
-                    If MDINGN.ModbusWrite(4281, 27, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4281, 27, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -603,7 +603,7 @@ Partial Public Class frmWizard
                         gRealValStruc.RealVal(i - 28) = mSection.Get("Float" & i)
                     Next
 
-                    If MDINGN.ModbusWrite(4471, 10, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4471, 10, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -685,7 +685,7 @@ Partial Public Class frmWizard
                             ' already written.
                             Do
 
-                                If MDINGN.ModbusWrite(add, lenght, 16, 6, 0) = False Then
+                                If MDINGN.ModbusWrite(add, lenght, 16, gUInttype, gSwapByte) = False Then
 
                                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                     block = block + 1
@@ -740,7 +740,7 @@ Partial Public Class frmWizard
 
                             Do
 
-                                If MDINGN.ModbusWrite(add, lenght, 16, 4, 0) = False Then
+                                If MDINGN.ModbusWrite(add, lenght, 16, gULongType, gSwapByte) = False Then
 
                                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                     block = block + 1
@@ -789,7 +789,7 @@ Partial Public Class frmWizard
 
                             Do
 
-                                If MDINGN.ModbusWrite(add, lenght, 16, 0, 0) = False Then
+                                If MDINGN.ModbusWrite(add, lenght, 16, gRealtype, gSwapByte) = False Then
 
                                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                     block = block + 1
@@ -827,16 +827,16 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(0) = mSection.Get("Float1")
                 ' Only the value 0 selects the Press address 4281. Every other application
                 ' value, Vol included, writes Float1 to 4295.
-                If gApplication(gApp - 1) = 0 Then
+                If gApplication(gApp - 1) = DENSITY Then
                     'Press
-                    If MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                 Else
                     'Gas
-                    If MDINGN.ModbusWrite(4295, 1, 16, 0, 0) = False Then
+                    If MDINGN.ModbusWrite(4295, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -845,7 +845,7 @@ Partial Public Class frmWizard
 
                 Threading.Thread.Sleep(50)
                 gRealValStruc.RealVal(0) = mSection.Get("Float2")
-                If MDINGN.ModbusWrite(4271, 1, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4271, 1, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -855,7 +855,7 @@ Partial Public Class frmWizard
 
                 gRealValStruc.RealVal(0) = mSection.Get("Float3")
                 gRealValStruc.RealVal(1) = mSection.Get("Float4")
-                If MDINGN.ModbusWrite(4457, 2, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4457, 2, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -865,7 +865,7 @@ Partial Public Class frmWizard
                 Threading.Thread.Sleep(50)
                 gRealValStruc.RealVal(0) = mSection.Get("Float6")
 
-                If MDINGN.ModbusWrite(4463, 1, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(4463, 1, 16, gRealtype, gSwapByte) = False Then
 
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -880,7 +880,7 @@ Partial Public Class frmWizard
                 gIntValStruc.IntVal(1) = mSection.Get("Int2")
 
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2171, 2, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2171, 2, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -899,7 +899,7 @@ Partial Public Class frmWizard
 
 
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2176, 7, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2176, 7, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -920,7 +920,7 @@ Partial Public Class frmWizard
                 Me.Cursor = Cursors.WaitCursor
                 ' The measurement values are split across blocks: Int1 to Int4 at 50109, Int5
                 ' to Int8 at 2051, Int9 to Int12 at 50115, then ten floats at 52357.
-                If MDINGN.ModbusWrite(50109, 4, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(50109, 4, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -932,7 +932,7 @@ Partial Public Class frmWizard
                 gIntValStruc.IntVal(2) = mSection.Get("Int7")
                 gIntValStruc.IntVal(3) = mSection.Get("Int8")
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -947,7 +947,7 @@ Partial Public Class frmWizard
                 gIntValStruc.IntVal(3) = mSection.Get("Int12")
 
                 Me.Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusWrite(50115, 4, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(50115, 4, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -969,7 +969,7 @@ Partial Public Class frmWizard
                 gRealValStruc.RealVal(8) = mSection.Get("Float9")
                 gRealValStruc.RealVal(9) = mSection.Get("Float10")
 
-                If MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
+                If MDINGN.ModbusWrite(52357, 10, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub

@@ -122,7 +122,7 @@ Partial Public Class frmWizard
                 Case Is = "Density Setup", "Level Setup", "General Setup"
                     ' gApplication(gApp - 1) is the current gauge's application type, with gApp
                     ' 1-based. Case 7 labels 0 Density Setup, 1 Level Setup and 2 General Setup.
-                    If gApplication(gApp - 1) = 1 Then
+                    If gApplication(gApp - 1) = LEVEL Then
                         If mWizardOffline = False Then
                             ' The three level settings are consecutive integers from 2068
                             ' (LEVELSETUP reads 2069 alone for vapor compensation), so they go in
@@ -136,7 +136,7 @@ Partial Public Class frmWizard
                             ' index 0 of a struct. The fourth picks the struct: 0 goes with
                             ' gRealValStruc, 2 with gIntValStruc, 6 with gUIntValStruc, 4 with
                             ' gUnsignLongValStruc.
-                            If MDINGN.ModbusWrite(2068, 3, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2068, 3, 16, gInttype, gSwapByte) = False Then
                                 ' A failed write beeps and returns. The remaining writes and
                                 ' WriteFlash for this step are skipped, while gTabpage and the
                                 ' shown page have already moved on.
@@ -151,7 +151,7 @@ Partial Public Class frmWizard
                             MDINGN.WriteFlash()
                             Cursor = Cursors.Default
                         End If
-                    ElseIf gApplication(gApp - 1) = 2 Then
+                    ElseIf gApplication(gApp - 1) = NITUSPRO Then
                         If mWizardOffline = False Then
                             Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPLowThreshold0.Text)
@@ -159,7 +159,7 @@ Partial Public Class frmWizard
                             ' cbxDetectorLength.SelectedIndex, one register per entry; with index
                             ' 3 this writes 50025, 50033 and 50041. The tables start 8 apart, so
                             ' index 8 would reach the first entry of the next table.
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50022 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50022 + cbxDetectorLength.SelectedIndex, 1, 16, gUInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -168,14 +168,14 @@ Partial Public Class frmWizard
                             Thread.Sleep(50)
                             Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPHighThreshold0.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50030 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50030 + cbxDetectorLength.SelectedIndex, 1, 16, gUInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtAMPSumThreshold0.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50038 + cbxDetectorLength.SelectedIndex, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50038 + cbxDetectorLength.SelectedIndex, 1, 16, gUInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -184,7 +184,7 @@ Partial Public Class frmWizard
                             gRealValStruc.RealVal(0) = CSng(txtResistanceRatio0.Text)
                             ' Real values take two registers each, hence index * 2: index 3
                             ' addresses 52207.
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -201,7 +201,7 @@ Partial Public Class frmWizard
                             gRealValStruc.RealVal(1) = CSng(txtSolPolyB.Text)
                             gRealValStruc.RealVal(2) = CSng(txtSolPolyC.Text)
                             gRealValStruc.RealVal(3) = CSng(txtSolPolyD.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4149, 4, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4149, 4, 16, gRealtype, gSwapByte) = False Then
                                 Cursor = Cursors.WaitCursor
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
@@ -220,7 +220,7 @@ Partial Public Class frmWizard
                         gRealValStruc.RealVal(1) = CSng(txtCoefBeq1.Text)
                         gRealValStruc.RealVal(2) = CSng(txtCoefCeq1.Text)
                         gRealValStruc.RealVal(3) = CSng(txtCoefDeq1.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4233, 4, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4233, 4, 16, gRealtype, gSwapByte) = False Then
                             Cursor = Cursors.WaitCursor
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class frmWizard
                         gRealValStruc.RealVal(0) = CSng(txtCoefAeq2.Text)
                         gRealValStruc.RealVal(1) = CSng(txtCoefBeq2.Text)
                         gRealValStruc.RealVal(2) = CSng(txtCoefCeq2.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4249, 3, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4249, 3, 16, gRealtype, gSwapByte) = False Then
                             Cursor = Cursors.WaitCursor
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
@@ -255,7 +255,7 @@ Partial Public Class frmWizard
                         Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtMinRagLayerDensityNP.Text)
                         gRealValStruc.RealVal(1) = CSng(txtMaxRagLayerDensityNP.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 2, 16, gRealtype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -288,17 +288,17 @@ Partial Public Class frmWizard
                 gbLevel.Visible = False
                 panTalratraProD1.Visible = False
                 panD1.Visible = False
-                If gApplication(gApp - 1) = 1 Then
+                If gApplication(gApp - 1) = LEVEL Then
                     TabPage4.Text = mStrAll & " - Step 1  "
                     gbLevel.Visible = True
-                ElseIf gApplication(gApp - 1) = 2 Then
+                ElseIf gApplication(gApp - 1) = NITUSPRO Then
                     TabPage4.Text = mStrAll & " - Step 1  "
                     panTalratraProD1.Visible = True
                     If mWizardOffline = False Then
                         Cursor = Cursors.WaitCursor
                         ' 50100 + 2 is the register that the general branch of Case 3 writes back
                         ' at its end.
-                        If MDINGN.ModbusRead(50100 + 2, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50100 + 2, 1, 3, gInttype, gSwapByte) Then
                             cbxNumberofDetector.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -306,7 +306,7 @@ Partial Public Class frmWizard
                         End If
                         Cursor = Cursors.Default
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(50010 + 3, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50010 + 3, 1, 3, gInttype, gSwapByte) Then
                             cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -316,7 +316,7 @@ Partial Public Class frmWizard
                         ' Two consecutive integers: bin size, then detector length. The detector
                         ' length index read here later selects the threshold registers in STEP6DT
                         ' and at finish.
-                        If MDINGN.ModbusRead(50020, 2, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50020, 2, 3, gInttype, gSwapByte) Then
                             cbxBinSize.SelectedIndex = gIntValStruc.IntVal(0)
                             cbxDetectorLength.SelectedIndex = gIntValStruc.IntVal(1)
                             gbTalratraPro4.Text = cbxDetectorLength.Text + " Detector"
@@ -326,14 +326,14 @@ Partial Public Class frmWizard
                         End If
                         Thread.Sleep(10)
                         ' 52353 + 2 holds the sample time real, written back in Case 3.
-                        If MDINGN.ModbusRead(52353 + 2, 1, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52353 + 2, 1, 3, gRealtype, gSwapByte) Then
                             txtSampleTime.Text = gRealValStruc.RealVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
                             cbxDensityUnitNP.SelectedIndex = gIntValStruc.IntVal(0)
                             cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
                         Else
@@ -351,21 +351,21 @@ Partial Public Class frmWizard
                 ' values back, at the end of Case 3.
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then
                         cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then
                         cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
                         cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
 
                     Else
@@ -379,7 +379,7 @@ Partial Public Class frmWizard
             ' bin size, sample time and detector count.
             Case 3
                 ShowTabPage(TabPage5)
-                If gApplication(gApp - 1) = 1 Then
+                If gApplication(gApp - 1) = LEVEL Then
                     TabPage5.Text = mStrAll & " - Step 2  "
                     If mWizardOffline = False Then
                         Cursor = Cursors.WaitCursor
@@ -393,14 +393,14 @@ Partial Public Class frmWizard
                             cbxCascadeLevel.Visible = True
                             lblCascade.Visible = True
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(2036, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) Then
                                 cbxDetectorLengthUnit1.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(4095, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) Then
                                 txtDetectorLength1.Text = gRealValStruc.RealVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -408,28 +408,28 @@ Partial Public Class frmWizard
                             End If
                             Thread.Sleep(10)
 
-                            If MDINGN.ModbusRead(6036, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(6036, 1, 3, gInttype, gSwapByte) Then
                                 cbxDetectorLengthUnit2.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(8095, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(8095, 1, 3, gRealtype, gSwapByte) Then
                                 txtDetectorLength2.Text = gRealValStruc.RealVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(10036, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(10036, 1, 3, gInttype, gSwapByte) Then
                                 cbxDetectorLengthUnit3.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(12095, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(12095, 1, 3, gRealtype, gSwapByte) Then
                                 txtDetectorLength3.Text = gRealValStruc.RealVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -440,14 +440,14 @@ Partial Public Class frmWizard
                             panDetAll.Visible = False
                             cbxCascadeLevel.Visible = False
                             lblCascade.Visible = False
-                            If MDINGN.ModbusRead(2036, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) Then
                                 cbxDetectorLengthUnit1.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(4095, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) Then
                                 txtDetectorLength1.Text = gRealValStruc.RealVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -458,7 +458,7 @@ Partial Public Class frmWizard
                         End If
                         Cursor = Cursors.Default
                     End If
-                ElseIf gApplication(gApp - 1) = 2 Then
+                ElseIf gApplication(gApp - 1) = NITUSPRO Then
                     TabPage5.Text = mStrAll & " - Step 2  "
                     ' The unit labels take the length unit chosen on step 1, before it is written
                     ' below.
@@ -473,7 +473,7 @@ Partial Public Class frmWizard
                         gIntValStruc.IntVal(1) = cbxDetectorLengthUnit.SelectedIndex
                         ' Density and length units are two consecutive integers from 50104;
                         ' STEP10NP reads the first alone to label the rag layer densities.
-                        If MDINGN.ModbusWrite(50104, 2, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(50104, 2, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -483,35 +483,35 @@ Partial Public Class frmWizard
 
                         Thread.Sleep(50)
                         gIntValStruc.IntVal(0) = cbxSourceType.SelectedIndex
-                        If MDINGN.ModbusWrite(50010 + 3, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(50010 + 3, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
                         gIntValStruc.IntVal(0) = cbxBinSize.SelectedIndex
                         gIntValStruc.IntVal(1) = cbxDetectorLength.SelectedIndex
-                        If MDINGN.ModbusWrite(50020, 2, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(50020, 2, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
                         Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtSampleTime.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52353 + 2, 1, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52353 + 2, 1, 16, gRealtype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         ' These reads follow the writes above; moving them earlier would show
                         ' values from before the new settings were sent. 50011 and 51823 are read
                         ' with function 4.
-                        If MDINGN.ModbusRead(50011, 1, 4, 2, 0) Then
+                        If MDINGN.ModbusRead(50011, 1, 4, gInttype, gSwapByte) Then
                             txtBinNumberNP.Text = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(51823, 2, 4, 0, 0) Then
+                        If MDINGN.ModbusRead(51823, 2, 4, gRealtype, gSwapByte) Then
                             ' "0.000" keeps three decimals, so 12.5 shows as 12.500.
                             txtDetectorLength.Text = Format(gRealValStruc.RealVal(0), "0.000")
                             txtBinSize.Text = Format(gRealValStruc.RealVal(1), "0.000")
@@ -520,28 +520,28 @@ Partial Public Class frmWizard
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(52331, 1, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52331, 1, 3, gRealtype, gSwapByte) Then
                             txtSourceElevation.Text = gRealValStruc.RealVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(52333, 1, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52333, 1, 3, gRealtype, gSwapByte) Then
                             txtStartPosition.Text = gRealValStruc.RealVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(50107, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50107, 1, 3, gInttype, gSwapByte) Then
                             cbxOriention.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(50119, 2, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50119, 2, 3, gInttype, gSwapByte) Then
                             cbxBFPartMode.SelectedIndex = gIntValStruc.IntVal(0)
                             cbxBFSCALMode.SelectedIndex = gIntValStruc.IntVal(1)
                         Else
@@ -551,7 +551,7 @@ Partial Public Class frmWizard
                         Thread.Sleep(10)
                         ' Twelve reals are read from 52349 but only the first two are shown; Case
                         ' 4 writes back just those two.
-                        If MDINGN.ModbusRead(52349, 12, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52349, 12, 3, gRealtype, gSwapByte) Then
                             txtBFMaxDenError.Text = gRealValStruc.RealVal(0)
                             txtBFMAXSCalLen.Text = gRealValStruc.RealVal(1)
                         Else
@@ -559,21 +559,21 @@ Partial Public Class frmWizard
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(50019, 1, 3, 6, 0) Then
+                        If MDINGN.ModbusRead(50019, 1, 3, gUInttype, gSwapByte) Then
                             txtNumberBFP.Text = gUIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(50019, 1, 3, 6, 0) Then
+                        If MDINGN.ModbusRead(50019, 1, 3, gUInttype, gSwapByte) Then
                             txtNumberBFP.Text = gUIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
                             cbxReconstructionMethod.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -585,7 +585,7 @@ Partial Public Class frmWizard
                         gIntValStruc.IntVal(0) = cbxNumberofDetector.SelectedIndex
                         ' The detector count is written last in this branch, after all reads, and
                         ' is then committed with WriteFlash.
-                        If MDINGN.ModbusWrite(50100 + 2, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(50100 + 2, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -598,7 +598,7 @@ Partial Public Class frmWizard
                     TabPage5.Text = mStrAll & " - Step 2  "
                     If mWizardOffline = False Then
                         Cursor = Cursors.WaitCursor
-                        If MDINGN.ModbusRead(4141, 4, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) Then
                             txtCarrierGravity.Text = gRealValStruc.RealVal(0)
                             txtCarrierMAC.Text = gRealValStruc.RealVal(1)
                             txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -611,24 +611,24 @@ Partial Public Class frmWizard
                 End If
                 ' General gauges stop here; the source head, isotope and material type writes
                 ' below apply to density and level only.
-                If gApplication(gApp - 1) = 2 Then Exit Sub
+                If gApplication(gApp - 1) = NITUSPRO Then Exit Sub
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
                     Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = cbxSourceHead.SelectedIndex
-                    If MDINGN.ModbusWrite(2032, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2032, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = cbxisotope.SelectedIndex
-                    If MDINGN.ModbusWrite(2373, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2373, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
                     gIntValStruc.IntVal(0) = cbxMaterialType.SelectedIndex
-                    If MDINGN.ModbusWrite(2035, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2035, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -638,12 +638,12 @@ Partial Public Class frmWizard
                 End If
             Case 4
                 ShowTabPage(TabPage6)
-                If gApplication(gApp - 1) = 1 Then
+                If gApplication(gApp - 1) = LEVEL Then
                     TabPage6.Text = mStrAll & " - Step 3  "
                     If mWizardOffline = False Then
                         Cursor = Cursors.WaitCursor
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(2067, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2067, 1, 3, gInttype, gSwapByte) Then
                             ' 255 from register 2067 is shown as the last item of cbxLevelUnit;
                             ' Case 5 maps the last item back to 255 when writing.
                             If gIntValStruc.IntVal(0) = 255 Then
@@ -656,14 +656,14 @@ Partial Public Class frmWizard
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(4281, 1, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) Then
                             txtMinSpan.Text = gRealValStruc.RealVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(4287, 1, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) Then
                             txtMaxSpan.Text = gRealValStruc.RealVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -674,7 +674,7 @@ Partial Public Class frmWizard
                         ' gauges only the first, mirroring the reads in Case 3.
                         If gApp = 1 Then
                             gIntValStruc.IntVal(0) = cbxDetectorLengthUnit1.SelectedIndex
-                            If MDINGN.ModbusWrite(2036, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -682,13 +682,13 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
                             Cursor = Cursors.WaitCursor
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
                             gIntValStruc.IntVal(0) = cbxDetectorLengthUnit2.SelectedIndex
-                            If MDINGN.ModbusWrite(6036, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(6036, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -696,13 +696,13 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength2.Text)
                             Cursor = Cursors.WaitCursor
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(8095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(8095, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
                             gIntValStruc.IntVal(0) = cbxDetectorLengthUnit3.SelectedIndex
-                            If MDINGN.ModbusWrite(10036, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(10036, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -710,13 +710,13 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength3.Text)
                             Cursor = Cursors.WaitCursor
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(12095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(12095, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                         Else
                             gIntValStruc.IntVal(0) = cbxDetectorLengthUnit1.SelectedIndex
-                            If MDINGN.ModbusWrite(2036, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2036, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -724,7 +724,7 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtDetectorLength1.Text)
                             Cursor = Cursors.WaitCursor
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4095, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -735,7 +735,7 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default
                     End If
                 Else
-                    If gApplication(gApp - 1) = 2 Then
+                    If gApplication(gApp - 1) = NITUSPRO Then
                         TabPage6.Text = mStrAll & " - Step 3  "
                         lblVesselOuterDiameter.Text = "Vessel OD (" & cbxDetectorLengthUnit.Text & ")"
                         lblVesselWallThickness.Text = "Vessel Wall Thickness (" & cbxDetectorLengthUnit.Text & ")"
@@ -766,7 +766,7 @@ Partial Public Class frmWizard
                             ' Four reals from 52319 take two registers each: index 0 is outer
                             ' diameter (52319), 1 is wall thickness (52321) and 3 is insulation
                             ' (52325). Index 2 is read but not shown.
-                            If MDINGN.ModbusRead(52319, 4, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(52319, 4, 3, gRealtype, gSwapByte) Then
                                 txtVesselOuterDiameter.Text = gRealValStruc.RealVal(0)
                                 txtVesselWallThickness.Text = gRealValStruc.RealVal(1)
                                 txtInsulationThickness.Text = gRealValStruc.RealVal(3)
@@ -775,7 +775,7 @@ Partial Public Class frmWizard
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(10)
-                            If MDINGN.ModbusRead(50121, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(50121, 1, 3, gInttype, gSwapByte) Then
                                 cbxCorrectionMethod.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -783,7 +783,7 @@ Partial Public Class frmWizard
                             End If
                             Thread.Sleep(10)
 
-                            If MDINGN.ModbusRead(52335, 2, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(52335, 2, 3, gRealtype, gSwapByte) Then
                                 txtTouchAngle.Text = gRealValStruc.RealVal(0)
                                 txtTouchPosition.Text = gRealValStruc.RealVal(1)
                             Else
@@ -794,28 +794,28 @@ Partial Public Class frmWizard
                             ' Orientation, source elevation, start position and the BF settings
                             ' were edited on step 2 and are written now, after step 3's reads.
                             gIntValStruc.IntVal(0) = cbxOriention.SelectedIndex
-                            If MDINGN.ModbusWrite(50107, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(50107, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtSourceElevation.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52331, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52331, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtStartPosition.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52333, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52333, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             gIntValStruc.IntVal(0) = cbxBFPartMode.SelectedIndex
                             gIntValStruc.IntVal(1) = cbxBFSCALMode.SelectedIndex
-                            If MDINGN.ModbusWrite(50119, 2, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(50119, 2, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -823,7 +823,7 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtBFMaxDenError.Text)
                             gRealValStruc.RealVal(1) = CSng(txtBFMAXSCalLen.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52349, 2, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52349, 2, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -831,14 +831,14 @@ Partial Public Class frmWizard
                             Cursor = Cursors.WaitCursor
                             Err.Clear()
                             gUIntValStruc.IntVal(0) = CUInt(txtNumberBFP.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50019, 1, 16, 6, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(50019, 1, 16, gUInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
                             gIntValStruc.IntVal(0) = cbxReconstructionMethod.SelectedIndex
-                            If MDINGN.ModbusWrite(50106, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(50106, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -851,35 +851,35 @@ Partial Public Class frmWizard
                         TabPage6.Text = mStrAll & " - Step 3  "
                         If mWizardOffline = False Then
                             Cursor = Cursors.WaitCursor
-                            If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
                                 cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
-                            If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
                                 cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
-                            If MDINGN.ModbusRead(2034, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) Then
                                 cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
-                            If MDINGN.ModbusRead(2065, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) Then
                                 cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
-                            If MDINGN.ModbusRead(4093, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) Then
                                 txtPipeID.Text = gRealValStruc.RealVal(0)
                             Else
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -894,7 +894,7 @@ Partial Public Class frmWizard
                             gRealValStruc.RealVal(1) = CSng(txtCarrierMAC.Text)
                             gRealValStruc.RealVal(2) = CSng(txtSolidGravity.Text)
                             gRealValStruc.RealVal(3) = CSng(txtSolidMAC.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4141, 4, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4141, 4, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -906,7 +906,7 @@ Partial Public Class frmWizard
                     End If
                 End If
             Case 5
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     ShowTabPage(TabPage7)
                     TabPage7.Text = mStrAll & " - Step 4  "
                     If mWizardOffline = False Then
@@ -919,7 +919,7 @@ Partial Public Class frmWizard
                         Else
                             gbPolyData.Enabled = False
                         End If
-                        If MDINGN.ModbusRead(50114, 1, 3, 6, 0) Then
+                        If MDINGN.ModbusRead(50114, 1, 3, gUInttype, gSwapByte) Then
                             ' Polynomial order is held as an unsigned value; STEP6DT writes it
                             ' back with CUInt.
                             cbxProjectPolyOrder.SelectedIndex = CInt(gUIntValStruc.IntVal(0))
@@ -928,7 +928,7 @@ Partial Public Class frmWizard
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(10)
-                        If MDINGN.ModbusRead(52377, 10, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52377, 10, 3, gRealtype, gSwapByte) Then
                             txtDetectorCoeffa0.Text = gRealValStruc.RealVal(0)
                             txtDetectorCoeffa1.Text = gRealValStruc.RealVal(1)
                             txtDetectorCoeffa2.Text = gRealValStruc.RealVal(2)
@@ -949,7 +949,7 @@ Partial Public Class frmWizard
                         Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtVesselOuterDiameter.Text)
                         gRealValStruc.RealVal(1) = CSng(txtVesselWallThickness.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52319, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52319, 2, 16, gRealtype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -958,7 +958,7 @@ Partial Public Class frmWizard
                         gRealValStruc.RealVal(0) = CSng(txtInsulationThickness.Text)
                         ' Insulation is written alone at 52325 (52319 + 3 * 2), so the real at
                         ' 52323 is left untouched.
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52325, 1, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52325, 1, 16, gRealtype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -966,13 +966,13 @@ Partial Public Class frmWizard
                         Err.Clear()
                         gRealValStruc.RealVal(0) = CSng(txtTouchAngle.Text)
                         gRealValStruc.RealVal(1) = CSng(txtTouchPosition.Text)
-                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52335, 2, 16, 0, 0) = False Then
+                        If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52335, 2, 16, gRealtype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
                         gIntValStruc.IntVal(0) = cbxCorrectionMethod.SelectedIndex
-                        If MDINGN.ModbusWrite(50121, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(50121, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -987,7 +987,7 @@ Partial Public Class frmWizard
                     ' Density and level skip TabPage7, which only general gauges use; the extra
                     ' increment keeps gTabpage one below the shown page, 7 for TabPage8.
                     gTabpage = gTabpage + 1
-                    If gApplication(gApp - 1) = 1 Then
+                    If gApplication(gApp - 1) = LEVEL Then
                         ShowTabPage(TabPage8)
                         TabPage8.Text = mStrAll & " - Step 4  "
                         If mWizardOffline = False Then
@@ -1000,7 +1000,7 @@ Partial Public Class frmWizard
                             Else
                                 gIntValStruc.IntVal(0) = cbxLevelUnit.SelectedIndex
                             End If
-                            If MDINGN.ModbusWrite(2067, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2067, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1008,7 +1008,7 @@ Partial Public Class frmWizard
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtMinSpan.Text)
                             Cursor = Cursors.WaitCursor
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1016,7 +1016,7 @@ Partial Public Class frmWizard
                             Cursor = Cursors.WaitCursor
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtMaxSpan.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4287, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1046,28 +1046,28 @@ Partial Public Class frmWizard
                             End If
                             Cursor = Cursors.WaitCursor
                             gIntValStruc.IntVal(0) = cbxPrimary.SelectedIndex
-                            If MDINGN.ModbusWrite(2063, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2063, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
                             gIntValStruc.IntVal(0) = cbxDensityUnit.SelectedIndex
-                            If MDINGN.ModbusWrite(2061, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2061, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
                             gIntValStruc.IntVal(0) = cbxStructureUnit.SelectedIndex
-                            If MDINGN.ModbusWrite(2034, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2034, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
                             Thread.Sleep(50)
                             Cursor = Cursors.WaitCursor
                             gIntValStruc.IntVal(0) = cbxSolType.SelectedIndex
-                            If MDINGN.ModbusWrite(2065, 1, 16, 2, 0) = False Then
+                            If MDINGN.ModbusWrite(2065, 1, 16, gInttype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1075,7 +1075,7 @@ Partial Public Class frmWizard
                             Cursor = Cursors.WaitCursor
                             Err.Clear()
                             gRealValStruc.RealVal(0) = CSng(txtPipeID.Text)
-                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4093, 1, 16, 0, 0) = False Then
+                            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4093, 1, 16, gRealtype, gSwapByte) = False Then
                                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                                 Cursor = Cursors.Default : Exit Sub
                             End If
@@ -1094,7 +1094,7 @@ Partial Public Class frmWizard
                     Cursor = Cursors.WaitCursor
                     ' Only the value left in gIntValStruc.IntVal(0) is used; offline it is taken
                     ' from gApplication instead.
-                    If MDINGN.ModbusRead(2031, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2031, 1, 3, gInttype, gSwapByte) Then
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
@@ -1186,7 +1186,7 @@ Partial Public Class frmWizard
                 rbStandardization.Enabled = True
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusRead(2031, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2031, 1, 3, gInttype, gSwapByte) Then
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
@@ -1233,7 +1233,7 @@ Partial Public Class frmWizard
                     If mWizardOffline = False Then
                         ' Density type and oilfield unit are two integers at 2132; oilfield
                         ' settings are shown only for density type 1.
-                        If MDINGN.ModbusRead(2132, 2, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2132, 2, 3, gInttype, gSwapByte) Then
                             cbxDensityType.SelectedIndex = gIntValStruc.IntVal(0)
                             If gIntValStruc.IntVal(0) = 0 Then
                                 panOilfield.Visible = False
@@ -1292,7 +1292,7 @@ Partial Public Class frmWizard
                     cbxCALMethod.Items.Add("Breakpoint Table")
                     cbxCALMethod.Text = "Breakpoint Table"
                     If mWizardOffline = False Then
-                        If MDINGN.ModbusRead(2068, 3, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2068, 3, 3, gInttype, gSwapByte) Then
                             cbxLevelType.SelectedIndex = gIntValStruc.IntVal(0)
                             cbxVaporComp.SelectedIndex = gIntValStruc.IntVal(1)
                             cbxCascadeLevel.SelectedIndex = gIntValStruc.IntVal(2)
@@ -1316,7 +1316,7 @@ Partial Public Class frmWizard
                 ' Online, the labels are set again from gApplication, so where it differs from the
                 ' 2031 value read above, gApplication decides what this page shows.
                 If mWizardOffline = False Then
-                    If gApplication(gApp - 1) = 0 Then
+                    If gApplication(gApp - 1) = DENSITY Then
                         lblMaterialType.Visible = True
                         cbxMaterialType.Visible = True
                         panD1.Visible = True
@@ -1351,7 +1351,7 @@ Partial Public Class frmWizard
                                 panOilfield.Visible = True
                             End If
                         End If
-                    ElseIf gApplication(gApp - 1) = 1 Then
+                    ElseIf gApplication(gApp - 1) = LEVEL Then
                         If gApp = 1 Then
                             cbxLevelType.Enabled = True
                         Else
@@ -1424,7 +1424,7 @@ Partial Public Class frmWizard
                 TabPage12.Text = mStrAll & " - Step 1  "
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusRead(2191, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2191, 1, 3, gInttype, gSwapByte) Then
                         cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1435,7 +1435,7 @@ Partial Public Class frmWizard
                     ' Other sources disable the unit, and Case 11 does not write it.
                     If cbxTempInputSourceTC.SelectedIndex = 2 Then
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                             cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1443,7 +1443,7 @@ Partial Public Class frmWizard
                         End If
                     ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
                         Thread.Sleep(50)
-                        If MDINGN.ModbusRead(2003, 1, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2003, 1, 3, gInttype, gSwapByte) Then
                             cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
                         Else
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1454,14 +1454,14 @@ Partial Public Class frmWizard
                     End If
 
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(4231, 1, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) Then
                         txtTempHoldTC.Text = gRealValStruc.RealVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(4005, 2, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) Then
                         txtTemp4mA.Text = gRealValStruc.RealVal(0)
                         txtTemp20mA.Text = gRealValStruc.RealVal(1)
                     Else
@@ -1477,7 +1477,7 @@ Partial Public Class frmWizard
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
                     gIntValStruc.IntVal(0) = cbxTempInputSourceTC.SelectedIndex
-                    If MDINGN.ModbusWrite(2191, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2191, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1485,25 +1485,25 @@ Partial Public Class frmWizard
                     ' before its unit is written.
                     If cbxTempInputSourceTC.SelectedIndex = 2 Then
                         gIntValStruc.IntVal(0) = 1
-                        If MDINGN.ModbusWrite(2011, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(2011, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
                         gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-                        If MDINGN.ModbusWrite(2013, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(2013, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                     ElseIf cbxTempInputSourceTC.SelectedIndex = 3 Then
                         gIntValStruc.IntVal(0) = 1
-                        If MDINGN.ModbusWrite(2001, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(2001, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
                         Thread.Sleep(50)
                         gIntValStruc.IntVal(0) = cbxTemperatureUnit.SelectedIndex
-                        If MDINGN.ModbusWrite(2003, 1, 16, 2, 0) = False Then
+                        If MDINGN.ModbusWrite(2003, 1, 16, gInttype, gSwapByte) = False Then
                             My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                             Cursor = Cursors.Default : Exit Sub
                         End If
@@ -1511,7 +1511,7 @@ Partial Public Class frmWizard
                     Thread.Sleep(50)
                     Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtTempHoldTC.Text)
-                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4231, 1, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4231, 1, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1521,14 +1521,14 @@ Partial Public Class frmWizard
                     gRealValStruc.RealVal(1) = CSng(txtTemp20mA.Text)
                     ' The 4 mA and 20 mA temperatures are two consecutive reals at 4005, the pair
                     ' read in Case 10.
-                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4005, 2, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4005, 2, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
                     ' Three consecutive integers: equation 1 type, equation 2 type, use
                     ' temperature compensation; Case 12 writes them back in the same order.
-                    If MDINGN.ModbusRead(2192, 3, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2192, 3, 3, gInttype, gSwapByte) Then
                         cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(0)
                         cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(1)
                         cbxUseTempComp.SelectedIndex = gIntValStruc.IntVal(2)
@@ -1537,7 +1537,7 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(4265, 2, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) Then
                         txtReferenceTemp.Text = gRealValStruc.RealVal(0)
                         txtTempCoFactor.Text = gRealValStruc.RealVal(1)
                     Else
@@ -1558,7 +1558,7 @@ Partial Public Class frmWizard
                     gIntValStruc.IntVal(0) = cboPolyeq1.SelectedIndex
                     gIntValStruc.IntVal(1) = cboPolyeq2.SelectedIndex
                     gIntValStruc.IntVal(2) = cbxUseTempComp.SelectedIndex
-                    If MDINGN.ModbusWrite(2192, 3, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2192, 3, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1566,7 +1566,7 @@ Partial Public Class frmWizard
                     Err.Clear()
                     gRealValStruc.RealVal(0) = CSng(txtReferenceTemp.Text)
                     gRealValStruc.RealVal(1) = CSng(txtTempCoFactor.Text)
-                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4265, 2, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4265, 2, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1574,7 +1574,7 @@ Partial Public Class frmWizard
 
                     ' The coefficients for step 3 are read only after the step 2 settings above
                     ' have been sent.
-                    If MDINGN.ModbusRead(4233, 4, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) Then
                         txtCoefAeq1.Text = gRealValStruc.RealVal(0)
                         txtCoefBeq1.Text = gRealValStruc.RealVal(1)
                         txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -1584,7 +1584,7 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(4249, 3, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) Then
                         txtCoefAeq2.Text = gRealValStruc.RealVal(0)
                         txtCoefBeq2.Text = gRealValStruc.RealVal(1)
                         txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -1603,7 +1603,7 @@ Partial Public Class frmWizard
             Case 14
                 ShowTabPage(TabPage16)
             Case 15
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     ' General gauges skip TabPage17; the extra increment gives state 17, matching
                     ' TabPage18 shown at STEP7NP.
                     gTabpage = gTabpage + 1
@@ -1619,8 +1619,8 @@ Partial Public Class frmWizard
                 TabPage17.Text = mStrAll & " - Step 1  "
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
-                    If gApplication(gApp - 1) <> 2 Then
-                        If MDINGN.ModbusRead(2201, 2, 3, 2, 0) Then
+                    If gApplication(gApp - 1) <> NITUSPRO Then
+                        If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) Then
                             cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
                             txtCycleTimeCAL.Text = gIntValStruc.IntVal(1)
                         Else
@@ -1636,7 +1636,7 @@ Partial Public Class frmWizard
             Case 16
                 GoTo STEP7NP
             Case 17
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     ' General gauges skip TabPage19; the extra increment gives state 19, matching
                     ' TabPage20 shown at STEP8NP, and the calibration grid is refreshed first.
                     gTabpage = gTabpage + 1
@@ -1649,7 +1649,7 @@ Partial Public Class frmWizard
                 TabPage19.Text = mStrAll & " - Step 3  "
                 If mWizardOffline = False Then
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
                         cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1672,7 +1672,7 @@ Partial Public Class frmWizard
                     End If
                 End If
                 If mWizardOffline = False Then
-                    If gApplication(gApp - 1) <> 2 Then
+                    If gApplication(gApp - 1) <> NITUSPRO Then
                         ReadPoint()
                     Else
                         RefreshDG1()
@@ -1682,7 +1682,7 @@ Partial Public Class frmWizard
                 GoTo STEP8NP
             Case 19
                 ShowTabPage(TabPage21)
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     TabPage21.Text = mStrAll & " - Step 3  "
                 Else
                     TabPage21.Text = mStrAll & " - Step 5  "
@@ -1701,21 +1701,21 @@ Partial Public Class frmWizard
                 TabPage26.Text = mStrAll & " - Step 1  "
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
-                    If MDINGN.ModbusRead(2171, 2, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) Then
                         cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
                         txtCycleTimeSTD.Text = gIntValStruc.IntVal(1)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
-                    If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
                         cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(50)
-                    If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
                         cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1732,7 +1732,7 @@ Partial Public Class frmWizard
                         End If
                     End If
                     Thread.Sleep(20)
-                    If MDINGN.ModbusRead(4457, 1, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte) Then
                         txtLastSTDCount.Text = gRealValStruc.RealVal(0)
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1745,7 +1745,7 @@ Partial Public Class frmWizard
                     Dim dateOrder As Byte
                     gtempApp = gApp
                     gApp = 1
-                    If MDINGN.ModbusRead(209, 1, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte) Then
                         dateOrder = CByte(gIntValStruc.IntVal(0))
                     Else
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -1758,7 +1758,7 @@ Partial Public Class frmWizard
                     ' Six integers come from 2177: IntVal(0) to (2) are the date fields and (3) to
                     ' (5) the time. dateOrder 0 shows fields 1/0/2, 1 shows 0/1/2 and 2 shows
                     ' 2/1/0; "00" pads single digits, so 7 shows as 07.
-                    If MDINGN.ModbusRead(2177, 6, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte) Then
                         Select Case dateOrder
                             Case 0
                                 txtLastSTDDT.Text = Format(gIntValStruc.IntVal(1), "00") & "/" & Format(gIntValStruc.IntVal(0), "00") & "/" & Format(gIntValStruc.IntVal(2), "00")
@@ -1787,7 +1787,7 @@ Partial Public Class frmWizard
                     ' in Case 24.
                     Err.Clear()
                     gIntValStruc.IntVal(1) = CInt(txtCycleTimeSTD.Text)
-                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2171, 2, 16, 2, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2171, 2, 16, gInttype, gSwapByte) = False Then
                         Cursor = Cursors.WaitCursor
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
@@ -1797,7 +1797,7 @@ Partial Public Class frmWizard
                     ' 4041 is read as an unsigned long from input registers. A value of 1 shows
                     ' "Start STD by Digital Input Action", disables the Start button and hands
                     ' over to Timer2 with gRefresh and gSTDAutoStart set.
-                    If MDINGN.ModbusRead(4041, 1, 4, 4, 0) Then
+                    If MDINGN.ModbusRead(4041, 1, 4, gULongType, gSwapByte) Then
                         If gUnsignLongValStruc.LongVal(0) = 1 Then
                             btnStartSTD.Enabled = False
                             lblAutoAbortSTD.Text = "Start STD by Digital Input Action"
@@ -1827,7 +1827,7 @@ Partial Public Class frmWizard
                 If mWizardOffline = False Then
                     Cursor = Cursors.WaitCursor
                     Thread.Sleep(10)
-                    If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
                         txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
                         txtDecimalPlace2.Text = gIntValStruc.IntVal(1)
                         txtDecimalPlace3.Text = gIntValStruc.IntVal(2)
@@ -1837,7 +1837,7 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(10)
-                    If MDINGN.ModbusRead(50109, 4, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(50109, 4, 3, gInttype, gSwapByte) Then
                         ' 255 in any of the four measurement type registers selects that combo's
                         ' last item; STEP10NP maps the last item back to 255.
                         If gIntValStruc.IntVal(0) = 255 Then
@@ -1865,7 +1865,7 @@ Partial Public Class frmWizard
                         Cursor = Cursors.Default : Exit Sub
                     End If
                     Thread.Sleep(10)
-                    If MDINGN.ModbusRead(50115, 4, 3, 2, 0) Then
+                    If MDINGN.ModbusRead(50115, 4, 3, gInttype, gSwapByte) Then
                         cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
                         cbxElevationBasedType2.SelectedIndex = gIntValStruc.IntVal(1)
                         cbxElevationBasedType3.SelectedIndex = gIntValStruc.IntVal(2)
@@ -1877,7 +1877,7 @@ Partial Public Class frmWizard
                     Thread.Sleep(10)
                     ' Ten reals from 52357: rag layer min and max, four DBCP elevations and four
                     ' EBCP densities, in the order STEP10NP writes them.
-                    If MDINGN.ModbusRead(52357, 10, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(52357, 10, 3, gRealtype, gSwapByte) Then
                         txtMinRagLayerDensityNP.Text = gRealValStruc.RealVal(0)
                         txtMaxRagLayerDensityNP.Text = gRealValStruc.RealVal(1)
                         txtDBCPElevation1.Text = gRealValStruc.RealVal(2)
@@ -1926,7 +1926,7 @@ STEP5NP:
         TabPage3.Text = mStrApp & " - Select Wizard Type        "
         If mWizardOffline = False Then
             Cursor = Cursors.WaitCursor
-            If MDINGN.ModbusRead(2031, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(2031, 1, 3, gInttype, gSwapByte) Then
             Else
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
@@ -1939,14 +1939,14 @@ STEP5NP:
             If gIntValStruc.IntVal(0) = 0 Then
                 If cbxDensityType.SelectedIndex = 0 Then
                     gIntValStruc.IntVal(0) = cbxDensityType.SelectedIndex
-                    If MDINGN.ModbusWrite(2132, 1, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2132, 1, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
                 Else
                     gIntValStruc.IntVal(0) = cbxDensityType.SelectedIndex
                     gIntValStruc.IntVal(1) = cbxOilfieldUnit.SelectedIndex
-                    If MDINGN.ModbusWrite(2132, 2, 16, 2, 0) = False Then
+                    If MDINGN.ModbusWrite(2132, 2, 16, gInttype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -1960,7 +1960,7 @@ STEP5NP:
                 gIntValStruc.IntVal(0) = cbxLevelType.SelectedIndex
                 ' Only level type (2068) is written here; vapor compensation and cascade are
                 ' written at finish as the three-register block.
-                If MDINGN.ModbusWrite(2068, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2068, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
@@ -1993,33 +1993,33 @@ STEP5NP:
 ' length and writes the projection polynomial from step 4. No Exit Sub precedes LEVELSETUP, so
 ' execution continues there.
 STEP6DT:
-        If gApplication(gApp - 1) = 2 Then
+        If gApplication(gApp - 1) = NITUSPRO Then
             ShowTabPage(TabPage8)
             TabPage8.Text = mStrAll & " - Step 5  "
             If mWizardOffline = False Then
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(50022 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                If MDINGN.ModbusRead(50022 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                     txtAMPLowThreshold0.Text = gUIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(50030 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                If MDINGN.ModbusRead(50030 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                     txtAMPHighThreshold0.Text = gUIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(50038 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                If MDINGN.ModbusRead(50038 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                     txtAMPSumThreshold0.Text = gUIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 3, 0, 0) Then
+                If MDINGN.ModbusRead(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 3, gRealtype, gSwapByte) Then
                     txtResistanceRatio0.Text = gRealValStruc.RealVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -2031,7 +2031,7 @@ STEP6DT:
                 ' The polynomial order and the ten coefficients a0 to a9 go back to the registers
                 ' read in Case 5.
                 gUIntValStruc.IntVal(0) = CUInt(cbxProjectPolyOrder.SelectedIndex)
-                If MDINGN.ModbusWrite(50114, 1, 16, 6, 0) = False Then
+                If MDINGN.ModbusWrite(50114, 1, 16, gUInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
@@ -2047,7 +2047,7 @@ STEP6DT:
                 gRealValStruc.RealVal(7) = CSng(txtDetectorCoeffa7.Text)
                 gRealValStruc.RealVal(8) = CSng(txtDetectorCoeffa8.Text)
                 gRealValStruc.RealVal(9) = CSng(txtDetectorCoeffa9.Text)
-                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52377, 10, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52377, 10, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
@@ -2061,10 +2061,10 @@ STEP6DT:
 ' and commits. Other types commit, and density with material type 1 also reloads the solids
 ' polynomial.
 LEVELSETUP:
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             If mWizardOffline = False Then
                 Thread.Sleep(10)
-                If MDINGN.ModbusRead(2069, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2069, 1, 3, gInttype, gSwapByte) Then
                     cbxVaporComp.SelectedIndex = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -2085,7 +2085,7 @@ LEVELSETUP:
                     ' The 4149 read comes only after WriteFlash and this 5 s pause, so the boxes
                     ' show the values present after the commit.
                     Thread.Sleep(5000)
-                    If MDINGN.ModbusRead(4149, 4, 3, 0, 0) Then
+                    If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) Then
                         txtSolPolyA.Text = gRealValStruc.RealVal(0)
                         txtSolPolyB.Text = gRealValStruc.RealVal(1)
                         txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -2108,21 +2108,21 @@ STEP7NP:
         TabPage18.Text = mStrAll & " - Step 2  "
         If mWizardOffline = False Then
             Cursor = Cursors.WaitCursor
-            If gApplication(gApp - 1) <> 2 Then
+            If gApplication(gApp - 1) <> NITUSPRO Then
                 ''----------------------CAL-----------------------------------
                 gIntValStruc.IntVal(0) = cbxCALMethod.SelectedIndex
                 Err.Clear()
                 gIntValStruc.IntVal(1) = CInt(txtCycleTimeCAL.Text)
                 ' Method and cycle time are two consecutive integers at 2201, the pair read in
                 ' Case 15.
-                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, 2, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2201, 2, 16, gInttype, gSwapByte) = False Then
                     Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Cursor = Cursors.Default : Exit Sub
                 End If
                 Thread.Sleep(50)
                 Cursor = Cursors.WaitCursor
-                If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
                     cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -2130,7 +2130,7 @@ STEP7NP:
                 End If
                 lblCALValue.Text = "CAL Value"
                 Thread.Sleep(50)
-                If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
                     cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -2170,10 +2170,10 @@ STEP8NP:
         TabPage20.Text = mStrAll & " - Step 4  "
         If mWizardOffline = False Then
             Cursor = Cursors.WaitCursor
-            If gApplication(gApp - 1) <> 2 Then
+            If gApplication(gApp - 1) <> NITUSPRO Then
                 ' Twenty reals from 4295 alternate value and STD ratio, so breakpoint n uses
                 ' RealVal(2n - 2) and RealVal(2n - 1); breakpoint 10 uses 18 and 19.
-                If MDINGN.ModbusRead(4295, 20, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4295, 20, 3, gRealtype, gSwapByte) Then
                     txtCALB1.Text = gRealValStruc.RealVal(0)
                     txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
                     txtCALB2.Text = gRealValStruc.RealVal(2)
@@ -2200,7 +2200,7 @@ STEP8NP:
                 End If
                 Thread.Sleep(10)
 
-                If MDINGN.ModbusRead(4471, 10, 3, 0, 0) Then
+                If MDINGN.ModbusRead(4471, 10, 3, gRealtype, gSwapByte) Then
                     txtCountB1.Text = gRealValStruc.RealVal(0)
                     txtCountB2.Text = gRealValStruc.RealVal(1)
                     txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -2233,7 +2233,7 @@ STEP8NP:
                     Cursor = Cursors.WaitCursor
                     ' Seven reals from 4281: two points of value, STD ratio and count, then the
                     ' slope.
-                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 7, 16, 0, 0) = False Then
+                    If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 7, 16, gRealtype, gSwapByte) = False Then
                         My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                         Cursor = Cursors.Default : Exit Sub
                     End If
@@ -2260,7 +2260,7 @@ STEP10NP:
         If mWizardOffline = False Then
             Cursor = Cursors.WaitCursor
             Thread.Sleep(10)
-            If MDINGN.ModbusRead(50104, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50104, 1, 3, gInttype, gSwapByte) Then
 
                 cbxDensityUnitNP.SelectedIndex = gIntValStruc.IntVal(0)
             Else
@@ -2278,7 +2278,7 @@ STEP10NP:
             gIntValStruc.IntVal(1) = CInt(txtDecimalPlace2.Text)
             gIntValStruc.IntVal(2) = CInt(txtDecimalPlace3.Text)
             gIntValStruc.IntVal(3) = CInt(txtDecimalPlace4.Text)
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, 2, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(2051, 4, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If
@@ -2306,7 +2306,7 @@ STEP10NP:
             Else
                 gIntValStruc.IntVal(3) = cbxMeasurementType4.SelectedIndex
             End If
-            If MDINGN.ModbusWrite(50109, 4, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(50109, 4, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If
@@ -2315,7 +2315,7 @@ STEP10NP:
             gIntValStruc.IntVal(1) = cbxElevationBasedType2.SelectedIndex
             gIntValStruc.IntVal(2) = cbxElevationBasedType3.SelectedIndex
             gIntValStruc.IntVal(3) = cbxElevationBasedType4.SelectedIndex
-            If MDINGN.ModbusWrite(50115, 4, 16, 2, 0) = False Then
+            If MDINGN.ModbusWrite(50115, 4, 16, gInttype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If
@@ -2331,7 +2331,7 @@ STEP10NP:
             gRealValStruc.RealVal(7) = CSng(txtEBCPDensity2.Text)
             gRealValStruc.RealVal(8) = CSng(txtEBCPDensity3.Text)
             gRealValStruc.RealVal(9) = CSng(txtEBCPDensity4.Text)
-            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, 0, 0) = False Then
+            If Err.Number <> 0 OrElse MDINGN.ModbusWrite(52357, 10, 16, gRealtype, gSwapByte) = False Then
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                 Cursor = Cursors.Default : Exit Sub
             End If

@@ -40,7 +40,7 @@ Partial Public Class frmWizard
             ' When gApplication(gApp - 1) is 2 a missing section is not rejected here and keys
             ' may stay Nothing.
             keys = source.Configs(mStrDet)
-            If gApplication(gApp - 1) <> 2 Then
+            If gApplication(gApp - 1) <> NITUSPRO Then
                 If keys Is Nothing Then
                     MsgBox("Select wrong CFG file!!!")
                     mDlg.Dispose()
@@ -82,7 +82,7 @@ Partial Public Class frmWizard
                     Next
                 Case "Gauge Calibration"
                     ' Reads only when the section was checked above.
-                    If gApplication(gApp - 1) <> 2 Then
+                    If gApplication(gApp - 1) <> NITUSPRO Then
                         For mI = 1 To 7
                             mInt(mI - 1) = keys.Get("Int" & mI)
                         Next

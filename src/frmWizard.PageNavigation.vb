@@ -290,7 +290,7 @@ Partial Public Class frmWizard
             Case 6
                 ' Unless the application type is 2, TabPage7 is passed over and Back stops on
                 ' TabPage6 at index 5.
-                If gApplication(gApp - 1) <> 2 Then
+                If gApplication(gApp - 1) <> NITUSPRO Then
                     gTabpage = gTabpage - 1
                     ShowTabPage(TabPage6)
                 Else
@@ -319,7 +319,7 @@ Partial Public Class frmWizard
             Case 16
                 ' For application type 2, Back from TabPage18 jumps to TabPage3 at index 2 instead
                 ' of showing TabPage17.
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     gTabpage = 2
                     ShowTabPage(TabPage3)
                 Else
@@ -331,7 +331,7 @@ Partial Public Class frmWizard
             Case 18
                 ' For application type 2, TabPage19 is passed over and Back stops on TabPage18 at
                 ' index 17.
-                If gApplication(gApp - 1) = 2 Then
+                If gApplication(gApp - 1) = NITUSPRO Then
                     gTabpage = gTabpage - 1
                     ShowTabPage(TabPage18)
                 Else
@@ -456,9 +456,9 @@ Partial Public Class frmWizard
         mStartpage = mDensitySetupFirstPage
         ' 2 is one below Density Setup's first index 3, so the next Skip lands on index 3.
         gTabpage = 2
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             mStr = "Level Setup"
-        ElseIf gApplication(gApp - 1) = 2 Then
+        ElseIf gApplication(gApp - 1) = NITUSPRO Then
             mStr = "General Setup"
         Else
             mStr = "Density Setup"
@@ -476,7 +476,7 @@ Partial Public Class frmWizard
     Private Sub rbTempCompensation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTempCompensation.Click
         'choose to run Temp Compensation wizard
 
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
             mTabpageCount = mTemCompSetupCount
             mStartpage = mTempCompFirstPage
             gTabpage = 2
@@ -497,7 +497,7 @@ Partial Public Class frmWizard
             gCALPoint = 1 'reset gCALPoint=1
             ' On a failed read the wizard has already switched to Gauge Calibration, but
             ' cbxCALPoint keeps whatever items it had before.
-            If MDINGN.ModbusRead(50245, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50245, 1, 3, gInttype, gSwapByte) Then
                 cal = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -536,7 +536,7 @@ Partial Public Class frmWizard
     ''' </summary>
     Private Sub rbStandardization_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbStandardization.Click
         'choose to run Standardization wizard
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
             mTabpageCount = mStandardizationCount
             mStartpage = mStandardizationFirstPage
             gTabpage = 2
@@ -572,9 +572,9 @@ Partial Public Class frmWizard
         mStartpage = mDensitySetupFirstPage
         ' App 1 is reselected every time.
         rbApp1.Checked = True  'make sure that apptype is app 1 everytime press main wizard button
-        If gApplication(gApp - 1) = 1 Then
+        If gApplication(gApp - 1) = LEVEL Then
             mStr = "Level Setup"
-        ElseIf gApplication(gApp - 1) = 2 Then
+        ElseIf gApplication(gApp - 1) = NITUSPRO Then
             mStr = "General Setup"
         Else
             mStr = "Density Setup"
@@ -702,16 +702,16 @@ Partial Public Class frmWizard
         txtFileName.Text = ""
         ReadApplication()
         gTabpage = 0
-        If gApplication(0) = 1 Then
+        If gApplication(0) = LEVEL Then
             mStr = "Level Setup"
-        ElseIf gApplication(0) = 2 Then
+        ElseIf gApplication(0) = NITUSPRO Then
             mStr = "General Setup"
 
 
             ' A failed read leaves cal at 0, so only calibration point 1 is offered, and Load
             ' carries on.
             Dim cal As Integer = 0
-            If MDINGN.ModbusRead(50245, 1, 3, 2, 0) Then
+            If MDINGN.ModbusRead(50245, 1, 3, gInttype, gSwapByte) Then
                 cal = gIntValStruc.IntVal(0)
             Else
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -844,7 +844,7 @@ Partial Public Class frmWizard
 
     Private Sub btnFreshCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' If the read fails, the box keeps its previous text and that value is tested instead.
-        If MDINGN.ModbusRead(40001, 1, 3, 0, 0) Then txtTimeLeftCAL.Text = gRealValStruc.RealVal(0)
+        If MDINGN.ModbusRead(40001, 1, 3, gRealtype, gSwapByte) Then txtTimeLeftCAL.Text = gRealValStruc.RealVal(0)
         ' Navigation is re-enabled only when the remaining time reads 0.
         If CDbl(txtTimeLeftCAL.Text) = 0.0 Then
             btnNext.Enabled = True

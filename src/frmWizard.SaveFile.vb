@@ -64,7 +64,7 @@ Partial Public Class frmWizard
                         ' An application type of 2 picks the NP template and its own set of
                         ' controls. gApp is used 1-based here, since the array is read at gApp -
                         ' 1.
-                        If gApplication(gApp - 1) <> 2 Then
+                        If gApplication(gApp - 1) <> NITUSPRO Then
 
                             ' The copy must come before IniConfigSource opens the file, because
                             ' the settings are loaded from the copied template. FileCopy replaces
@@ -255,7 +255,7 @@ Partial Public Class frmWizard
                             ' pause after each failed call. After the third failure the handler
                             ' beeps and leaves before source.Save, so none of the values set above
                             ' are written.
-                            Do While MDINGN.ModbusRead(2176, 7, 3, 2, 0) = False
+                            Do While MDINGN.ModbusRead(2176, 7, 3, gInttype, gSwapByte) = False
                                 Thread.Sleep(100)
                                 myRetry += 1
                                 If myRetry >= 3 Then
@@ -280,7 +280,7 @@ Partial Public Class frmWizard
                             myRetry = 0
                             errMsg = False
                             Thread.Sleep(100)
-                            Do While MDINGN.ModbusRead(4459, 1, 3, 0, 0) = False
+                            Do While MDINGN.ModbusRead(4459, 1, 3, gRealtype, gSwapByte) = False
                                 Thread.Sleep(100)
                                 myRetry += 1
                                 If myRetry >= 3 Then
@@ -298,7 +298,7 @@ Partial Public Class frmWizard
                             myRetry = 0
                             errMsg = False
                             Thread.Sleep(100)
-                            Do While MDINGN.ModbusRead(4271, 1, 3, 0, 0) = False
+                            Do While MDINGN.ModbusRead(4271, 1, 3, gRealtype, gSwapByte) = False
                                 Thread.Sleep(100)
                                 myRetry += 1
                                 If myRetry >= 3 Then
@@ -316,8 +316,8 @@ Partial Public Class frmWizard
                             Do While True
                                 ' The register read for Float1 depends on the application type:
                                 ' one address for type 0, another for all other types.
-                                If gApplication(gApp - 1) = 0 Then
-                                    If MDINGN.ModbusRead(4281, 1, 3, 0, 0) = False Then
+                                If gApplication(gApp - 1) = DENSITY Then
+                                    If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) = False Then
                                         Thread.Sleep(100)
                                         myRetry += 1
                                         If myRetry >= 3 Then
@@ -329,7 +329,7 @@ Partial Public Class frmWizard
                                         Exit Do
                                     End If
                                 Else
-                                    If MDINGN.ModbusRead(4295, 1, 3, 0, 0) = False Then
+                                    If MDINGN.ModbusRead(4295, 1, 3, gRealtype, gSwapByte) = False Then
                                         Thread.Sleep(100)
                                         myRetry += 1
                                         If myRetry >= 3 Then
@@ -353,7 +353,7 @@ Partial Public Class frmWizard
 
                     Case "Gauge Calibration"
 
-                        If gApplication(gApp - 1) <> 2 Then
+                        If gApplication(gApp - 1) <> NITUSPRO Then
 
                             FileCopy(App_Path() & "Wizard_CAL.ini", myFile.FileName)
 
@@ -448,7 +448,7 @@ Partial Public Class frmWizard
                                     ' buffer read afterwards: 6 with gUIntValStruc, 4 with
                                     ' gUnsignLongValStruc, 0 with gRealValStruc, and 2 with
                                     ' gIntValStruc.
-                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, 6, 0) = True Then
+                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, gUInttype, gSwapByte) = True Then
                                         ' The loop counter is a Byte, so a block count must fit in
                                         ' 1 to 255.
                                         For i As Byte = 1 To CByte(mySecond)
@@ -473,7 +473,7 @@ Partial Public Class frmWizard
                                     tempIntArray = tempStr.Split("T"c)
                                     myFirst = CInt(tempIntArray(0))
                                     mySecond = CInt(tempIntArray(1))
-                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, 4, 0) = True Then
+                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, gULongType, gSwapByte) = True Then
                                         For i As Byte = 1 To CByte(mySecond)
                                             section.Set("ULong" & i, gUnsignLongValStruc.LongVal(i - 1))
                                         Next
@@ -491,7 +491,7 @@ Partial Public Class frmWizard
                                     tempIntArray = tempStr.Split("T"c)
                                     myFirst = CInt(tempIntArray(0))
                                     mySecond = CInt(tempIntArray(1))
-                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, 0, 0) = True Then
+                                    If MDINGN.ModbusRead(myFirst, mySecond, 3, gRealtype, gSwapByte) = True Then
                                         For i As Byte = 1 To CByte(mySecond)
                                             section.Set("Float" & i, gRealValStruc.RealVal(i - 1))
                                         Next

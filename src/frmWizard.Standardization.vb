@@ -23,7 +23,7 @@ Partial Public Class frmWizard
 
         ' The last standard count is read before anything is written. If it fails, the run is
         ' never started on the device.
-        If (MDINGN.ModbusRead(4457, 1, 3, 0, 0)) Then
+        If (MDINGN.ModbusRead(4457, 1, 3, gRealtype, gSwapByte)) Then
             txtLastSTDCount.Text = gRealValStruc.RealVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -39,7 +39,7 @@ Partial Public Class frmWizard
         ' must restore it too.
         gtempApp = gApp
         gApp = 1 ' Init Liquid Application for Detector Standardization calibration
-        If (MDINGN.ModbusRead(209, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte)) Then
             ' TempApp picks the date layout (0, 1 or 2). For any other value the Select below sets
             ' nothing, and the time is appended to whatever text the box already holds.
             TempApp = gIntValStruc.IntVal(0)
@@ -55,7 +55,7 @@ Partial Public Class frmWizard
         ' DoEvents processes queued messages, including clicks, before the next Modbus read.
         System.Windows.Forms.Application.DoEvents()
         System.Threading.Thread.Sleep(50)
-        If (MDINGN.ModbusRead(2177, 6, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte)) Then
             Select Case TempApp
                 Case 0 'dd/mm/yy
                     ' Register 2177 returns six values. Here index 1 is the day, 0 the month and 2
@@ -79,7 +79,7 @@ Partial Public Class frmWizard
         ' Writing 1 to 2173 starts the run. The buttons are locked only after the device accepts
         ' that write, so a failed write leaves the page as it was.
         gIntValStruc.IntVal(0) = 1 '1 - Config Started (Config Start to flag in PCOM50)
-        If (MDINGN.ModbusWrite(2173, 1, 16, 2, 0)) Then
+        If (MDINGN.ModbusWrite(2173, 1, 16, gInttype, gSwapByte)) Then
             btnStartSTD.Enabled = False
             btnRefreshSTD.Enabled = False
             btnAbortSTD.Enabled = True
@@ -113,8 +113,8 @@ Partial Public Class frmWizard
         ' gApp must be at least 1 to index gApplication. Application types other than 2 use the
         ' older abort register 2204 and leave Accept and Reject enabled. Type 2 uses 50240 and
         ' disables them.
-        If gApplication(gApp - 1) <> 2 Then   'Backward compatible with PCOM50 v5.2 or early
-            If (MDINGN.ModbusWrite(2204, 1, 16, 2, 0)) Then
+        If gApplication(gApp - 1) <> NITUSPRO Then   'Backward compatible with PCOM50 v5.2 or early
+            If (MDINGN.ModbusWrite(2204, 1, 16, gInttype, gSwapByte)) Then
                 btnStartCAL.Enabled = True
                 btnAbortCAL.Enabled = False
                 btnNext.Enabled = True
@@ -126,7 +126,7 @@ Partial Public Class frmWizard
             Exit Sub
         End If
 
-        If (MDINGN.ModbusWrite(50240, 1, 16, 2, 0)) Then 'PCOM50 v5.3 new calibration procedures
+        If (MDINGN.ModbusWrite(50240, 1, 16, gInttype, gSwapByte)) Then 'PCOM50 v5.3 new calibration procedures
             btnStartCAL.Enabled = True
             btnAbortCAL.Enabled = False
             btnNext.Enabled = True
@@ -142,7 +142,7 @@ Partial Public Class frmWizard
         Do
             System.Threading.Thread.Sleep(1000)
             Me.Cursor = Cursors.Default
-            If (MDINGN.ModbusRead(50236, 1, 3, 6, 0)) Then
+            If (MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte)) Then
                 ' Status 4 means results are waiting for an accept or reject command. Unknown
                 ' codes are shown as Idle.
                 Select Case (gUIntValStruc.IntVal(0))
@@ -193,7 +193,7 @@ Comm_Error:
         gIntValStruc.IntVal(0) = 1
 
         '*********************************************************************
-        If MDINGN.ModbusWrite(2174, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2174, 1, 16, gInttype, gSwapByte) Then
             btnStartSTD.Enabled = True
             btnRefreshSTD.Enabled = True
             btnAbortSTD.Enabled = False
@@ -235,7 +235,7 @@ Comm_Error:
             txtLastSTDCount.Text = txtDetAVGCount.Text
         End If
 
-        If Err.Number = 0 AndAlso (MDINGN.ModbusWrite(4271, 1, 16, 0, 0)) Then   ' xxx save Standard count
+        If Err.Number = 0 AndAlso (MDINGN.ModbusWrite(4271, 1, 16, gRealtype, gSwapByte)) Then   ' xxx save Standard count
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Exit Sub
@@ -245,7 +245,7 @@ Comm_Error:
         Dim TempApp As Byte
         gtempApp = gApp
         gApp = 1 ' Init Liquid Application for Detector Standardization calibration
-        If (MDINGN.ModbusRead(209, 1, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(209, 1, 3, gInttype, gSwapByte)) Then
             TempApp = gIntValStruc.IntVal(0)
         Else
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
@@ -262,7 +262,7 @@ Comm_Error:
             System.Threading.Thread.Sleep(50)
             Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4281, 1, 16, 0, 0)) Then   'Density value penStd
+            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4281, 1, 16, gRealtype, gSwapByte)) Then   'Density value penStd
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -274,7 +274,7 @@ Comm_Error:
             System.Threading.Thread.Sleep(10)
             Err.Clear()
             gRealValStruc.RealVal(0) = txtDensitySTD.Text
-            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4295, 1, 16, 0, 0)) Then   'Density value penStdNotEmpty
+            If Err.Number <> 0 OrElse Not (MDINGN.ModbusWrite(4295, 1, 16, gRealtype, gSwapByte)) Then   'Density value penStdNotEmpty
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -284,7 +284,7 @@ Comm_Error:
             ' In "Not Empty" mode the average count is also stored as that mode's own detector
             ' standard.
             gRealValStruc.RealVal(0) = txtDetAVGCount.Text '4 - Detector Standardization: Current Reading = Last Reading
-            If Not (MDINGN.ModbusWrite(4471, 1, 16, 0, 0)) Then   'Detector_Std_NotEmpty
+            If Not (MDINGN.ModbusWrite(4471, 1, 16, gRealtype, gSwapByte)) Then   'Detector_Std_NotEmpty
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
                 Me.Cursor = Cursors.Default
@@ -295,7 +295,7 @@ Comm_Error:
         System.Threading.Thread.Sleep(50)
         ' Register 2175 takes both outcomes: 1 accepts and 2 rejects.
         gIntValStruc.IntVal(0) = 1 '1 - Calibration Accepted (Calibration accept, Saved calibration, Saved detector standardization)
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) Then
             btnNext.Enabled = True
             ' After an accept or reject, only Next stays available for leaving the page. Back and
             ' Skip are disabled.
@@ -314,7 +314,7 @@ Comm_Error:
         ' The timestamp is read only after the accept write, so the box shows the date the device
         ' holds after saving.
         System.Threading.Thread.Sleep(1000)
-        If (MDINGN.ModbusRead(2177, 6, 3, 2, 0)) Then
+        If (MDINGN.ModbusRead(2177, 6, 3, gInttype, gSwapByte)) Then
             'Y2DT(7) : Feb. 6, 2013: Application LowByte = Application, HighByte = Date Time Format: 0  - dd/mm/yy, 1 - mm/dd/yy, 2 - yy/mm/dd
             '*****************************************
             Select Case TempApp
@@ -349,7 +349,7 @@ Comm_Error:
 
         ' A value of 2 in 2175 rejects the run. No count or density is written on this path.
         gIntValStruc.IntVal(0) = 2
-        If MDINGN.ModbusWrite(2175, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(2175, 1, 16, gInttype, gSwapByte) Then
             btnNext.Enabled = True
             btnBack.Enabled = False
             btnSkip.Enabled = False

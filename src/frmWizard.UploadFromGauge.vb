@@ -84,7 +84,7 @@ Partial Public Class frmWizard
                     ' branch, so "Density Setup" and "General Setup" both land in whichever branch
                     ' gApplication selects. A value of 2 uses the general reads and the
                     ' Wizard_DensitySetupNP.ini template.
-                    If gApplication(gApp - 1) <> 2 Then
+                    If gApplication(gApp - 1) <> NITUSPRO Then
 
                         If Not mWizardOffline Then
                             Det_Index = 0
@@ -98,7 +98,7 @@ Partial Public Class frmWizard
                                 ' picks the buffer the branches read back: 2 gives
                                 ' gIntValStruc.IntVal, 0 gives gRealValStruc.RealVal, 6 gives
                                 ' gUIntValStruc.IntVal and 4 gives gUnsignLongValStruc.LongVal.
-                                If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then
                                     cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -120,7 +120,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then
                                     cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -140,7 +140,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2035, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2035, 1, 3, gInttype, gSwapByte) Then
                                     cbxMaterialType.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -160,7 +160,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(4141, 4, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4141, 4, 3, gRealtype, gSwapByte) Then
                                     txtCarrierGravity.Text = gRealValStruc.RealVal(0)
                                     txtCarrierMAC.Text = gRealValStruc.RealVal(1)
                                     txtSolidGravity.Text = gRealValStruc.RealVal(2)
@@ -183,7 +183,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2063, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2063, 1, 3, gInttype, gSwapByte) Then
                                     cbxPrimary.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -203,7 +203,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2061, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2061, 1, 3, gInttype, gSwapByte) Then
                                     cbxDensityUnit.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -223,7 +223,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2034, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2034, 1, 3, gInttype, gSwapByte) Then
                                     cbxStructureUnit.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -243,7 +243,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2065, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2065, 1, 3, gInttype, gSwapByte) Then
                                     cbxSolType.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -263,7 +263,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(4093, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4093, 1, 3, gRealtype, gSwapByte) Then
                                     txtPipeID.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -286,7 +286,7 @@ Partial Public Class frmWizard
                                 ' 4149 is 4141 plus eight registers, which is four real values of
                                 ' two registers each. So these two blocks follow each other with
                                 ' no gap.
-                                If MDINGN.ModbusRead(4149, 4, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4149, 4, 3, gRealtype, gSwapByte) Then
                                     txtSolPolyA.Text = gRealValStruc.RealVal(0)
                                     txtSolPolyB.Text = gRealValStruc.RealVal(1)
                                     txtSolPolyC.Text = gRealValStruc.RealVal(2)
@@ -361,7 +361,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50102, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50102, 1, 3, gInttype, gSwapByte) Then
                                     cbxNumberofDetector.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -384,7 +384,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50013, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50013, 1, 3, gInttype, gSwapByte) Then
                                     cbxSourceType.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -409,7 +409,7 @@ Partial Public Class frmWizard
                                 ' This read returns two consecutive integers. The second becomes
                                 ' cbxDetectorLength, whose index offsets the threshold and
                                 ' resistance-ratio addresses further down.
-                                If MDINGN.ModbusRead(50020, 2, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50020, 2, 3, gInttype, gSwapByte) Then
                                     cbxBinSize.SelectedIndex = gIntValStruc.IntVal(0)
                                     cbxDetectorLength.SelectedIndex = gIntValStruc.IntVal(1)
                                 Else
@@ -432,7 +432,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52355, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52355, 1, 3, gRealtype, gSwapByte) Then
                                     txtSampleTime.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -453,7 +453,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50104, 2, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50104, 2, 3, gInttype, gSwapByte) Then
                                     cbxDensityUnitNP.SelectedIndex = gIntValStruc.IntVal(0)
                                     cbxDetectorLengthUnit.SelectedIndex = gIntValStruc.IntVal(1)
                                 Else
@@ -475,7 +475,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52331, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52331, 1, 3, gRealtype, gSwapByte) Then
                                     txtSourceElevation.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -497,7 +497,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52333, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52333, 1, 3, gRealtype, gSwapByte) Then
                                     txtStartPosition.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -519,7 +519,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50107, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50107, 1, 3, gInttype, gSwapByte) Then
                                     cbxOriention.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -540,7 +540,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50106, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50106, 1, 3, gInttype, gSwapByte) Then
                                     cbxReconstructionMethod.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -561,7 +561,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52319, 4, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52319, 4, 3, gRealtype, gSwapByte) Then
                                     txtVesselOuterDiameter.Text = gRealValStruc.RealVal(0)
                                     txtVesselWallThickness.Text = gRealValStruc.RealVal(1)
                                     txtInsulationThickness.Text = gRealValStruc.RealVal(3)
@@ -584,7 +584,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50121, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(50121, 1, 3, gInttype, gSwapByte) Then
                                     cbxCorrectionMethod.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -604,7 +604,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52335, 2, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52335, 2, 3, gRealtype, gSwapByte) Then
                                     txtTouchAngle.Text = gRealValStruc.RealVal(0)
                                     txtTouchPosition.Text = gRealValStruc.RealVal(1)
                                 Else
@@ -626,7 +626,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50114, 1, 3, 6, 0) Then
+                                If MDINGN.ModbusRead(50114, 1, 3, gUInttype, gSwapByte) Then
                                     ' The polynomial order is read with type 6 into gUIntValStruc,
                                     ' unlike the other selections in this branch, which use
                                     ' gIntValStruc.
@@ -650,7 +650,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(52377, 10, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52377, 10, 3, gRealtype, gSwapByte) Then
                                     txtDetectorCoeffa0.Text = gRealValStruc.RealVal(0)
                                     txtDetectorCoeffa1.Text = gRealValStruc.RealVal(1)
                                     txtDetectorCoeffa2.Text = gRealValStruc.RealVal(2)
@@ -683,7 +683,7 @@ Partial Public Class frmWizard
                                 ' the 50020 read has just set, so that read must stay ahead of
                                 ' this one. With index 2 the three threshold reads use 50024,
                                 ' 50032 and 50040.
-                                If MDINGN.ModbusRead(50022 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                                If MDINGN.ModbusRead(50022 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                                     txtAMPLowThreshold0.Text = gUIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -705,7 +705,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50030 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                                If MDINGN.ModbusRead(50030 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                                     txtAMPHighThreshold0.Text = gUIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -727,7 +727,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(50038 + cbxDetectorLength.SelectedIndex, 1, 3, 6, 0) Then
+                                If MDINGN.ModbusRead(50038 + cbxDetectorLength.SelectedIndex, 1, 3, gUInttype, gSwapByte) Then
                                     txtAMPSumThreshold0.Text = gUIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -751,7 +751,7 @@ Partial Public Class frmWizard
                                 ' Each step of the detector length index moves two registers here,
                                 ' because a real value spans two registers. Index 2 reads register
                                 ' 52205.
-                                If MDINGN.ModbusRead(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(52201 + cbxDetectorLength.SelectedIndex * 2, 1, 3, gRealtype, gSwapByte) Then
                                     txtResistanceRatio0.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -823,7 +823,7 @@ Partial Public Class frmWizard
 
                         Me.Cursor = Cursors.WaitCursor
                         Do
-                            If MDINGN.ModbusRead(2032, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2032, 1, 3, gInttype, gSwapByte) Then
                                 cbxSourceHead.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -844,7 +844,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(2373, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2373, 1, 3, gInttype, gSwapByte) Then
                                 cbxisotope.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -865,7 +865,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(2067, 4, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2067, 4, 3, gInttype, gSwapByte) Then
                                 ' As for the measurement types, 255 maps to the last entry of
                                 ' cbxLevelUnit. Any other value must be a valid index into the
                                 ' list.
@@ -896,7 +896,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(2036, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2036, 1, 3, gInttype, gSwapByte) Then
                                 cbxDetectorLengthUnit1.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -914,7 +914,7 @@ Partial Public Class frmWizard
                         Threading.Thread.Sleep(50)
                         Det_Index = 0
                         Do
-                            If MDINGN.ModbusRead(4095, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4095, 1, 3, gRealtype, gSwapByte) Then
                                 txtDetectorLength1.Text = gRealValStruc.RealVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -940,7 +940,7 @@ Partial Public Class frmWizard
                         ' as shown.
                         If gApp = 1 Then
                             Do
-                                If MDINGN.ModbusRead(6036, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(6036, 1, 3, gInttype, gSwapByte) Then
                                     cbxDetectorLengthUnit2.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -960,7 +960,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(10036, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(10036, 1, 3, gInttype, gSwapByte) Then
                                     cbxDetectorLengthUnit3.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -980,7 +980,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(14036, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(14036, 1, 3, gInttype, gSwapByte) Then
                                     cbxDetectorLengthUnit4.SelectedIndex = gIntValStruc.IntVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -1000,7 +1000,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(8095, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(8095, 1, 3, gRealtype, gSwapByte) Then
                                     txtDetectorLength2.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -1020,7 +1020,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(12095, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(12095, 1, 3, gRealtype, gSwapByte) Then
                                     txtDetectorLength3.Text = gRealValStruc.RealVal(0)
                                 Else
                                     Thread.Sleep(100)
@@ -1043,7 +1043,7 @@ Partial Public Class frmWizard
                         ' Det_Index is 0 here on both paths. It was reset before the If when gApp
                         ' is not 1, and at the end of the block when it is.
                         Do
-                            If MDINGN.ModbusRead(4281, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) Then
                                 txtMinSpan.Text = gRealValStruc.RealVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -1063,7 +1063,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4287, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4287, 1, 3, gRealtype, gSwapByte) Then
                                 txtMaxSpan.Text = gRealValStruc.RealVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -1116,7 +1116,7 @@ Partial Public Class frmWizard
                         Me.Cursor = Cursors.WaitCursor
                         Det_Index = 0
                         Do
-                            If MDINGN.ModbusRead(2191, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2191, 1, 3, gInttype, gSwapByte) Then
                                 cbxTempInputSourceTC.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -1136,7 +1136,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(2013, 1, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2013, 1, 3, gInttype, gSwapByte) Then
                                 cbxTemperatureUnit.SelectedIndex = gIntValStruc.IntVal(0)
                             Else
                                 Thread.Sleep(100)
@@ -1157,7 +1157,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4231, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4231, 1, 3, gRealtype, gSwapByte) Then
                                 txtTempHoldTC.Text = gRealValStruc.RealVal(0)
 
                             Else
@@ -1179,7 +1179,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4005, 2, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4005, 2, 3, gRealtype, gSwapByte) Then
                                 txtTemp4mA.Text = gRealValStruc.RealVal(0)
                                 txtTemp20mA.Text = gRealValStruc.RealVal(1)
                             Else
@@ -1201,7 +1201,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(2192, 2, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2192, 2, 3, gInttype, gSwapByte) Then
                                 cboPolyeq1.SelectedIndex = gIntValStruc.IntVal(0)
                                 cboPolyeq2.SelectedIndex = gIntValStruc.IntVal(1)
                             Else
@@ -1223,7 +1223,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4265, 2, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4265, 2, 3, gRealtype, gSwapByte) Then
                                 txtReferenceTemp.Text = gRealValStruc.RealVal(0)
                                 txtTempCoFactor.Text = gRealValStruc.RealVal(1)
                             Else
@@ -1245,7 +1245,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4233, 4, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4233, 4, 3, gRealtype, gSwapByte) Then
                                 txtCoefAeq1.Text = gRealValStruc.RealVal(0)
                                 txtCoefBeq1.Text = gRealValStruc.RealVal(1)
                                 txtCoefCeq1.Text = gRealValStruc.RealVal(2)
@@ -1269,7 +1269,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4249, 3, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4249, 3, 3, gRealtype, gSwapByte) Then
                                 txtCoefAeq2.Text = gRealValStruc.RealVal(0)
                                 txtCoefBeq2.Text = gRealValStruc.RealVal(1)
                                 txtCoefCeq2.Text = gRealValStruc.RealVal(2)
@@ -1341,7 +1341,7 @@ Partial Public Class frmWizard
                             ' Two consecutive integers arrive here. The first selects the
                             ' standardization type, and the second is shown as text for the cycle
                             ' time and saved later as Int2.
-                            If MDINGN.ModbusRead(2171, 2, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2171, 2, 3, gInttype, gSwapByte) Then
                                 cboSTDType.SelectedIndex = gIntValStruc.IntVal(0)
                                 txtCycleTimeSTD.Text = gIntValStruc.IntVal(1)
                             Else
@@ -1371,7 +1371,7 @@ Partial Public Class frmWizard
                         Do
                             ' The seven integers from 2176 go straight from IntVal(0) to IntVal(6)
                             ' into Int3 to Int9, without being placed in any control.
-                            If MDINGN.ModbusRead(2176, 7, 3, 2, 0) Then
+                            If MDINGN.ModbusRead(2176, 7, 3, gInttype, gSwapByte) Then
                                 sourceConfig.Set("Int3", gIntValStruc.IntVal(0))
                                 sourceConfig.Set("Int4", gIntValStruc.IntVal(1))
                                 sourceConfig.Set("Int5", gIntValStruc.IntVal(2))
@@ -1398,7 +1398,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4271, 1, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4271, 1, 3, gRealtype, gSwapByte) Then
                                 sourceConfig.Set("Float2", gRealValStruc.RealVal(0))
                             Else
                                 Thread.Sleep(100)
@@ -1419,7 +1419,7 @@ Partial Public Class frmWizard
                         Det_Index = 0
 
                         Do
-                            If MDINGN.ModbusRead(4457, 4, 3, 0, 0) Then
+                            If MDINGN.ModbusRead(4457, 4, 3, gRealtype, gSwapByte) Then
                                 sourceConfig.Set("Float3", gRealValStruc.RealVal(0))
                                 sourceConfig.Set("Float4", gRealValStruc.RealVal(1))
                                 sourceConfig.Set("Float6", gRealValStruc.RealVal(3))
@@ -1444,8 +1444,8 @@ Partial Public Class frmWizard
                         ' register. A gApplication value of 0 reads 4281 and any other value reads
                         ' 4295, both into Float1.
                         Do
-                            If gApplication(gApp - 1) = 0 Then
-                                If MDINGN.ModbusRead(4281, 1, 3, 0, 0) Then
+                            If gApplication(gApp - 1) = DENSITY Then
+                                If MDINGN.ModbusRead(4281, 1, 3, gRealtype, gSwapByte) Then
                                     sourceConfig.Set("Float1", gRealValStruc.RealVal(0))
                                 Else
                                     Thread.Sleep(100)
@@ -1459,7 +1459,7 @@ Partial Public Class frmWizard
                                     End If
                                 End If
                             Else 'improvement 2 - density mode
-                                If MDINGN.ModbusRead(4295, 1, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4295, 1, 3, gRealtype, gSwapByte) Then
                                     sourceConfig.Set("Float1", gRealValStruc.RealVal(0))
                                 Else
                                     Thread.Sleep(100)
@@ -1496,10 +1496,10 @@ Partial Public Class frmWizard
                         ' writes gauge values straight into Wizard_CALNPro.ini. Any other value
                         ' fills the controls, and the fixed Wizard_CAL.ini layout is written after
                         ' this If.
-                        If gApplication(gApp - 1) <> 2 Then
+                        If gApplication(gApp - 1) <> NITUSPRO Then
 
                             Do
-                                If MDINGN.ModbusRead(2201, 2, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2201, 2, 3, gInttype, gSwapByte) Then
                                     cbxCALMethod.SelectedIndex = gIntValStruc.IntVal(0)
                                     txtCycleTimeCAL.Text = gIntValStruc.IntVal(1)
                                 Else
@@ -1518,7 +1518,7 @@ Partial Public Class frmWizard
                             Threading.Thread.Sleep(50)
                             Det_Index = 0
                             Do
-                                If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
                                     txtCALDensityP1.Text = gRealValStruc.RealVal(0)
                                     txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
                                     txtCountP1.Text = gRealValStruc.RealVal(2)
@@ -1545,7 +1545,7 @@ Partial Public Class frmWizard
                                 ' 4295 and 4315 are twenty registers apart, which matches ten real
                                 ' values. B1 to B5 and B6 to B10 are therefore one run of twenty
                                 ' values, read in two halves.
-                                If MDINGN.ModbusRead(4295, 10, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4295, 10, 3, gRealtype, gSwapByte) Then
                                     txtCALB1.Text = gRealValStruc.RealVal(0)
                                     txtCALSTDRatioB1.Text = gRealValStruc.RealVal(1)
                                     txtCALB2.Text = gRealValStruc.RealVal(2)
@@ -1574,7 +1574,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(4315, 10, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4315, 10, 3, gRealtype, gSwapByte) Then
                                     txtCALB6.Text = gRealValStruc.RealVal(0)
                                     txtCALSTDRatioB6.Text = gRealValStruc.RealVal(1)
                                     txtCALB7.Text = gRealValStruc.RealVal(2)
@@ -1602,7 +1602,7 @@ Partial Public Class frmWizard
                             Threading.Thread.Sleep(50)
                             Det_Index = 0
                             Do
-                                If MDINGN.ModbusRead(4471, 10, 3, 0, 0) Then
+                                If MDINGN.ModbusRead(4471, 10, 3, gRealtype, gSwapByte) Then
                                     txtCountB1.Text = gRealValStruc.RealVal(0)
                                     txtCountB2.Text = gRealValStruc.RealVal(1)
                                     txtCountB3.Text = gRealValStruc.RealVal(2)
@@ -1631,7 +1631,7 @@ Partial Public Class frmWizard
                             Det_Index = 0
 
                             Do
-                                If MDINGN.ModbusRead(2209, 1, 3, 2, 0) Then
+                                If MDINGN.ModbusRead(2209, 1, 3, gInttype, gSwapByte) Then
                                     ' This value goes into the shared gCALPoint rather than a
                                     ' control, and is saved as Int3 of the CAL file.
                                     gCALPoint = gIntValStruc.IntVal(0)
@@ -1689,7 +1689,7 @@ Partial Public Class frmWizard
                                     'modbus index
                                     'modbus type
                                     'Value to configure
-                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, 6, 0) Then
+                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, gUInttype, gSwapByte) Then
                                         ' i is a Byte, so a block length above 255 cannot be
                                         ' counted through.
                                         For i = 1 To ModbusLen
@@ -1722,7 +1722,7 @@ Partial Public Class frmWizard
                                     'modbus index
                                     'modbus type
                                     'Value to configure
-                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, 4, 0) Then
+                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, gULongType, gSwapByte) Then
                                         For i = 1 To ModbusLen
                                             ' ULong keys also restart at 1 within each block
                                             ' section.
@@ -1746,7 +1746,7 @@ Partial Public Class frmWizard
                                     'modbus index
                                     'modbus type
                                     'Value to configure
-                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, 0, 0) Then
+                                    If MDINGN.ModbusRead(ModbusIndex, ModbusLen, 3, gRealtype, gSwapByte) Then
                                         For i = 1 To ModbusLen
                                             sourceConfig.Set("Float" & CStr(i), gRealValStruc.RealVal(i - 1))
                                         Next i
@@ -1770,7 +1770,7 @@ Partial Public Class frmWizard
                     ' The application is checked again outside the online block so that, offline,
                     ' the fixed layout is still written from the controls. Online in density mode
                     ' the block loop above has already prepared the file, so this step is skipped.
-                    If mWizardOffline OrElse gApplication(gApp - 1) <> 2 Then 'improvement 2 - density mode.
+                    If mWizardOffline OrElse gApplication(gApp - 1) <> NITUSPRO Then 'improvement 2 - density mode.
                         FileCopy(App_Path() & "Wizard_CAL.ini", fdlg.FileName)
                         source = New IniConfigSource(fdlg.FileName)
                         sourceConfig = source.Configs(mStrDet)
@@ -1834,7 +1834,7 @@ Partial Public Class frmWizard
                     Det_Index = 0
 
                     Do
-                        If MDINGN.ModbusRead(2051, 4, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(2051, 4, 3, gInttype, gSwapByte) Then
                             ' Decimal places arrive as integers, are held as text, and are saved
                             ' as Int5 to Int8.
                             txtDecimalPlace1.Text = gIntValStruc.IntVal(0)
@@ -1859,7 +1859,7 @@ Partial Public Class frmWizard
                     Det_Index = 0
 
                     Do
-                        If MDINGN.ModbusRead(50109, 4, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50109, 4, 3, gInttype, gSwapByte) Then
                             ' A value of 255 selects the last entry of the list instead of index
                             ' 255. Any other value is used as the index directly and must be
                             ' within the list.
@@ -1902,7 +1902,7 @@ Partial Public Class frmWizard
                     Det_Index = 0
 
                     Do
-                        If MDINGN.ModbusRead(50115, 4, 3, 2, 0) Then
+                        If MDINGN.ModbusRead(50115, 4, 3, gInttype, gSwapByte) Then
 
                             cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
                             cbxElevationBasedType2.SelectedIndex = gIntValStruc.IntVal(1)
@@ -1927,7 +1927,7 @@ Partial Public Class frmWizard
                     Det_Index = 0
 
                     Do
-                        If MDINGN.ModbusRead(52357, 10, 3, 0, 0) Then
+                        If MDINGN.ModbusRead(52357, 10, 3, gRealtype, gSwapByte) Then
                             txtMinRagLayerDensityNP.Text = gRealValStruc.RealVal(0)
                             txtMaxRagLayerDensityNP.Text = gRealValStruc.RealVal(1)
                             txtDBCPElevation1.Text = gRealValStruc.RealVal(2)

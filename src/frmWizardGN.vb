@@ -146,9 +146,9 @@ Partial Public Class frmWizard
 
         ' gApplication(gApp - 1) chooses the register set. Anything other than 2 writes to 2205
         ' only, while 2 writes to 50241 and then polls the status.
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
             ' For these applications Reject only writes the code and does not poll the status.
-            If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) Then
                 btnNext.Enabled = True
                 btnBack.Enabled = True
                 btnSkip.Enabled = False
@@ -167,7 +167,7 @@ Partial Public Class frmWizard
         End If
 
 
-        If MDINGN.ModbusWrite(50241, 1, 16, 2, 0) Then
+        If MDINGN.ModbusWrite(50241, 1, 16, gInttype, gSwapByte) Then
             btnNext.Enabled = True
             btnBack.Enabled = True
             btnSkip.Enabled = False
@@ -187,7 +187,7 @@ Partial Public Class frmWizard
 Re_Read:
         Thread.Sleep(1000)
         Me.Cursor = Cursors.Default
-        If MDINGN.ModbusRead(50236, 1, 3, 6, 0) Then
+        If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) Then
 
             ' Only codes 1 to 4 have their own text. Any other value shows "Idle".
             Select Case gUIntValStruc.IntVal(0)
@@ -237,7 +237,7 @@ Re_Read:
         If MDINGN.CheckEngPassword = False Then gRefresh = tempRefresh : Exit Sub
         Thread.Sleep(100)
         gRefresh = False
-        If gApplication(gApp - 1) <> 2 Then
+        If gApplication(gApp - 1) <> NITUSPRO Then
             ' gCALPoint goes up on every accept. In polynomial mode it is held at 2, so the list
             ' only ever gets items 1 and 2. Starting from 0: the first accept adds 1, the second
             ' adds 2, and the third sets it back to 2 without adding anything.
@@ -278,7 +278,7 @@ Re_Read:
                 gRealValStruc.RealVal(5) = CSng(txtCountP2.Text)
                 Me.Cursor = Cursors.WaitCursor
 
-                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4281, 6, 16, gRealtype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -306,7 +306,7 @@ Re_Read:
 
                 ' The point number is written before its density and count pair at 4277. A failure
                 ' here exits before the pair is sent.
-                If MDINGN.ModbusWrite(2207, 1, 16, 2, 0) = False Then
+                If MDINGN.ModbusWrite(2207, 1, 16, gInttype, gSwapByte) = False Then
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -317,7 +317,7 @@ Re_Read:
                 gRealValStruc.RealVal(0) = CSng(txtCALDensity.Text)
                 gRealValStruc.RealVal(1) = CSng(txtDetAVGCountCAL.Text)
 
-                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, 0, 0) = False Then
+                If Err.Number <> 0 OrElse MDINGN.ModbusWrite(4277, 2, 16, gRealtype, gSwapByte) = False Then
                     Me.Cursor = Cursors.WaitCursor
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
                     Me.Cursor = Cursors.Default
@@ -330,7 +330,7 @@ Re_Read:
             ' Both methods end by writing 1 to 2205, the same register that Reject writes 2 to.
             Thread.Sleep(100)
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(2205, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(2205, 1, 16, gInttype, gSwapByte) Then
                 btnNext.Enabled = True
                 btnBack.Enabled = True
                 btnSkip.Enabled = False
@@ -348,7 +348,7 @@ Re_Read:
         Else
 
             gIntValStruc.IntVal(0) = 1
-            If MDINGN.ModbusWrite(50241, 1, 16, 2, 0) Then
+            If MDINGN.ModbusWrite(50241, 1, 16, gInttype, gSwapByte) Then
                 btnNext.Enabled = True
                 btnBack.Enabled = True
                 btnSkip.Enabled = False
@@ -376,7 +376,7 @@ Re_Read:
 Re_Read:
             Thread.Sleep(1000)
             Me.Cursor = Cursors.Default
-            If MDINGN.ModbusRead(50236, 1, 3, 6, 0) Then
+            If MDINGN.ModbusRead(50236, 1, 3, gUInttype, gSwapByte) Then
 
                 Select Case gUIntValStruc.IntVal(0)
                     Case 1
@@ -410,7 +410,7 @@ Re_Read:
             ' through to ReadCALDT with the count text unchanged.
             If cbxCALPoint.Text = "1" Then
 
-                If MDINGN.ModbusRead(54083, 1, 3, 4, 0) Then
+                If MDINGN.ModbusRead(54083, 1, 3, gULongType, gSwapByte) Then
                     txtDetAVGCountCAL.Text = CStr(gUnsignLongValStruc.LongVal(0))
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -425,7 +425,7 @@ Re_Read:
                 ReadCALDT(50246)
 
             ElseIf cbxCALPoint.Text = "2" Then
-                If MDINGN.ModbusRead(55623, 1, 3, 4, 0) Then
+                If MDINGN.ModbusRead(55623, 1, 3, gULongType, gSwapByte) Then
                     txtDetAVGCountCAL.Text = CStr(gUnsignLongValStruc.LongVal(0))
                 Else
                     My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
@@ -681,7 +681,7 @@ Re_Read:
         If MsgBox("Are you sure you want to override current data?", MsgBoxStyle.YesNo) = vbNo Then Exit Sub
         ' Reads seven values: the six point values in the order Accept writes them, then the
         ' slope.
-        If MDINGN.ModbusRead(4281, 7, 3, 0, 0) Then
+        If MDINGN.ModbusRead(4281, 7, 3, gRealtype, gSwapByte) Then
             txtCALDensityP1.Text = gRealValStruc.RealVal(0)
             txtCALSTDRatioP1.Text = gRealValStruc.RealVal(1)
             txtCountP1.Text = gRealValStruc.RealVal(2)

@@ -26,7 +26,7 @@ Public Class frmWriteFlash
         gUIntValStruc.IntVal(0) = 54321
         MDINGN.WriteMessage(Now() & "->  *****Write to Flash, Please wait...*****")
         Label1.Text = "*****Write to Flash, Please wait...*****"
-        If MDINGN.ModbusWrite(228, 1, 16, 6, 0) = False Then
+        If MDINGN.ModbusWrite(228, 1, 16, gUInttype, gSwapByte) = False Then
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Label1.Text = "Write to Flash Fail!!!"
