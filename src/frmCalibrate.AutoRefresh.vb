@@ -65,7 +65,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         ' Three decimals are shown, so a reading of 12.3456 appears as "12.346".
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
@@ -83,7 +83,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -97,7 +97,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -111,7 +111,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -123,11 +123,9 @@ Partial Public Class frmCalibrate
                     End If
                     Cursor = Cursors.Default
 
-                ' The AO and DO types pass a fixed address and channel 0 instead of the ADC
-                ' variables and Channel1.
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -141,7 +139,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -155,7 +153,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -169,7 +167,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMinValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -239,7 +237,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -253,7 +251,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -267,7 +265,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -281,7 +279,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -295,7 +293,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -309,7 +307,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -323,7 +321,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -337,7 +335,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMidValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -404,7 +402,7 @@ Partial Public Class frmCalibrate
             Select Case mCalibrateType
                 Case enmCalibrateType.AIType401
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC1, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -418,7 +416,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType461
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC2, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -432,7 +430,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC3, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -446,7 +444,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AIType462V
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(ADC4, 1, 4, Channel1, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -460,7 +458,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOIREF
                     'EZ4143 ANALOG IN
-                    result = MDINGN.ModbusRead(3005, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC1, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -474,7 +472,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOCREF
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3011, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC2, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -488,7 +486,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS0
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3017, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC3, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else
@@ -502,7 +500,7 @@ Partial Public Class frmCalibrate
 
                 Case enmCalibrateType.AOTRANS1
                     'EZ4146 ANALOG IN
-                    result = MDINGN.ModbusRead(3023, 1, 4, gRealtype, gSwapByte)
+                    result = MDINGN.ModbusRead(ADC4, 1, 4, gRealtype, gSwapByte)
                     If result Then
                         txtRawMaxValue1.Text = Format(gRealValStruc.RealVal(0), "0.000")
                     Else

@@ -103,7 +103,5 @@ Partial Public Class frmCalibrate
     Private Const ADC2 As Integer = 3011
     Private Const ADC3 As Integer = 3017
     Private Const ADC4 As Integer = 3023
-    ' DataType of those reads (0 = real).
-    Private Const Channel1 As Byte = 0
 
 End Class
