@@ -211,7 +211,7 @@ Partial Public Class frmAPP1
     Private Sub chkAutoT_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoT.CheckedChanged
     End Sub
 
-    Private Sub frmDensityAPP_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub frmAPP1_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
     End Sub
 
     Private Sub btnRefreshGeneral_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshGeneral.Click
