@@ -274,7 +274,6 @@ Module GlobalVar
     ''' </summary>
     Public Function fnCrcCheck(ByVal Content As String, ByVal Count As Integer) As String
 
-        Dim TempResult As Long
         Dim CrcRegister As Long
         Dim Bit0 As Long
         Dim j As Integer
@@ -346,7 +345,7 @@ Module GlobalVar
         comBuffer = msg.Replace(" ", "")  ''"0000FFFF"    
         Dim returnbytes(comBuffer.Length / 2 - 1) As Byte
         For x = 0 To comBuffer.Length - 1 Step 2
-            returnbytes(x / 2) = DirectCast(Convert.ToByte(comBuffer.Substring(x, 2), 16), [Byte])
+            returnbytes(x / 2) = Convert.ToByte(comBuffer.Substring(x, 2), 16)
         Next
         Return returnbytes  ' this should now show 00 00 FF FF
     End Function
@@ -369,7 +368,6 @@ Module GlobalVar
         '' Temporary disable Log() so that it does not create Log.txt each time when app is running
 
         Dim msg As StringBuilder
-        Dim ErrorTimeDateString As String
 
         msg = New StringBuilder
 
@@ -1124,7 +1122,6 @@ Module GlobalVar
     ''' </summary>
     Public Sub ReadLevelUnit(ByVal intapp As Byte, ByVal frm As Form)
 
-        Dim i As Integer
         Thread.Sleep(10)
 
         gtempApp = gApp

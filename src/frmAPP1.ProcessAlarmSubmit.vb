@@ -454,7 +454,6 @@ Partial Public Class frmAPP1
 
     Private Sub cbxTotalSource1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbxTotalSource1.SelectedIndexChanged
 
-        Dim ua As Integer
 
         ' Index 0 means no source; indexes 1 to 4 pick the first unit entry of measurements 1 to
         ' 4. With no selection (-1) the unit text keeps its old value.

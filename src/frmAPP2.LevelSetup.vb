@@ -21,7 +21,6 @@ Partial Public Class frmAPP2
             Case 4
                 txtEU2.Text = gM4Unit1(1)
         End Select
-        Dim nn As Integer
     End Sub
 
     Private Sub cbxTotalSource3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTotalSource3.SelectedIndexChanged
@@ -37,7 +36,6 @@ Partial Public Class frmAPP2
             Case 4
                 txtEU3.Text = gM4Unit1(1)
         End Select
-        Dim nn As Integer
     End Sub
 
 
@@ -54,7 +52,6 @@ Partial Public Class frmAPP2
             Case 4
                 txtEU4.Text = gM4Unit1(1)
         End Select
-        Dim nn As Integer
 
     End Sub
 

@@ -408,7 +408,6 @@ Me.Cursor = Cursors.Default
 End Sub
 
 Private Sub cbxTotalSource1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTotalSource1.SelectedIndexChanged
-    Dim ua As Integer
 
     ' Index 0 shows N/A. Indexes 1 to 4 take element 1 of the matching measurement's unit array,
     ' so the list must stay in the order None, then measurements 1 to 4.

@@ -24,7 +24,6 @@ Partial Public Class frmAPP4
             Case 4
                 txtEU2.Text = gM4Unit1(3)
         End Select
-        Dim ua As Integer
     End Sub
 
     Private Sub cbxTotalSource3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTotalSource3.SelectedIndexChanged
@@ -40,7 +39,6 @@ Partial Public Class frmAPP4
             Case 4
                 txtEU3.Text = gM4Unit1(3)
         End Select
-        Dim ua As Integer
     End Sub
 
     Private Sub cbxTotalSource4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTotalSource4.SelectedIndexChanged
@@ -56,7 +54,6 @@ Partial Public Class frmAPP4
             Case 4
                 txtEU4.Text = gM4Unit1(3)
         End Select
-        Dim ua As Integer
     End Sub
 #End Region
 

@@ -522,7 +522,6 @@ InvalidInput:
                 cbxFlowTimeUnitD.Enabled = False
 
         End Select
-        Dim ua As Integer
 
 
     End Sub

@@ -531,7 +531,6 @@ InvalidInput:
                 cboEUD.Text = "ft/s"
                 cbxFlowTimeUnitD.Enabled = False
         End Select
-        Dim ua As Integer
     End Sub
 
 #End Region
