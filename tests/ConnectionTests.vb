@@ -46,6 +46,9 @@ Public Class ConnectionTests
     ' A gauge of another material than PC Setup shows keeps its primary and second measurement.
     <Fact>
     Public Sub ConnectKeepsTheMeasurementsOfAGaugeOfAnotherMaterial()
+        ' As at start: a wizard made anew runs its primary-list handler from the designer, which writes gM1type1
+        ' unless gTabpage is 0 (a page an earlier wizard left).
+        gTabpage = 0
         Using g As New Gauge("H @2031 0" & vbLf & "H @4457 f32 0" & vbLf & "H @2035 1" & vbLf & "H @2063 4" & vbLf & "H @2091 9 0")
             ConnectTcp(g)
             Assert.IsType(Of frmWizard)(Main.ActiveMdiChild)
