@@ -202,9 +202,9 @@ Partial Public Class MDINGN
         ' sent as address 0.
         StartIndex = StartIndex - 1
 
-        ' Each requested value is read as two registers for every DataType. For example, 4 values
+        ' Types 0, 3 and 4 read each value as two registers, as ModbusRead does. For example, 4 values
         ' become 8 registers, which is 16 data bytes and an expected 21-byte reply.
-        NumData = NumData * 2
+        If DataType = 0 Or DataType = 3 Or DataType = 4 Then NumData = NumData * 2
 
         ' The round trip through hex only gives back the same byte for values 0 to 255.
         TXData(0) = CByte("&H" & Hex(gUnitAddress))
