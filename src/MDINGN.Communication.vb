@@ -312,6 +312,7 @@ ErrHandler:
                             WriteMessage(Date.Now & "-> Resend:" & str1)
                         End If
                         If Not EthernetConnect() Then Exit Function
+                        ns = clientSocket.GetStream()
                         Continue Do ' retry again after reconnect
                     End If
                 Else     'If can't write, try to re-connect
@@ -325,6 +326,7 @@ ErrHandler:
                         WriteMessage(Date.Now & "-> Resend:" & str1)
                     End If
                     If Not EthernetConnect() Then Exit Function
+                    ns = clientSocket.GetStream()
                     Continue Do ' retry again after reconnect
                 End If
 
@@ -346,7 +348,9 @@ ErrHandler:
                 If ns.CanRead Then
                     ' Busy-waits on the UI thread. DoEvents lets queued window messages, including
                     ' CommTimer ticks, run during the wait. The loop leaves only on data, a
-                    ' disconnect, or gTimeout becoming True.
+                    ' disconnect, or gTimeout becoming True. A reply that comes in parts waits here again
+                    ' for the rest.
+waitreply:
                     While Not ns.DataAvailable
                         If Not clientSocket.Connected Then 'dis-able client, then wait timeout output
                             clientSocket.Close()
@@ -391,7 +395,7 @@ ErrHandler:
                     End While
 
 readstream:
-                    realread = ns.Read(test, 0, test.Length)
+                    realread = ns.Read(test, gTempRxcount, test.Length - gTempRxcount)
                     ' Same exception-reply check as the serial path, but without the unit address
                     ' test. The reply is accepted at once even though it is shorter than gRxCount.
                     If (gTempRxcount = 0) And (realread > 1) Then
@@ -408,7 +412,7 @@ readstream:
 
                     If Not (realread = 0) Then
                         gTempRxcount += realread
-                        gRecvHexString &= ByteToHex(test)
+                        gRecvHexString = ByteToHex(test)
                         ' Unlike the serial path, reaching or passing gRxCount both count as
                         ' complete.
                         If (gRxCount <= gTempRxcount) Then
@@ -419,15 +423,7 @@ readstream:
 
                             Exit Function
                         End If
-                        realread = ns.Read(test, 0, test.Length)
-                        If gTimeout Then
-                            CommTimer.Enabled = False
-                            If gDebugFlag Then
-                                txtStatus.ForeColor = Color.DarkSeaGreen
-                                WriteMessage(Date.Now & "-> Timeout...")
-                            End If
-                            Exit Do    '--timeout
-                        End If
+                        GoTo waitreply
                     End If
                 End If
                 ' Any path that reaches here ends the exchange; EthernetWrite stays False unless

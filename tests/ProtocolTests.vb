@@ -5,14 +5,15 @@ Imports System.Net.Sockets
 ' that does not answer, and each data type written and read back through the gauge stand-in.
 Public Class ProtocolTests
 
-    ' A peer on the program's TCP link that answers every request with the same bytes, or (Nothing) not at all.
+    ' A peer on the program's TCP link that answers every request with the same bytes, or (Nothing) not at all; with a
+    ' split, the bytes from there on follow half a second later, as a slow link delivers them.
     Private Class Peer
         Implements IDisposable
         Public ReadOnly Port As Integer
         Public Requests As Integer
         Private ReadOnly l As New TcpListener(IPAddress.Loopback, 0)
 
-        Public Sub New(ByVal reply() As Byte)
+        Public Sub New(ByVal reply() As Byte, Optional ByVal split As Integer = 0)
             l.Start()
             Port = CType(l.LocalEndpoint, IPEndPoint).Port
             Dim t As New Threading.Thread(Sub()
@@ -22,7 +23,11 @@ Public Class ProtocolTests
                                                           Dim b(255) As Byte
                                                           Do While c.GetStream().Read(b, 0, b.Length) > 0
                                                               Threading.Interlocked.Increment(Requests)
-                                                              If reply IsNot Nothing Then c.GetStream().Write(reply, 0, reply.Length)
+                                                              If reply Is Nothing Then Continue Do
+                                                              c.GetStream().Write(reply, 0, If(split > 0, split, reply.Length))
+                                                              If split = 0 Then Continue Do
+                                                              Threading.Thread.Sleep(500)
+                                                              c.GetStream().Write(reply, split, reply.Length - split)
                                                           Loop
                                                       End Using
                                                   Loop
@@ -108,6 +113,15 @@ Public Class ProtocolTests
                                 Assert.False(ReadBack(1, 1, 3, 6))
                                 Assert.Equal(3, p.Requests)
                             End Sub)
+        End Using
+    End Sub
+
+    ' A reply that reaches the TCP link in two parts is read whole.
+    <Fact>
+    Public Sub AReplyInTwoPartsIsReadWhole()
+        Using p As New Peer(Frame("0103020005"), 3)
+            Through(p.Port, Sub() Assert.True(ReadBack(1, 1, 3, 6)))
+            Assert.Equal(5UI, gUIntValStruc.IntVal(0))
         End Using
     End Sub
 
