@@ -683,8 +683,8 @@ ReadFailed:
         End If
 
         ' Level type stays enabled only when detector #1 is present together with #2, with or
-        ' without #3. The cascade choices are rebuilt to one or two entries to match. Detector #4
-        ' does not affect these options.
+        ' without #3. The cascade choices are rebuilt to match, "Detector #1" first, so that an
+        ' entry's index stays the gauge's cascade value. Detector #4 does not affect these options.
         If det1 = False Then
             cbxLevelType.Enabled = False
             cbxDetectorLengthUnit2.Enabled = False
@@ -695,6 +695,7 @@ ReadFailed:
         Else
             If det2 = True And det3 = False Then
                 cbxCascadeLevel.Items.Clear()
+                cbxCascadeLevel.Items.Add("Detector #1")
                 cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                 cbxCascadeLevel.Text = "Detector #1 and Detector #2"
 
@@ -706,6 +707,7 @@ ReadFailed:
             Else
                 If det2 = True And det3 = True Then
                     cbxCascadeLevel.Items.Clear()
+                    cbxCascadeLevel.Items.Add("Detector #1")
                     cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                     cbxCascadeLevel.Items.Add("Detector #1, Detector #2 and Detector #3")
                     cbxCascadeLevel.Text = "Detector #1 and Detector #2"

@@ -659,11 +659,13 @@ ReadFailed:
             txtDetectorLength2.Enabled = False
             txtDetectorLength3.Enabled = False
         Else
-            ' The cascade list is rebuilt from the detectors present: 1 and 2 give one choice, and
-            ' 1, 2 and 3 give two. Detector 3 without detector 2, or detector 1 alone, disables
-            ' level type and both extra lengths.
+            ' The cascade list is rebuilt from the detectors present: 1 and 2 give the first two
+            ' choices, and 1, 2 and 3 all three, so an entry's index stays the gauge's cascade value.
+            ' Detector 3 without detector 2, or detector 1 alone, disables level type and both extra
+            ' lengths.
             If DetNum2 = True And DetNum3 = False Then
                 cbxCascadeLevel.Items.Clear()
+                cbxCascadeLevel.Items.Add("Detector #1")
                 cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                 cbxCascadeLevel.Text = "Detector #1 and Detector #2"
                 cbxDetectorLengthUnit2.Enabled = True
@@ -673,6 +675,7 @@ ReadFailed:
                 txtDetectorLength3.Enabled = False
             ElseIf DetNum2 = True And DetNum3 = True Then
                 cbxCascadeLevel.Items.Clear()
+                cbxCascadeLevel.Items.Add("Detector #1")
                 cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                 cbxCascadeLevel.Items.Add("Detector #1, Detector #2 and Detector #3")
                 cbxCascadeLevel.Text = "Detector #1 and Detector #2"

@@ -576,6 +576,7 @@ ReadFailed:
         Else
             If det2 And Not det3 Then
                 cbxCascadeLevel.Items.Clear()
+                cbxCascadeLevel.Items.Add("Detector #1")
                 cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                 cbxCascadeLevel.Text = "Detector #1 and Detector #2"
                 cbxDetectorLengthUnit2.Enabled = True
@@ -585,6 +586,7 @@ ReadFailed:
             Else
                 If det2 And det3 Then
                     cbxCascadeLevel.Items.Clear()
+                    cbxCascadeLevel.Items.Add("Detector #1")
                     cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
                     cbxCascadeLevel.Items.Add("Detector #1, Detector #2 and Detector #3")
                     cbxCascadeLevel.Text = "Detector #1 and Detector #2"

@@ -619,10 +619,12 @@ ReadFailed:
             txtDetectorLength3.Enabled = False
             Return
         End If
-        ' Clearing Items drops any cascade selection loaded from register 2067, and the first
-        ' entry is then selected by its text.
+        ' Clearing Items drops any cascade selection loaded from register 2067, and "Detector #1
+        ' and Detector #2" is then selected by its text. "Detector #1" stays first, so an entry's
+        ' index is the gauge's cascade value.
         If det2 And Not det3 Then
             cbxCascadeLevel.Items.Clear()
+            cbxCascadeLevel.Items.Add("Detector #1")
             cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
             cbxCascadeLevel.Text = "Detector #1 and Detector #2"
             cbxDetectorLengthUnit2.Enabled = True
@@ -633,6 +635,7 @@ ReadFailed:
         End If
         If det2 And det3 Then
             cbxCascadeLevel.Items.Clear()
+            cbxCascadeLevel.Items.Add("Detector #1")
             cbxCascadeLevel.Items.Add("Detector #1 and Detector #2")
             cbxCascadeLevel.Items.Add("Detector #1, Detector #2 and Detector #3")
             cbxCascadeLevel.Text = "Detector #1 and Detector #2"
