@@ -134,10 +134,9 @@ Partial Public Class frmTalratraProApp
             Exit Sub
         End If
         Thread.Sleep(10)
-        ' Five values from 50108: slot 0 is the elevation-based type of measurement 1, and slots 1
-        ' to 4 are measurement types 1 to 4. These are the same four values written at 50109.
+        ' Five values from 50108: slots 1 to 4 are measurement types 1 to 4, the same four values
+        ' written at 50109. Slot 0 is not used here; the elevation-based types are read from 50115.
         If MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
-            cbxElevationBasedType1.SelectedIndex = gINTValStruc.IntVal(0)
             ' The device marks the last combo entry as 255. This reverses the mapping used when
             ' submitting.
             If gINTValStruc.IntVal(1) = 255 Then
@@ -171,6 +170,18 @@ Partial Public Class frmTalratraProApp
         Me.lblM2.Text = "Measurement #2" & " (" & Me.cbxMeasurementType2.Text & ")"
         Me.lblM3.Text = "Measurement #3" & " (" & Me.cbxMeasurementType3.Text & ")"
         Me.lblM4.Text = "Measurement #4" & " (" & Me.cbxMeasurementType4.Text & ")"
+        Thread.Sleep(10)
+        ' The four elevation-based types, which btnSubmitMeaSetup writes at 50115.
+        If MDINGN.ModbusRead(50115, 4, 3, gInttype, gSwapByte) Then
+            cbxElevationBasedType1.SelectedIndex = gINTValStruc.IntVal(0)
+            cbxElevationBasedType2.SelectedIndex = gINTValStruc.IntVal(1)
+            cbxElevationBasedType3.SelectedIndex = gINTValStruc.IntVal(2)
+            cbxElevationBasedType4.SelectedIndex = gINTValStruc.IntVal(3)
+        Else
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         Thread.Sleep(10)
         If MDINGN.ModbusRead(4021, 4, 4, gRealtype, gSwapByte) Then
             txtMea1ValueA.Text = ShowDecimal(gREALValStruc.RealVal(0), dp1)

@@ -29,7 +29,6 @@ Partial Public Class frmTalratraProApp
         Threading.Thread.Sleep(10)
 
         If MDINGN.ModbusRead(50108, 5, 3, gInttype, gSwapByte) Then
-            cbxElevationBasedType1.SelectedIndex = gIntValStruc.IntVal(0)
 
             If gIntValStruc.IntVal(1) = &HFF Then
                 cbxMeasurementType1.SelectedIndex = cbxMeasurementType1.Items.Count - 1

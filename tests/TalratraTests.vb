@@ -14,7 +14,7 @@ Public Class TalratraTests
     Private Const Regs As String =
         "I @157 3 600 0 0|I @161 1|I @201 3|H @209 1|I @4137 u32 0x400|I @4021 f32 1.234 2.5 35.5 4.75|H @2031 2|" &
         "H @6031 0|H @10031 255|H @14031 255|H @4457 f32 1234.5|H @2051 3 2 1 2|H @50101 0 0 0|H @50104 0 1|" &
-        "H @50105 1|H @50106 1|H @50107 1|H @50108 0 1 2 3 6|H @50113 10|H @50115 0 1 0 1|H @50119 1 0|H @50121 1|" &
+        "H @50105 1|H @50106 1|H @50107 1|H @50108 2 1 2 3 6|H @50113 10|H @50115 0 1 0 1|H @50119 1 0|H @50121 1|" &
         "H @50019 5|H @50245 1|H @52357 f32 0.5 1.5 2.5 3.5 4.5 5.5 6.5 7.5 8.5 9.5|H @52349 f32 0.05 12|" &
         "H @52341 f32 0.9 0.8 0.7 0.6 0.5 0.4 0.3|H @52317 f32 0 100 2 0 3 1 0 45 10 30 5 120|H @50242 1|H @50237 60|" &
         "H @52543 f32 1.05|H @54085 f32 1.45|H @54083 u32 111|H @55623 u32 222|H @50236 1|" &
@@ -32,7 +32,8 @@ Public Class TalratraTests
     End Sub
 
     ' The view polls once a second until Auto Refresh is unticked; a Point Density takes the density unit,
-    ' Interface and the rag layer elevations the length unit, "Not Used" none.
+    ' Interface and the rag layer elevations the length unit, "Not Used" none. The elevation-based types come from
+    ' 50115, not from 50108's first value.
     <Fact>
     Public Sub ApplicationOneOfTypeTwoOpensTheTalratraViewWithLiveData()
         Dim f = OpenTal()
@@ -40,6 +41,7 @@ Public Class TalratraTests
         Assert.Equal({"Measurement #1 (Point Density)", "g/cc", "ft", "ft", "N/A"}, {f.lblM1.Text, f.lblUnit1A.Text, f.lblUnit2A.Text, f.lblUnit3A.Text, f.lblUnit4A.Text})
         Assert.False(f.TimerMeasurement.Enabled Or gRefresh)
         Assert.Equal({"1", "2"}, f.cbxCALPoint.Items.Cast(Of String)())
+        Assert.Equal({0, 1, 0, 1}, {f.cbxElevationBasedType1.SelectedIndex, f.cbxElevationBasedType2.SelectedIndex, f.cbxElevationBasedType3.SelectedIndex, f.cbxElevationBasedType4.SelectedIndex})
     End Sub
 
     ' An empty "Number of backfill part" stops General before its block; the real at 52323, which the page does not
@@ -131,7 +133,7 @@ Public Class TalratraTests
         Assert.Equal(10, f.DataGridView3.Rows.Count)
         Assert.Equal("30.000", CStr(f.DataGridView3.Rows(2).Cells(1).Value))
         Do_(Sub() f.TabControl1.SelectedTab = f.TabPage8)
-        Assert.Equal({"Live", "1.1"}, {f.cbxHoldDensity.Text, f.txtHoldDensity.Text})
+        Assert.Equal({"Live", "1.1", "Greater than"}, {f.cbxHoldDensity.Text, f.txtHoldDensity.Text, f.cbxElevationBasedType1.Text})
         f.cbxHoldDensity.SelectedIndex = 1
         Do_(Sub() f.btnSubmitAction.PerformClick())
         Assert.Equal(1, Int(2351))
