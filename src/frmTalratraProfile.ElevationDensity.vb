@@ -409,10 +409,9 @@ ReadAgain:
         lblE2.Text = Format(CDbl(lblE8.Text) * 2 / 8, "0.00")
         lblE1.Text = Format(CDbl(lblE8.Text) * 1 / 8, "0.00")
 
-        ' Index 0 is forced to 2 before the labels and the drawing, so the density axis always
-        ' spans 0 to 2: labels read 2, 1.6, 1.2, 0.8 and 0.4, and DrawElevationDensity takes its
-        ' scale from this slot.
-        sngProfile(0) = 2
+        ' Index 0 holds bin 1's density as read, and the density axis spans 0 to it: bin 1 at 2
+        ' gives labels 2, 1.6, 1.2, 0.8 and 0.4, and DrawElevationDensity takes its scale from
+        ' this slot.
         lblD5.Text = Format(sngProfile(0), "0.0000")
         lblD4.Text = Format(sngProfile(0) * 4 / 5, "0.0000")
         lblD3.Text = Format(sngProfile(0) * 3 / 5, "0.0000")
@@ -441,8 +440,8 @@ ReadAgain:
             g.Dispose()
             Exit Sub
         End If
-        ' Pixels per density unit. With a full scale of 2, this gives 115 px per unit, so a
-        ' density of 2 draws from x=49 to x=279.
+        ' Pixels per density unit. Bin 1's density spans the full 230 px: with bin 1 at 2, this
+        ' gives 115 px per unit, so bin 1 draws from x=49 to x=279.
         plotW = 230 / sngProfile(0)
         ' Pixel height of one bin. For example, 100 bins over 206 px gives 2.06 px per bin.
         Dim binH As Single = 206 / txtBinNumber.Text

@@ -159,8 +159,9 @@ Public Class TalratraTests
     End Sub
 
     ' Graphic opens only for a Talratra application #1 (application #2's node, of another type, leaves #1's as it
-    ' is) and reads the vessel at once (radius = (OD - insulation - wall - liner) / 2); a dead zone that is no
-    ' number becomes 0; a density refresh with Log Profile appends to Profile.txt beside the program.
+    ' is) and reads the vessel at once (radius = (OD - insulation - wall - liner) / 2) with the density scale set by
+    ' bin 1's density (the block at 54001, which 50106 = 1 selects); a dead zone that is no number becomes 0; a
+    ' density refresh with Log Profile appends to Profile.txt beside the program.
     <Fact>
     Public Sub ProfileGraphicShowsTheVesselBinsAndDensityProfile()
         Dim log As String = Path.Combine(App_Path(), "Profile.txt")
@@ -169,7 +170,7 @@ Public Class TalratraTests
         Open("Application #2")
         Do_(Sub() Main.tbGraphic.PerformClick())
         Dim f = DirectCast(Main.ActiveMdiChild, frmTalratraProfile)
-        Assert.Equal({"10", "100", "47", "ft", "0.5"}, {f.txtBinNumber.Text, f.txtVesselOuterDiameter.Text, f.txtVesselRadius.Text, f.cbxDetectorLengthUnit.Text, f.txtMinRagLayerDensity.Text})
+        Assert.Equal({"10", "100", "47", "ft", "0.5", "1.9000"}, {f.txtBinNumber.Text, f.txtVesselOuterDiameter.Text, f.txtVesselRadius.Text, f.cbxDetectorLengthUnit.Text, f.txtMinRagLayerDensity.Text, f.lblD5.Text})
         Assert.Equal({"Histogram", "Density Profile", "Rag Layer"}, f.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text))
         f.txtBinNumber.Text = "12"
         Do_(Sub() f.btnSubmitDG.PerformClick())
