@@ -29,31 +29,31 @@ Partial Public Class frmPCSetup
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             ckPort.Checked = False
-
-        Finally
-            'Write a message on status window
-            WriteMessage("Port opened at " & System.DateTime.Now)
-            ' Only the first letter of the parity name is shown. Example: COM1, 9600, None, 8, 1
-            ' gives "COM1 9600 N81".
-            MDINGN.slblPort.Text = "Port Open: " & cboPCPort.Text & " " & cboPCBaudrate.Text & " " & cboPCParity.Text.Substring(0, 1) & cboPCDataBits.Text & cboPCStopBits.Text
-            If gDebugFlag Then
-                txtStatus.ForeColor = Color.DarkSeaGreen
-                MDINGN.WriteMessage(System.DateTime.Now & "-> Port Open: " & cboPCPort.Text & " " & cboPCBaudrate.Text & " " & cboPCParity.Text.Substring(0, 1) & cboPCDataBits.Text & cboPCStopBits.Text)
-            End If
-
-            'Set the checkbox.
-            ckPort.Checked = True
-
-            gCommPortOpen = True
-
-            ' These globals are read back by the constructor when the window is reopened while the
-            ' port is still open.
-            gBaudrate = CLng(cboPCBaudrate.Text)
-            gParity = cboPCParity.Text
-            gPort = cboPCPort.Text
-            gDatabits = CByte(cboPCDataBits.Text)
-            gStopbits = CByte(cboPCStopBits.Text)
+            Exit Sub
         End Try
+
+        'Write a message on status window
+        WriteMessage("Port opened at " & System.DateTime.Now)
+        ' Only the first letter of the parity name is shown. Example: COM1, 9600, None, 8, 1
+        ' gives "COM1 9600 N81".
+        MDINGN.slblPort.Text = "Port Open: " & cboPCPort.Text & " " & cboPCBaudrate.Text & " " & cboPCParity.Text.Substring(0, 1) & cboPCDataBits.Text & cboPCStopBits.Text
+        If gDebugFlag Then
+            txtStatus.ForeColor = Color.DarkSeaGreen
+            MDINGN.WriteMessage(System.DateTime.Now & "-> Port Open: " & cboPCPort.Text & " " & cboPCBaudrate.Text & " " & cboPCParity.Text.Substring(0, 1) & cboPCDataBits.Text & cboPCStopBits.Text)
+        End If
+
+        'Set the checkbox.
+        ckPort.Checked = True
+
+        gCommPortOpen = True
+
+        ' These globals are read back by the constructor when the window is reopened while the
+        ' port is still open.
+        gBaudrate = CLng(cboPCBaudrate.Text)
+        gParity = cboPCParity.Text
+        gPort = cboPCPort.Text
+        gDatabits = CByte(cboPCDataBits.Text)
+        gStopbits = CByte(cboPCStopBits.Text)
     End Sub
 
 

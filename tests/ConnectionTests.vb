@@ -98,6 +98,14 @@ Public Class ConnectionTests
                 Assert.Equal("Comm Status: Time out", Main.slbComStatus.Text)
                 Assert.True(MyProject.Forms.frmPCSetup.ckPort.Enabled)
                 Disconnect()
+                ' A port that cannot be opened: its error, then the failed connect; nothing shows it open.
+                ConnectSerial(Path.Combine(dir, "none"), "1")
+                Dim pc As frmPCSetup = MyProject.Forms.frmPCSetup
+                Assert.Equal({"No such file or directory", "Communication Fail!!!"}, Messages)
+                Assert.DoesNotContain("Port opened", pc.txtStatus.Text)
+                Assert.Equal("No Comm Port Open", Main.slblPort.Text)
+                Assert.False(gCommPortOpen OrElse pc.ckPort.Checked)
+                Assert.True(pc.ckPort.Enabled)
             Finally
                 socat.Kill()
                 Directory.Delete(dir, True)
