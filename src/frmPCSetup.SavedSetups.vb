@@ -295,10 +295,8 @@ Partial Public Class frmPCSetup
 
         For Each lvi In Me.ListView1.Items
             For Each lvsi In lvi.SubItems
-                ' Empty cells are left out of the line, so a line can hold fewer than nine fields.
-                If Not lvsi.Text = ("") Then
-                    sLine += String.Format("{0},", lvsi.Text)
-                End If
+                ' Empty cells are written too, so every field keeps its column.
+                sLine += String.Format("{0},", lvsi.Text)
             Next
             ' Drops the trailing comma. Example: "Lab,1,COM1," becomes "Lab,1,COM1".
             sb.AppendLine(sLine.Substring(0, sLine.Length - 1))

@@ -147,11 +147,13 @@ Public Class ConnectionTests
             pc.txtName.Text = "Bench"
             pc.txtIPPort.Text = "6000"
             pc.btnSave.PerformClick()
+            ' The override keeps an empty Unit ID in its column.
+            pc.txtPCId.Text = ""
             pc.txtIPPort.Text = "6001"
             Answering(Sub() pc.btnSave.PerformClick())
             Assert.Equal({"Setup Name already exists. override this setup?"}, Messages)
             Dim lab As String = "Lab,1,TCP/IP,9600,None,8,1,127.000.000.001,5109"
-            Assert.Equal({lab, "Bench,1,TCP/IP,9600,None,8,1,127.000.000.001,6001", ""}, IO.File.ReadAllLines(file))
+            Assert.Equal({lab, "Bench,,TCP/IP,9600,None,8,1,127.000.000.001,6001", ""}, IO.File.ReadAllLines(file))
 
             Main.tbPCComm.PerformClick()
             pc = MyProject.Forms.frmPCSetup
@@ -167,7 +169,7 @@ Public Class ConnectionTests
             pc.ListView1.Items(0).Selected = False
             pc.ListView1.Items(1).Selected = True
             GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pc.ListView1, New Object() {EventArgs.Empty})
-            Assert.Equal({"Bench", "6001"}, {pc.txtName.Text, pc.txtIPPort.Text})
+            Assert.Equal({"Bench", "", "6001"}, {pc.txtName.Text, pc.txtPCId.Text, pc.txtIPPort.Text})
             pc.btnDelete.PerformClick()
             Assert.Equal({"Lab"}, pc.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
             Assert.Equal({lab, ""}, IO.File.ReadAllLines(file))
