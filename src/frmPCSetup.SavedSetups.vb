@@ -162,21 +162,25 @@ Partial Public Class frmPCSetup
             LoadValues()
         End If
 
-        ' These settings run after the branch above and replace the port values it set.
+        ' The name and unit ID come from the settings. The port and its serial values do only while
+        ' no port is open; an open one keeps what the branch above restored. The timeout and IP
+        ' address and port are the ones saved at connect either way.
         txtName.Text = My.Settings.PCName
         txtPCId.Text = My.Settings.PCUnitID
-        ' Keeps a saved index in range when fewer ports exist now than when it was saved.
-        If My.Settings.PCPort > cboPCPort.Items.Count - 1 Then
-            cboPCPort.SelectedIndex = cboPCPort.Items.Count - 1
-        Else
-            cboPCPort.SelectedIndex = My.Settings.PCPort
+        If Not gCommPortOpen Then
+            ' Keeps a saved index in range when fewer ports exist now than when it was saved.
+            If My.Settings.PCPort > cboPCPort.Items.Count - 1 Then
+                cboPCPort.SelectedIndex = cboPCPort.Items.Count - 1
+            Else
+                cboPCPort.SelectedIndex = My.Settings.PCPort
+            End If
+
+
+            cboPCBaudrate.SelectedIndex = My.Settings.PCBaudrate
+            cboPCParity.SelectedIndex = My.Settings.PCParity
+            cboPCDataBits.SelectedIndex = My.Settings.PCDataBits
+            cboPCStopBits.SelectedIndex = My.Settings.PCStopBits
         End If
-
-
-        cboPCBaudrate.SelectedIndex = My.Settings.PCBaudrate
-        cboPCParity.SelectedIndex = My.Settings.PCParity
-        cboPCDataBits.SelectedIndex = My.Settings.PCDataBits
-        cboPCStopBits.SelectedIndex = My.Settings.PCStopBits
 
         gTimeoutsec = My.Settings.PCTimeOut
         txtIPPort.Text = My.Settings.IPPort

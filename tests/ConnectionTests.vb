@@ -88,6 +88,9 @@ Public Class ConnectionTests
                     Assert.Equal("Port Open: " & link & " 9600 N81", Main.slblPort.Text)
                     Assert.Equal(" Password Mode : TECHNICIANS", Main.slbPasswordMode.Text)
                     Assert.IsType(Of frmAPP1)(Main.ActiveMdiChild)
+                    ' Reopened while connected, PC Setup shows the open port, though its list doesn't hold it.
+                    Main.tbPCComm.PerformClick()
+                    Assert.Equal(link, MyProject.Forms.frmPCSetup.cboPCPort.Text)
                     Disconnect()
                     Assert.False(Main.MySerialPort.IsOpen)
                     Assert.Equal("No Comm Port Open", Main.slblPort.Text)
@@ -184,10 +187,8 @@ Public Class ConnectionTests
     Public Sub StatusBarShowsLevelProtocolCountersAndVersion()
         Using g As New Gauge("I @201 1" & vbLf & "H @4457 f32 1" & vbLf & "I @157 3 612")
             ConnectTcp(g)
-            ' PC Setup closes the application window, whose polling keeps the status bar from reading; it comes back
-            ' with the saved list position of the port, which moves as serial ports come and go: pick TCP/IP again.
+            ' PC Setup closes the application window, whose polling keeps the status bar from reading.
             Main.tbPCComm.PerformClick()
-            MyProject.Forms.frmPCSetup.cboPCPort.Text = "TCP/IP"
             If Main.panDebug.Visible Then Main.tslblEnable.PerformClick()
             Main.tslblEnable.PerformClick()
             Assert.True(Main.panDebug.Visible AndAlso gDebugFlag)
