@@ -147,11 +147,12 @@ Partial Public Class frmPCSetup
             LoadValues()
             cboPCBaudrate.Text = gBaudrate
             cboPCParity.Text = gParity
+            ' The port number goes in first: picking "TCP/IP" takes gIPPort from its box.
+            txtIPPort.Text = gIPPort
             cboPCPort.Text = gPort
             cboPCDataBits.Text = gDatabits
             cboPCStopBits.Text = gStopbits
             mtxtIPAddress.Text = gIPAddress
-            txtIPPort.Text = gIPPort
         Else
             gUnitAddress = 1
             mtxtIPAddress.Text = gIPAddress

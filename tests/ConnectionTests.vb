@@ -11,6 +11,8 @@ Public Class ConnectionTests
             Assert.Equal("Port Open: 127.000.000.001:" & g.Port, Main.slblPort.Text)
             Assert.Equal(New Byte() {0, 1, &H63, 2}, gApplication)
             Assert.IsType(Of frmAPP1)(Main.ActiveMdiChild)
+            Main.tbPCComm.PerformClick()
+            Assert.Equal(g.Port, gIPPort)
             Disconnect()
             Assert.False(gCommPortOpen)
             Assert.Equal("No Comm Port Open", Main.slblPort.Text)

@@ -79,9 +79,6 @@ Public Module Program
     Public Sub Disconnect()
         If Not gCommPortOpen Then Return
         Main.tbPCComm.PerformClick()
-        ' PC Setup comes back with the saved list position of the port, which moves as serial ports come and go;
-        ' its Disconnect closes a TCP link only while the box reads "TCP/IP": show the open link's port.
-        MyProject.Forms.frmPCSetup.cboPCPort.Text = gPort
         MyProject.Forms.frmPCSetup.btnDisconnect.PerformClick()
     End Sub
 
