@@ -178,7 +178,8 @@ SubmitArmError:
 
         Me.Cursor = Cursors.WaitCursor
         ' Only slots 0, 2 and 4 to 7 are set here. All eight registers from 2001 are written, so
-        ' slots 1 and 3 go out with whatever the shared buffer already holds.
+        ' the block is read first and slots 1 and 3 go back with the device's own values.
+        If Not MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUD.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualD.SelectedIndex
@@ -223,8 +224,9 @@ InvalidInput:
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' Same layout as the D tab, written from 2011. Slots 1 and 3 likewise keep the buffer's
-        ' previous contents.
+        ' Same layout as the D tab, written from 2011. Slots 1 and 3 likewise keep the device's
+        ' own values, read just before.
+        If Not MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -239,7 +241,8 @@ InvalidInput:
         End If
 
         ' Five reals are written from 4033 but only slots 0, 1 and 4 are set here. Slots 2 and 3
-        ' carry the buffer's previous contents.
+        ' (min and max value, not on this page) keep the device's own values, read just before.
+        If Not MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = txtMinVoltR.Text
         gRealValStruc.RealVal(1) = txtMaxVoltR.Text
         gRealValStruc.RealVal(4) = txtManualValueR.Text

@@ -405,6 +405,28 @@ I @2100 9
         Click(f.btnCancelDet)
     End Sub
 
+    ' The D and R pages own six of their eight settings and the R page three of its five reals: Submit sends the
+    ' others (2002/2004, 2012/2014, the R min/max values at 4037/4039) as the gauge holds them, not as another
+    ' read left the shared buffer.
+    <Fact>
+    Public Sub InputPagesSendTheGaugesOwnValuesForSlotsTheyDoNotShow()
+        Poke(2002, 3) : Poke(2004, 4) : Poke(2012, 5) : Poke(2014, 6)
+        gRealValStruc.RealVal(0) = -10 : gRealValStruc.RealVal(1) = 150
+        Assert.True(Main.ModbusWrite(4037, 2, 16, 0, 0))
+        Open("Detector #1")
+        Dim f As frmDetector1 = DirectCast(Main.ActiveMdiChild, frmDetector1)
+        f.TabControl2.SelectedTab = f.TabPage15
+        Assert.True(ReadBack(2001, 8, 3, 2) AndAlso ReadBack(4001, 5, 3, 0))
+        Assert.True(Submit(f.btnSubmitAIR))
+        Assert.Equal({5, 6}, {Int(2012), Int(2014)})
+        Assert.Equal({-10.0F, 150.0F}, Reals(4037, 2))
+        f.TabControl2.SelectedTab = f.TabPage14
+        Assert.True(ReadBack(2011, 8, 3, 2))
+        Assert.True(Submit(f.btnSubmitAID))
+        Assert.Equal({3, 4}, {Int(2002), Int(2004)})
+        Click(f.btnCancelDet)
+    End Sub
+
     ' HV control likewise: a last time constant that holds no number sends no stale value to 2376 and nothing to
     ' flash.
     <Fact>
