@@ -209,7 +209,8 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
 
         ' Combo boxes send their SelectedIndex, so the item order in each list is the code the
-        ' device receives.
+        ' device receives. Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex 'Input_Type
         gIntValStruc.IntVal(2) = cboEUD.SelectedIndex 'Eng_Unit
 
@@ -251,6 +252,8 @@ InvalidInput:
         System.Threading.Thread.Sleep(100)  'add this due to Modbus cannot response quick enough
         Me.Cursor = Cursors.WaitCursor
 
+        ' Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex 'Input_Type
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex 'Eng_Unit
 
@@ -264,6 +267,9 @@ InvalidInput:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
+        ' Slots 2 and 3 (min and max value) are not on this page: they go back as read from the
+        ' device.
+        If MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) = False Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = txtMinVoltR.Text
         gRealValStruc.RealVal(1) = txtMaxVoltR.Text
         gRealValStruc.RealVal(4) = txtManualValueR.Text
