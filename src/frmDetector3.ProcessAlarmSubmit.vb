@@ -222,7 +222,8 @@ SubmitArmError:
 
         Me.Cursor = Cursors.WaitCursor
         ' Each slot lands on register 2001 plus its index; for example, slot 7 (flow time unit)
-        ' goes to 2008.
+        ' goes to 2008. Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         ' This index depends on the list that cboInputTypeD_SelectedIndexChanged built. For input
         ' type 1, °C is sent as 0 and °F as 1.
@@ -273,6 +274,7 @@ InvalidInput:
         Me.Cursor = Cursors.WaitCursor
         ' This uses the same slot layout as the D page, but the integers start at register 2011
         ' and the reals at 4033.
+        If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -286,6 +288,9 @@ InvalidInput:
             Exit Sub
         End If
 
+        ' Slots 2 and 3 (min and max value) are not on this page: they go back as read from the
+        ' device.
+        If MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) = False Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = txtMinVoltR.Text
         gRealValStruc.RealVal(1) = txtMaxVoltR.Text
         gRealValStruc.RealVal(4) = txtManualValueR.Text
