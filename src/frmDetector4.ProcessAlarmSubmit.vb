@@ -182,8 +182,9 @@ InvalidInput:
         System.Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
 
-        ' Slots 1 and 3 are not set here but lie inside the 8 sent, so they go out with whatever
-        ' the shared buffer last held.
+        ' Slots 1 and 3 are not set here but lie inside the 8 sent, so the block is read first and
+        ' they go back with the device's own values.
+        If Not MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         ' The EU index is its position in the list built in cboInputTypeD_SelectedIndexChanged, so
         ' the order of Items.Add there decides the value sent.
@@ -226,7 +227,8 @@ InvalidInput:
         Me.Cursor = Cursors.WaitCursor
 
         ' Same layout as the D page, with slot 7 holding the RTD wire type instead of the flow
-        ' time unit. Slots 1 and 3 again go out unchanged from the buffer.
+        ' time unit. Slots 1 and 3 again go back as read from the device.
+        If Not MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -239,8 +241,9 @@ InvalidInput:
             Exit Sub
         End If
 
-        ' Slots 2 and 3 are not set for this page, but the write sends 5, so they carry the
-        ' buffer's previous contents.
+        ' Slots 2 and 3 are not set for this page, but the write sends 5, so the block is read
+        ' first and they keep the device's own values.
+        If Not MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = CSng(txtMinVoltR.Text)
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
