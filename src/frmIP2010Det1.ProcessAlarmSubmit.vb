@@ -191,8 +191,9 @@ SubmitArmError:
     End Sub
 
     ''' <summary>
-    ''' Analog-input setup for the D input: six combo indices go to 2001 and five reals go to 4001,
-    ''' then flash is saved. Failure handling is the same as in btnSubmitArm_Click.
+    ''' Analog-input setup for the D input: six combo indices go to 2001 (slots 1 and 3 as read from
+    ''' the device) and five reals go to 4001, then flash is saved. Failure handling is the same as
+    ''' in btnSubmitArm_Click.
     ''' </summary>
     Private Sub btnSubmitAID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitAID.Click
         On Error GoTo InvalidInput
@@ -204,6 +205,7 @@ SubmitArmError:
 
         Me.Cursor = Cursors.WaitCursor
 
+        If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUD.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualD.SelectedIndex
@@ -243,7 +245,8 @@ InvalidInput:
 
     ''' <summary>
     ''' Same sequence as btnSubmitAID_Click, using addresses 2011 and 4033. Slot 7 carries the RTD
-    ''' wire type instead of the flow time unit.
+    ''' wire type instead of the flow time unit. The page has no min/max value boxes: real slots 2
+    ''' and 3 go back as read from the device.
     ''' </summary>
     Private Sub btnSubmitAIR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSubmitAIR.Click
         On Error GoTo InvalidInput
@@ -256,6 +259,7 @@ InvalidInput:
 
         Me.Cursor = Cursors.WaitCursor
 
+        If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -269,6 +273,7 @@ InvalidInput:
             Exit Sub
         End If
 
+        If MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) = False Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = CSng(txtMinVoltR.Text)
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
