@@ -247,7 +247,8 @@ SubmitArmError:
         Cursor = Cursors.WaitCursor
 
         ' Each index is an offset from 2001 within the 8-value write, so every field must keep its
-        ' index.
+        ' index. Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         GlobalVar.gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
 
         GlobalVar.gIntValStruc.IntVal(2) = cboEUD.SelectedIndex
@@ -304,6 +305,8 @@ InvalidInput:
 
         Cursor = Cursors.WaitCursor
 
+        ' Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         GlobalVar.gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
 
         GlobalVar.gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
@@ -321,7 +324,9 @@ InvalidInput:
 
 
         ' Five values are written at 4033, so the manual value must stay at index 4 to land in the
-        ' fifth register.
+        ' fifth register. Slots 2 and 3 (min and max value) are not on this page: they go back as
+        ' read from the device.
+        If MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) = False Then GoTo InvalidInput
         GlobalVar.gRealValStruc.RealVal(0) = CSng(txtMinVoltR.Text)
         GlobalVar.gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
 
