@@ -229,6 +229,8 @@ SubmitArmError:
         Thread.Sleep(100)
 
         Me.Cursor = Cursors.WaitCursor
+        ' Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUD.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualD.SelectedIndex
@@ -277,6 +279,8 @@ InvalidInput:
         Thread.Sleep(100)
 
         Me.Cursor = Cursors.WaitCursor
+        ' Slots 1 and 3 have no control: they go back as read from the device.
+        If MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) = False Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -290,6 +294,9 @@ InvalidInput:
             Exit Sub
         End If
 
+        ' Slots 2 and 3 (min and max value) are not on this page: they go back as read from the
+        ' device.
+        If MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) = False Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = txtMinVoltR.Text
         gRealValStruc.RealVal(1) = txtMaxVoltR.Text
         gRealValStruc.RealVal(4) = txtManualValueR.Text
