@@ -184,7 +184,9 @@ SubmitArmError:
         Me.Cursor = Cursors.WaitCursor
 
         ' The integer block at 2001 and the reals at 4001 hold the settings for the D input; the R
-        ' tab writes its own blocks at 2011 and 4033.
+        ' tab writes its own blocks at 2011 and 4033. Slots 1 and 3 have no control: they go back as
+        ' read from the device.
+        If Not MDINGN.ModbusRead(2001, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeD.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUD.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualD.SelectedIndex
@@ -228,7 +230,9 @@ InvalidInput:
         Threading.Thread.Sleep(100)
         Me.Cursor = Cursors.WaitCursor
         ' The R input keeps the same slot positions as the D input, except that slot 7 carries the
-        ' RTD wire type instead of the flow time unit.
+        ' RTD wire type instead of the flow time unit. Slots 1 and 3 go back as read from the
+        ' device.
+        If Not MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then GoTo InvalidInput
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
         gIntValStruc.IntVal(4) = cbxManualR.SelectedIndex
@@ -241,6 +245,9 @@ InvalidInput:
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
+        ' Slots 2 and 3 (min and max value) are not on this page: they go back as read from the
+        ' device.
+        If Not MDINGN.ModbusRead(4033, 5, 3, gRealtype, gSwapByte) Then GoTo InvalidInput
         gRealValStruc.RealVal(0) = CSng(txtMinVoltR.Text)
         gRealValStruc.RealVal(1) = CSng(txtMaxVoltR.Text)
         gRealValStruc.RealVal(4) = CSng(txtManualValueR.Text)
