@@ -198,6 +198,12 @@ SubmitError:
         Cursor = Cursors.WaitCursor
         '=============================================================================
 
+        ' Slots 1 and 3 have no control: they go back as read from the device.
+        If Not MDINGN.ModbusRead(2011, 8, 3, gInttype, gSwapByte) Then
+            My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         gIntValStruc.IntVal(0) = cboInputTypeR.SelectedIndex
         gIntValStruc.IntVal(2) = cboEUR.SelectedIndex
 
