@@ -413,8 +413,8 @@ readstream:
                     If Not (realread = 0) Then
                         gTempRxcount += realread
                         gRecvHexString = ByteToHex(test)
-                        ' Unlike the serial path, reaching or passing gRxCount both count as
-                        ' complete.
+                        ' Complete once gRxCount bytes are in; each read fills only the rest of the
+                        ' buffer, so a reply never runs past it.
                         If (gRxCount <= gTempRxcount) Then
                             WritedDoneFlag = ReadOK
                             EthernetWrite = True
